@@ -1,0 +1,530 @@
+''' <summary>
+''' Bulk renaming form. Each grid row holds a name in column 0 and its parent folder in column 1.
+''' Every rename builds the full path as column 1 &amp; "\" &amp; column 0, so both cells must stay
+''' in step with the disk.
+''' </summary>
+Public Class ADDEGISTIR_DIZIN
+    Private Sub Form1_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
+        ' KeyPreview is set on the form, so Escape reaches this handler from any control and ends
+        ' the whole application.
+        If e.KeyCode = Keys.Escape Then End
+    End Sub
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        ' Every failing statement in this method is skipped and the next one runs. If the startup
+        ' folder cannot be listed, the grid is simply left empty.
+        On Error Resume Next
+        DIZIN_SEÇ.Text = Application.StartupPath
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), Application.StartupPath)
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+
+        ' AllowUserToAddRows is off, so there is no blank new-row placeholder and every index up
+        ' to Count - 1 is a real entry.
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            Dim X1, X2
+            X1 = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            ' Replace changes every occurrence, not just the first. With TextBox2 "Rapor" and
+            ' TextBox3 "Belge", "Rapor 2020 Rapor" becomes "Belge 2020 Belge".
+            X2 = DataGridView1.Item(1, I).Value & "\" & Replace(DataGridView1.Item(0, I).Value, TextBox2.Text, TextBox3.Text)
+            ' This method has no error handler. A failed rename throws and stops the loop, and
+            ' folders renamed before it keep their new names.
+            Rename(X1, X2)
+        Next
+        ' The grid is rebuilt from disk because the old names no longer exist. Any manual ordering
+        ' done with the up and down buttons is lost here.
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        On Error Resume Next
+        Dim X1, X2
+        X1 = DataGridView1.Item(1, DataGridView1.CurrentRow.Index).Value & "\" & DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
+        X2 = DataGridView1.Item(1, DataGridView1.CurrentRow.Index).Value & "\" & TextBox1.Text
+        Rename(X1, X2)
+        ' The cell is updated in place, so only this row changes and the rest of the grid keeps
+        ' its order.
+        DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value = TextBox1.Text
+    End Sub
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        ' The path is quoted so Explorer receives a folder with spaces as a single argument.
+        Dim RETURN_VALUE = Shell("EXPLORER """ & DIZIN_SEÇ.Text & """", AppWinStyle.MaximizedFocus)
+    End Sub
+    Private Sub TextBox2_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TextBox2.TextChanged
+        ' Copying the search text into the replacement box makes the replacement start from the
+        ' same text. Button1 does nothing until TextBox3 is edited.
+        TextBox3.Text = TextBox2.Text
+    End Sub
+    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button4.Click
+        On Error Resume Next
+        OpenFileDialog1.Title = "ÇALIŞMAK İSTEDİĞİNİZ BİR DİZİNDE DOSYA SEÇİNİZ..."
+        OpenFileDialog1.InitialDirectory = Application.StartupPath
+        ' This overwrites the startup path with the first row's folder. When the grid is empty,
+        ' reading row 0 fails, the error is skipped, and the startup path stays.
+        OpenFileDialog1.InitialDirectory = DataGridView1.Item(1, 0).Value
+        OpenFileDialog1.Filter = "*.*|*.*"
+        OpenFileDialog1.FileName = "PROGRAM.TXT"
+        If OpenFileDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then
+            Exit Sub
+        End If
+        ' The user picks any file, and only that file's folder is used.
+        DIZIN_SEÇ.Text = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+
+        DataGridView1.Rows.Clear()
+        Dim fs = CreateObject("Scripting.FileSystemObject")
+        Dim GetSelection = fs.GETFOLDER(DIZIN_SEÇ.Text)
+        ' This fills the grid with the files of the chosen folder, not its subfolders. Every
+        ' rename action below reloads the grid with subfolders afterwards.
+        For Each f In GetSelection.Files()
+            DataGridView1.Rows.Add(fs.getfilename(f), DIZIN_SEÇ.Text)
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button5_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button5.Click
+        On Error Resume Next
+        Dim A, B, C, D As String
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!"}
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            A = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            ' Numbering follows the grid's row order, so the up and down buttons decide who gets
+            ' which number.
+            B = IO.Path.GetFileName(DataGridView1.Item(0, I).Value)
+            D = IO.Path.GetExtension(DataGridView1.Item(0, I).Value)
+            ' Digits, "-" and "!" are stripped before numbering, so running this again replaces
+            ' the old prefix instead of stacking a second one.
+            C = Trim(Replace(B, D, ""))
+            For Each Karakter As String In KALDIR
+                C = Replace(C, Karakter, "")
+            Next
+            ' This is a single pass, so three spaces become two.
+            B = Replace(C & D, "  ", " ")
+            ' RAKAM is a Format mask. With "000", the third row (I = 2) named "05-Rapor" becomes
+            ' "003-Rapor". Numbers past 999 take more digits: Format(1000, "000") = "1000".
+            B = Format(I + 1, RAKAM.Text) & "-" & B
+            B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
+            Rename(A, B)
+        Next
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button6_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button6.Click
+        On Error Resume Next
+        Dim A, B As String
+        ' Example: "003-Rapor (2)" loses its digits, dashes and brackets and trims to "Rapor".
+        ' When two names reduce to the same text, the second rename fails, the error is skipped,
+        ' and that folder keeps its name.
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!", "(", ")", "-"}
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            A = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            B = DataGridView1.Item(0, I).Value
+            For Each Karakter As String In KALDIR
+                B = Replace(B, Karakter, "")
+            Next
+            B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
+            ' A name that was already clean is not passed to Rename, because renaming a path to
+            ' itself raises an error.
+            If A <> B Then
+                Rename(A, B)
+            End If
+        Next
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub DataGridView1_CurrentCellChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DataGridView1.CurrentCellChanged
+        On Error Resume Next
+        ' CurrentRow is Nothing while the grid is empty. The resulting errors are skipped, and the
+        ' boxes keep their text.
+        TextBox1.Text = DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
+        TextBox2.Text = DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
+        TextBox3.Text = DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
+    End Sub
+    Private Sub Button8_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button8.Click
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button9_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button9.Click
+        ' Only grid cells are swapped, never anything on disk. Each column swaps with the row
+        ' above, then the selection follows the moved item.
+        If DataGridView1.CurrentRow.Index = 0 Then Exit Sub
+        Dim KAYIT
+        For I = 0 To DataGridView1.ColumnCount - 1
+            KAYIT = DataGridView1.Item(I, DataGridView1.CurrentRow.Index - 1).Value
+            DataGridView1.Item(I, DataGridView1.CurrentRow.Index - 1).Value = DataGridView1.Item(I, DataGridView1.CurrentRow.Index).Value
+            DataGridView1.Item(I, DataGridView1.CurrentRow.Index).Value = KAYIT
+        Next
+        DataGridView1.CurrentCell = DataGridView1.Item(0, DataGridView1.CurrentRow.Index - 1)
+    End Sub
+    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button10.Click
+        ' This is the mirror of Button9. The last row cannot move down.
+        If DataGridView1.CurrentRow.Index = DataGridView1.Rows.Count - 1 Then Exit Sub
+        Dim KAYIT
+        For I = 0 To DataGridView1.ColumnCount - 1
+            KAYIT = DataGridView1.Item(I, DataGridView1.CurrentRow.Index + 1).Value
+            DataGridView1.Item(I, DataGridView1.CurrentRow.Index + 1).Value = DataGridView1.Item(I, DataGridView1.CurrentRow.Index).Value
+            DataGridView1.Item(I, DataGridView1.CurrentRow.Index).Value = KAYIT
+        Next
+        DataGridView1.CurrentCell = DataGridView1.Item(0, DataGridView1.CurrentRow.Index + 1)
+    End Sub
+    Private Sub Button11_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button11.Click
+        Dim A, B As String
+        ' The table maps Turkish letters to ASCII. Both cases are listed because Replace matches
+        ' case exactly as written.
+        Dim REPLACE_DIZI As New Collection
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            A = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            B = DataGridView1.Item(0, I).Value
+            For V = 1 To REPLACE_DIZI.Count
+                B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
+            Next
+            B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
+            Rename(A, B)
+        Next
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button12_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button12.Click
+        Dim A, B As String
+        Dim REPLACE_DIZI As New Collection
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            A = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            B = DataGridView1.Item(0, I).Value
+            For V = 1 To REPLACE_DIZI.Count
+                B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
+            Next
+            ' UCase follows the current culture. Under Turkish, "i" becomes "İ", so the table runs
+            ' again: "liste" becomes "LİSTE", then "LISTE".
+            B = UCase(B)
+            For V = 1 To REPLACE_DIZI.Count
+                B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
+            Next
+            B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
+            Rename(A, B)
+        Next
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button13_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button13.Click
+        Dim A, B As String
+        Dim REPLACE_DIZI As New Collection
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            A = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            B = DataGridView1.Item(0, I).Value
+            For V = 1 To REPLACE_DIZI.Count
+                B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
+            Next
+            ' Under Turkish culture LCase turns "I" into "ı", and the second pass folds it back to
+            ' "i".
+            B = LCase(B)
+            For V = 1 To REPLACE_DIZI.Count
+                B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
+            Next
+            B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
+            Rename(A, B)
+        Next
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button14_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button14.Click
+        On Error Resume Next
+        Dim A, B As String
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!", "(", ")", "-"}
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            A = DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value
+            B = DataGridView1.Item(0, I).Value
+            For Each Karakter As String In KALDIR
+                B = Replace(B, Karakter, "")
+            Next
+            ' The suffix uses the fixed mask "-000" and ignores RAKAM. For example, row 4 named
+            ' "Rapor" becomes "Rapor-004". Digits are stripped first, so a re-run replaces the old
+            ' suffix.
+            B = DataGridView1.Item(1, I).Value & "\" & Trim(B) & Format(I + 1, "-000")
+            If A <> B Then
+                Rename(A, B)
+            End If
+        Next
+        DataGridView1.Rows.Clear()
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
+        Next
+        DataGridView1.AutoResizeColumns()
+        DataGridView1.AutoResizeRows()
+    End Sub
+    Private Sub Button15_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button15.Click
+        On Error Resume Next
+        Dim REPLACE_DIZI As New Collection
+        Dim SIRALAMA As New Collection
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!"}
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            ' This takes the folder paths in grid order. Only the files inside those folders are
+            ' renamed; the folders themselves keep their names.
+            SIRALAMA.Add(DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value)
+        Next
+        Dim EK, EXTEK, DOSYA, EKTEK, DIZIN
+        Dim SAY
+        For Each DOSYA In SIRALAMA
+            ' The counter restarts at 1 for every folder.
+            SAY = 1
+            ' GetFiles returns a finished array, so renamed files are not enumerated again. Only
+            ' the top level of each folder is included, in the order GetFiles returns, not grid
+            ' order.
+            For Each FIL As String In IO.Directory.GetFiles(DOSYA)
+                DIZIN = IO.Path.GetDirectoryName(FIL)
+                EK = IO.Path.GetFileName(FIL)
+                EXTEK = (IO.Path.GetExtension(EK))
+                ' Every occurrence of the extension text is removed, not only the trailing one:
+                ' "a.txt.txt" leaves "a".
+                EKTEK = Replace(EK, EXTEK, "")
+                For Each Karakter In KALDIR
+                    EKTEK = Replace(EKTEK, Karakter, "")
+                Next
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                EKTEK = UCase(EKTEK)
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                ' Example with RAKAM "000": the third file "ödev2.pdf" becomes "ODEV-003.pdf". The
+                ' extension keeps its original case.
+                EKTEK = (EKTEK & "-" & Format(SAY, RAKAM.Text) & EXTEK)
+                EK = DIZIN & "\" & EKTEK
+                ' If the new name already exists, the error is skipped and the file keeps its
+                ' name. SAY still advances, so that number is left unused.
+                Rename(FIL, EK)
+                SAY += 1
+            Next
+        Next
+        MsgBox("ADLANDIRMA TAMAMLANDI")
+    End Sub
+    Private Sub Button16_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button16.Click
+        On Error Resume Next
+        Dim REPLACE_DIZI As New Collection
+        Dim SIRALAMA As New Collection
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!"}
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            SIRALAMA.Add(DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value)
+        Next
+        Dim EK, EXTEK, DOSYA, EKTEK, DIZIN
+        Dim SAY
+        For Each DOSYA In SIRALAMA
+            SAY = 1
+            For Each FIL As String In IO.Directory.GetFiles(DOSYA)
+                DIZIN = IO.Path.GetDirectoryName(FIL)
+                EK = IO.Path.GetFileName(FIL)
+                EXTEK = (IO.Path.GetExtension(EK))
+                EKTEK = Replace(EK, EXTEK, "")
+                For Each Karakter In KALDIR
+                    EKTEK = Replace(EKTEK, Karakter, "")
+                Next
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                EKTEK = UCase(EKTEK)
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                EKTEK = (Format(SAY, RAKAM.Text) & "-" & EKTEK & EXTEK)
+                ' This extra pass also covers the number text and the extension, which the earlier
+                ' passes did not touch.
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                EK = DIZIN & "\" & EKTEK
+                Rename(FIL, EK)
+                SAY += 1
+            Next
+        Next
+        MsgBox("ADLANDIRMA TAMAMLANDI")
+    End Sub
+    Private Sub Button18_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button18.Click
+        On Error Resume Next
+        Dim REPLACE_DIZI As New Collection
+        Dim SIRALAMA As New Collection
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!"}
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            SIRALAMA.Add(DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value)
+        Next
+        Dim EK, EXTEK, DOSYA, EKTEK, DIZIN
+        Dim SAY
+        For Each DOSYA In SIRALAMA
+            SAY = 1
+            For Each FIL As String In IO.Directory.GetFiles(DOSYA)
+                DIZIN = IO.Path.GetDirectoryName(FIL)
+                EK = IO.Path.GetFileName(FIL)
+                EXTEK = (IO.Path.GetExtension(EK))
+                EKTEK = Replace(EK, EXTEK, "")
+                For Each Karakter In KALDIR
+                    EKTEK = Replace(EKTEK, Karakter, "")
+                Next
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                EKTEK = LCase(EKTEK)
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                ' Same as Button16 but lower case: "Ödev2.pdf" as file 1 becomes "001-odev.pdf".
+                EKTEK = (Format(SAY, RAKAM.Text) & "-" & EKTEK & EXTEK)
+                EK = DIZIN & "\" & EKTEK
+                Rename(FIL, EK)
+                SAY += 1
+            Next
+        Next
+        MsgBox("ADLANDIRMA TAMAMLANDI")
+    End Sub
+    Private Sub Button17_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button17.Click
+        On Error Resume Next
+        Dim REPLACE_DIZI As New Collection
+        Dim SIRALAMA As New Collection
+        Dim KALDIR() As String = {"0", "1", "2", "3", "4", "5", "6", "7", "8", "9", "-", "!"}
+        REPLACE_DIZI.Add(New String() {"Ğ", "G"})
+        REPLACE_DIZI.Add(New String() {"Ü", "U"})
+        REPLACE_DIZI.Add(New String() {"Ş", "S"})
+        REPLACE_DIZI.Add(New String() {"İ", "I"})
+        REPLACE_DIZI.Add(New String() {"Ö", "O"})
+        REPLACE_DIZI.Add(New String() {"Ç", "C"})
+        REPLACE_DIZI.Add(New String() {"ğ", "g"})
+        REPLACE_DIZI.Add(New String() {"ü", "u"})
+        REPLACE_DIZI.Add(New String() {"ş", "s"})
+        REPLACE_DIZI.Add(New String() {"ı", "i"})
+        REPLACE_DIZI.Add(New String() {"ö", "o"})
+        REPLACE_DIZI.Add(New String() {"ç", "c"})
+        For I As Integer = 0 To DataGridView1.Rows.Count - 1
+            SIRALAMA.Add(DataGridView1.Item(1, I).Value & "\" & DataGridView1.Item(0, I).Value)
+        Next
+        Dim EK, EXTEK, DOSYA, EKTEK, DIZIN
+        Dim SAY
+        For Each DOSYA In SIRALAMA
+            SAY = 1
+            For Each FIL As String In IO.Directory.GetFiles(DOSYA)
+                DIZIN = IO.Path.GetDirectoryName(FIL)
+                EK = IO.Path.GetFileName(FIL)
+                EXTEK = (IO.Path.GetExtension(EK))
+                EKTEK = Replace(EK, EXTEK, "")
+                For Each Karakter In KALDIR
+                    EKTEK = Replace(EKTEK, Karakter, "")
+                Next
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                EKTEK = LCase(EKTEK)
+                For K = 1 To REPLACE_DIZI.Count
+                    EKTEK = Replace(EKTEK, REPLACE_DIZI.Item(K)(0), REPLACE_DIZI.Item(K)(1))
+                Next
+                ' Same as Button15 but lower case: "Ödev2.pdf" as file 1 becomes "odev-001.pdf".
+                EKTEK = (EKTEK & "-" & Format(SAY, RAKAM.Text) & EXTEK)
+                EK = DIZIN & "\" & EKTEK
+                Rename(FIL, EK)
+                SAY += 1
+            Next
+        Next
+
+        MsgBox("ADLANDIRMA TAMAMLANDI")
+    End Sub
+
+End Class

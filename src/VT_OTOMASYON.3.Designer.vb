@@ -1,0 +1,4 @@
+Partial Class VT_OTOMASYON
+    Inherits System.Windows.Forms.Form
+
+End Class
