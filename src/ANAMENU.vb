@@ -1,0 +1,16 @@
+Public Class ANAMENU
+    Public Sub New()
+        InitializeComponent()
+        For Each T As Type In GetType(ANAMENU).Assembly.GetTypes()
+            If T.IsSubclassOf(GetType(Form)) AndAlso T IsNot GetType(ANAMENU) AndAlso T.Namespace = "VBNET" Then ListBox1.Items.Add(T.Name)
+        Next
+        ListBox1.Sorted = True
+    End Sub
+
+    Private Sub Button26_Click(sender As Object, e As EventArgs) Handles Button26.Click, ListBox1.DoubleClick
+        If ListBox1.SelectedItem Is Nothing Then Exit Sub
+        Dim FRM As Form = CallByName(My.Forms, ListBox1.SelectedItem, CallType.Get)
+        FRM.Show()
+        FRM.Activate()
+    End Sub
+End Class
