@@ -8,7 +8,6 @@ Imports System.Net
 Imports System.Text
 Imports System.IO
 Imports System.IO.DriveInfo
-Imports System.Text.StringBuilder
 Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.Drawing.Drawing2D

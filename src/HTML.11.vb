@@ -1,4 +1,3 @@
-Imports System.Windows.Forms.ListBox
 Imports System.Text
 Partial Public Class HTML
     Inherits System.Windows.Forms.Form

@@ -288,34 +288,66 @@ Partial Public Class HTML
     End Function
 
     Sub RTB1_SEÇİLENİ_KOPYALA()
+        RTB1_SEÇİLENİ_KOPYALA(RichTextBox1)
+    End Sub
+
+    Sub RTB1_SEÇİLENİ_KOPYALA4()
+        RTB1_SEÇİLENİ_KOPYALA(RichTextBox4)
+    End Sub
+
+    Sub RTB1_SEÇİLENİ_KOPYALA(RTB As RichTextBox)
         Clipboard.Clear()
         ' Line feeds are widened to CR LF so that other programs show the line breaks.
-        Dim TEMPSTRING As String = Replace(RichTextBox1.SelectedText, vbLf, vbCrLf)
+        Dim TEMPSTRING As String = Replace(RTB.SelectedText, vbLf, vbCrLf)
         Clipboard.SetText(TEMPSTRING)
     End Sub
 
     Sub RTB1_TÜMÜNÜ_KOPYALA()
+        RTB1_TÜMÜNÜ_KOPYALA(RichTextBox1)
+    End Sub
+
+    Sub RTB1_TÜMÜNÜ_KOPYALA4()
+        RTB1_TÜMÜNÜ_KOPYALA(RichTextBox4)
+    End Sub
+
+    Sub RTB1_TÜMÜNÜ_KOPYALA(RTB As RichTextBox)
         On Error Resume Next
-        RichTextBox1.SelectAll()
-        RichTextBox1.Copy()
+        RTB.SelectAll()
+        RTB.Copy()
     End Sub
 
     Sub RENKSİZ()
+        RENKSİZ(RichTextBox1)
+    End Sub
+
+    Sub RENKSİZ4()
+        RENKSİZ(RichTextBox4)
+    End Sub
+
+    Sub RENKSİZ(RTB As RichTextBox)
         Dim TEMPSTRING As New System.Text.StringBuilder
-        TEMPSTRING.Append(RichTextBox1.Text)
+        TEMPSTRING.Append(RTB.Text)
         ' Clearing before reassigning the plain text removes all formatting, not only the colour.
-        RichTextBox1.Clear()
-        RichTextBox1.Text = TEMPSTRING.ToString
+        RTB.Clear()
+        RTB.Text = TEMPSTRING.ToString
     End Sub
 
     Private Sub KAYDET_TXT_Default()
+        KAYDET_TXT_Default(RichTextBox1)
+    End Sub
+
+    Private Sub KAYDET_TXT_Default4()
+        KAYDET_TXT_Default(RichTextBox4)
+    End Sub
+
+    Private Sub KAYDET_TXT_Default(RTB As RichTextBox)
         SaveFileDialog1.Filter = "TXT|*.TXT|*.*|*.*"
         SaveFileDialog1.FileName = DOSYAADIDUZELT_TÜRKÇE(ListBox1.Text)
         If SaveFileDialog1.ShowDialog <> DialogResult.OK Then Exit Sub
         Dim SP As New System.Text.StringBuilder
         ' The document title is written as a REM line above the text.
         SP.AppendLine("REM " & ListBox1.Text)
-        SP.Append(RichTextBox1.Text)
+        SP.Append(RTB.Text)
         Dim SR As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         SR.Write(SP.ToString)
         SR.Close()

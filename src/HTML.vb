@@ -234,23 +234,31 @@ Partial Public Class HTML
     Friend WithEvents RichTextBox4 As System.Windows.Forms.RichTextBox
 
     ''' <summary>
-    ''' Colours RichTextBox1 on a hidden copy, then copies the result back in one step. Later passes
+    ''' Colours RTB on a hidden copy, then copies the result back in one step. Later passes
     ''' overwrite earlier ones: operators, then commands, then keywords, then comments, then quotes.
     ''' </summary>
     Private Sub RENKLE()
+        RENKLE(RichTextBox1)
+    End Sub
+
+    Private Sub RENKLE4()
+        RENKLE(RichTextBox4)
+    End Sub
+
+    Private Sub RENKLE(RTB As RichTextBox)
         ' Any failing statement is skipped and the remaining steps still run, so errors never
         ' leave this routine.
         On Error Resume Next
         Dim Cond As Integer, n As Integer, Selpos As Integer
-        With RichTextBox1
+        With RTB
             ' Zoom and caret are saved here because assigning Rtf at the end resets both.
             Dim rca As Double = .ZoomFactor
             Selpos = .SelectionStart
 
             Dim copyRTB As New RichTextBox
             With copyRTB
-                .Font = RichTextBox1.Font
-                .Rtf = RichTextBox1.Rtf
+                .Font = RTB.Font
+                .Rtf = RTB.Rtf
                 .Visible = False
                 Dim sb As New StringBuilder
                 sb.Append(.Text)

@@ -306,7 +306,7 @@ Partial Public Class İNTERNETTE_SQL_DERSLERİ
         If ListBox1.Text = "www.w3schools.com-SQL" Then wwww3schoolscom_sql()
         If ListBox1.Text = "www.tutorialspoint.com-SQL" Then wwwtutorialspointcom_sql()
         If ListBox1.Text = "SQL Serverda Northwind Sorgusu Örnekleri" Then SQL_Serverda_Northwind_Sorgusu_Örnekleri()
-        If ListBox1.Text = "SQL DERSLERİ 60 ADET (Murat Yücedağ)" Then SQL_DERSLERİ_60_ADET_Murat_Yücedağ()
+        If ListBox1.Text = "SQL DERSLERİ 60 ADET (Murat Yücedağ)" Then SQL_DERSLERİ_60_ADET_Alranor_Dratatix()
         If ListBox1.Text = "SQL Server ve T-SQL Eğitimleri (Gençay Yıldız)" Then SQL_Server_ve_T_SQL_Eğitimleri_Gençay_Yıldız()
 
 
