@@ -79,12 +79,8 @@ Public Class ADDEGISTIR_DIZIN
         DIZIN_SEÇ.Text = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
 
         DataGridView1.Rows.Clear()
-        Dim fs = CreateObject("Scripting.FileSystemObject")
-        Dim GetSelection = fs.GETFOLDER(DIZIN_SEÇ.Text)
-        ' This fills the grid with the files of the chosen folder, not its subfolders. Every
-        ' rename action below reloads the grid with subfolders afterwards.
-        For Each f In GetSelection.Files()
-            DataGridView1.Rows.Add(fs.getfilename(f), DIZIN_SEÇ.Text)
+        For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
+            DataGridView1.Rows.Add(IO.Path.GetFileName(oFIL), IO.Path.GetDirectoryName(oFIL))
         Next
         DataGridView1.AutoResizeColumns()
         DataGridView1.AutoResizeRows()

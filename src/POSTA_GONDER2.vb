@@ -294,11 +294,11 @@ Public Class POSTA_GONDER2
             If File.Exists(EKDOSYA) Then EKASEK = New Attachment(EKDOSYA)
             Client1.UseDefaultCredentials = False
             Client1.Credentials = New Net.NetworkCredential(TB01_SmtpServer_Credentials.Text, TB02_Sifre.Text)
-            Client1.Port = 587
+            Client1.Port = CInt(TB04_SmtpServer_Port.Text)
             Client1.EnableSsl = True
             Client1.Host = "mail.school.example"
-            ' The host used is always the text of TB03_SmtpServer_Host, while port 587 with SSL is
-            ' set here.
+            ' The host used is always the text of TB03_SmtpServer_Host, the port that of
+            ' TB04_SmtpServer_Port, with SSL.
             Client1.Host = TB03_SmtpServer_Host.Text
 
             ETpostası = New System.Net.Mail.MailMessage
