@@ -1,0 +1,264 @@
+Imports System.IO
+
+Public Class HtmlLessonsTests
+    <Fact>
+    Public Sub HTML_snippet_topic_lands_in_the_box_and_on_the_clipboard()
+        UI.Run(Sub()
+                   Open("HTML")
+                   Dim F = UI.Forms.HTML
+                   Assert.Equal(231, F.ListBox1.Items.Count)
+                   F.ListBox1.SelectedIndex = 24
+                   For Each S In {"<select name=""Select1""", ">EVET<", ">HAYIR<", "</select>"}
+                       Assert.Contains(S, F.RichTextBox1.Text)
+                       Assert.Contains(S, Clipboard.GetText())
+                   Next
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_every_snippet_topic_fills_the_box()
+        UI.Run(Sub()
+                   Open("HTML")
+                   Dim F = UI.Forms.HTML
+                   For I = 0 To F.ListBox1.Items.Count - 1
+                       F.ListBox1.SelectedIndex = -1
+                       F.RichTextBox1.Clear()
+                       F.ListBox1.SelectedIndex = I
+                       Assert.True(F.RichTextBox1.Text <> "", F.ListBox1.Text)
+                   Next
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_editor_builds_a_survey_page_from_its_pop_up_list()
+        Dim Entries As List(Of String) = Nothing
+        Dim Texts = UI.Answer(Sub()
+                                  Open("HTML")
+                                  Dim F = UI.Forms.HTML
+                                  F.TabControl1.SelectedTab = F.TabPage2
+                                  F.RichTextBox2.Clear()
+                                  Entries = PopUp(F.RichTextBox2, "ANKET_SAYFASI_HAZIRLA")
+                              End Sub, "3")
+        Assert.Equal(248, Entries.Count)
+        UI.Run(Sub()
+                   Dim T = UI.Forms.HTML.RichTextBox2.Text
+                   For Each NN In {"01", "02", "03"}
+                       Assert.Contains("<select name=""SORU" & NN & """ size=""1"">", T)
+                       Assert.Contains(NN & "- SORU" & NN & " ?", T)
+                   Next
+                   Assert.DoesNotContain("SORU04", T)
+                   UI.Forms.HTML.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_colour_table_puts_the_picked_code_on_the_clipboard()
+        Modal(Sub()
+                  Open("HTML")
+                  Dim F = UI.Forms.HTML
+                  F.TabControl1.SelectedTab = F.TabPage2
+                  PopUp(F.RichTextBox2, "RENK_SEÇİMİ")
+              End Sub,
+              Sub(T)
+                  Dim G = UI.AllControls(T).OfType(Of DataGridView)().First()
+                  Dim Row = G.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(1).Value) = "Red")
+                  G.CurrentCell = Row.Cells(2)
+                  GetType(DataGridView).GetMethod("OnCellDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(G, {New DataGridViewCellEventArgs(2, Row.Index)})
+              End Sub)
+        UI.Run(Sub()
+                   Assert.Equal("#FF0000", Clipboard.GetText())
+                   Assert.False(UI.Forms.VBNET_RENKTABLOSU.Visible)
+                   UI.Forms.HTML.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_generator_turns_tab_separated_rows_into_linked_selects()
+        UI.Run(Sub()
+                   Open("HTML")
+                   Dim F = UI.Forms.HTML
+                   F.TabControl1.SelectedTab = F.TabPage3
+                   F.RichTextBox3.Text = "A" & vbTab & "x" & vbLf & "A" & vbTab & "y" & vbLf & "B" & vbTab & "z"
+                   Menu(F.RichTextBox3, F.ContextMenuStrip1, "COMBOBOX1_COMBOBOX2_ÇOK_SATIR_GRUPLU")
+                   Assert.Contains("var B0 = {" & vbLf & """A"": [""x"",""y""]," & vbLf & """B"": [""z""]" & vbLf & "}", F.RichTextBox4.Text)
+                   Assert.Equal(2, F.RichTextBox4.Text.Split({"<select"}, StringSplitOptions.None).Length - 1)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_output_box_is_coloured_uncoloured_and_copied()
+        UI.Run(Sub()
+                  Open("HTML")
+                  Dim F = UI.Forms.HTML
+                  F.TabControl1.SelectedTab = F.TabPage3
+                  F.RichTextBox4.Text = "<p class=""a"">x</p>"
+                  Menu(F.RichTextBox4, F.ContextMenuStrip1, "RENKLE")
+                  F.RichTextBox4.Select(0, 1)
+                  Assert.Equal(Color.Red.ToArgb(), F.RichTextBox4.SelectionColor.ToArgb())
+                  F.RichTextBox4.Select(F.RichTextBox4.Text.IndexOf(""""), 1)
+                  Assert.Equal(Color.Magenta.ToArgb(), F.RichTextBox4.SelectionColor.ToArgb())
+                  Menu(F.RichTextBox4, F.ContextMenuStrip1, "RENKSİZ")
+                  F.RichTextBox4.Select(0, 1)
+                  Assert.Equal(Color.Black.ToArgb(), F.RichTextBox4.SelectionColor.ToArgb())
+                  Clipboard.Clear()
+                  Menu(F.RichTextBox4, F.ContextMenuStrip1, "TÜMÜNÜ KOPYALA")
+                  Assert.Equal("<p class=""a"">x</p>", Clipboard.GetText().TrimEnd())
+                  F.Close()
+              End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SQL_lessons_list_fills_and_copies()
+        Dim Texts = UI.Answer(Sub()
+                                  Open("İNTERNETTE_SQL_DERSLERİ")
+                                  Dim F = UI.Forms.İNTERNETTE_SQL_DERSLERİ
+                                  F.ListBox1.SelectedIndex = 4
+                                  Assert.Equal("SQL DERSLERİ 60 ADET (Murat Yücedağ)", F.Label1.Text)
+                                  Assert.Equal(60, F.ListView1.Items.Count)
+                                  Assert.Equal("01-SQL Ders 1 - Giriş", F.ListView1.Items(0).Text)
+                                  Assert.StartsWith("https://www.youtube.com/watch?v=9ai0Rc-4LKY&amp;list=", F.ListView1.Items(0).SubItems(1).Text)
+                                  Assert.Equal("60-SQL Ders 60 Teşekkürler :)", F.ListView1.Items(59).Text)
+                                  Menu(F.ListView1, F.ContextMenuStrip1, "KOPYALA")
+                              End Sub)
+        Assert.Equal({"KOPYALAMA TAMAMLANDI...."}, Texts)
+        UI.Run(Sub()
+                   Dim Lines = Clipboard.GetText().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                   Assert.Equal(60, Lines.Length)
+                   Assert.StartsWith("01-SQL Ders 1 - Giriş" & vbTab & "https://www.youtube.com/", Lines(0))
+                   UI.Forms.İNTERNETTE_SQL_DERSLERİ.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SQL_lessons_each_list_has_its_rows()
+        UI.Run(Sub()
+                   Open("İNTERNETTE_SQL_DERSLERİ")
+                   Dim F = UI.Forms.İNTERNETTE_SQL_DERSLERİ
+                   Dim Counts = {16, 19, 79, 139, 60, 149, 87, 2, 25, 16, 90, 123}
+                   Assert.Equal(12, F.ListBox1.Items.Count)
+                   For I = 0 To 11
+                       F.ListBox1.SelectedIndex = I
+                       Assert.True(Counts(I) = F.ListView1.Items.Count, F.ListBox1.Text & ": " & F.ListView1.Items.Count)
+                   Next
+                   F.Close()
+               End Sub)
+    End Sub
+
+    Private Shared Sub PutHtml(Html As String, Text As String)
+        Dim D As New DataObject
+        D.SetText(Html, TextDataFormat.Html)
+        D.SetText(Text, TextDataFormat.UnicodeText)
+        Clipboard.SetDataObject(D, True)
+    End Sub
+
+    Private Shared Function Rows(G As DataGridView) As String()
+        Return G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) String.Format("{0} | {1}", r.Cells(0).Value, r.Cells(1).Value)).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub KONU_LINK_imports_the_links_of_copied_html()
+        UI.Run(Sub()
+                   Open("KONU_LINK")
+                   Dim F = UI.Forms.KONU_LINK
+                   Assert.Equal(36, Rows(F.DataGridView1).Length)
+                   PutHtml("<a href=""https://x.example/1"">Bir</a>", "Bir")
+                   Assert.Equal(39, PopUp(F.DataGridView1, "LINK_TABLO_YAPIŞTIR(KONU_VE_LINK)").Count)
+                   Assert.Equal({"Bir | https://x.example/1"}, Rows(F.DataGridView1))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KONU_LINK_link_imports_take_titles_and_links_from_the_clipboard()
+        UI.Run(Sub()
+                   Open("KONU_LINK")
+                   Dim F = UI.Forms.KONU_LINK
+                   PutHtml("<a href=""https://x.example/1"">Bir</a>", "Bir")
+                   PopUp(F.DataGridView1, "LINK_HAFIZADAN_TABLO_HAZIRLA")
+                   Assert.Equal("Bir" & vbTab & "https://x.example/1", Clipboard.GetText().TrimEnd())
+                   PutHtml("<a href=""https://x.example/1"">Bir</a>", "Bir" & vbCrLf & "İki")
+                   PopUp(F.DataGridView1, "LINK_BAŞLIKLI_LINK_YAPIŞTIR")
+                   Assert.Equal({"Bir | https://x.example/1", "İki | "}, Rows(F.DataGridView1))
+                   PutHtml("<a href=""https://x.example/1"">Bir</a>", "1. Bir")
+                   PopUp(F.DataGridView1, "LINK_BAŞLIKLI_TABLO_YAPIŞTIR")
+                   Assert.Equal({"Bir | https://x.example/1"}, Rows(F.DataGridView1))
+                   PutHtml("<a href=""https://x.example/1"">Bir</a><a href=""https://www.youtube.com/watch?v=abc"">Ders 1</a>", "Ders 1" & vbCrLf & "Bir")
+                   PopUp(F.DataGridView1, "LINK_TABLO_YAPIŞTIR_YOUTUBE")
+                   Assert.Equal({"Ders 1 | https://www.youtube.com/watch?v=abc"}, Rows(F.DataGridView1))
+                   PutHtml("<p>bağlantı yok</p>", "bağlantı yok")
+                   For Each E In {"LINK_TABLO_YAPIŞTIR(KONU_VE_LINK)", "LINK_HAFIZADAN_TABLO_HAZIRLA", "LINK_BAŞLIKLI_LINK_YAPIŞTIR", "LINK_BAŞLIKLI_TABLO_YAPIŞTIR", "LINK_TABLO_YAPIŞTIR_YOUTUBE"}
+                       PopUp(F.DataGridView1, E)
+                   Next
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KONU_LINK_edits_the_table_and_exports_its_page()
+        Dim D = TempDir()
+        Modal(Sub()
+                  Open("KONU_LINK")
+                  Dim F = UI.Forms.KONU_LINK
+                  PopUp(F.DataGridView1, "NUMARALANDIR")
+                  Assert.StartsWith("02-Ders 2: ", Rows(F.DataGridView1)(1))
+                  F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(0)
+                  PopUp(F.DataGridView1, "TAŞI_SATIR_SONA")
+                  F.DataGridView1.CurrentCell = F.DataGridView1.Rows(35).Cells(0)
+                  PopUp(F.DataGridView1, "SİL_GEÇERLİ_SATIR")
+                  Dim R = Rows(F.DataGridView1)
+                  Assert.Equal(35, R.Length)
+                  Assert.StartsWith("02-Ders 2: Atölyede", R(0))
+                  Assert.StartsWith("36-Ders 20: ", R(34))
+                  PopUp(F.DataGridView1, "SAVE NOSUZ <index.html>")
+              End Sub, FileName(Path.Combine(D, "index.html")))
+        Dim Page = File.ReadAllText(Path.Combine(D, "index.html"))
+        Assert.Contains("<p0>TEMEL İMALAT İŞLEMLERİ DERSİ</p0>", Page)
+        Assert.Equal(2 + 35, Page.Split({"<a href="}, StringSplitOptions.None).Length - 1)
+        UI.Run(Sub() UI.Forms.KONU_LINK.Close())
+    End Sub
+
+    <Fact>
+    Public Sub KONU_LINK_preview_shows_the_page_as_text()
+        Dim Shown As String = Nothing
+        Dim D = TempDir()
+        Dim Cwd = Environment.CurrentDirectory
+        Environment.CurrentDirectory = D
+        Try
+            Modal(Sub()
+                      Open("KONU_LINK")
+                      PopUp(UI.Forms.KONU_LINK.DataGridView1, "HTML ÖNİZLEME")
+                  End Sub,
+                  Sub(W)
+                      Shown = UI.AllControls(W).OfType(Of TextBox)().First().Text
+                      W.Close()
+                  End Sub)
+        Finally
+            Environment.CurrentDirectory = Cwd
+        End Try
+        Assert.Contains("TEMEL İMALAT İŞLEMLERİ DERSİ", Shown)
+        Assert.Contains("Ders 2: ", Shown)
+        Assert.DoesNotContain("<", Shown)
+        Assert.True(File.Exists(Path.Combine(D, "index")))
+        UI.Run(Sub() UI.Forms.KONU_LINK.Close())
+    End Sub
+
+    <Fact>
+    Public Sub KELIME_AYIKLAMA_removes_the_stop_words_of_a_file()
+        Dim D = TempDir()
+        File.WriteAllLines(Path.Combine(D, "durak.txt"), {"VE", "bir", "ile"})
+        File.WriteAllLines(Path.Combine(D, "metin.txt"), {"Ali ve Veli bir okula gitti.", "Kitap ile defter, masada.", "ve bir ile", "Son satır: İstanbul ve İzmir."})
+        Modal(Sub()
+                  Open("KELİME_AYIKLAMA_PROGRAMI")
+                  Dim F = UI.Forms.KELİME_AYIKLAMA_PROGRAMI
+                  F.ListBox1.Items.Add(Path.Combine(D, "durak.txt"))
+                  F.ListBox2.Items.Add(Path.Combine(D, "metin.txt"))
+                  F.ListBox2.SelectedIndex = 0
+                  F.Button3.PerformClick()
+              End Sub, FileName(Path.Combine(D, "SONUÇ (metin.txt)")))
+        Assert.Equal({"Ali Veli okula gitti.", "Kitap defter, masada.", "Son satır : İstanbul İzmir."}, File.ReadAllLines(Path.Combine(D, "SONUÇ (metin.txt)")))
+        UI.Run(Sub() UI.Forms.KELİME_AYIKLAMA_PROGRAMI.Close())
+    End Sub
+End Class
