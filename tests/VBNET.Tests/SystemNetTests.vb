@@ -1,0 +1,291 @@
+Imports System.IO
+Imports Microsoft.Win32
+
+Public Class SystemNetTests
+    Private Shared Function Cells(G As DataGridView, Col As Integer) As String()
+        Return G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(Col).Value)).ToArray()
+    End Function
+
+    Private Shared Function Items(L As ListView) As String()
+        Return L.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text & " | " & i.SubItems(1).Text).ToArray()
+    End Function
+
+    Private Shared Sub KeyUp(C As Control, Key As Keys)
+        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(C, {New KeyEventArgs(Key)})
+    End Sub
+
+    <Fact>
+    Public Sub ADDEGISTIR_numbers_and_unnumbers_the_files_of_a_folder()
+        Dim D = TempDir()
+        For Each N In {"ağaç-3.jpg", "Çiçek (2).png", "kitap.txt"}
+            File.WriteAllText(Path.Combine(D, N), N)
+        Next
+        Dim Plain As New Dictionary(Of String, String) From {{"ağaç-3.jpg", "AGAC.jpg"}, {"Çiçek (2).png", "CICEK .png"}, {"kitap.txt", "KITAP.txt"}}
+        Dim Expected As New List(Of String)
+        UI.Run(Sub()
+                   Open("ADDEGISTIR")
+                   Dim F = UI.Forms.ADDEGISTIR
+                   F.DIZIN_SEÇ.Text = D
+                   F.Button8.PerformClick()
+                   Dim Order = Cells(F.DataGridView1, 0)
+                   Assert.Equal(Plain.Keys.OrderBy(Function(x) x), Order.OrderBy(Function(x) x))
+                   For I = 0 To Order.Length - 1
+                       Expected.Add((I + 1).ToString("000") & "-" & Plain(Order(I)))
+                   Next
+                   F.Button5.PerformClick()
+                   Assert.Equal(Expected.OrderBy(Function(x) x), Directory.GetFiles(D).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+                   F.Button6.PerformClick()
+                   Assert.Equal({"AGAC.jpg", "CICEK.png", "KITAP.txt"}, Directory.GetFiles(D).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+                   Assert.Equal(3, Cells(F.DataGridView1, 0).Length)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADDEGISTIR_DIZIN_lists_subfolders_and_numbers_the_files_in_them()
+        Dim D = TempDir()
+        Directory.CreateDirectory(Path.Combine(D, "ağaç-3"))
+        Directory.CreateDirectory(Path.Combine(D, "kitap"))
+        File.WriteAllText(Path.Combine(D, "kitap", "şiir-1.txt"), "")
+        File.WriteAllText(Path.Combine(D, "kitap", "Öykü.doc"), "")
+        File.WriteAllText(Path.Combine(D, "x.txt"), "")
+        Modal(Sub()
+                  Open("ADDEGISTIR_DIZIN")
+                  UI.Forms.ADDEGISTIR_DIZIN.Button4.PerformClick()
+              End Sub, FileName(Path.Combine(D, "x.txt")))
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.ADDEGISTIR_DIZIN
+                                  Assert.Equal({"ağaç-3", "kitap"}, Cells(F.DataGridView1, 0).OrderBy(Function(x) x))
+                                  F.Button16.PerformClick()
+                              End Sub)
+        Assert.Equal({"ADLANDIRMA TAMAMLANDI"}, Texts)
+        Dim Names = Directory.GetFiles(Path.Combine(D, "kitap")).Select(Function(x) Path.GetFileName(x)).ToArray()
+        Assert.Equal({"OYKU.doc", "SIIR.txt"}, Names.Select(Function(x) x.Substring(4)).OrderBy(Function(x) x))
+        Assert.Equal({"001-", "002-"}, Names.Select(Function(x) x.Substring(0, 4)).OrderBy(Function(x) x))
+        UI.Run(Sub() UI.Forms.ADDEGISTIR_DIZIN.Close())
+    End Sub
+
+    <Fact>
+    Public Sub REGISTRY_GET_keeps_the_typed_key_and_points_the_registry_editor_at_it()
+        Const K = "HKEY_CURRENT_USER\SOFTWARE\VBNET\REGISTRY_GET"
+        UI.Run(Sub()
+                   Open("REGISTRY_GET")
+                   Dim F = UI.Forms.REGISTRY_GET
+                   F.TextBox1.Text = K
+                   Assert.Equal(K, Registry.GetValue(K, "TextBox1.Text", Nothing))
+                   F.Button4.PerformClick()
+                   Assert.Equal(K, Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Microsoft\Windows\CurrentVersion\Applets\Regedit", "LastKey", Nothing))
+                   F.Button2.PerformClick()
+                   Assert.Equal("Bilgisayar\HKEY_CURRENT_USER\SOFTWARE\vbnet", Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Microsoft\Windows\CurrentVersion\Applets\Regedit", "LastKey", Nothing))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub REGISTRY_STARTUP_lists_the_run_keys_and_a_chosen_key()
+        Const Run = "SOFTWARE\Microsoft\Windows\CurrentVersion\Run"
+        Dim HLM = RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Registry64).CreateSubKey(Run)
+        Dim HCU = Registry.CurrentUser.CreateSubKey(Run)
+        Dim PDF = Registry.CurrentUser.CreateSubKey("SOFTWARE\PDFCreator\Program")
+        HLM.SetValue("DemoHLM", "C:\a.exe")
+        HCU.SetValue("DemoHCU", "C:\b.exe")
+        PDF.SetValue("AutosaveDirectory", "C:\PDF")
+        Try
+            UI.Run(Sub()
+                       Open("REGISTRY_STARTUP")
+                       Dim F = UI.Forms.REGISTRY_STARTUP
+                       Assert.Contains("DemoHLM | C:\a.exe", Items(F.ListView1))
+                       Assert.Contains("DemoHCU | C:\b.exe", Items(F.ListView2))
+                       Assert.Contains("AutosaveDirectory | C:\PDF", Items(F.ListView3))
+                       Assert.Equal(2, F.TabControl1.SelectedIndex)
+                       Dim Lines = Clipboard.GetText().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                       Assert.Equal("SOFTWARE\PDFCreator\Program", Lines(0))
+                       Assert.Contains("AutosaveDirectory" & vbTab & "C:\PDF", Lines)
+                       F.Close()
+                   End Sub)
+        Finally
+            HLM.DeleteValue("DemoHLM")
+            HCU.DeleteValue("DemoHCU")
+            PDF.DeleteValue("AutosaveDirectory")
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub CACLS_writes_the_permission_script_for_a_folder()
+        UI.Run(Sub()
+                   Open("CACLS")
+                   Dim F = UI.Forms.CACLS
+                   F.TextBox1.Text = "E:\11\22"
+                   F.ComboBox1.SelectedIndex = 1
+                   Assert.Equal({"@TAKEOWN /f \.", "@TAKEOWN /f \*", "@ECHO Y| cacls \. /C /G everyone:F", "@ECHO Y| cacls \* /C /G everyone:F", "icacls  /setowner ""Everyone"" /T /C"},
+                                F.TextBox2.Lines.Where(Function(x) x <> "").ToArray())
+                   F.ComboBox1.SelectedIndex = 4
+                   Assert.Equal({"C:", "cd\", "wmic pagefileset where name=""c:\\pagefile.sys"" set InitialSize=400,MaximumSize=1000"}, F.TextBox2.Lines.Where(Function(x) x <> "").ToArray())
+                   F.Button1.PerformClick()
+                   Assert.Equal("E:\11", F.TextBox1.Text)
+                   Assert.Equal("HP_Inc_Model_15_ab", F.TEXT_AYIKLA("HP Inc./Model 15-ab"))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub POSTA_GONDER2_mails_each_task_to_its_teacher_through_the_local_server()
+        Const Box = "/var/lib/vbnet-smtp/mail"
+        Dim Before = Directory.GetFiles(Box).Length
+        Dim D = TempDir()
+        ' The address list ships in the program's folder; under the test runner that folder is the runner's.
+        Dim Lst = Path.Combine(Application.StartupPath, "DATA", "HOCA.LST")
+        Dim Placed = Not File.Exists(Lst)
+        If Placed Then
+            Directory.CreateDirectory(Path.GetDirectoryName(Lst))
+            File.Copy(Path.Combine("DATA", "HOCA.LST"), Lst)
+        End If
+        For Each N In {"hoca1.pdf", "hoca2.pdf", "x.doc"}
+            File.WriteAllText(Path.Combine(D, N), N)
+        Next
+        Try
+            Modal(Sub()
+                  Open("POSTA_GONDER2")
+                  Dim F = UI.Forms.POSTA_GONDER2
+                  F.TB01_SmtpServer_Credentials.Text = "office@school.example"
+                  F.TB05_mail_From.Text = "office@school.example"
+                  F.TB02_Sifre.Text = "gizli"
+                  F.TB03_SmtpServer_Host.Text = "localhost"
+                  F.TB04_SmtpServer_Port.Text = "587"
+                  Menu(F.DataGridView1, F.ContextMenuStrip1, "GÖREVLERİ_YÜKLE")
+              End Sub, FileName(Path.Combine(D, "hoca1.pdf")))
+        Finally
+            If Placed Then File.Delete(Lst)
+        End Try
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.POSTA_GONDER2
+                                  Dim Rows = F.DataGridView1.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells(1).Value), Function(r) CStr(r.Cells(2).Value))
+                                  Assert.Equal("hoca1@school.example", Rows("hoca1.pdf"))
+                                  Assert.Equal("hoca2@school.example", Rows("hoca2.pdf"))
+                                  Assert.Equal("", Rows("x.doc"))
+                                  F.TabControl1.SelectedTab = F.TabPage2
+                                  F.Button6.PerformClick()
+                                  Assert.Equal({"EVET", "EVET"}, Cells(F.DataGridView1, 3).Where(Function(x) x <> "").ToArray())
+                              End Sub)
+        Assert.Equal({"Görevler gönderilecektir...", "2 adet görev gönderildi..."}, Texts)
+        Dim Mails = Directory.GetFiles(Box).OrderBy(Function(x) CInt(Path.GetFileNameWithoutExtension(x))).Skip(Before).Select(Function(x) File.ReadAllText(x)).ToArray()
+        Assert.Equal(3, Mails.Length)
+        Assert.All(Mails, Sub(M) Assert.StartsWith("X-Auth-Login: office@school.example", M))
+        Assert.Equal({"hoca1@school.example", "hoca2@school.example", "office@school.example"}, Mails.Select(Function(M) M.Split({vbCrLf}, StringSplitOptions.None)(2).Substring(11)).OrderBy(Function(x) x))
+        Assert.Contains("filename=hoca1.pdf", Mails.First(Function(M) M.Contains("X-Rcpt-To: hoca1@")))
+        UI.Run(Sub() UI.Forms.POSTA_GONDER2.Close())
+    End Sub
+
+    <Fact>
+    Public Sub POSTA_GONDER2_sends_nothing_without_a_password()
+        Dim Texts = UI.Answer(Sub()
+                                  Open("POSTA_GONDER2")
+                                  Dim F = UI.Forms.POSTA_GONDER2
+                                  F.TB02_Sifre.Text = ""
+                                  F.TabControl1.SelectedTab = F.TabPage2
+                                  F.Button6.PerformClick()
+                                  F.Close()
+                              End Sub)
+        Assert.Equal({"ŞİFRE GİRİLMEDİ!!!"}, Texts)
+    End Sub
+
+    <Fact>
+    Public Sub LOGIN_keeps_the_user_and_gives_back_the_password()
+        UI.Run(Sub()
+                   Open("LOGIN")
+                   Dim F = UI.Forms.LOGIN
+                   F.TB01_USER.Text = "AHMET"
+                   KeyUp(F.TB01_USER, Keys.T)
+                   F.TB02_SIFRE.Text = "gizli123"
+                   KeyUp(F.TB02_SIFRE, Keys.D3)
+                   Dim Stored = CStr(Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, "TB02_SIFRE.Text", ""))
+                   Assert.NotEqual("gizli123", Stored)
+                   Convert.FromBase64String(Stored)
+                   F.Close()
+                   Open("LOGIN")
+                   F = UI.Forms.LOGIN
+                   Assert.Equal("AHMET", F.TB01_USER.Text)
+                   Assert.Equal("gizli123", F.TB02_SIFRE.Text)
+                   F.Button1.PerformClick()
+                   Assert.Equal("gizli123", VBNET.LOGIN.ŞİFRE)
+                   Assert.False(F.Visible)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GOREVYAZ_rotates_the_tasks_week_by_week()
+        UI.Run(Sub()
+                   Open("GOREVYAZ")
+                   Dim F = UI.Forms.GOREVYAZ
+                   F.NumericUpDown1.Value = 3
+                   F.NumericUpDown2.Value = 4
+                   F.DateTimePicker1.Value = New Date(2026, 12, 14)
+                   F.GÖREVLERİ_HAZIRLA.PerformClick()
+                   Dim G = F.DataGridView1
+                   Assert.Equal({"14.12.26", "21.12.26", "28.12.26"}, G.Columns.Cast(Of DataGridViewColumn)().Skip(2).Select(Function(c) c.HeaderText))
+                   Assert.Equal({"ÖĞR01", "ÖĞR02", "ÖĞR03", "ÖĞR04"}, Cells(G, 1))
+                   Dim Tasks = Cells(F.DataGridView2, 1)
+                   Assert.Equal(20, Tasks.Length)
+                   ' Some start task O: student R has task O + R in the first week, one further each week.
+                   Assert.True(Enumerable.Range(0, 20).Any(Function(O) Enumerable.Range(0, 4).All(Function(R) Enumerable.Range(2, 3).All(Function(C) CStr(G(C, R).Value) = Tasks((O + C - 2 + R) Mod 20)))))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KURULUM_VBNET_lists_the_installers_of_a_folder_by_size()
+        Dim D = TempDir()
+        File.WriteAllBytes(Path.Combine(D, "a.exe"), New Byte(10239) {})
+        File.WriteAllBytes(Path.Combine(D, "b.exe"), New Byte(5119) {})
+        File.WriteAllText(Path.Combine(D, "c.txt"), "")
+        Modal(Sub()
+                  Open("KURULUM_VBNET")
+                  UI.Forms.KURULUM_VBNET.Button7.PerformClick()
+              End Sub, FileName(Path.Combine(D, "x")))
+        UI.Run(Sub()
+                   Dim L = UI.Forms.KURULUM_VBNET.ListView1
+                   Assert.Equal({"b.exe | 5.120", "a.exe | 10.240"}, Items(L))
+                   Assert.True(L.Items.Cast(Of ListViewItem)().All(Function(i) i.Checked))
+                   UI.Forms.KURULUM_VBNET.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub EXCEL_WORD_snippet_lands_in_the_box_and_on_the_clipboard()
+        UI.Run(Sub()
+                   Open("EXCEL_WORD")
+                   Dim F = UI.Forms.EXCEL_WORD
+                   F.ListBox1.SelectedItem = "EXCEL_CARİ_TAKİP"
+                   For Each S In {F.RichTextBox1.Text, Clipboard.GetText()}
+                       Assert.Contains("BORÇ" & vbTab & "ÖDEME" & vbTab & "TOP BORÇ" & vbTab & "TOP ÖDEME" & vbTab & "KALAN", S)
+                   Next
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WEBBROWSER11_shows_the_page_it_is_given()
+        UI.Run(Sub()
+                   Open("WEBBROWSER11")
+                   Dim F = UI.Forms.WEBBROWSER11
+                   F.WebBrowser1.DocumentText = "<html><body>MERHABA <b>D&uuml;nya</b></body></html>"
+                   Assert.Equal("MERHABA" & vbCrLf & "Dünya", UI.AllControls(F).OfType(Of TextBox)().First().Text)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VBNET_POST_MESAJ_posts_quietly_when_the_server_is_unreachable()
+        Dim Texts = UI.Answer(Sub()
+                                  Open("VBNET_POST_MESAJ")
+                                  Dim F = UI.Forms.VBNET_POST_MESAJ
+                                  F.TextBox1.Text = "Ahmet Kaya"
+                                  F.Button1.PerformClick()
+                                  F.Button2.PerformClick()
+                                  Assert.Equal("", UI.AllControls(F.WebBrowser1).OfType(Of TextBox)().First().Text)
+                                  F.Close()
+                              End Sub)
+        Assert.Empty(Texts)
+    End Sub
+End Class
