@@ -43,9 +43,10 @@ Public Class VBNET_RENKTABLOSU
         SEÇ()
     End Sub
 
-    Private Sub DataGridView1_KeyDown(sender As Object, e As KeyEventArgs) Handles DataGridView1.KeyDown
-        If e.KeyCode <> Keys.Enter Then Exit Sub
-        e.Handled = True
+    ' Enter is taken here, before the grid moves to the next row with it.
+    Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
+        If keyData <> Keys.Enter Then Return MyBase.ProcessCmdKey(msg, keyData)
         SEÇ()
-    End Sub
+        Return True
+    End Function
 End Class
