@@ -145,15 +145,15 @@ Public Class SystemNetTests
         Next
         Try
             Modal(Sub()
-                  Open("POSTA_GONDER2")
-                  Dim F = UI.Forms.POSTA_GONDER2
-                  F.TB01_SmtpServer_Credentials.Text = "office@school.example"
-                  F.TB05_mail_From.Text = "office@school.example"
-                  F.TB02_Sifre.Text = "gizli"
-                  F.TB03_SmtpServer_Host.Text = "localhost"
-                  F.TB04_SmtpServer_Port.Text = "587"
-                  Menu(F.DataGridView1, F.ContextMenuStrip1, "GÖREVLERİ_YÜKLE")
-              End Sub, FileName(Path.Combine(D, "hoca1.pdf")))
+                      Open("POSTA_GONDER2")
+                      Dim F = UI.Forms.POSTA_GONDER2
+                      F.TB01_SmtpServer_Credentials.Text = "office@school.example"
+                      F.TB05_mail_From.Text = "office@school.example"
+                      F.TB02_Sifre.Text = "gizli"
+                      F.TB03_SmtpServer_Host.Text = "localhost"
+                      F.TB04_SmtpServer_Port.Text = "587"
+                      Menu(F.DataGridView1, F.ContextMenuStrip1, "GÖREVLERİ_YÜKLE")
+                  End Sub, FileName(Path.Combine(D, "hoca1.pdf")))
         Finally
             If Placed Then File.Delete(Lst)
         End Try
@@ -177,16 +177,30 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
-    Public Sub POSTA_GONDER2_sends_nothing_without_a_password()
+    Public Sub POSTA_GONDER2_needs_a_password_and_marks_a_failed_send()
         Dim Texts = UI.Answer(Sub()
                                   Open("POSTA_GONDER2")
                                   Dim F = UI.Forms.POSTA_GONDER2
                                   F.TB02_Sifre.Text = ""
                                   F.TabControl1.SelectedTab = F.TabPage2
                                   F.Button6.PerformClick()
-                                  F.Close()
                               End Sub)
         Assert.Equal({"ŞİFRE GİRİLMEDİ!!!"}, Texts)
+        ' The port box is the one used: nothing listens on port 1.
+        Texts = UI.Answer(Sub()
+                              Dim F = UI.Forms.POSTA_GONDER2
+                              F.TB02_Sifre.Text = "gizli"
+                              F.TB03_SmtpServer_Host.Text = "localhost"
+                              F.TB04_SmtpServer_Port.Text = "1"
+                              F.DataGridView1.Rows.Clear()
+                              F.DataGridView1.Rows.Add("", "a.pdf", "hoca1@school.example", "")
+                              F.TabControl1.SelectedTab = F.TabPage2
+                              F.Button6.PerformClick()
+                              Assert.Equal("HAYIR", F.DataGridView1(3, 0).Value)
+                              F.Close()
+                          End Sub)
+        Assert.Equal("GÖNDERİMLERE DEVAM EDİLSİN Mİ?", Texts(2))
+        Assert.Equal("0 adet görev gönderildi...", Texts.Last())
     End Sub
 
     <Fact>
