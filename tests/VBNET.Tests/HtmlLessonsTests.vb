@@ -111,6 +111,59 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
+    Public Sub HTML_saves_the_snippet_and_the_output_box_as_text_and_opens_them()
+        Dim D = TempDir()
+        Modal(Sub()
+                  Open("HTML")
+                  Dim F = UI.Forms.HTML
+                  F.ListBox1.SelectedIndex = 24
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "KAYDET_TXT_Default")
+                  F.TabControl1.SelectedTab = F.TabPage3
+                  F.RichTextBox4.Text = "<p>çıktı</p>"
+                  Menu(F.RichTextBox4, F.ContextMenuStrip1, "KAYDET_TXT_Default")
+              End Sub, FileName(Path.Combine(D, "1.TXT")), FileName(Path.Combine(D, "4.TXT")))
+        UI.Run(Sub()
+                   Dim F = UI.Forms.HTML
+                   Assert.Equal("REM " & F.ListBox1.Text & Environment.NewLine & F.RichTextBox1.Text, File.ReadAllText(Path.Combine(D, "1.TXT")))
+                   Assert.Equal("REM " & F.ListBox1.Text & Environment.NewLine & "<p>çıktı</p>", File.ReadAllText(Path.Combine(D, "4.TXT")))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_saves_every_snippet_into_the_chosen_folder_and_opens_it()
+        Dim D = TempDir()
+        Modal(Sub()
+                  Open("HTML")
+                  Menu(UI.Forms.HTML.RichTextBox1, UI.Forms.HTML.ContextMenuStrip1, "TÜMÜNÜ_SEÇİLEN_DİZİNE_KAYDET_TXT")
+              End Sub, FileName(Path.Combine(D, "DİZİN SEÇİNİZ...")))
+        Assert.Equal(231, Directory.GetFiles(D, "*.txt").Length)
+        UI.Run(Sub() UI.Forms.HTML.Close())
+    End Sub
+
+    <Fact>
+    Public Sub HTML_previews_write_the_page_of_each_box_and_open_it()
+        Dim D = TempDir()
+        Dim Page = Path.Combine(D, "index.html")
+        Modal(Sub()
+                  Open("HTML")
+                  Dim F = UI.Forms.HTML
+                  F.ListBox1.SelectedIndex = 24
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "ÖN_İZLEME")
+                  Assert.Equal(F.RichTextBox1.Text, File.ReadAllText(Page))
+                  F.TabControl1.SelectedTab = F.TabPage2
+                  F.RichTextBox2.Text = "<p>düzenleyici</p>"
+                  PopUp(F.RichTextBox2, "ÖN_İZLEME")
+                  Assert.Equal("<p>düzenleyici</p>", File.ReadAllText(Page))
+                  F.TabControl1.SelectedTab = F.TabPage3
+                  F.RichTextBox4.Text = "<p>çıktı</p>"
+                  Menu(F.RichTextBox4, F.ContextMenuStrip1, "ÖN_İZLEME")
+                  Assert.Equal("<p>çıktı</p>", File.ReadAllText(Page))
+                  F.Close()
+              End Sub, FileName(Page))
+    End Sub
+
+    <Fact>
     Public Sub SQL_lessons_list_fills_and_copies()
         Dim Texts = UI.Answer(Sub()
                                   Open("İNTERNETTE_SQL_DERSLERİ")
@@ -130,6 +183,43 @@ Public Class HtmlLessonsTests
                    Assert.StartsWith("01-SQL Ders 1 - Giriş" & vbTab & "https://www.youtube.com/", Lines(0))
                    UI.Forms.İNTERNETTE_SQL_DERSLERİ.Close()
                End Sub)
+    End Sub
+
+    ''' <summary>Runs Action (in UI.Run) with an xdg-open first on PATH that notes what it is asked to open;
+    ''' returns that.</summary>
+    Private Shared Function Opened(Action As Action) As String
+        Dim D = TempDir()
+        Dim Note = Path.Combine(D, "opened")
+        File.WriteAllText(Path.Combine(D, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Note & ".tmp"" && mv """ & Note & ".tmp"" """ & Note & """" & vbLf)
+        Shell("chmod +x """ & Path.Combine(D, "xdg-open") & """", AppWinStyle.Hide, True)
+        Dim OldPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", D & ":" & OldPath)
+        Try
+            UI.Run(Action)
+            For I = 1 To 100
+                If File.Exists(Note) Then Return File.ReadAllText(Note).TrimEnd()
+                Threading.Thread.Sleep(100)
+            Next
+            Return Nothing
+        Finally
+            Environment.SetEnvironmentVariable("PATH", OldPath)
+        End Try
+    End Function
+
+    <Fact>
+    Public Sub SQL_lessons_a_clicked_lesson_opens_its_address()
+        Dim Url As String = Nothing
+        Dim Shown = Opened(Sub()
+                               Open("İNTERNETTE_SQL_DERSLERİ")
+                               Dim F = UI.Forms.İNTERNETTE_SQL_DERSLERİ
+                               F.ListBox1.SelectedIndex = 9
+                               F.ListView1.Items(1).Selected = True
+                               Url = F.ListView1.Items(1).SubItems(1).Text
+                               GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListView1, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                               F.Close()
+                           End Sub)
+        Assert.StartsWith("http", Url)
+        Assert.Equal(Url, Shown)
     End Sub
 
     <Fact>
