@@ -311,6 +311,18 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
+    Public Sub KONU_LINK_a_clicked_address_opens()
+        UI.Run(Sub()
+                   Open("KONU_LINK")
+                   Dim F = UI.Forms.KONU_LINK
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(1).Cells(1)
+                   Assert.StartsWith("http", CStr(F.DataGridView1.CurrentCell.Value))
+                   Press(F.DataGridView1, MouseButtons.Left, True)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub KONU_LINK_preview_shows_the_page_as_text()
         Dim Shown As String = Nothing
         Dim D = TempDir()

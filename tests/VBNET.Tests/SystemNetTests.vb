@@ -279,6 +279,16 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub EXCEL_WORD_a_clicked_link_opens()
+        UI.Run(Sub()
+                   Open("EXCEL_WORD")
+                   Dim F = UI.Forms.EXCEL_WORD
+                   GetType(RichTextBox).GetMethod("OnLinkClicked", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.RichTextBox1, {New LinkClickedEventArgs("https://x.example/makro")})
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WEBBROWSER11_shows_the_page_it_is_given()
         UI.Run(Sub()
                    Open("WEBBROWSER11")
@@ -299,6 +309,16 @@ Public Class SystemNetTests
                                   F.Button2.PerformClick()
                                   Assert.Equal("", UI.AllControls(F.WebBrowser1).OfType(Of TextBox)().First().Text)
                                   F.Close()
+                              End Sub)
+        Assert.Empty(Texts)
+    End Sub
+
+    <Fact>
+    Public Sub VBNET_POST_MESAJ_opens_the_edit_page()
+        Dim Texts = UI.Answer(Sub()
+                                  Open("VBNET_POST_MESAJ")
+                                  UI.Forms.VBNET_POST_MESAJ.Button3.PerformClick()
+                                  UI.Forms.VBNET_POST_MESAJ.Close()
                               End Sub)
         Assert.Empty(Texts)
     End Sub
