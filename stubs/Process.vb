@@ -18,7 +18,7 @@ Namespace Global.System.Diagnostics
             Try
                 Return Run(Info)
             Catch ex As ComponentModel.Win32Exception When Info.UseShellExecute
-                Return Run(New ProcessStartInfo("xdg-open", """" & Info.FileName & """ " & Info.Arguments) With {.UseShellExecute = False})
+                Return Run(New ProcessStartInfo("xdg-open", """" & Info.FileName.Replace("\", "\\") & """ " & Info.Arguments) With {.UseShellExecute = False})
             End Try
         End Function
 
