@@ -3,13 +3,13 @@ Imports System.Text
 Public Class ASC_CHR
 
     ''' <summary>
-    ''' Encodes the text as UTF-8 and reads those bytes back through the system ANSI code page, so
+    ''' Encodes the text as UTF-8 and reads those bytes back through the Turkish ANSI code page (1254), so
     ''' one letter can turn into several characters. For example, "ğ" (U+011F) becomes the two bytes
     ''' 0xC4 0x9F, which show as two characters.
     ''' </summary>
     Function utf8_decode(indata As String) As String
         Dim databytes As Byte() = System.Text.Encoding.UTF8.GetBytes(indata)
-        utf8_decode = System.Text.Encoding.Default.GetString(databytes)
+        utf8_decode = System.Text.Encoding.GetEncoding(1254).GetString(databytes)
     End Function
 
 
@@ -18,7 +18,7 @@ Public Class ASC_CHR
     ''' round trip.
     ''' </summary>
     Function utf8_encode(indata As String) As String
-        Dim databytes As Byte() = System.Text.Encoding.Default.GetBytes(indata)
+        Dim databytes As Byte() = System.Text.Encoding.GetEncoding(1254).GetBytes(indata)
         utf8_encode = System.Text.Encoding.UTF8.GetString(databytes)
     End Function
 

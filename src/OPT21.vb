@@ -1,5 +1,4 @@
 Option Explicit On
-Imports MySql.Data.MySqlClient
 Imports System.Math
 Imports System.Drawing.Drawing2D
 Imports System.Management

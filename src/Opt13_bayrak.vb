@@ -2,9 +2,8 @@ Imports System.Drawing.Printing
 
 Public Class Opt13_bayrak
     Private Sub Opt13_bayrak_KeyDown(ByVal sender As Object, ByVal e As KeyEventArgs) Handles Me.KeyDown
-        ' vbKeyEscape equals Keys.Escape. Because KeyPreview is True, the form sees the key even
-        ' when the button has focus.
-        If e.KeyCode = vbKeyEscape Then Me.Close()
+        ' Because KeyPreview is True, the form sees the key even when the button has focus.
+        If e.KeyCode = Keys.Escape Then Me.Close()
     End Sub
 
     Private Sub Opt13_bayrak_Load(sender As Object, e As EventArgs) Handles MyBase.Load
