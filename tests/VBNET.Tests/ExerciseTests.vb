@@ -60,7 +60,7 @@ Public Class ExerciseTests
     End Function
 
     Friend Shared Function Column(G As DataGridView, C As Integer) As String()
-        Return G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(C).Value)).ToArray()
+        Return G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) If(CStr(r.Cells(C).Value), "")).ToArray()
     End Function
 
     ''' <summary>Completed jobs of the CUPS PDF queue.</summary>
@@ -285,6 +285,11 @@ Public Class ExerciseTests
                    G.CurrentCell = G(0, 1)
                    Assert.Equal("23.234,56 ₺", UI.Forms.OPT18_TOPLAOKU.TextBox1.Text)
                    Assert.Equal("yirmiüçbin  ikiyüzotuzdört TL ellialtı kuruş", UI.Forms.OPT18_TOPLAOKU.TextBox2.Text)
+                   Click(UI.Forms.OPT18_TOPLAOKU.Button2)
+                   Assert.Equal({"1234,56", "", "1000", "21000"}, Column(G, 0))
+                   G.CurrentCell = G(0, 2)
+                   Click(UI.Forms.OPT18_TOPLAOKU.Button1)
+                   Assert.Equal({"1234,56", "", "21000"}, Column(G, 0))
                    UI.Forms.OPT18_TOPLAOKU.Close()
                End Sub)
     End Sub
@@ -606,6 +611,8 @@ Public Class ExerciseTests
                    Assert.Equal({"15", "1111"}, {F.TB01_SAYI.Text, F.TB03_SONUÇ.Text.Trim()})
                    Click(F.Button3)
                    Assert.Equal({"7", "111"}, {F.TB01_SAYI.Text, F.TB03_SONUÇ.Text.Trim()})
+                   Raise(F.TB02_TABAN, "OnKeyUp", New KeyEventArgs(Keys.Up))
+                   Assert.Equal({"3", "21"}, {F.TB02_TABAN.Text, F.TB03_SONUÇ.Text})
                    F.Close()
                End Sub)
     End Sub
@@ -805,23 +812,34 @@ Public Class ExerciseTests
         UI.Run(Sub() UI.Forms.OPT21.Close())
     End Sub
 
-    ' ---- listings written for this part ----
+    ' ---- listings ----
 
     <Fact>
-    Public Sub OPT21_and_HESAP_MAKINESI_listings_open_in_the_viewer()
-        UI.Run(Sub()
-                   Open("OPT21")
-                   UI.Forms.OPT21.KODGÖSTERToolStripMenuItem.PerformClick()
-                   Assert.StartsWith("Public Class OPT21", UI.Forms.KOD_GÖSTER_RTF.RichTextBox1.Text)
-                   Assert.Equal("ÖRNEKLER.DOC", UI.Forms.KOD_GÖSTER_RTF.SaveFileDialog1.FileName)
-                   UI.Forms.KOD_GÖSTER_RTF.Close()
-                   UI.Forms.OPT21.Close()
-                   Open("HESAP_MAKİNESİ")
-                   Click(UI.Forms.HESAP_MAKİNESİ.Button4)
-                   Assert.StartsWith("Public Class HESAP_MAKİNESİ", UI.Forms.KOD_GÖSTER_RTF.RichTextBox1.Text)
-                   Assert.Equal("HESAP_MAKİNESİ.DOC", UI.Forms.KOD_GÖSTER_RTF.SaveFileDialog1.FileName)
-                   UI.Forms.KOD_GÖSTER_RTF.Close()
-                   UI.Forms.HESAP_MAKİNESİ.Close()
-               End Sub)
+    Public Sub Listing_of_each_form_opens_in_the_viewer_with_its_class()
+        Dim Names = {"soru01_rasyonel", "soru02_okek", "soru03_kombinasyon", "soru08_hesapla", "soru09_ortalama", "soru10_grafik",
+                     "OPT01", "OPT02_GETPUT", "opt03", "opt06", "opt07", "opt08", "opt09", "Opt10_saat", "OPT12_piston", "Opt13_bayrak",
+                     "Opt14_2D", "OPT18_TOPLAOKU", "OPT19_FAIZ", "OPT20", "OPT21", "OPT22_TRIG", "OPT23_PASCAL", "OPT24_BINOM",
+                     "UYG03", "UYG04", "UYG06", "UYG10", "DENKLEM2_INPUTBOX", "DENKLEM2_TABLO", "DIKUCGEN_INPUTBOX", "DIKUCGEN_TABLO",
+                     "DEGISGEN_TIPI", "DIZILER", "TABAN_ARİTMATİĞİ", "HESAP_MAKİNESİ", "CHAR2BIN"}
+        Dim SaveNames As New Dictionary(Of String, String)
+        For Each N In Names
+            UI.Run(Sub()
+                       Open(N)
+                       Dim F = Application.OpenForms.Cast(Of Form)().First(Function(x) x.GetType().Name = N)
+                       Dim Menu = UI.AllControls(F).OfType(Of MenuStrip)().SelectMany(Function(m) m.Items.Cast(Of ToolStripItem)()).FirstOrDefault(Function(i) i.Text.Replace(" ", "").StartsWith("KOD"))
+                       If Menu IsNot Nothing Then
+                           Menu.PerformClick()
+                       Else
+                           Click(UI.AllControls(F).OfType(Of Button)().First(Function(b) b.Text.Replace(" ", "").ToUpper().StartsWith("KOD")))
+                       End If
+                       Dim V = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Name.StartsWith("KOD") AndAlso x.Visible)
+                       Assert.StartsWith("Public Class " & N, UI.AllControls(V).OfType(Of RichTextBox)().First().Text)
+                       If V Is UI.Forms.KOD_GÖSTER_RTF Then SaveNames(N) = UI.Forms.KOD_GÖSTER_RTF.SaveFileDialog1.FileName
+                       V.Close()
+                       F.Close()
+                   End Sub)
+        Next
+        Assert.Equal("ÖRNEKLER.DOC", SaveNames("OPT21"))
+        Assert.Equal("HESAP_MAKİNESİ.DOC", SaveNames("HESAP_MAKİNESİ"))
     End Sub
 End Class
