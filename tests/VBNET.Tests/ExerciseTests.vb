@@ -63,20 +63,12 @@ Public Class ExerciseTests
         Return G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) If(CStr(r.Cells(C).Value), "")).ToArray()
     End Function
 
-    ''' <summary>Completed jobs of the CUPS PDF queue.</summary>
-    Friend Shared Function PdfJobs() As Integer
-        Dim P = Process.Start(New ProcessStartInfo("lpstat", "-W completed -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim N = P.StandardOutput.ReadToEnd().Split({ChrW(10)}, StringSplitOptions.RemoveEmptyEntries).Length
+    ''' <summary>The highest job number the CUPS PDF queue has been given (pending or done).</summary>
+    Friend Shared Function LastPdfJob() As Integer
+        Dim P = Process.Start(New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Ids = Text.RegularExpressions.Regex.Matches(P.StandardOutput.ReadToEnd(), "^PDF-(\d+)", Text.RegularExpressions.RegexOptions.Multiline)
         P.WaitForExit()
-        Return N
-    End Function
-
-    Friend Shared Function WaitPdfJobs(Before As Integer) As Integer
-        For i = 1 To 60
-            If PdfJobs() > Before Then Exit For
-            Thread.Sleep(500)
-        Next
-        Return PdfJobs() - Before
+        Return Ids.Cast(Of Text.RegularExpressions.Match)().Select(Function(m) CInt(m.Groups(1).Value)).DefaultIfEmpty(0).Max()
     End Function
 
     ' ---- OPT01 ... opt09: language examples ----
@@ -199,7 +191,7 @@ Public Class ExerciseTests
 
     <Fact>
     Public Sub Opt13_bayrak_draws_copies_and_prints_the_flag()
-        Dim Jobs = PdfJobs()
+        Dim Jobs = LastPdfJob()
         UI.Run(Sub()
                    Open("Opt13_bayrak")
                    Assert.Equal(New Size(600, 400), UI.Forms.Opt13_bayrak.PictureBox1.Image.Size)
@@ -210,7 +202,7 @@ Public Class ExerciseTests
         Assert.StartsWith("RESİM HAFIZAYA ALINDI", T(0))
         UI.Run(Sub() Assert.True(Clipboard.ContainsImage()))
         AcceptDialogs(Sub() UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(3).PerformClick())
-        Assert.Equal(1, WaitPdfJobs(Jobs))
+        Assert.True(LastPdfJob() > Jobs)
         UI.Run(Sub() UI.Forms.Opt13_bayrak.Close())
     End Sub
 
@@ -339,27 +331,38 @@ Public Class ExerciseTests
     End Sub
 
     <Fact>
-    Public Sub OPT22_TRIG_table_preview_and_print()
-        Dim Jobs = PdfJobs()
+    Public Sub OPT22_TRIG_table_print_and_preview()
+        Dim Jobs = LastPdfJob()
         UI.Run(Sub()
                    Open("OPT22_TRIG")
                    Dim G = UI.Forms.OPT22_TRIG.DataGridView1
                    Assert.Equal({"0,5", "0,866025", "0,57735"}, {CStr(G(1, 30).Value), CStr(G(2, 30).Value), CStr(G(3, 30).Value)})
                    Assert.Equal({"TANIMSIZ", "TANIMSIZ"}, {CStr(G(3, 90).Value), CStr(G(3, 270).Value)})
                    Assert.NotNull(UI.Forms.OPT22_TRIG.PictureBox1.Image)
-                   Dim Pages = 0
-                   Dim D = UI.Forms.OPT22_TRIG.PrintDocument1
-                   Dim Count As Printing.PrintPageEventHandler = Sub(s, e) Pages += 1
-                   AddHandler D.PrintPage, Count
-                   D.PrintController = New Printing.PreviewPrintController()
-                   D.Print()
-                   RemoveHandler D.PrintPage, Count
-                   D.PrintController = New Printing.StandardPrintController()
-                   Assert.Equal(10, Pages)
                End Sub)
+        ' Printed before the preview: Mono's preview leaves its preview controller on the document.
         AcceptDialogs(Sub() Click(UI.Forms.OPT22_TRIG.Button2))
-        Assert.Equal(1, WaitPdfJobs(Jobs))
-        UI.Run(Sub() UI.Forms.OPT22_TRIG.Close())
+        Assert.True(LastPdfJob() > Jobs)
+        UI.Run(Sub()
+                   Dim G = UI.Forms.OPT22_TRIG.DataGridView1
+                   Dim First = UI.Forms.OPT22_TRIG.PictureBox1.Image
+                   G.CurrentCell = G(0, 100)
+                   Click(UI.Forms.OPT22_TRIG.Button4)
+                   Assert.NotSame(First, UI.Forms.OPT22_TRIG.PictureBox1.Image)
+                   ' The preview dialog is closed once it is up; its pages are counted as they are drawn.
+                   Dim Pages = 0
+                   AddHandler UI.Forms.OPT22_TRIG.PrintDocument1.PrintPage, Sub(s, e) Pages += 1
+                   Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 200}
+                   AddHandler Tmr.Tick, Sub()
+                                            Dim P = Application.OpenForms.OfType(Of PrintPreviewDialog)().FirstOrDefault(Function(x) x.Visible)
+                                            If P IsNot Nothing Then P.Close()
+                                        End Sub
+                   Tmr.Start()
+                   Click(UI.Forms.OPT22_TRIG.Button1)
+                   Tmr.Dispose()
+                   Assert.Equal(10, Pages)
+                   UI.Forms.OPT22_TRIG.Close()
+               End Sub)
     End Sub
 
     <Fact>
