@@ -203,7 +203,13 @@ Public Class ExerciseTests
         UI.Run(Sub() Assert.True(Clipboard.ContainsImage()))
         AcceptDialogs(Sub() UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(3).PerformClick())
         Assert.True(LastPdfJob() > Jobs)
-        UI.Run(Sub() UI.Forms.Opt13_bayrak.Close())
+        UI.Run(Sub()
+                   UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(4).PerformClick()
+                   Assert.Null(UI.Forms.Opt13_bayrak.PictureBox1.Image)
+                   UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(0).PerformClick()
+                   Assert.NotNull(UI.Forms.Opt13_bayrak.PictureBox1.Image)
+                   UI.Forms.Opt13_bayrak.Close()
+               End Sub)
     End Sub
 
     <Fact>
@@ -327,6 +333,11 @@ Public Class ExerciseTests
         Assert.Equal({"GÜN:15", "HAFTA:20", "AY:5", "YIL:2012"}, F(Function(x) x.Button10, {"15.05.2012"}).Skip(1).ToArray())
         Assert.Equal("14", F(Function(x) x.Button14, {})(0))
         Assert.True(File.Exists(F(Function(x) x.Button12, {})(0)))
+        Dim Found = F(Function(x) x.Button13, {"", "No"})
+        Assert.True(File.Exists(Found(1).Replace(" BULUNDU", "")))
+        F(Function(x) x.Button15, {})
+        Assert.Equal("Gizli dosya olacak", File.ReadAllText("gizli.txt"))
+        Assert.True(IsNumeric(F(Function(x) x.Button16, {})(0)))
         UI.Run(Sub() UI.Forms.OPT20.Close())
     End Sub
 
