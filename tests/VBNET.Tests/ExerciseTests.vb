@@ -63,9 +63,11 @@ Public Class ExerciseTests
         Return G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) If(CStr(r.Cells(C).Value), "")).ToArray()
     End Function
 
-    ''' <summary>The highest job number the CUPS PDF queue has been given (pending or done).</summary>
+    ''' <summary>The highest job number the CUPS PDF queue has been given (pending or done). The framework's Process
+    ''' is reached through its type: the program's Process stand-in hides the name here.</summary>
     Friend Shared Function LastPdfJob() As Integer
-        Dim P = Process.Start(New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim Framework = GetType(ProcessStartInfo).Assembly.GetType("System.Diagnostics.Process")
+        Dim P As Object = Framework.InvokeMember("Start", Reflection.BindingFlags.InvokeMethod Or Reflection.BindingFlags.Public Or Reflection.BindingFlags.Static, Nothing, Nothing, {New ProcessStartInfo("lpstat", "-W all -o PDF") With {.UseShellExecute = False, .RedirectStandardOutput = True}})
         Dim Ids = Text.RegularExpressions.Regex.Matches(P.StandardOutput.ReadToEnd(), "^PDF-(\d+)", Text.RegularExpressions.RegexOptions.Multiline)
         P.WaitForExit()
         Return Ids.Cast(Of Text.RegularExpressions.Match)().Select(Function(m) CInt(m.Groups(1).Value)).DefaultIfEmpty(0).Max()
