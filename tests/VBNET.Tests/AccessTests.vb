@@ -1,0 +1,76 @@
+Public Class AccessTests
+    ''' <summary>Opens the form as the menu does (its default instance).</summary>
+    Private Shared Sub OpenFromMenu(Name As String)
+        UI.Run(Sub()
+                   Dim M = UI.Forms.ANAMENU
+                   M.Show()
+                   M.ListBox1.SelectedItem = Name
+                   M.Button26.PerformClick()
+               End Sub)
+    End Sub
+
+    ''' <summary>Runs Job with Path typed as the file name of each file dialog it opens (UI.Answer then accepts the
+    ''' dialog with an answer ""); the program folder of a test run is not the one the dialogs suggest.</summary>
+    Private Shared Function WithFile(Path As String, Job As Func(Of List(Of String))) As List(Of String)
+        Dim Tmr As System.Windows.Forms.Timer = Nothing
+        UI.Run(Sub()
+                   Tmr = New System.Windows.Forms.Timer With {.Interval = 1}
+                   AddHandler Tmr.Tick, Sub()
+                                            For Each F As Form In Application.OpenForms
+                                                If Not F.Modal OrElse Not F.Visible Then Continue For
+                                                Dim Box = UI.AllControls(F).Where(Function(x) x.GetType() Is GetType(ComboBox)).LastOrDefault()
+                                                If Box IsNot Nothing Then Box.Text = IO.Path.GetFullPath(Path)
+                                            Next
+                                        End Sub
+                   Tmr.Start()
+               End Sub)
+        Try
+            Return Job()
+        Finally
+            UI.Run(Sub() Tmr.Dispose())
+        End Try
+    End Function
+
+    Private Shared Function Column(Grid As DataGridView, Name As String) As String()
+        Return Grid.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) r.Cells(Name).Value.ToString()).ToArray()
+    End Function
+
+    <Fact>
+    Public Sub VT_MDB_creates_the_file_and_table_then_adds_searches_updates_and_deletes()
+        IO.File.Delete("telattk1_db.accdb")
+        OpenFromMenu("VT_MDB")
+        Dim F As VBNET.VT_MDB = Nothing
+        UI.Run(Sub() F = UI.Forms.VT_MDB)
+        UI.Run(Sub() Assert.Equal(">>>telattk1_db.accdb>>>PERSONEL", F.Text))
+        Assert.Equal({"telattk1_db.accdb BULUNAMADI..."}, UI.Answer(Sub() F.Button2.PerformClick()))
+        Dim Texts = WithFile("telattk1_db.accdb", Function() UI.Answer(Sub() F.Button1.PerformClick(), ""))
+        Assert.Contains("PERSONEL tablosu oluşturuldu ve SQL hafızaya kopyalandı...", Texts)
+        Assert.True(IO.File.Exists("telattk1_db.accdb"))
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "1" : F.TextBox2.Text = "ALİ"
+                              F.Button2.PerformClick()
+                          End Sub)
+        Assert.Equal({"Kayıt başarı ile eklenmiştir..."}, Texts)
+        UI.Run(Sub()
+                   Assert.Equal({"ALİ"}, Column(F.DataGridView1, "AD"))
+                   F.TextBox7.Text = "AL"
+                   Assert.Equal({"1"}, Column(F.DataGridView1, "TC NO"))
+                   F.TextBox7.Text = "X"
+                   Assert.Empty(Column(F.DataGridView1, "TC NO"))
+               End Sub)
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "1" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "VELİ"
+                              F.Button3.PerformClick()
+                          End Sub)
+        Assert.Equal({"Kayıt güncellendi"}, Texts)
+        UI.Run(Sub() Assert.Equal({"VELİ"}, Column(F.DataGridView1, "SOYAD")))
+        UI.Answer(Sub()
+                      F.TextBox1.Text = "1"
+                      F.Button4.PerformClick()
+                  End Sub, "Yes")
+        UI.Run(Sub()
+                   Assert.Empty(Column(F.DataGridView1, "TC NO"))
+                   F.Close()
+               End Sub)
+    End Sub
+End Class
