@@ -73,4 +73,30 @@ Public Class AccessTests
                    F.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ADODB_CNN_prepares_VT_accdb_then_adds_searches_updates_and_deletes()
+        IO.File.Delete("VT.accdb")
+        OpenFromMenu("ADODB_CNN")
+        Dim F As VBNET.ADODB_CNN = Nothing
+        UI.Run(Sub() F = UI.Forms.ADODB_CNN)
+        WithFile("VT.accdb", Function() UI.Answer(Sub() F.Button5.PerformClick(), ""))
+        UI.Run(Sub()
+                   F.TextBox7.Text = "" : F.TextBox7.Text = " "
+                   Assert.Equal({"ID", "AD", "SOYAD", "ADRES", "TELEFON", "EMAIL"}, F.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name).ToArray())
+                   F.TextBox1.Text = "7" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "" : F.TextBox4.Text = "" : F.TextBox5.Text = "" : F.TextBox6.Text = ""
+                   F.Button1.PerformClick()
+                   Assert.Equal({"7"}, Column(F.DataGridView1, "ID"))
+                   F.TextBox7.Text = "A"
+                   Assert.Equal({"ALİ"}, Column(F.DataGridView1, "AD"))
+                   F.TextBox7.Text = "B"
+                   Assert.Empty(Column(F.DataGridView1, "AD"))
+                   F.TextBox3.Text = "VELİ"
+                   F.Button2.PerformClick()
+                   Assert.Equal({"VELİ"}, Column(F.DataGridView1, "SOYAD"))
+                   F.Button3.PerformClick()
+                   Assert.Empty(Column(F.DataGridView1, "ID"))
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
