@@ -99,4 +99,29 @@ Public Class AccessTests
                    F.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub ACCESS_UYGULAMA_makes_a_database_picks_its_table_and_runs_add_list_and_delete()
+        IO.File.Delete("VERITABANI.mdb")
+        OpenFromMenu("ACCESS_UYGULAMA")
+        Dim F As VBNET.ACCESS_UYGULAMA = Nothing
+        UI.Run(Sub() F = UI.Forms.ACCESS_UYGULAMA)
+        WithFile("VERITABANI.mdb", Function() UI.Answer(Sub() F.Button2.PerformClick(), ""))
+        Assert.True(IO.File.Exists("VERITABANI.mdb"))
+        WithFile("VERITABANI.mdb", Function() UI.Answer(Sub() F.Button1.PerformClick(), ""))
+        UI.Run(Sub()
+                   Assert.Equal(IO.Path.GetFullPath("VERITABANI.mdb"), F.TextBox1.Text)
+                   Assert.Equal("ELEMANLAR", F.ComboBox1.Text)
+                   Assert.Equal({"ADSOYAD", "SEHIR", "TELEFON", "YAS", "MAAS", "GIRIS"}, F.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name).ToArray())
+                   F.DataGridView1.Item(0, 0).Value = "ALİ VELİ"
+                   F.Button3.PerformClick()
+                   Assert.Equal("INSERT INTO [ELEMANLAR] ([ADSOYAD],[SEHIR],[TELEFON],[YAS],[MAAS],[GIRIS])VALUES('ALİ VELİ','','','','','')", F.RichTextBox1.Text)
+                   F.Button12.PerformClick()
+                   Assert.Equal({"ALİ VELİ"}, Column(F.DataGridView2, "ADSOYAD"))
+                   F.Button8.PerformClick()
+                   Assert.Equal("delete * from [ELEMANLAR] WHERE [ADSOYAD]='ALİ VELİ'", F.RichTextBox1.Text)
+                   Assert.Empty(Column(F.DataGridView2, "ADSOYAD"))
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
