@@ -412,7 +412,7 @@ Public Class SQL_TAB_DOSYALAR
   sb.AppendLine("[TELEFON] [varchar](50) NULL,")
   sb.AppendLine("[YAŞ] [int] NULL,")
   sb.AppendLine("[MAAŞ] [real] NULL,")
-  sb.AppendLine("[GİRİŞ] [varchar](8) NULL)")
+  sb.AppendLine("[GİRİŞ] [varchar](10) NULL)")
 
 
   Dim AD As Collection = C1_ADLAR()
@@ -466,7 +466,7 @@ Public Class SQL_TAB_DOSYALAR
   sb.AppendLine("[TELEFON] [varchar](50) NULL,")
   sb.AppendLine("[YAŞ] [int] NULL,")
   sb.AppendLine("[MAAŞ] [real] NULL,")
-  sb.AppendLine("[GİRİŞ] [varchar](8) NULL)")
+  sb.AppendLine("[GİRİŞ] [varchar](10) NULL)")
 
 
   Dim AD As Collection = C1_ADLAR()

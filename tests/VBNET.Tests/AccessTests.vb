@@ -124,4 +124,71 @@ Public Class AccessTests
                    F.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub SQL_TAB_DOSYALAR_writes_a_tab_file_and_filters_it_with_presets_and_typed_filters()
+        OpenFromMenu("SQL_TAB_DOSYALAR")
+        Dim F As VBNET.SQL_TAB_DOSYALAR = Nothing
+        UI.Run(Sub() F = UI.Forms.SQL_TAB_DOSYALAR)
+        WithFile("ELEMANLAR.tab", Function() UI.Answer(Sub() F.Button1.PerformClick(), "", "30"))
+        Assert.Equal(30, IO.File.ReadAllLines("ELEMANLAR.tab").Length)
+        UI.Run(Sub()
+                   Assert.Equal(IO.Path.GetFullPath("ELEMANLAR.tab"), F.Label1.Text)
+                   F.ComboBox1.SelectedItem = "[YAŞ]>=33"
+                   F.Button5.PerformClick()
+                   Dim Ages = Column(F.DataGridView1, "YAŞ")
+                   Assert.InRange(Ages.Length, 1, 29)
+                   Assert.All(Ages, Sub(a) Assert.True(CInt(a) >= 33))
+                   F.ComboBox1.Text = "[İL] LIKE 'B%'"
+                   F.Button5.PerformClick()
+                   Assert.All(Column(F.DataGridView1, "İL"), Sub(x) Assert.StartsWith("B", x))
+                   F.ComboBox1.SelectedItem = "[GİRİŞ]>='1.1.2020' AND [GİRİŞ]<='31.12.2020'"
+                   F.Button5.PerformClick()
+                   Assert.All(Column(F.DataGridView1, "GİRİŞ"), Sub(x) Assert.Equal(2020, CDate(x).Year))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SQL_TAB_DOSYALAR_writes_an_Access_file_with_the_records_asked_for()
+        OpenFromMenu("SQL_TAB_DOSYALAR")
+        Dim F As VBNET.SQL_TAB_DOSYALAR = Nothing
+        UI.Run(Sub() F = UI.Forms.SQL_TAB_DOSYALAR)
+        WithFile("fabrika.mdb", Function() UI.Answer(Sub() F.Button2.PerformClick(), "", "5"))
+        Dim Cnn As New ADODB.Connection
+        Cnn.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=fabrika.mdb")
+        Dim Rs As New ADODB.Recordset
+        Rs.Open("ELEMANLAR", Cnn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        Dim N = 0
+        Do Until Rs.EOF
+            Assert.IsType(Of Date)(Rs.Fields(5).Value)
+            N += 1 : Rs.MoveNext()
+        Loop
+        Cnn.Close()
+        Assert.Equal(5, N)
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
+    Public Sub SQL_TAB_DOSYALAR_scripts_declare_a_date_column_wide_enough_for_their_date_format()
+        OpenFromMenu("SQL_TAB_DOSYALAR")
+        Dim F As VBNET.SQL_TAB_DOSYALAR = Nothing
+        UI.Run(Sub()
+                   F = UI.Forms.SQL_TAB_DOSYALAR
+                   GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Button3, {New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0)})
+               End Sub)
+        For Each Item In {0, 1, 2}
+            Dim Path = "fabrika" & Item & ".sql"
+            WithFile(Path, Function() UI.Answer(Sub() F.ContextMenuStrip1.Items(Item).PerformClick(), "", "5"))
+            Dim Lines = IO.File.ReadAllLines(Path).Where(Function(x) x <> "").ToArray()
+            Assert.Equal(7 + 5, Lines.Length)
+            Dim Size = If(Item = 0, 8, 10)
+            Assert.Equal("[GİRİŞ] [varchar](" & Size & ") NULL)", Lines(6))
+            Assert.All(Lines.Skip(7), Sub(x) Assert.Matches("'[0-9-]{" & Size & "}'\)$", x))
+        Next
+        UI.Run(Sub()
+                   F.ContextMenuStrip1.Close()
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
