@@ -230,8 +230,8 @@ Public Class VT_ODBC_ACCDB
             Exit Sub
         End If
         Dim SQL As New System.Text.StringBuilder
-        ' The Access SQL engine accepts the asterisk in "delete * from".
-        SQL.AppendLine("delete * from [" & TABLO() & "]")
+        ' "delete from" is valid Access SQL and also what other ODBC drivers (SQLite) accept.
+        SQL.AppendLine("delete from [" & TABLO() & "]")
         SQL.Append("  where " & "[" & PRIMARY() & "]=" & "?")
         Try
             Dim DT As New DataTable

@@ -10,7 +10,8 @@ Public Class AccessTests
     End Sub
 
     ''' <summary>Runs Job with Path typed as the file name of each file dialog it opens (UI.Answer then accepts the
-    ''' dialog with an answer ""); the program folder of a test run is not the one the dialogs suggest.</summary>
+    ''' dialog with an answer ""); the program folder of a test run is not the one the dialogs suggest. A save
+    ''' dialog must not meet an existing file: its overwrite question would be answered as the dialog again.</summary>
     Private Shared Function WithFile(Path As String, Job As Func(Of List(Of String))) As List(Of String)
         Dim Tmr As System.Windows.Forms.Timer = Nothing
         UI.Run(Sub()
@@ -127,6 +128,7 @@ Public Class AccessTests
 
     <Fact>
     Public Sub SQL_TAB_DOSYALAR_writes_a_tab_file_and_filters_it_with_presets_and_typed_filters()
+        IO.File.Delete("ELEMANLAR.tab")
         OpenFromMenu("SQL_TAB_DOSYALAR")
         Dim F As VBNET.SQL_TAB_DOSYALAR = Nothing
         UI.Run(Sub() F = UI.Forms.SQL_TAB_DOSYALAR)
@@ -151,6 +153,7 @@ Public Class AccessTests
 
     <Fact>
     Public Sub SQL_TAB_DOSYALAR_writes_an_Access_file_with_the_records_asked_for()
+        IO.File.Delete("fabrika.mdb")
         OpenFromMenu("SQL_TAB_DOSYALAR")
         Dim F As VBNET.SQL_TAB_DOSYALAR = Nothing
         UI.Run(Sub() F = UI.Forms.SQL_TAB_DOSYALAR)
@@ -179,6 +182,7 @@ Public Class AccessTests
                End Sub)
         For Each Item In {0, 1, 2}
             Dim Path = "fabrika" & Item & ".sql"
+            IO.File.Delete(Path)
             WithFile(Path, Function() UI.Answer(Sub() F.ContextMenuStrip1.Items(Item).PerformClick(), "", "5"))
             Dim Lines = IO.File.ReadAllLines(Path).Where(Function(x) x <> "").ToArray()
             Assert.Equal(7 + 5, Lines.Length)
@@ -188,6 +192,45 @@ Public Class AccessTests
         Next
         UI.Run(Sub()
                    F.ContextMenuStrip1.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VT_ODBC_ACCDB_adds_the_table_through_the_DSN_then_adds_searches_updates_and_deletes()
+        IO.File.Delete("fabrika.accdb")
+        Dim Texts = UI.Answer(Sub() OpenFromMenu("VT_ODBC_ACCDB"))
+        Assert.Contains("no such table: PERSONEL", Texts.Single())
+        Dim F As VBNET.VT_ODBC_ACCDB = Nothing
+        UI.Run(Sub() F = UI.Forms.VT_ODBC_ACCDB)
+        IO.File.Delete("fabrika.accdb") ' the DSN's driver made it at Load: no overwrite question then
+        Texts = WithFile("fabrika.accdb", Function() UI.Answer(Sub() F.Button1.PerformClick(), ""))
+        Assert.Equal(IO.Path.GetFullPath("fabrika.accdb") & vbCrLf & "  ADLI VERİ TABANI OLUŞTURULDU...", Texts(1))
+        Assert.Equal(0, New IO.FileInfo("fabrika.accdb").Length)
+        Texts = UI.Answer(Sub() F.Button3.PerformClick(), "Yes")
+        Assert.Equal("PERSONEL BAŞARI İLE OLUŞTURULDU", Texts(1))
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "111" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "VELİ"
+                              F.Button4.PerformClick()
+                          End Sub)
+        Assert.Equal({"Kayıt başarı ile eklenmiştir..."}, Texts)
+        UI.Run(Sub() Assert.Equal({"VELİ"}, Column(F.DataGridView1, "SOYAD")))
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "111" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "DEMİR"
+                              F.Button5.PerformClick()
+                          End Sub)
+        Assert.Equal({"Kayıt güncellendi"}, Texts)
+        UI.Run(Sub()
+                   F.TextBox7.Text = "AL"
+                   Assert.Equal({"DEMİR"}, Column(F.DataGridView1, "SOYAD"))
+               End Sub)
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "111"
+                              F.Button6.PerformClick()
+                          End Sub, "Yes")
+        Assert.Single(Texts)
+        UI.Run(Sub()
+                   Assert.Empty(Column(F.DataGridView1, "TC NO"))
                    F.Close()
                End Sub)
     End Sub
