@@ -234,4 +234,71 @@ Public Class AccessTests
                    F.Close()
                End Sub)
     End Sub
+
+    ''' <summary>Clicks the header of Row in a card's DataGridView1, as the user picks a row there.</summary>
+    Private Shared Sub PickRow(Card As Form, Row As Integer)
+        Dim Grid = UI.AllControls(Card).OfType(Of DataGridView)().First(Function(g) g.Name = "DataGridView1")
+        Grid.CurrentCell = Grid.Rows(Row).Cells(1)
+        GetType(DataGridView).GetMethod("OnRowHeaderMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {New DataGridViewCellMouseEventArgs(-1, Row, 0, 0, New MouseEventArgs(MouseButtons.Left, 1, 0, 0, 0))})
+    End Sub
+
+    ''' <summary>Runs Open, which shows a card as a modal dialog, and picks Row in it.</summary>
+    Private Shared Sub PickRow(Open As Action, Row As Integer)
+        UI.Run(Sub()
+                   Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 10}
+                   AddHandler Tmr.Tick, Sub()
+                                            Dim Card = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                                            If Card Is Nothing Then Return
+                                            Tmr.Stop()
+                                            PickRow(Card, Row)
+                                        End Sub
+                   Tmr.Start()
+                   Open()
+                   Tmr.Dispose()
+               End Sub)
+    End Sub
+
+    Private Shared Function Totals(F As VBNET.FATURA_MENU) As Dictionary(Of String, Object)
+        Return F.DataGridView2.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells(0).Value), Function(r) r.Cells(1).Value)
+    End Function
+
+    <Fact>
+    Public Sub FATURA_MENU_takes_stock_lines_and_a_customer_from_the_cards_and_totals_the_invoice()
+        OpenFromMenu("FATURA_MENU")
+        Dim F As VBNET.FATURA_MENU = Nothing
+        UI.Run(Sub() F = UI.Forms.FATURA_MENU)
+        PickRow(Sub() F.Button1.PerformClick(), 2)
+        ' Under Mono a modal dialog that ends by hiding itself (the stock card's Me.Hide) leaves every other form
+        ' disabled: the lines come from the stock card shown directly, not as STOK EKLE's dialog.
+        For Each Row In {1, 4, 8}
+            UI.Run(Sub()
+                       UI.Forms.FATURA_STOK_TANITIM_KARTI.Show()
+                       PickRow(UI.Forms.FATURA_STOK_TANITIM_KARTI, Row)
+                   End Sub)
+        Next
+        UI.Run(Sub()
+                   Assert.Equal({"STOK02", "STOK05", "STOK09"}, Column(F.DataGridView1, "MALIN ADI"))
+                   Assert.Equal({"15", "30", "50"}, Column(F.DataGridView1, "TUTARI"))
+                   Dim T = Totals(F)
+                   Assert.Equal(95.0, CDbl(T("TOPLAM")), 6)
+                   Assert.Equal(2.5, CDbl(T("TOPLAM (%5)")), 6)
+                   Assert.Equal(1.5, CDbl(T("TOPLAM (%10)")), 6)
+                   Assert.Equal(5.4, CDbl(T("TOPLAM (%18)")), 6)
+                   Assert.Equal(104.4, CDbl(T("GENEL TOPLAM")), 6)
+                   Assert.Equal("yüzdört TL kırk kuruş", T("YALNIZ"))
+                   Assert.Equal({"SAYIN", "İSİM03", "ADRESA3", "ADRESB3"}, F.DataGridView3.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+                   F.DataGridView1.Rows(0).Cells(4).Value = 3
+                   F.HESAPLA()
+                   Assert.Equal(137.4, CDbl(Totals(F)("GENEL TOPLAM")), 6)
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(2).Cells(1)
+                   F.SATIR_SİL()
+                   Assert.Equal({"1", "2"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.HeaderCell.Value)).ToArray())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FATURA_MENU_reads_an_amount_in_Turkish_words()
+        UI.Run(Sub() Assert.Equal("üçyüzkırkdört TL yetmişbeş kuruş", UI.Forms.FATURA_MENU.YTLOKU(344.75)))
+    End Sub
 End Class
