@@ -301,4 +301,20 @@ Public Class AccessTests
     Public Sub FATURA_MENU_reads_an_amount_in_Turkish_words()
         UI.Run(Sub() Assert.Equal("üçyüzkırkdört TL yetmişbeş kuruş", UI.Forms.FATURA_MENU.YTLOKU(344.75)))
     End Sub
+
+    <Fact>
+    Public Sub FATURA_customer_card_keeps_its_list_in_MÜŞTERİ_TXT_on_each_key_release()
+        IO.File.Delete("MÜŞTERİ.TXT")
+        UI.Run(Sub()
+                   Dim Card = UI.Forms.FATURA_MÜŞTERİ_TANITIM_KARTI
+                   Card.Show()
+                   Card.DataGridView1.Rows(0).Cells(1).Value = "YENİ İSİM"
+                   GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Card, {New KeyEventArgs(Keys.A)})
+                   Card.Close()
+               End Sub)
+        Dim Lines = IO.File.ReadAllLines("MÜŞTERİ.TXT").Where(Function(x) x <> "").ToArray()
+        Assert.Equal(10, Lines.Length)
+        Assert.Equal(10, Lines(0).Split(ChrW(9)).Length)
+        Assert.Equal("YENİ İSİM", Lines(0).Split(ChrW(9))(1))
+    End Sub
 End Class
