@@ -317,4 +317,42 @@ Public Class AccessTests
         Assert.Equal(10, Lines(0).Split(ChrW(9)).Length)
         Assert.Equal("YENİ İSİM", Lines(0).Split(ChrW(9))(1))
     End Sub
+
+    <Fact>
+    Public Sub VT_MDB_reports_a_duplicate_key_and_an_update_without_a_key()
+        IO.File.Delete("telattk1_db.accdb")
+        OpenFromMenu("VT_MDB")
+        Dim F As VBNET.VT_MDB = Nothing
+        UI.Run(Sub() F = UI.Forms.VT_MDB)
+        WithFile("telattk1_db.accdb", Function() UI.Answer(Sub() F.Button1.PerformClick(), ""))
+        Dim Add = Function() UI.Answer(Sub()
+                                           F.TextBox1.Text = "5" : F.TextBox2.Text = "AYŞE"
+                                           F.Button2.PerformClick()
+                                       End Sub)
+        Assert.Equal({"Kayıt başarı ile eklenmiştir..."}, Add())
+        Assert.Equal({"Kayıt eklenemedi"}, Add())
+        Assert.Equal({"KAYIT SEÇİMİ YAPILMADI..."}, UI.Answer(Sub()
+                                                                  F.TextBox1.Text = ""
+                                                                  F.Button3.PerformClick()
+                                                              End Sub))
+        UI.Run(Sub()
+                   Assert.Equal({"5"}, Column(F.DataGridView1, "TC NO"))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADODB_CNN_update_and_delete_of_an_ID_that_is_not_there_raise_an_error()
+        IO.File.Delete("VT.accdb")
+        OpenFromMenu("ADODB_CNN")
+        Dim F As VBNET.ADODB_CNN = Nothing
+        UI.Run(Sub() F = UI.Forms.ADODB_CNN)
+        WithFile("VT.accdb", Function() UI.Answer(Sub() F.Button5.PerformClick(), ""))
+        UI.Run(Sub()
+                   F.TextBox1.Text = "8"
+                   Assert.ThrowsAny(Of Exception)(Sub() F.Button2.PerformClick())
+                   Assert.ThrowsAny(Of Exception)(Sub() F.Button3.PerformClick())
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
