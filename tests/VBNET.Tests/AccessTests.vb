@@ -355,4 +355,21 @@ Public Class AccessTests
                    F.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub KOD_GOSTER_buttons_show_each_form_s_code()
+        For Each Pair In {({"VT_MDB", "Button6"}), ({"VT_ODBC_ACCDB", "Button8"}), ({"ADODB_CNN", "Button6"}), ({"ACCESS_UYGULAMA", "Button11"}), ({"SQL_TAB_DOSYALAR", "Button6"})}
+            UI.Answer(Sub() OpenFromMenu(Pair(0)))
+            Dim Texts = UI.Answer(Sub()
+                                      Dim F = Application.OpenForms(Pair(0))
+                                      CType(UI.AllControls(F).First(Function(c) c.Name = Pair(1)), Button).PerformClick()
+                                  End Sub)
+            UI.Run(Sub()
+                       Assert.Empty(Texts)
+                       Assert.Contains("Imports", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                       UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+                       Application.OpenForms(Pair(0)).Close()
+                   End Sub)
+        Next
+    End Sub
 End Class
