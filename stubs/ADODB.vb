@@ -104,10 +104,7 @@ Namespace Global.ADODB
             Return Text.RegularExpressions.Regex.Replace(Criteria, "'(?:[^']|'')*'", Function(m) m.Value.Replace("*", "%"))
         End Function
 
-        Public Property Filter As String
-            Get
-                Return FilterText
-            End Get
+        Public WriteOnly Property Filter As String
             Set(V As String)
                 FilterText = If(V, "")
                 Requery()

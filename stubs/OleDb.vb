@@ -37,19 +37,18 @@ Namespace Global.System.Data.OleDb
             If Sqlite Is Nothing Then Throw New InvalidOperationException("The connection is closed.")
             If Not String.Equals(CollectionName, "TABLES", StringComparison.OrdinalIgnoreCase) Then Throw New NotSupportedException(CollectionName)
             Dim T As New DataTable("TABLES")
-            Using C As New SqliteCommand("SELECT name AS TABLE_NAME, 'TABLE' AS TABLE_TYPE FROM sqlite_master WHERE type='table' AND name NOT LIKE 'sqlite\_%' ESCAPE '\' ORDER BY name", Sqlite)
+            Using C As New SqliteCommand("SELECT name AS TABLE_NAME FROM sqlite_master WHERE type='table' AND name NOT LIKE 'sqlite\_%' ESCAPE '\' ORDER BY name", Sqlite)
                 VBNET.SqliteFile.FillTable(C, T)
             End Using
             Return T
         End Function
     End Class
 
+    ''' <summary>A command's parameter: its position, not its name, binds it to a "?".</summary>
     Public Class OleDbParameter
-        Public Property ParameterName As String
-        Public Property Value As Object
+        Friend ReadOnly Value As Object
 
-        Public Sub New(Name As String, Value As Object)
-            ParameterName = Name
+        Friend Sub New(Value As Object)
             Me.Value = Value
         End Sub
     End Class
@@ -58,19 +57,16 @@ Namespace Global.System.Data.OleDb
         Inherits Collections.ObjectModel.Collection(Of OleDbParameter)
 
         Public Function AddWithValue(ParameterName As String, Value As Object) As OleDbParameter
-            Dim P As New OleDbParameter(ParameterName, Value)
+            Dim P As New OleDbParameter(Value)
             Add(P)
             Return P
         End Function
     End Class
 
     Public Class OleDbCommand
-        Public Property CommandText As String
-        Public Property Connection As OleDbConnection
+        Friend ReadOnly CommandText As String
+        Friend ReadOnly Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
-
-        Public Sub New()
-        End Sub
 
         Public Sub New(CommandText As String, Connection As OleDbConnection)
             Me.CommandText = CommandText
@@ -95,7 +91,7 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbDataAdapter
-        Public Property SelectCommand As OleDbCommand
+        Public ReadOnly Property SelectCommand As OleDbCommand
 
         Public Sub New(SelectCommandText As String, SelectConnection As OleDbConnection)
             SelectCommand = New OleDbCommand(SelectCommandText, SelectConnection)
