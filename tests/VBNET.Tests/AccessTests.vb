@@ -119,6 +119,8 @@ Public Class AccessTests
                    Assert.Equal("INSERT INTO [ELEMANLAR] ([ADSOYAD],[SEHIR],[TELEFON],[YAS],[MAAS],[GIRIS])VALUES('ALİ VELİ','','','','','')", F.RichTextBox1.Text)
                    F.Button12.PerformClick()
                    Assert.Equal({"ALİ VELİ"}, Column(F.DataGridView2, "ADSOYAD"))
+                   Assert.Equal({""}, Column(F.DataGridView2, "YAS"))
+                   Assert.Equal({""}, Column(F.DataGridView2, "GIRIS"))
                    F.Button8.PerformClick()
                    Assert.Equal("delete * from [ELEMANLAR] WHERE [ADSOYAD]='ALİ VELİ'", F.RichTextBox1.Text)
                    Assert.Empty(Column(F.DataGridView2, "ADSOYAD"))
