@@ -41,8 +41,8 @@ Public Class ACAD_SCR
         ' This searches all subfolders. If a subfolder cannot be read, GetFiles throws and no
         ' script is written. A folder tree with no drawings still yields a script, with no OPEN
         ' lines.
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
-            ' A "*.DWG" pattern also matches longer extensions that start with .DWG. This check
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
+            ' The pattern takes every file (Mono matches a pattern case-sensitively). This check
             ' keeps only names whose extension is exactly .DWG, in any letter case.
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
@@ -102,7 +102,7 @@ Public Class ACAD_SCR
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
 
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -140,7 +140,7 @@ Public Class ACAD_SCR
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
 
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -181,7 +181,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -224,7 +224,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -265,7 +265,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -321,7 +321,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -373,7 +373,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -423,7 +423,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -470,7 +470,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -518,7 +518,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -566,7 +566,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -613,7 +613,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -662,7 +662,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -708,7 +708,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
 
@@ -757,7 +757,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -896,7 +896,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder
@@ -941,7 +941,7 @@ Public Class ACAD_SCR
         If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub 'DOSYA KAYDETME 
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", Path.GetDirectoryName(SaveFileDialog1.FileName))
         Dim toplam As New ArrayList
-        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*.DWG", SearchOption.AllDirectories)
+        For Each dset As String In Directory.GetFiles(Path.GetDirectoryName(OpenFileDialog1.FileName), "*", SearchOption.AllDirectories)
             If UCase(Path.GetExtension(dset)) = ".DWG" Then toplam.Add(dset)
         Next
         Dim sb As New System.Text.StringBuilder

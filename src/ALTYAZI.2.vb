@@ -4,10 +4,8 @@ Imports System.Data.OleDb
 Imports System.Math
 Imports MySql
 Imports MySql.Data
-Imports MySql.Data.MySqlClient
 Imports System.IO
 Imports System.Text
-Imports System.Windows.Forms.ComboBox
 
 Partial Public Class ALTYAZI
     Inherits System.Windows.Forms.Form
@@ -124,7 +122,7 @@ Partial Public Class ALTYAZI
             .Columns.Add("SATIR2", "SATIR2")
             .Columns.Add("SATIR3", "SATIR3")
             .RowTemplate.MinimumHeight = 32
-            .Rows.Add("", "", "", "", "", "", "", "")
+            .Rows.Add("", "", "", "", "", "", "")
             ' The grid fills the form, leaving a 50-pixel margin on the right and bottom.
             .Width = Width - .Left - 50
             .Height = Height - .Top - 50

@@ -567,6 +567,57 @@ Partial Public Class ARDUINO
         End If
     End Sub
 
+    Private Sub RENKLE()
+        On Error Resume Next
+        ' Colouring runs on a hidden copy, so the Find selections do not move the visible caret.
+        Dim rtbSearchedMe As New RichTextBox
+        Dim rtbMeToSearch As RichTextBox = RichTextBox1
+        rtbSearchedMe.Font = rtbMeToSearch.Font
+        rtbSearchedMe.Rtf = rtbMeToSearch.Rtf
+        Dim curZoom As Double = rtbMeToSearch.ZoomFactor
+        Dim ss As Integer = rtbMeToSearch.SelectionStart
+        Dim a As Integer
+        Dim b As Integer
+        Dim sb As New System.Text.StringBuilder
+        sb.Append(rtbSearchedMe.Text)
+        rtbSearchedMe.Clear()
+        rtbSearchedMe.Text = sb.ToString
+        ' Sketch words, whole words only.
+        For Each kelime As String In New String() {"void", "int", "long", "for", "if", "else", "HIGH", "LOW", "OUTPUT", "INPUT", "pinMode", "digitalWrite", "digitalRead", "analogRead", "analogWrite", "delay", "delayMicroseconds", "Serial"}
+            a = rtbSearchedMe.Find(kelime, 0, rtbSearchedMe.Text.Length, RichTextBoxFinds.WholeWord)
+            While a <> -1
+                rtbSearchedMe.SelectionLength = kelime.Length
+                rtbSearchedMe.SelectionColor = Color.Blue
+                If a + 1 >= rtbSearchedMe.Text.Length Then Exit While
+                a = rtbSearchedMe.Find(kelime, a + 1, rtbSearchedMe.Text.Length, RichTextBoxFinds.WholeWord)
+            End While
+        Next
+        ' Comments from // to the end of the line.
+        a = rtbSearchedMe.Find("//", 0, rtbSearchedMe.Text.Length, RichTextBoxFinds.None)
+        While a <> -1
+            b = rtbSearchedMe.Text.IndexOf(vbLf, a)
+            If b = -1 Then b = rtbSearchedMe.Text.Length
+            rtbSearchedMe.SelectionStart = a : rtbSearchedMe.SelectionLength = b - a
+            rtbSearchedMe.SelectionColor = Color.Green
+            If b + 1 >= rtbSearchedMe.Text.Length Then Exit While
+            a = rtbSearchedMe.Find("//", b, rtbSearchedMe.Text.Length, RichTextBoxFinds.None)
+        End While
+        ' Quoted text, quotes taken in pairs on the same line.
+        a = rtbSearchedMe.Text.IndexOf(Chr(34))
+        While a <> -1
+            b = rtbSearchedMe.Text.IndexOf(Chr(34), a + 1)
+            If b = -1 Then Exit While
+            rtbSearchedMe.SelectionStart = a : rtbSearchedMe.SelectionLength = b - a + 1
+            rtbSearchedMe.SelectionColor = Color.Magenta
+            a = rtbSearchedMe.Text.IndexOf(Chr(34), b + 1)
+        End While
+        rtbMeToSearch.Rtf = rtbSearchedMe.Rtf
+        rtbMeToSearch.ZoomFactor = 1
+        rtbMeToSearch.ZoomFactor = curZoom
+        rtbMeToSearch.SelectionStart = ss
+        rtbMeToSearch.SelectionLength = 0
+    End Sub
+
     Private Sub RichTextBox1_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
         Process.Start(e.LinkText, Me.MaximizeBox)
     End Sub

@@ -5,7 +5,7 @@ Partial Public Class DISLI_ZINCIR_DISLI
     ''' Builds this screen's own listing as an RTF document and opens it in the viewer window. The
     ''' listing is fixed text assembled here; nothing reads the class at run time.
     ''' </summary>
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim KOD As New System.Text.StringBuilder
         ' The RTF header group opened by "{\rtf1" stays open until the lone "}" appended near the
         ' end. Every line in between must keep braces balanced, or the Rtf assignment below

@@ -1,7 +1,7 @@
 Partial Public Class DISLI_ZINCIR_DISLI
     Inherits System.Windows.Forms.Form
 
-    Public BAŞLIK As String
+    Public BAŞLIK As String = "DİŞLİ ZİNCİR DİŞLİ HESAPLAMA"
     Public Z As Integer
 
     Friend WithEvents DataGridView1 As DataGridView
@@ -62,13 +62,13 @@ Partial Public Class DISLI_ZINCIR_DISLI
         TB2.BringToFront()
     End Sub
 
-    Private Sub DISLI_ZINCIR_DISLI_GotFocus(sender As Object, e As EventArgs)
+    Private Sub DISLI_ZINCIR_DISLI_GotFocus(sender As Object, e As EventArgs) Handles Me.GotFocus
         DataGridView2.ClearSelection()
         DataGridView1.ClearSelection()
         ComboBox3.SelectionLength = 0
     End Sub
 
-    Private Sub Form1_Load(sender As Object, e As System.EventArgs)
+    Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
         Me.AutoScaleMode = 0
         Me.Text = BAŞLIK
         Call DOSYA_BYTE_png(PictureBox1, "IMG-2523.png", True, False, False)
@@ -103,15 +103,15 @@ Partial Public Class DISLI_ZINCIR_DISLI
         ComboBox2.DropDownStyle = ComboBoxStyle.DropDown
     End Sub
 
-    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         Call HESAPLAMA_GOSTER()
     End Sub
 
-    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs)
+    Private Sub ComboBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox2.SelectedIndexChanged
         Call HESAPLAMA_GOSTER()
     End Sub
 
-    Private Sub DataGridView1_GotFocus(sender As Object, e As EventArgs)
+    Private Sub DataGridView1_GotFocus(sender As Object, e As EventArgs) Handles DataGridView1.GotFocus
         DataGridView2.ClearSelection()
         DataGridView1.ClearSelection()
         ComboBox3.SelectionLength = 0

@@ -12,6 +12,11 @@ Partial Public Class ENGLISH_KART
     Friend WithEvents DataGridView1 As System.Windows.Forms.DataGridView
 
     Dim YAZILACAK_SAYFALAR As Collection
+
+    Private Sub ENGLISH_KART_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The built-in word list fills the grid when the form opens.
+        DGV1_KELIMELER()
+    End Sub
     Private Sub Button1_Click(sender As System.Object, e As System.EventArgs) Handles Button1.Click
 
         OpenFileDialog1.InitialDirectory = Application.StartupPath

@@ -122,7 +122,7 @@ Partial Public Class MILLCAM
         FRMDXY.Close()
     End Sub
     Dim FRMDXY As Form
-    Dim DGVDXY As DataGridView
+    Dim DGVDXY As New DataGridView
 
     Public Function FRMDXY_SHOW() As String
         Dim BTNDXY_ENTER As Button = New Button
@@ -365,7 +365,7 @@ Partial Public Class MILLCAM
         FRMKMDY.Close()
     End Sub
     Dim FRMKMDY As Form
-    Dim DGVKMDY As DataGridView
+    Dim DGVKMDY As New DataGridView
 
     Public Function FRMKMDY_SHOW() As String
         Dim BTNKMDY_ENTER As Button = New Button

@@ -120,7 +120,7 @@ Partial Public Class MILLCAM
     End Sub
 #Region "Initialize"
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs)
+    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         DataGridView1.Height = Me.Height - DataGridView1.Top - 50
         DataGridView1.Width = Me.Width - DataGridView1.Left - 50
         TextBox1.Width = Me.Width - TextBox1.Left - 50

@@ -470,4 +470,16 @@ Partial Public Class MILLCAM
     End Sub
 
 
+    ''' <summary>
+    ''' Saves to a .LSP file the AutoLISP text HAFIZAYA_YAZ_ACAD_LSP_YEDEK puts on the clipboard.
+    ''' </summary>
+    Sub KAYDET_ACAD_LSP()
+        HAFIZAYA_YAZ_ACAD_LSP_YEDEK()
+        SaveFileDialog1.Filter = "LSP|*.LSP|*.*|*.*"
+        If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+        FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
+        Print(1, Clipboard.GetText)
+        FileClose()
+    End Sub
+
 End Class

@@ -9,7 +9,7 @@ Partial Public Class MILLCAM
     ''' Ctrl plus the wheel zooms the grid text in 2-point steps. Static keeps the size between
     ''' wheel events, starting from the form's font size.
     ''' </summary>
-    Private Sub DataGridView1_MouseWheel(sender As Object, e As MouseEventArgs)
+    Private Sub DataGridView1_MouseWheel(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseWheel
         If Control.ModifierKeys = Keys.Control Then
             ' Errors are ignored here, so a size that New Font rejects leaves the grid font
             ' unchanged.
@@ -28,7 +28,7 @@ Partial Public Class MILLCAM
         End If
     End Sub
 
-    Private Sub Button1_CausesValidationChanged(sender As Object, e As EventArgs)
+    Private Sub Button1_CausesValidationChanged(sender As Object, e As EventArgs) Handles Button1.CausesValidationChanged
 
     End Sub
 
@@ -36,7 +36,7 @@ Partial Public Class MILLCAM
     ''' Keys pressed on Button1 build up the LSP_SIFRE text. Keys held with Ctrl or Shift are
     ''' skipped, and Backspace empties the text.
     ''' </summary>
-    Private Sub Button1_KeyDown(sender As Object, e As KeyEventArgs)
+    Private Sub Button1_KeyDown(sender As Object, e As KeyEventArgs) Handles Button1.KeyDown
         If (Control.ModifierKeys And Keys.Control) <> 0 Then Exit Sub
         If (Control.ModifierKeys And Keys.Shift) <> 0 Then Exit Sub
         If e.KeyCode = Keys.Back Then
@@ -48,11 +48,11 @@ Partial Public Class MILLCAM
         End If
     End Sub
 
-    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs)
+    Private Sub TextBox1_TextChanged(sender As Object, e As EventArgs) Handles TextBox1.TextChanged
 
     End Sub
 
-    Private Sub TextBox1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub TextBox1_MouseDown(sender As Object, e As MouseEventArgs) Handles TextBox1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then
             ContextMenuStrip1.Items.Clear()
             ContextMenuStrip1.Items.Add("GÖZAT")
@@ -72,7 +72,7 @@ Partial Public Class MILLCAM
         If Not System.IO.Directory.Exists(KLS) Then Exit Sub
         Shell("EXPLORER """ & KLS & """", Microsoft.VisualBasic.AppWinStyle.MaximizedFocus)
     End Sub
-    Private Sub Button1_Click(sender As Object, e As EventArgs)
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
 
     End Sub
 
@@ -80,7 +80,7 @@ Partial Public Class MILLCAM
     ''' The menu is rebuilt on every mouse down. Clear drops the old items along with their
     ''' handlers, so clicks do not fire twice.
     ''' </summary>
-    Private Sub Button1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub Button1_MouseDown(sender As Object, e As MouseEventArgs) Handles Button1.MouseDown
         ContextMenuStrip1.Items.Clear()
         ' Lines starting with *** are headers with no Click handler.
         ContextMenuStrip1.Items.Add("***YAZILIM OTOMASYONLARI(BY VALRITIA VELLEDEX-18/05/2024)***")

@@ -19,7 +19,7 @@ Partial Public Class MILLCAM
     '********************************************************************************************************************************************
 
     Private FRM55 As Form
-    Private DGV55 As DataGridView
+    Private DGV55 As New DataGridView
     Private CEVAP55 As String
     ''' <summary>
     ''' Replaces the whole of DataGridView1 with an 11-row program. All seven template routines

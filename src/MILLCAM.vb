@@ -12,7 +12,7 @@ Partial Public Class MILLCAM
     Friend WithEvents ContextMenuStrip1 As System.Windows.Forms.ContextMenuStrip
     Friend WithEvents TextBox1 As System.Windows.Forms.TextBox
 
-    Private Sub DataGridView1_MouseDown(sender As Object, e As MouseEventArgs)
+    Private Sub DataGridView1_MouseDown(sender As Object, e As MouseEventArgs) Handles DataGridView1.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Right Then
             ' The menu is rebuilt on every right-click. Clearing first keeps entries and their
             ' handlers from piling up.
@@ -386,7 +386,7 @@ Partial Public Class MILLCAM
         ' The name is prefilled from the last opened file, without its extension.
         SaveFileDialog1.FileName = System.IO.Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName)
         If SaveFileDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, "SAVE_TAB", OpenFileDialog1.FileName)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, "SAVE_TAB", SaveFileDialog1.FileName)
         TextBox1.Text = SaveFileDialog1.FileName
         With DataGridView1
             FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)

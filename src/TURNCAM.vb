@@ -305,7 +305,7 @@ Public Class TURNCAM
                     SATIRLAR.Item(SATIRLAR.Count - 1) = SATIRLAR.Item(SATIRLAR.Count - 1) & " F" & ROWLIST.Item(I)(7)
                 End If
 
-                If ROWLIST.Item(I)(1) = "25" Then SATIRLAR.Add("G25 S" & ROWLIST.Item(I)(9))
+                If ROWLIST.Item(I)(1) = "25" Then SATIRLAR.Add("G25 S" & ROWLIST.Item(I)(8))
                 If ROWLIST.Item(I)(1) = "26" Then SATIRLAR.Add("G26")
                 If ROWLIST.Item(I)(1) = "91" Then SATIRLAR.Add("G91")
 
@@ -900,7 +900,7 @@ Public Class TURNCAM
                     SATIRLAR.Item(SATIRLAR.Count - 1) = SATIRLAR.Item(SATIRLAR.Count - 1) & " F" & ROWLIST.Item(I)(7)
                 End If
 
-                If ROWLIST.Item(I)(1) = "25" Then SATIRLAR.Add("G25 S" & ROWLIST.Item(I)(9))
+                If ROWLIST.Item(I)(1) = "25" Then SATIRLAR.Add("G25 S" & ROWLIST.Item(I)(8))
                 If ROWLIST.Item(I)(1) = "26" Then SATIRLAR.Add("G26")
                 If ROWLIST.Item(I)(1) = "91" Then SATIRLAR.Add("G91")
 

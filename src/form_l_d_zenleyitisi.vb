@@ -62,11 +62,13 @@ Public Class formul
             H = RichTextBox2.SelectedText
             ' The Font(name, size) constructor gives a regular style, so bold or italic in the box
             ' is not carried into the image.
-            FONT = New Font(RichTextBox2.SelectionFont.Name, RichTextBox2.SelectionFont.Size)
+            ' The point size is turned into pixels at the bitmap's resolution here, because
+            ' libgdiplus (Mono) ignores SetResolution for point-size fonts; Windows gives the same.
+            FONT = New Font(RichTextBox2.SelectionFont.Name, RichTextBox2.SelectionFont.Size * RESIM.HorizontalResolution / 72, GraphicsUnit.Pixel)
             ' Sub- and superscripts use the character's own font shrunk by 6 points, so that font
             ' must be larger than 6 points or the Font constructor rejects the size. With the
             ' loaded sample at 14.5 pt, the small glyphs are 8.5 pt.
-            FONT_SUB = New Font(RichTextBox2.SelectionFont.Name, RichTextBox2.SelectionFont.Size - 6)
+            FONT_SUB = New Font(RichTextBox2.SelectionFont.Name, (RichTextBox2.SelectionFont.Size - 6) * RESIM.HorizontalResolution / 72, GraphicsUnit.Pixel)
             H = RichTextBox2.SelectedText
 
             ' The markers ^, _ and space are never drawn. Each only switches the mode, and the
