@@ -579,7 +579,7 @@ Partial Public Class ARDUINO
         Dim a As Integer
         Dim b As Integer
         Dim sb As New System.Text.StringBuilder
-        sb.Append(rtbSearchedMe.Text)
+        sb.Append(rtbMeToSearch.Text)
         rtbSearchedMe.Clear()
         rtbSearchedMe.Text = sb.ToString
         ' Sketch words, whole words only.
@@ -612,6 +612,11 @@ Partial Public Class ARDUINO
             a = rtbSearchedMe.Text.IndexOf(Chr(34), b + 1)
         End While
         rtbMeToSearch.Rtf = rtbSearchedMe.Rtf
+        ' Mono's RTF round trip adds line ends after the text: they are cut off again.
+        If rtbMeToSearch.TextLength > sb.Length Then
+            rtbMeToSearch.Select(sb.Length, rtbMeToSearch.TextLength - sb.Length)
+            rtbMeToSearch.SelectedText = ""
+        End If
         rtbMeToSearch.ZoomFactor = 1
         rtbMeToSearch.ZoomFactor = curZoom
         rtbMeToSearch.SelectionStart = ss
