@@ -140,7 +140,7 @@ Partial Class MILLCAM
         Me.TB01_YATAY_BOY.Name = "TB01_YATAY_BOY"
         Me.TB01_YATAY_BOY.Size = New System.Drawing.Size(90, 29)
         Me.TB01_YATAY_BOY.TabIndex = 3
-        Me.TB01_YATAY_BOY.Text = "150"
+        Me.TB01_YATAY_BOY.Text = "100"
         '
         'TB02_DUSEY_BOY
         '
@@ -148,7 +148,7 @@ Partial Class MILLCAM
         Me.TB02_DUSEY_BOY.Name = "TB02_DUSEY_BOY"
         Me.TB02_DUSEY_BOY.Size = New System.Drawing.Size(90, 29)
         Me.TB02_DUSEY_BOY.TabIndex = 4
-        Me.TB02_DUSEY_BOY.Text = "80"
+        Me.TB02_DUSEY_BOY.Text = "50"
         '
         'TB03_KALINLIK
         '

@@ -23,6 +23,190 @@ Public Class ArduinoCamTests
         Menu.Items.Cast(Of ToolStripItem)().First(Function(I) I.Text = Text).PerformClick()
     End Sub
 
+    ''' <summary>Runs Action on the UI thread and answers each modal form it opens in turn: a message box or a
+    ''' form of the program's own gets its button whose text is the answer (else the accept button, else the
+    ''' first); a file dialog gets its accept button. Returns the message texts and form titles.</summary>
+    Friend Shared Function Dialogs(Action As Action, ParamArray Answers() As String) As List(Of String)
+        Dim Texts As New List(Of String)
+        UI.Run(Sub()
+                   Dim N As Integer = 0
+                   Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 30}
+                   AddHandler Tmr.Tick, Sub()
+                                            For Each F As Form In Application.OpenForms.Cast(Of Form)().Reverse()
+                                                If Not F.Modal OrElse Not F.Visible Then Continue For
+                                                Dim A As String = If(N < Answers.Length, Answers(N), "")
+                                                N += 1
+                                                Dim Field = F.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)
+                                                Texts.Add(If(Field IsNot Nothing, CStr(Field.GetValue(F)), F.Text))
+                                                Dim Buttons = UI.AllControls(F).OfType(Of Button)().ToList()
+                                                Dim B = Buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = A)
+                                                If B IsNot Nothing Then
+                                                    B.PerformClick()
+                                                ElseIf F.AcceptButton IsNot Nothing Then
+                                                    F.AcceptButton.PerformClick()
+                                                Else
+                                                    Buttons.First().PerformClick()
+                                                End If
+                                                Exit For
+                                            Next
+                                        End Sub
+                   Tmr.Start()
+                   Try
+                       Action()
+                   Finally
+                       Tmr.Stop()
+                       Tmr.Dispose()
+                   End Try
+               End Sub)
+        Return Texts
+    End Function
+
+    Private Shared Function Lines(ParamArray L() As String) As String
+        Return String.Join(Environment.NewLine, L) & Environment.NewLine
+    End Function
+
+    <Fact>
+    Public Sub Millcam_start_program_and_G81_cycle_give_their_G_code()
+        UI.Run(Sub()
+                   Dim F = CType(Open("MILLCAM"), MILLCAM)
+                   Assert.Equal(10, F.DataGridView1.ColumnCount)
+                   RightClick(F.DataGridView1)
+                   Assert.Equal(27, F.ContextMenuStrip1.Items.Count)
+                   ClickItem(F.ContextMenuStrip1, "PROGRAM_BAŞLANGIC CTL+B")
+                   RightClick(F.DataGridView1)
+                   ClickItem(F.ContextMenuStrip1, "COPY_NC")
+                   Assert.Equal(Lines("G90", "G71", "G00 X0 Y0 Z10 T1", "M03 S1000", "M08", "G00 X20 Y40 Z2", "G01 Z-3 F60", "G00", "G00 Z3", "M09", "M05", "M30"), Clipboard.GetText())
+                   RightClick(F.Button1)
+                   ClickItem(F.ContextMenuStrip1, "DELİK_DELME_G81")
+                   RightClick(F.DataGridView1)
+                   ClickItem(F.ContextMenuStrip1, "COPY_NC")
+                   Assert.Equal(Lines("G90", "G71", "G00 X0 Y0 Z10 T1", "M03 S1000", "M08", "G00 X75 Y40 Z2", "G81 Z-3 F60", "G00 Z10", "M09", "M05", "M30"), Clipboard.GetText())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Millcam_dialog_cycles_take_their_values_and_open_again()
+        Dim F As MILLCAM = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MILLCAM"), MILLCAM)
+                   RightClick(F.Button1)
+               End Sub)
+        Dialogs(Sub() ClickItem(F.ContextMenuStrip1, "MİLLERE_KAMA_KANALI_AÇMA_DXY"), "ENTER")
+        UI.Run(Sub()
+                   Assert.Equal({"150", "80", "10"}, {F.TB01_YATAY_BOY.Text, F.TB02_DUSEY_BOY.Text, F.TB03_KALINLIK.Text})
+                   Assert.True(F.DataGridView1.RowCount > 18)
+               End Sub)
+        For I = 1 To 2
+            UI.Run(Sub() RightClick(F.Button1))
+            Dim T = Dialogs(Sub() ClickItem(F.ContextMenuStrip1, "DAİRESEL_KANAL_ÇEMBER_AÇMA"), "KAPAT")
+            Assert.Equal(1, T.Count)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub Millcam_saves_the_AutoLISP_commands_and_the_table_path()
+        Dim Dir = Path.Combine(Path.GetTempPath(), "cam_lsp")
+        If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
+        Directory.CreateDirectory(Dir)
+        Dim F As MILLCAM = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MILLCAM"), MILLCAM)
+                   F.SaveFileDialog1.FileName = Path.Combine(Dir, "KOMUT.LSP")
+                   RightClick(F.Button1)
+               End Sub)
+        Dim T = Dialogs(Sub() ClickItem(F.ContextMenuStrip1, "KAYDET_ACAD_LSP"), "", "")
+        Assert.Equal("PROGRAM HAFIZAYA ALINDI", T(0))
+        Dim LSP = File.ReadAllText(Path.Combine(Dir, "KOMUT.LSP"))
+        Assert.StartsWith("(Defun C:CI()", LSP)
+        For Each S In {"(DEFUN C:PG90", "(DEFUN C:PG91", "(DEFUN C:CNC", "(defun s::startup"}
+            Assert.Contains(S, LSP)
+        Next
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\MILLCAM", "SAVE_TAB", Path.Combine(Dir, "ESKİ.TAB"))
+        UI.Run(Sub()
+                   F.OpenFileDialog1.FileName = "TABLO.TAB"
+                   RightClick(F.DataGridView1)
+               End Sub)
+        Dialogs(Sub() ClickItem(F.ContextMenuStrip1, "SAVE_TAB"), "")
+        Assert.Equal(Path.Combine(Dir, "TABLO.TAB"), My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\MILLCAM", "SAVE_TAB", ""))
+    End Sub
+
+    <Fact>
+    Public Sub Turncam_program_with_G25_copies_as_G_code()
+        UI.Run(Sub()
+                   Dim F = CType(Open("TURNCAM"), TURNCAM)
+                   With F.DataGridView2
+                       .Rows.Clear()
+                       .Rows.Add("", "90", "", "", "", "", "", "", "")
+                       .Rows.Add("", "71", "", "", "", "", "", "", "")
+                       .Rows.Add("", "", "", "22", "2", "2", "", "", "")
+                       .Rows.Add("", "", "03", "", "", "", "", "", "1000")
+                       .Rows.Add("", "01", "", "20", "-30", "", "", "60", "")
+                       .Rows.Add("", "25", "", "", "", "", "", "", "500")
+                       .Rows.Add("", "", "30", "", "", "", "", "", "")
+                   End With
+                   RightClick(F.DataGridView2)
+                   ClickItem(F.ContextMenuStrip1, "COPY_NC")
+                   Assert.Equal(Lines("G90", "G71", "G00 X22 Z2 T1", "M03 S1000", "G01 X20 Z-30 F60", "G25 S500", "M30"), Clipboard.GetText())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub AcadScr_script_opens_every_drawing_whatever_the_case_of_its_extension()
+        Dim Dir = Path.Combine(Path.GetTempPath(), "cam_dwg")
+        If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
+        Directory.CreateDirectory(Path.Combine(Dir, "sub"))
+        For Each N In {"b.DWG", "a.dwg", "sub/c.dwg", "not.txt"}
+            File.WriteAllText(Path.Combine(Dir, N), "")
+        Next
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN1", Dir)
+        Dim F As ACAD_SCR = Nothing
+        UI.Run(Sub() F = CType(Open("ACAD_SCR"), ACAD_SCR))
+        Dialogs(Sub() F.Button1.PerformClick(), "", "")
+        Dim SCR = File.ReadAllLines(Path.Combine(Dir, "DWG_OPEN_SAVE.SCR"))
+        Assert.Equal(15, SCR.Length)
+        Assert.Equal(3, SCR.Count(Function(L) L.Contains("OPEN """)))
+        Assert.Contains(SCR, Function(L) L.Contains("sub/c.dwg"))
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Disli20_animates_the_gears()
+        UI.Run(Sub()
+                   Dim F = CType(Open("DISLI20"), DISLI20)
+                   Dim Till = Now.AddSeconds(2)
+                   While F.PictureBox1.Image Is Nothing AndAlso Now < Till
+                       Application.DoEvents()
+                   End While
+                   Assert.Equal("Z20 Modül2 Animasyon", F.Text)
+                   Assert.IsType(Of Bitmap)(F.PictureBox1.Image)
+                   Assert.True(F.Timer1.Enabled)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Sprocket_sizes_and_indexing_for_pitch_and_teeth()
+        UI.Run(Sub()
+                   Dim F = CType(Open("DISLI_ZINCIR_DISLI"), DISLI_ZINCIR_DISLI)
+                   Assert.Equal("DİŞLİ ZİNCİR DİŞLİ HESAPLAMA", F.Text)
+                   Dim Col = Function(C As Integer) F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(C).Value)).ToArray()
+                   Assert.Equal({"8", "10", "5,3", "24,621", "14,021", "4/1"}, Col(3))
+                   Assert.Equal("8*3,078", Col(2)(3))
+                   Assert.Equal("4 TAM TUR ÇEVRİLMELİDİR", F.ComboBox3.Text)
+                   Assert.IsType(Of Bitmap)(F.PictureBox1.Image)
+                   F.ComboBox1.SelectedIndex = 5
+                   F.ComboBox2.SelectedIndex = 26
+                   Assert.Equal({"25,4", "36", "16,5", "290,323", "257,323", "10/9"}, Col(3))
+                   Assert.Equal({"N=20/18 (18 ARALIKLI AYNADA 1 TAM TUR 2 ARALIK ATLATILACAKTIR)", "N=30/27 (27 ARALIKLI AYNADA 1 TAM TUR 3 ARALIK ATLATILACAKTIR)"}, F.ComboBox3.Items.Cast(Of String)().ToArray())
+                   F.Button1.PerformClick()
+                   Assert.Equal("DISLI_ZINCIR_DISLI.DOC", UI.Forms.KODGÖSTER_KOPYALANIR.SaveFileDialog1.FileName)
+                   Assert.Contains("HESAPLAMA_GOSTER", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Arduino_topic_shows_its_own_sketch_and_copies_it()
         UI.Run(Sub()
