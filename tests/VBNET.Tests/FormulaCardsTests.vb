@@ -1,0 +1,142 @@
+Imports System.IO
+Imports System.Reflection
+
+' Issue 7: formul, fontlar, FONTNO, panda, ALTYAZI, ENGLISH_KART, opened as the menu opens them.
+Public Class FormulaCardsTests
+
+    Private Shared Function Open(Name As String) As Form
+        Return ArduinoCamTests.Open(Name)
+    End Function
+
+    ''' <summary>A key pressed on C, as the user presses it (raises C's KeyDown).</summary>
+    Private Shared Sub Press(C As Control, K As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New KeyEventArgs(K)})
+    End Sub
+
+    ''' <summary>True when Bmp has a dark pixel in rows Y1 to Y2.</summary>
+    Private Shared Function Ink(Bmp As Bitmap, Y1 As Integer, Y2 As Integer) As Boolean
+        For Y = Y1 To Y2
+            For X = 0 To Bmp.Width - 1
+                If Bmp.GetPixel(X, Y).GetBrightness() < 0.5 Then Return True
+            Next
+        Next
+        Return False
+    End Function
+
+    <Fact>
+    Public Sub Formula_draws_superscript_high_and_subscript_low_and_copies_the_image()
+        UI.Run(Sub()
+                   Dim F = CType(Open("formul"), formul)
+                   Assert.True(F.PictureBox1.Width > 20)
+                   F.RichTextBox2.Text = "X^2 +Y_2"
+                   F.RichTextBox2.SelectAll()
+                   F.RichTextBox2.SelectionFont = New Font("Arial", 14.5!)
+                   Press(F.RichTextBox2, Keys.Enter)
+                   Dim Bmp = CType(F.PictureBox1.Image, Bitmap)
+                   ' Two full glyphs (67 px at 600 dpi) and two small ones, 30 px tucked in each.
+                   Assert.InRange(F.PictureBox1.Width, 100, 250)
+                   Assert.True(Clipboard.ContainsImage())
+                   Assert.True(Ink(Bmp, 0, 30), "raised 2")
+                   Assert.True(Ink(Bmp, 120, 149), "lowered 2")
+                   F.Button1.PerformClick()
+                   Assert.Equal(F.RichTextBox2.Rtf, Clipboard.GetText())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Font_map_shows_the_chosen_family_remembers_it_and_lists_its_code()
+        UI.Run(Sub()
+                   Dim F = CType(Open("fontlar"), fontlar)
+                   Assert.Equal(255, F.RichTextBox1.TextLength)
+                   Assert.Equal(30, F.RichTextBox1.Font.Size)
+                   F.ComboBox1.SelectedIndex = 1
+                   Assert.Equal(F.ComboBox1.Text, F.RichTextBox1.Font.Name)
+                   Assert.Equal("1", CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "FONT_SECIMI", "")))
+                   F.KODUGÖSTERToolStripMenuItem.PerformClick()
+                   Assert.Contains("Class fontlar", UI.Forms.KOD_GÖSTER_RTF.RichTextBox1.Text)
+                   Assert.Equal("fontlar", UI.Forms.KOD_GÖSTER_RTF.FORM_CALL)
+                   UI.Forms.KOD_GÖSTER_RTF.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Character_table_takes_a_character_as_DrawString_code()
+        UI.Run(Sub()
+                   Dim F = CType(Open("FONTNO"), FONTNO)
+                   F.ComboBox1.SelectedIndex = 0
+                   Assert.Equal(255, F.DataGridView1.RowCount)
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Item(0, 0)
+                   F.KARAKTERİALToolStripMenuItem.PerformClick()
+                   Assert.Equal("e.Graphics.DrawString(Chr(1), New Font(""" & F.ComboBox1.Text & """, 16, FontStyle.Regular or FontStyle.Regular), Brushes.Black, 1, 5)", Clipboard.GetText())
+                   F.KODUGÖSTERToolStripMenuItem.PerformClick()
+                   Assert.Contains("Class FONTNO", UI.Forms.KOD_GÖSTER_RTF.RichTextBox1.Text)
+                   UI.Forms.KOD_GÖSTER_RTF.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Panda_animates_and_moves_with_the_arrow_keys()
+        UI.Run(Sub()
+                   Dim F = CType(Open("panda"), panda)
+                   Dim First = F.PictureBox1.Image
+                   Assert.Equal(New Size(800, 400), First.Size)
+                   Dim Till = Now.AddSeconds(2)
+                   While F.PictureBox1.Image Is First AndAlso Now < Till
+                       Application.DoEvents()
+                   End While
+                   Assert.NotSame(First, F.PictureBox1.Image)
+                   Dim L = F.Left
+                   Press(F, Keys.Right)
+                   Assert.Equal(L + 10, F.Left)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Subtitles_load_sort_and_save_as_srt()
+        Dim Dir = Path.Combine(Path.GetTempPath(), "cam_srt")
+        If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
+        Directory.CreateDirectory(Dir)
+        Dim F As ALTYAZI = Nothing
+        Dim Row = Function(R As Integer) Enumerable.Range(0, 5).Select(Function(C) CStr(F.DataGridView1.Item(C, R).Value)).ToArray()
+        UI.Run(Sub()
+                   F = CType(Open("ALTYAZI"), ALTYAZI)
+                   Assert.Equal(7, F.DataGridView1.ColumnCount)
+                   Assert.Equal(1, F.DataGridView1.RowCount)
+                   ArduinoCamTests.RightClick(F.DataGridView1)
+                   ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_TERMİNATÖR")
+                   Assert.Equal({"00", "03", "57", "2", "What the hell?"}, Row(0))
+                   Dim Last = Row(F.DataGridView1.RowCount - 1)
+                   ArduinoCamTests.RightClick(F.DataGridView1)
+                   ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_SIRALA")
+                   Assert.Equal(Last, Row(F.DataGridView1.RowCount - 1))
+                   Assert.Equal({"01", "42", "54"}, Last.Take(3).ToArray())
+                   F.SaveFileDialog1.InitialDirectory = Dir
+                   ArduinoCamTests.RightClick(F.DataGridView1)
+               End Sub)
+        ArduinoCamTests.Dialogs(Sub() ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_KAYDET"), "", "")
+        Dim B = File.ReadAllBytes(Path.Combine(Dir, "ALTYAZI.srt"))
+        Assert.NotEqual(&HEF, B(0))
+        Assert.StartsWith(String.Join(Environment.NewLine, {"1", "00:03:57,000 --> 00:03:59,000", "What the hell?", "", "2"}), Text.Encoding.UTF8.GetString(B))
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Word_cards_load_the_built_in_list_at_open()
+        UI.Run(Sub()
+                   Dim F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
+                   With F.DataGridView1
+                       Assert.Equal(638, .RowCount)
+                       Assert.Equal({"Be", "var olmak bulunmak"}, {CStr(.Item(0, 0).Value), CStr(.Item(1, 0).Value)})
+                       Assert.Equal({"Advertise", "bildirmek"}, {CStr(.Item(0, 637).Value), CStr(.Item(1, 637).Value)})
+                       Assert.Equal("638", CStr(.Rows(637).HeaderCell.Value))
+                       Assert.Equal("SIRA", CStr(.TopLeftHeaderCell.Value))
+                   End With
+                   Assert.Equal({"0", "17"}, {F.TextBox1.Text, F.TextBox2.Text})
+                   F.Close()
+               End Sub)
+    End Sub
+End Class
