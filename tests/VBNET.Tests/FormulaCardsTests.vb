@@ -139,4 +139,19 @@ Public Class FormulaCardsTests
                    F.Close()
                End Sub)
     End Sub
+
+    <Fact>
+    Public Sub Word_cards_print_18_fronts_then_their_backs()
+        Dim F As ENGLISH_KART = Nothing
+        Dim Pages As Integer = 0
+        UI.Run(Sub()
+                   F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
+                   ' Pages are drawn, not sent to the printer.
+                   F.PrintDocument1.PrintController = New Printing.PreviewPrintController()
+                   AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
+               End Sub)
+        ArduinoCamTests.Dialogs(Sub() F.Button4.PerformClick(), "")
+        Assert.Equal(2, Pages)
+        UI.Run(Sub() F.Close())
+    End Sub
 End Class
