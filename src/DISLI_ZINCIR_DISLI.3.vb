@@ -136,7 +136,8 @@ Partial Public Class DISLI_ZINCIR_DISLI
         DGV.Columns(1).Width = 500
         DGV.AutoResizeRows()
         DGV.Height = (DGV.Rows.Count + 1) * DGV.Rows(0).Height + 1
-        DGV.Width = DGV.Columns.GetColumnsWidth(DataGridViewElementStates.Visible) + 1
+        ' The sum of the column widths (the listing calls Columns.GetColumnsWidth, which Mono answers with 0).
+        DGV.Width = DGV.Columns.Cast(Of DataGridViewColumn)().Where(Function(C) C.Visible).Sum(Function(C) C.Width) + 1
 
         DGV.ClearSelection()
         DGV.BackgroundColor = DGV.Parent.BackColor

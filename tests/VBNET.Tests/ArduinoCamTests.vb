@@ -193,6 +193,7 @@ Public Class ArduinoCamTests
                    Dim Col = Function(C As Integer) F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(C).Value)).ToArray()
                    Assert.Equal({"8", "10", "5,3", "24,621", "14,021", "4/1"}, Col(3))
                    Assert.Equal("8*3,078", Col(2)(3))
+                   Assert.True(F.DataGridView1.Width > 300, "result grid shown")
                    Assert.Equal("4 TAM TUR ÇEVRİLMELİDİR", F.ComboBox3.Text)
                    Assert.IsType(Of Bitmap)(F.PictureBox1.Image)
                    F.ComboBox1.SelectedIndex = 5
