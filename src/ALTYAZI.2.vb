@@ -96,7 +96,7 @@ Partial Public Class ALTYAZI
     Private Sub ALTYAZI_SIRALA()
         With DataGridView1
             .ColumnCount += 1
-            For x = 0 To DataGridView1.Rows.Count - 2
+            For x = 0 To DataGridView1.Rows.Count - 1
                 DataGridView1(DataGridView1.ColumnCount - 1, x).Value = Format(Val(DataGridView1.Item(0, x).Value), "00") + Format(Val(DataGridView1.Item(1, x).Value), "00") + Format(Val(DataGridView1.Item(2, x).Value), "00")
             Next x
             Dim column As DataGridViewColumn = .Columns(.ColumnCount - 1)

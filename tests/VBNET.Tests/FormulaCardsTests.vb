@@ -109,18 +109,24 @@ Public Class FormulaCardsTests
                    ArduinoCamTests.RightClick(F.DataGridView1)
                    ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_TERMİNATÖR")
                    Assert.Equal({"00", "03", "57", "2", "What the hell?"}, Row(0))
-                   Dim Last = Row(F.DataGridView1.RowCount - 1)
+                   Dim N = F.DataGridView1.RowCount
+                   Assert.Equal({"01", "42", "54"}, Row(N - 1).Take(3).ToArray())
+                   ' The last cue moved to the start: sorting takes it, the last row too, to the top.
+                   F.DataGridView1.Item(0, N - 1).Value = "00" : F.DataGridView1.Item(1, N - 1).Value = "00" : F.DataGridView1.Item(2, N - 1).Value = "01"
+                   Dim Before = Row(N - 2)
                    ArduinoCamTests.RightClick(F.DataGridView1)
                    ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_SIRALA")
-                   Assert.Equal(Last, Row(F.DataGridView1.RowCount - 1))
-                   Assert.Equal({"01", "42", "54"}, Last.Take(3).ToArray())
+                   Assert.Equal({"00", "00", "01"}, Row(0).Take(3).ToArray())
+                   Assert.Equal(Before, Row(N - 1))
                    F.SaveFileDialog1.InitialDirectory = Dir
                    ArduinoCamTests.RightClick(F.DataGridView1)
                End Sub)
         ArduinoCamTests.Dialogs(Sub() ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_KAYDET"), "", "")
         Dim B = File.ReadAllBytes(Path.Combine(Dir, "ALTYAZI.srt"))
         Assert.NotEqual(&HEF, B(0))
-        Assert.StartsWith(String.Join(Environment.NewLine, {"1", "00:03:57,000 --> 00:03:59,000", "What the hell?", "", "2"}), Text.Encoding.UTF8.GetString(B))
+        Dim SRT = Text.Encoding.UTF8.GetString(B)
+        Assert.StartsWith("1" & Environment.NewLine & "00:00:01,000 --> ", SRT)
+        Assert.Contains(String.Join(Environment.NewLine, {"", "2", "00:03:57,000 --> 00:03:59,000", "What the hell?", "", "3"}), SRT)
         UI.Run(Sub() F.Close())
     End Sub
 
