@@ -9,7 +9,8 @@ Public Class ANAMENU
 
     Private Sub Button26_Click(sender As Object, e As EventArgs) Handles Button26.Click, ListBox1.DoubleClick
         If ListBox1.SelectedItem Is Nothing Then Exit Sub
-        Dim FRM As Form = CallByName(My.Forms, ListBox1.SelectedItem, CallType.Get)
+        ' By exact name: CallByName's case-blind lookup misses names with Turkish letters under Mono (BAŞARI_DGV).
+        Dim FRM As Form = My.Forms.GetType().GetProperty(ListBox1.SelectedItem).GetValue(My.Forms)
         FRM.Show()
         FRM.Activate()
     End Sub

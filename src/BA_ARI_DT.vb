@@ -160,7 +160,7 @@ Public Class BAŞARI_DT
         Dim DT1 As DataTable = DataGridView1.DataSource
         ' The index is captured before the insert, because the grid's current row can change once
         ' the table changes.
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -222,7 +222,7 @@ Public Class BAŞARI_DT
     End Sub
     Sub SATIR_SONA_TAŞI()
         Dim DT1 As DataTable = DataGridView1.DataSource
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -282,11 +282,11 @@ Public Class BAŞARI_DT
         DataGridView1.RowHeadersWidth = 90
     End Sub
     ''' <summary>
-    ''' Removes the row at the grid's current index from the table.
+    ''' Removes the current row's DataRow from the table.
     ''' </summary>
     Sub SATIR_SİL()
         Dim DT1 As DataTable = DataGridView1.DataSource
-        DT1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+        DT1.Rows.Remove(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -296,24 +296,20 @@ Public Class BAŞARI_DT
         DataGridView1.RowHeadersWidth = 90
     End Sub
     ''' <summary>
-    ''' Each selected row is collected once, even when several of its cells are selected. Rows are
-    ''' then deleted from the highest index down, because each removal shifts the rows below it up
-    ''' by one. With rows 1 and 3 selected, removing 1 first would move the old row 3 to index 2,
-    ''' and RemoveAt(3) would then hit a different row or fail.
+    ''' Each selected row's DataRow is collected once, even when several of its cells are selected,
+    ''' and only then removed, so neither a removal nor a sorted view can make it hit another row.
     ''' </summary>
     Sub SEÇİLİ_SATIRLARI_SİL()
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim S1 As New ArrayList
         For Each R As DataGridViewCell In DataGridView1.SelectedCells
-            If S1.Contains(R.RowIndex) = False Then S1.Add(R.RowIndex)
+            Dim RW As DataRow = CType(DataGridView1.Rows(R.RowIndex).DataBoundItem, DataRowView).Row
+            If S1.Contains(RW) = False Then S1.Add(RW)
         Next
-        ' Sort followed by Reverse gives descending order, so {3, 1, 4} becomes {4, 3, 1}.
-        S1.Sort()
-        S1.Reverse()
         ' Row headers are not renumbered here. The remaining rows keep their old numbers until the
         ' SATIR NUMARALARINI GÜNCELLE menu item runs.
         For Each R In S1
-            DT1.Rows.RemoveAt(R)
+            DT1.Rows.Remove(R)
         Next
     End Sub
     ''' <summary>
@@ -324,13 +320,13 @@ Public Class BAŞARI_DT
         DT1.Rows.Clear()
     End Sub
     ''' <summary>
-    ''' Inserting at the current index places a new, empty row above the current one and pushes the
-    ''' current row down by one. Every field of the new row starts as DBNull.
+    ''' Inserting at the current DataRow's position places a new, empty row above the current one and
+    ''' pushes the current row down by one. Every field of the new row starts as DBNull.
     ''' </summary>
     Sub SATIR_ÖNE_EKLE()
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
-        DT1.Rows.InsertAt(R1, DataGridView1.CurrentRow.Index)
+        DT1.Rows.InsertAt(R1, DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row))
         DataGridView1.CurrentCell = DataGridView1(0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0))
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -346,7 +342,7 @@ Public Class BAŞARI_DT
         Dim R1 As DataRow = DT1.NewRow
         ' The insert position is capped at Rows.Count. InsertAt at that position appends, so on
         ' the last row the new row goes to the end.
-        DT1.Rows.InsertAt(R1, Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count))
+        DT1.Rows.InsertAt(R1, Math.Min(DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row) + 1, DataGridView1.Rows.Count))
         DataGridView1.CurrentCell = DataGridView1(0,
                  Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1))
         'SATIR NUMARALARINI GÜNCELLEME

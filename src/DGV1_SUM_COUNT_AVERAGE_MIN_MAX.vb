@@ -75,6 +75,7 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
         Dim DT2 = From R As DataGridViewRow In DataGridView1.Rows
                   Select AD_SOYAD = R.Cells(0).Value, ŞEHİR = R.Cells(1).Value, YAŞ = CDbl(R.Cells(3).Value),
                          MAAŞ = CDbl(R.Cells(4).Value), GİRİŞ = R.Cells(3).Value
+                  Where ŞEHİR <> ""
                   Group By ŞEHİR Into Group
                   Select New With {
 ŞEHİR,
@@ -125,8 +126,8 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
         DGV.Width = Me.Width - DGV.Left - 50
         DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         ' This runs after Form1_Load set False, so True wins and the grid keeps its new-row
-        ' placeholder. The queries and the numbering loop below see that placeholder as an extra
-        ' row.
+        ' placeholder. The queries drop it by its empty city; the numbering loop below sees it as
+        ' an extra row.
         DGV.AllowUserToAddRows = True
         DGV.Columns(0).Width = 200
         DGV.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText

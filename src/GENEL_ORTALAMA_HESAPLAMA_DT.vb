@@ -347,7 +347,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DT
     ''' </summary>
     Sub DERS_SİL()
         Dim DT1 As DataTable = DataGridView1.DataSource
-        DT1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+        DT1.Rows.Remove(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
     End Sub
     ''' <summary>
     ''' Inserts an empty course before the current row.
@@ -360,7 +360,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DT
         ' The column is String, so this stores "0". That keeps the credit convertible when
         ' averages are computed, and the missing grade yields coefficient 0.
         R1("KREDİ") = 0
-        DT1.Rows.InsertAt(R1, DataGridView1.CurrentRow.Index)
+        DT1.Rows.InsertAt(R1, DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row))
     End Sub
     ''' <summary>
     ''' Same as inserting before, but one position lower.
@@ -370,7 +370,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DT
         Dim R1 As DataRow = DT1.NewRow
         R1("DÖNEM") = ""
         R1("KREDİ") = 0
-        DT1.Rows.InsertAt(R1, DataGridView1.CurrentRow.Index + 1)
+        DT1.Rows.InsertAt(R1, DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row) + 1)
     End Sub
 
     Private Sub KAYDETHTMLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KAYDETHTMLToolStripMenuItem.Click

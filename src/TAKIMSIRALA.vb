@@ -202,7 +202,7 @@ Public Class TAKIMSIRALA
         FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
         Do While Not EOF(1)
             ' Each line is split on tabs into one row. The values come back as text, not numbers.
-            DataGridView1.Rows.Add(Split(LineInput(1), Chr(9)))
+            DataGridView1.Rows.Add(Split(LineInput(1).TrimEnd(Chr(9)), Chr(9)))
         Loop
         FileClose()
         MsgBox("BİLGİLER YÜKLENDİ")

@@ -43,7 +43,7 @@ Public Class YUKSEKLISANS
         ' HESAPLA writes column 7.
         FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
         Do While Not EOF(1)
-            DataGridView1.Rows.Add(Split(LineInput(1), Chr(9)))
+            DataGridView1.Rows.Add(Split(LineInput(1).TrimEnd(Chr(9)), Chr(9)))
         Loop
         FileClose()
         MsgBox("BİLGİLER YÜKLENDİ")

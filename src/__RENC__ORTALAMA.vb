@@ -263,8 +263,8 @@ Public Class ÖĞRENCİ_ORTALAMA
     ''' shows its points after the user leaves it.
     ''' </summary>
     Private Sub DataGridView1_SelectionChanged(sender As Object, e As EventArgs) Handles DataGridView1.SelectionChanged
-        AKTS_X_ÇARPAN_YAZ()
         NOT_ÇARPANLARINI_YAZ()
+        AKTS_X_ÇARPAN_YAZ()
     End Sub
 
     Private Sub AÇToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles AÇToolStripMenuItem.Click
