@@ -27,6 +27,15 @@ Public Class AveragesTests
             Select(Function(r) String.Join("|", r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) Convert.ToString(c.Value)))).ToList()
     End Function
 
+    ' The file dialogs open in a test folder of their own (Mono remembers the last folder), without the file.
+    Private Shared Sub InFolder(Save As FileDialog, Open As FileDialog, File As String)
+        Dim D = IO.Path.Combine(IO.Path.GetTempPath(), "AveragesTests")
+        IO.Directory.CreateDirectory(D)
+        IO.File.Delete(IO.Path.Combine(D, File))
+        Save.InitialDirectory = D
+        Open.InitialDirectory = D
+    End Sub
+
     Private Shared Function Num(V As Object) As Double
         Return Math.Round(CDbl(V), 4)
     End Function
@@ -133,5 +142,154 @@ Public Class AveragesTests
                    Assert.Equal({0.0, 0.0}, {CDbl(G(6, R).Value), CDbl(G(7, R).Value)})
                    F.Close()
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SumCountAverageMinMax_per_city_from_grid_and_table()
+        UI.Run(Sub()
+                   Dim F = CType(Open("DGV1_SUM_COUNT_AVERAGE_MIN_MAX"), DGV1_SUM_COUNT_AVERAGE_MIN_MAX)
+                   F.Button1.PerformClick()
+                   Assert.Equal({"BİLECİK|5|25,4|3087|7467|29112|5822,4", "ZONGULDAK|5|28,8|1115|10077|27621|5524,2"}, Rows(F.DataGridView2))
+                   F.Close()
+                   Dim T = CType(Open("DT1_SUM_COUNT_AVERAGE_MIN_MAX"), DT1_SUM_COUNT_AVERAGE_MIN_MAX)
+                   T.Button1.PerformClick()
+                   Assert.Equal({"BİLECİK|5|26,4|2744|8588|30908|6181,6", "ZONGULDAK|5|29,4|3558|9152|28899|5779,8"}, Rows(T.DataGridView2))
+                   T.Close()
+               End Sub)
+    End Sub
+
+    ' The four LINQ variants (ArrayList, Collection, grid rows, bound DataTable) rank the same two students.
+    <Theory>
+    <InlineData("ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA")>
+    <InlineData("COLLECTION_GENEL_ORTALAMA_HESAPLAMA1")>
+    <InlineData("DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA")>
+    <InlineData("DT1_GENEL_ORTALAMA_HESAPLAMA")>
+    <InlineData("COLLECTION_GENEL_ORTALAMA_HESAPLAMA_OLD")>
+    Public Sub Linq_weighted_average_per_student_highest_first(Name As String)
+        UI.Run(Sub()
+                   Dim F = Open(Name)
+                   CType(UI.AllControls(F).First(Function(c) c.Name = "Button1"), Button).PerformClick()
+                   Dim G = CType(UI.AllControls(F).First(Function(c) c.Name = "DataGridView2"), DataGridView)
+                   Dim Averages = G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).
+                       Select(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).OfType(Of Double)().Select(Function(v) Math.Round(v, 4)).Last()).ToArray()
+                   If Name.EndsWith("_OLD") Then
+                       Assert.Equal({2.9778, 1.9556}, Averages)
+                   Else
+                       Assert.Equal({3.0391, 1.9333}, Averages)
+                   End If
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Opt16_credits_and_average_for_all_terms_and_one_term()
+        UI.Run(Sub()
+                   Dim F = CType(Open("OPT16_GENELORTALAMA"), OPT16_GENELORTALAMA)
+                   F.Button1.PerformClick()
+                   For R = 0 To F.DataGridView1.Rows.Count - 1
+                       If Not F.DataGridView1.Rows(R).IsNewRow Then F.DataGridView1(4, R).Value = "BB"
+                   Next
+                   F.ComboBox1.Text = "TÜMÜ"
+                   F.Button6.PerformClick()
+                   Assert.Equal({"112", "336", "3"}, {F.TextBox1.Text, F.TextBox2.Text, F.TextBox3.Text})
+                   F.ComboBox1.Text = "1"
+                   F.Button6.PerformClick()
+                   Assert.Equal("30", F.TextBox1.Text)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Varyans_statistics_of_the_numbers()
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = CType(Open("VARYANS"), VARYANS)
+                                  F.Button1.PerformClick()
+                              End Sub, "9", "5")
+        Assert.Equal(2, Texts.Count)
+        UI.Run(Sub()
+                   Dim F = UI.Forms.VARYANS
+                   Assert.Equal(9, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                   Dim Numbers = {1, 2, 2, 2, 4, 4, 4, 4, 5}
+                   For R = 0 To 8 : F.DataGridView1(0, R).Value = Numbers(R) : Next
+                   F.Button2.PerformClick()
+                   Dim V = Rows(F.DataGridView2).Select(Function(x) x.Split("|"c)).ToList()
+                   Assert.Equal("4", V(1)(1))
+                   Assert.StartsWith("FAZLA SAYIDA OLAN SAYILAR (4 adet)", V(2)(0))
+                   Assert.Equal({"MOD", "4"}, V(3))
+                   Assert.Equal({3.1111, 14.8889, 1.8611, 1.3642}, {Num(V(4)(1)), Num(V(5)(1)), Num(V(6)(1)), Num(V(7)(1))})
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub YuksekLisans_score_sort_save_and_open()
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = CType(Open("YUKSEKLISANS"), YUKSEKLISANS)
+                                  F.BAŞVURULARToolStripMenuItem.PerformClick()
+                                  F.HESAPLAToolStripMenuItem.PerformClick()
+                                  F.SIRALAToolStripMenuItem.PerformClick()
+                                  Assert.Equal({"FATMA GÜNER|85", "MERT KARACA|68", "AHMET YILDIZ|65", "AYŞE GÜNDÜZ|62", "VELİ GÜNEY|61"},
+                                               Rows(F.DataGridView1).Select(Function(x) x.Split("|"c)(0) & "|" & x.Split("|"c)(7)))
+                                  InFolder(F.SaveFileDialog1, F.OpenFileDialog1, "SIRALA.TXT")
+                                  F.KAYDETToolStripMenuItem.PerformClick()
+                                  F.SATIRLARISİLToolStripMenuItem.PerformClick()
+                                  F.AÇToolStripMenuItem.PerformClick()
+                                  IO.File.Delete(F.SaveFileDialog1.FileName)
+                                  Assert.Equal({"FATMA GÜNER|85", "MERT KARACA|68", "AHMET YILDIZ|65", "AYŞE GÜNDÜZ|62", "VELİ GÜNEY|61"},
+                                               Rows(F.DataGridView1).Select(Function(x) x.Split("|"c)(0) & "|" & x.Split("|"c)(7)))
+                                  F.Close()
+                              End Sub)
+        Assert.Contains("KAYIT TAMAMLANDI", Texts)
+        Assert.Contains("BİLGİLER YÜKLENDİ", Texts)
+    End Sub
+
+    <Fact>
+    Public Sub TakimSirala_statement_fixtures_table_and_file()
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = CType(Open("TAKIMSIRALA"), TAKIMSIRALA)
+                                  Assert.StartsWith("Takım sayısı ve maksimum gol sayısı", F.Label3.Text)
+                                  F.TabControl1.SelectedIndex = 1
+                                  F.TextBox1.Text = "4"
+                                  F.Button1.PerformClick()
+                                  F.ComboBox1.SelectedIndex = 0
+                                  F.Button2.PerformClick()
+                                  Dim G = F.DataGridView1
+                                  Assert.Equal(6, G.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                                  Dim Goals = {{3, 1}, {2, 2}, {0, 1}, {3, 2}, {1, 2}, {2, 1}}
+                                  For R = 0 To 5 : G(2, R).Value = Goals(R, 0) : G(3, R).Value = Goals(R, 1) : Next
+                                  F.Button4.PerformClick()
+                                  F.Button5.PerformClick()
+                                  Assert.Equal({"TAKIM04|6|4|3|1|6001", "TAKIM01|4|5|4|1|4001", "TAKIM03|4|6|6|0|4000", "TAKIM02|3|5|7|-2|2998"}, Rows(F.DataGridView2))
+                                  F.Button7.PerformClick()
+                                  Assert.Equal("TAKIM02", F.DataGridView2(0, 0).Value)
+                                  Dim Before = Rows(G)
+                                  InFolder(F.SaveFileDialog1, F.OpenFileDialog1, "MAÇLAR.TKM")
+                                  F.KAYDETToolStripMenuItem.PerformClick()
+                                  F.AÇToolStripMenuItem.PerformClick()
+                                  IO.File.Delete(F.SaveFileDialog1.FileName)
+                                  Assert.Equal(Before, Rows(G))
+                                  F.Close()
+                              End Sub)
+        Assert.Contains("BİLGİLER YÜKLENDİ", Texts)
+    End Sub
+
+    <Fact>
+    Public Sub M1_sorts_collections_in_place()
+        Dim Sorted = Function(V As Integer())
+                         Dim C As New Collection
+                         For Each X In V : C.Add(X) : Next
+                         SIRALA_COLLECTION(C)
+                         Return String.Join(" ", C.Cast(Of Object)())
+                     End Function
+        Assert.Equal("1 2 3", Sorted({3, 1, 2}))
+        Assert.Equal("1 2 3 4 5", Sorted({5, 4, 3, 2, 1}))
+        Assert.Equal("1 1 2 2 3", Sorted({2, 2, 1, 3, 1}))
+        Assert.Equal("", Sorted({}))
+        Assert.Equal("7", Sorted({7}))
+        Dim Rows As New Collection From {New Object() {"B", 2}, New Object() {"A", 3}, New Object() {"C", 1}}
+        SIRALA_COLLECTION_ARRAY(Rows, 1)
+        Assert.Equal("C B A", String.Join(" ", Rows.Cast(Of Object())().Select(Function(r) r(0))))
+        SIRALA_COLLECTION_ARRAY(Rows)
+        Assert.Equal("A B C", String.Join(" ", Rows.Cast(Of Object())().Select(Function(r) r(0))))
     End Sub
 End Class
