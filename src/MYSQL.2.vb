@@ -5,8 +5,6 @@ Imports MySql.Data.MySqlClient
 Partial Public Class MYSQL
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents RT7_TABLOSİL_PHP As System.Windows.Forms.RichTextBox
-
 #Region "CM3_EKLEFORM_PHP"
     Sub CM3_EKLEFORM_PHP()
         Dim ALANLAR As New ArrayList

@@ -432,4 +432,81 @@ Partial Public Class VT_OTOMASYON
 
     End Sub
 
+    ''' <summary>
+    ''' Creates the Access database that the ASP pages open (Server.MapPath(".") & "\" & TB2_DATABASE & ".mdb")
+    ''' with the SQLTABLO.TXT table, through the provider chosen in CB2_ASPMDB_PROVIDER. Without a folder the
+    ''' file is chosen in the save dialog; with one it is TB2_DATABASE & ".mdb" in that folder.
+    ''' </summary>
+    Public Sub VT_ASP_SAVE_MDB(Optional DIZIN As String = "")
+        On Error Resume Next
+        Dim DOSYA As String = DIZIN & TB2_DATABASE.Text & ".mdb"
+        If DIZIN = "" Then
+            SaveFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", (Application.StartupPath & "\"))
+            SaveFileDialog1.Filter = "mdb files (*.mdb)|*.mdb|All files (*.*)|*.*"
+            SaveFileDialog1.FileName = TB2_DATABASE.Text & ".mdb"
+            If SaveFileDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
+            DOSYA = SaveFileDialog1.FileName
+        End If
+        ' Catalog.Create does not overwrite an existing file, so the old one is removed first.
+        If System.IO.File.Exists(DOSYA) Then System.IO.File.Delete(DOSYA)
+        Dim oCatalog As New ADOX.Catalog
+        oCatalog.Create(CB2_ASPMDB_PROVIDER.Text & ";Data Source=" & DOSYA & ";Jet OLEDB:Engine Type=5")
+        oCatalog = Nothing
+        Dim CNN As New OleDb.OleDbConnection(CB2_ASPMDB_PROVIDER.Text & ";Data Source='" & DOSYA & "'")
+        Dim CMD As New OleDb.OleDbCommand(VT_ASP_TABLE(), CNN)
+        CNN.Open()
+        CMD.ExecuteNonQuery()
+        CNN.Close()
+        If DIZIN = "" Then Shell("EXPLORER " & DOSYA, AppWinStyle.MaximizedFocus, False, -1)
+    End Sub
+
+    Public Sub ASP_DİZİNİNE_GÖZAT()
+        ' This opens the last saved ASP folder from the registry, or the startup folder if none is stored.
+        Shell("EXPLORER " & My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", Application.StartupPath & "\"), AppWinStyle.MaximizedFocus, False, -1)
+    End Sub
+
+    ''' <summary>
+    ''' Writes the ASP + Access site into a subfolder named after the table: SQLTABLO.TXT, ekleform.asp,
+    ''' index.html, oku.asp, up.asp and the database TB2_DATABASE & ".mdb" that the pages open.
+    ''' </summary>
+    Public Sub VT_ASP_WEB_KAYDET()
+        On Error Resume Next
+        SaveFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", (Application.StartupPath & "\"))
+        ' The save dialog serves as a folder picker; only the directory of the result is used.
+        SaveFileDialog1.ValidateNames = False
+        SaveFileDialog1.CheckFileExists = False
+        SaveFileDialog1.CheckPathExists = True
+        SaveFileDialog1.FileName = "DİZİN SEÇİNİZ..."
+        SaveFileDialog1.Title = "VERİ TABANI:   " & TB2_DATABASE.Text & ".mdb TABLO:   " & TB3_TABLOADI.Text
+        If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName))
+            Dim DIZIN As String = System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName) & "\" & TB3_TABLOADI.Text & "\"
+            If Not My.Computer.FileSystem.DirectoryExists(DIZIN) Then MkDir(DIZIN)
+
+            Dim OKU As System.IO.StreamWriter
+            OKU = New System.IO.StreamWriter(DIZIN & "SQLTABLO.TXT", False, System.Text.Encoding.Default)
+            OKU.WriteLine(VT_ASP_TABLE())
+            OKU.Close()
+
+            OKU = New System.IO.StreamWriter(DIZIN & "ekleform.asp", False, System.Text.Encoding.Default)
+            OKU.WriteLine(VT_ASP_ekleform_asp())
+            OKU.Close()
+
+            OKU = New System.IO.StreamWriter(DIZIN & "index.html", False, System.Text.Encoding.Default)
+            OKU.WriteLine(VT_ASP_index_html())
+            OKU.Close()
+
+            OKU = New System.IO.StreamWriter(DIZIN & "oku.asp", False, System.Text.Encoding.Default)
+            OKU.WriteLine(VT_ASP_oku_asp())
+            OKU.Close()
+
+            OKU = New System.IO.StreamWriter(DIZIN & "up.asp", False, System.Text.Encoding.Default)
+            OKU.WriteLine(VT_ASP_UP())
+            OKU.Close()
+
+            VT_ASP_SAVE_MDB(DIZIN)
+            Process.Start(DIZIN, Me.MaximizeBox)
+        End If
+    End Sub
+
 End Class

@@ -89,8 +89,8 @@ Partial Public Class VT_OTOMASYON
             ALANLAR.Add(Satır.Cells(0).Value)
         Next
         For i = 0 To ALANLAR.Count - 1
-            ' Names are bracketed here, before the key check below. The combo text is therefore
-            ' compared with the bracketed form, such as "[AD]".
+            ' Names are bracketed here, before the key check below, which brackets the combo text
+            ' the same way.
             ALANLAR(i) = "[" & ALANLAR(i) & "]"
         Next
         Dim oCatalog As New ADOX.Catalog
@@ -101,7 +101,7 @@ Partial Public Class VT_OTOMASYON
         Dim SQL = New System.Text.StringBuilder
         SQL.AppendLine("CREATE TABLE [" & TB3_TABLOADI.Text & "](")
         For i = 0 To ALANLAR.Count - 1
-            If CB2_VBACCDB_PRIMARY.Text <> ALANLAR(i) Then
+            If "[" & CB2_VBACCDB_PRIMARY.Text & "]" <> ALANLAR(i) Then
                 ALANLAR(i) = ALANLAR(i) & " TEXT(64)"
             Else
                 ALANLAR(i) = ALANLAR(i) & " TEXT(64)" & " PRIMARY KEY"

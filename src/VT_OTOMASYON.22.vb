@@ -131,6 +131,68 @@ Partial Public Class VT_OTOMASYON
         KODGÖSTER_KOPYALANIR.FORM_CALL = Me.Name
         KODGÖSTER_KOPYALANIR.Show()
     End Sub
+    ''' <summary>
+    ''' Help for reaching this MySQL server from other computers, with the server, database, user and
+    ''' password of the boxes.
+    ''' </summary>
+    Private Sub FORM1_RTB()
+        Dim msgstring As New System.Text.StringBuilder
+        msgstring.AppendLine("{\rtf1\ansi\ansicpg1254\deff0\nouicompat\deflang1055{\fonttbl{\f0\fnil Cascadia Mono;}{\f1\fnil\fcharset162 Cascadia Mono;}}")
+        msgstring.AppendLine("{\colortbl ;\red0\green128\blue0;\red255\green0\blue0;\red0\green128\blue64;\red0\green0\blue255;\red0\green0\blue0;}")
+        msgstring.AppendLine("\viewkind4\uc1 ")
+        msgstring.AppendLine("\pard\cf1\f0\fs19 REM \cf2\fs36 D\u304?\u286?ER B\u304?LG\u304?SAYARLARDAN MYSQL SERVERA ER\u304?\u350?\u304?M\par")
+        msgstring.AppendLine("\par")
+        msgstring.AppendLine("\cf1\fs19 REM 1. SERVER KUTUSUNA MYSQL SERVERIN \u199?ALI\u350?TI\u286?I B\u304?LG\u304?SAYARIN IP ADRES\u304?N\u304? YAZINIZ (\u350?\u304?MD\u304?: " & TB1_SERVER.Text & ")\par")
+        msgstring.AppendLine("\cf1\fs19 REM 2. C:\\xampp\\mysql\\bin\\my.ini DOSYASINDA [mysqld] B\u214?L\u220?M\u220?NE YAZINIZ:\par")
+        msgstring.AppendLine("\cf4\fs19     bind-address=0.0.0.0\par")
+        msgstring.AppendLine("\cf1\fs19 REM    XAMP CONTROL PROGRAMINDA MYSQL SERVERI DURDURUP YEN\u304?DEN BA\u350?LATINIZ\par")
+        msgstring.AppendLine("\cf1\fs19 REM 3. KULLANICIYI HER B\u304?LG\u304?SAYARDAN ('%') ER\u304?\u350?EB\u304?LECEK \u350?EK\u304?LDE TANIMLAYINIZ (phpMyAdmin>>>SQL):\par")
+        msgstring.AppendLine("\cf4\fs19     CREATE USER '" & TB4_USER.Text & "'@'%' IDENTIFIED BY '" & TB5_PWD.Text & "';\par")
+        msgstring.AppendLine("\cf4\fs19     GRANT ALL ON " & TB2_DATABASE.Text & ".* TO '" & TB4_USER.Text & "'@'%';\par")
+        msgstring.AppendLine("\cf4\fs19     FLUSH PRIVILEGES;\par")
+        msgstring.AppendLine("\cf1\fs19 REM 4. G\u220?VENL\u304?K DUVARINDA (FIREWALL) TCP 3306 BA\u286?LANTI NOKTASINI GELEN BA\u286?LANTILARA A\u199?INIZ\par")
+        msgstring.AppendLine("\pard\fs29\par")
+        msgstring.AppendLine("}")
+        KODGÖSTER_KOPYALANIR.RichTextBox1.Rtf = msgstring.ToString
+        KODGÖSTER_KOPYALANIR.RichTextBox1.ZoomFactor = 1.5
+        KODGÖSTER_KOPYALANIR.SaveFileDialog1.FileName = Me.Name & ".DOC"
+        KODGÖSTER_KOPYALANIR.FORM_CALL = Me.Name
+        KODGÖSTER_KOPYALANIR.Show()
+    End Sub
+
+    Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
+        ASPX_VISUAL_STUDIO_YARDIM()
+    End Sub
+
+    ''' <summary>
+    ''' Help for building the pages of ASPX WEB KAYDET as a Visual Studio project named after the table. The name
+    ''' goes to the clipboard.
+    ''' </summary>
+    Private Sub ASPX_VISUAL_STUDIO_YARDIM()
+        Clipboard.SetText(TB3_TABLOADI.Text)
+        Dim msgstring As New System.Text.StringBuilder
+        msgstring.AppendLine("{\rtf1\ansi\ansicpg1254\deff0\nouicompat\deflang1055{\fonttbl{\f0\fnil Cascadia Mono;}{\f1\fnil\fcharset162 Cascadia Mono;}}")
+        msgstring.AppendLine("{\colortbl ;\red0\green128\blue0;\red255\green0\blue0;\red0\green128\blue64;\red0\green0\blue255;\red0\green0\blue0;}")
+        msgstring.AppendLine("\viewkind4\uc1 ")
+        msgstring.AppendLine("\pard\cf1\f0\fs19 REM \cf2\fs36 KODLARIN VISUAL STUDIODA HAZIRLANMASI\par")
+        msgstring.AppendLine("\par")
+        msgstring.AppendLine("\cf1\fs19 REM 1. ASPX WEB KAYDET SE\u199?\u304?LEN D\u304?Z\u304?NDE " & TB3_TABLOADI.Text & " KLAS\u214?R\u220?NE 5 DOSYA KAYDEDER:\par")
+        msgstring.AppendLine("\cf4\fs19     Default.aspx, Default.aspx.vb, Default.aspx.designer.vb, Web.config, SQLTABLO.TXT\par")
+        msgstring.AppendLine("\cf1\fs19 REM 2. VISUAL STUDIODA FILE>>>NEW>>>PROJECT>>>VISUAL BASIC ASP.NET Web Application (.NET Framework) (Empty) PROJES\u304? A\u199?INIZ\par")
+        msgstring.AppendLine("\cf1\fs19 REM    PROJE ADI " & TB3_TABLOADI.Text & " OLMALIDIR (Inherits=""" & TB3_TABLOADI.Text & "._Default""), AD HAFIZAYA KOPYALANDI\par")
+        msgstring.AppendLine("\cf1\fs19 REM 3. PROJE>>>ADD>>>EXISTING ITEM \u304?LE Default.aspx, Default.aspx.vb, Default.aspx.designer.vb DOSYALARINI EKLEY\u304?N\u304?Z\par")
+        msgstring.AppendLine("\cf1\fs19 REM 4. PROJEDEK\u304? Web.config DOSYASINI KAYDED\u304?LEN Web.config \u304?LE DE\u286?\u304?\u350?T\u304?R\u304?N\u304?Z\par")
+        msgstring.AppendLine("\cf1\fs19 REM 5. VER\u304? TABANI VE TABLOYU MSSQL SERVER'A VER\u304?TABANI VE TABLO KAYDET D\u220?\u286?MES\u304? \u304?LE YA DA SQLTABLO.TXT SSMS DE \u199?ALI\u350?TIRILARAK OLU\u350?TURUNUZ\par")
+        msgstring.AppendLine("\cf1\fs19 REM 6. Default.aspx.vb \u304?\u199?\u304?NDEK\u304? VT() BA\u286?LANTI B\u304?LG\u304?LER\u304?N\u304? (SERVER, DATABASE, USER, PWD) KONTROL ED\u304?N\u304?Z\par")
+        msgstring.AppendLine("\cf1\fs19 REM 7. F5 \u304?LE \u199?ALI\u350?TIRINIZ\par")
+        msgstring.AppendLine("\pard\fs29\par")
+        msgstring.AppendLine("}")
+        KODGÖSTER_KOPYALANIR.RichTextBox1.Rtf = msgstring.ToString
+        KODGÖSTER_KOPYALANIR.RichTextBox1.ZoomFactor = 1.5
+        KODGÖSTER_KOPYALANIR.SaveFileDialog1.FileName = Me.Name & ".DOC"
+        KODGÖSTER_KOPYALANIR.FORM_CALL = Me.Name
+        KODGÖSTER_KOPYALANIR.Show()
+    End Sub
     Private Sub RTB_LinkClicked(sender As Object, e As LinkClickedEventArgs)
         ' The clicked link text is passed to explorer, which opens web links in the browser and
         ' file: links locally.

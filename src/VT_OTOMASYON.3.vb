@@ -7,8 +7,6 @@ Imports System.Management
 Partial Public Class VT_OTOMASYON
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents CB02_SQL_DİLİ As ComboBox
-
     'SELECT kısmı
     Public Sub MYSQL_SELECT_WHERE_OR() 'SEÇİLİ OLANLARIN HEPSİNDE OR VARDIR
         Dim LİSTE As New ArrayList

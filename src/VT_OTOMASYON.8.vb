@@ -426,7 +426,7 @@ Partial Public Class VT_OTOMASYON
             dosyaYaz.WriteLine(VT_MYSQL_CNN_PHP())
             dosyaYaz.Close()
 
-            dosyaYaz = New IO.StreamWriter(outDosya & "SQL_EKLE.php", False, System.Text.Encoding.ASCII)
+            dosyaYaz = New IO.StreamWriter(outDosya & "SQL_EKLE.php", False, System.Text.Encoding.UTF8)
             dosyaYaz.WriteLine(VT_MYSQL_SQL_EKLE())
             dosyaYaz.Close()
 

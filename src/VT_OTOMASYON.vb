@@ -1,9 +1,6 @@
 Partial Public Class VT_OTOMASYON
     Inherits System.Windows.Forms.Form
 
-    Friend WithEvents CB02_SQL_DİLİ As ComboBox
-    Friend WithEvents CB03_METNİ As ComboBox
-
 
     Private Sub Form1_Load(sender As Object, e As System.EventArgs) Handles MyBase.Load
 
