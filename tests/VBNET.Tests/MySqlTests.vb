@@ -33,6 +33,15 @@ Public Class MySqlTests
         Return D
     End Function
 
+    ' Runs a web-save job: it writes its files, then hands the folder to Process.Start, which Mono 6.8 can't pass to
+    ' xdg-open (a Win32Exception until the program's Process stand-in of another part is in).
+    Private Shared Sub WebSave(Action As Action)
+        Try
+            UI.Answer(Action)
+        Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+        End Try
+    End Sub
+
     ' Generated text with its line breaks and runs of spaces as one space.
     Private Shared Function Flat(Text As String) As String
         Return System.Text.RegularExpressions.Regex.Replace(Text, "\s+", " ")
@@ -97,5 +106,76 @@ Public Class MySqlTests
                       Assert.Equal({"AD", "TC NO"}, Fields().Take(2))
                       F.Close()
                   End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VtOtomasyon_php_web_folder_mysql_database_and_table_and_help()
+        Dim D = Folder("VT_OTOMASYON")
+        Sql("DROP DATABASE IF EXISTS sample_db")
+        Dim F As VT_OTOMASYON = Nothing
+        WebSave(Sub()
+                      F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                      F.CB01_TABLOLAR.Text = "PERSONEL"
+                      F.TB1_SERVER.Text = "localhost" : F.TB2_DATABASE.Text = "sample_db" : F.TB4_USER.Text = "sample_user" : F.TB5_PWD.Text = "YOUR_PASSWORD"
+                      F.TabControl1.SelectedTab = F.TP_MYSQL
+                      My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_MYSQL", "SaveFileDialog1.FileName", D)
+                      F.CB1_MYSQL.Text = "MYSQL WEB KAYDET"
+                  End Sub)
+        Assert.Equal({".htaccess", "SQL.TXT", "SQL_EKLE.php", "cnn.php", "ekleform.php", "index.html", "oku.php", "tabloekle.php", "tablosil.php", "up.php"},
+                     IO.Directory.GetFiles(IO.Path.Combine(D, "PERSONEL")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
+        Assert.Contains("`EMAİL`", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "SQL_EKLE.php")))
+        Dim Texts = UI.Answer(Sub() F.BT2_MYSQLSERVER_TABLOEKLE.PerformClick(), "Yes", "", "Yes", "")
+        Assert.Equal({"sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", "PERSONEL VERİ TABANI BAŞARIYLA OLUŞTURULDU..."}, {Texts(1), Texts(3)})
+        Dim Table = CStr(Sql("SHOW CREATE TABLE PERSONEL", "sample_db").Rows(0)(1))
+        Assert.Contains("`EMAİL` varchar(100)", Table)
+        Assert.Contains("`ZAMAN` varchar(255)", Table)
+        Assert.Contains("PRIMARY KEY (`TC NO`)", Table)
+        Assert.Contains("ENGINE=MyISAM", Table)
+        UI.Run(Sub()
+                   F.Button8.PerformClick()
+                   Assert.Contains("GRANT ALL ON sample_db.* TO 'sample_user'@'%'", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   F.TabControl1.SelectedTab = F.TP_ASPX
+                   F.Button2.PerformClick()
+                   Assert.Contains("Inherits=""PERSONEL._Default""", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Mysql_template_web_folder_field_list_and_database_table()
+        Dim D = Folder("MYSQL")
+        Dim F As MYSQL = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MYSQL"), MYSQL)
+                   F.ComboBox1.SelectedItem = "MESAJLAR"
+                   Assert.Equal({"MESAJLAR", "ID"}, {F.TB2_TABLO_ADI.Text, F.TB4_PRIMARY_KEY.Text})
+                   Assert.Equal("ID", F.DG1_ALANLAR(0, 0).Value)
+                   F.TabControl1.SelectedIndex = 1
+                   Assert.StartsWith("DROP TABLE IF EXISTS `MESAJLAR`;", F.RT1_SQL.Text)
+                   F.TabControl1.SelectedIndex = 0
+                   F.SaveFileDialog1.InitialDirectory = D
+               End Sub)
+        WebSave(Sub() F.Button1.PerformClick())
+        Assert.Equal({".htaccess", "SQL.TXT", "ekleform.php", "index.html", "oku.php", "tabloekle.php", "tablosil.php", "upmy.php"},
+                     IO.Directory.GetFiles(IO.Path.Combine(D, "MESAJLAR")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
+        Dim Before As String() = Nothing
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "MESAJLAR.txt"))
+        UI.Answer(Sub()
+                      Before = F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+                      F.Button3.PerformClick()
+                      F.DG1_ALANLAR.Rows.Clear()
+                      F.Button2.PerformClick()
+                      Assert.Equal(Before, F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                  End Sub)
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "MESAJLAR.txt"))
+        Sql("DROP TABLE IF EXISTS MESAJLAR", "weldaria_db")
+        Dim Texts = UI.Answer(Sub() F.BT1_MYSQLSERVER_TABLOEKLE.PerformClick(), "Yes", "", "Yes", "")
+        Assert.Equal("MESAJLAR VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts.Last())
+        Assert.Contains("PRIMARY KEY (`ID`)", CStr(Sql("SHOW CREATE TABLE MESAJLAR", "weldaria_db").Rows(0)(1)))
+        UI.Run(Sub()
+                   F.Close()
+                   UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+               End Sub)
     End Sub
 End Class
