@@ -292,4 +292,21 @@ Public Class AveragesTests
         SIRALA_COLLECTION_ARRAY(Rows)
         Assert.Equal("A B C", String.Join(" ", Rows.Cast(Of Object())().Select(Function(r) r(0))))
     End Sub
+
+    <Fact>
+    Public Sub GenelOrtalama_DGV_prints_ten_rows_a_page_in_one_job_or_a_job_per_page()
+        Dim Pages = 0, Jobs = 0
+        Dim F As GENEL_ORTALAMA_HESAPLAMA_DGV = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("GENEL_ORTALAMA_HESAPLAMA_DGV"), GENEL_ORTALAMA_HESAPLAMA_DGV)
+                   Assert.Equal(33, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                   AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
+                   AddHandler F.PrintDocument2.BeginPrint, Sub() Jobs += 1
+               End Sub)
+        UI.Answer(Sub() F.YAZDIRToolStripMenuItem.PerformClick(), "0")
+        Assert.Equal(4, Pages)
+        UI.Answer(Sub() F.YAZDIRSAYFALARAYRIDOSYALARDAToolStripMenuItem.PerformClick(), "0")
+        Assert.Equal(4, Jobs)
+        UI.Run(Sub() F.Close())
+    End Sub
 End Class
