@@ -309,4 +309,51 @@ Public Class AveragesTests
         Assert.Equal(4, Jobs)
         UI.Run(Sub() F.Close())
     End Sub
+
+    <Fact>
+    Public Sub GenelOrtalama_DT_saves_and_opens_the_course_list()
+        Dim D = IO.Path.Combine(IO.Path.GetTempPath(), "AveragesTests")
+        IO.Directory.CreateDirectory(D)
+        IO.File.Delete(IO.Path.Combine(D, "NOTLAR.TXT"))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN1", D)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN2", D)
+        Dim F As GENEL_ORTALAMA_HESAPLAMA_DT = Nothing, Before As List(Of String) = Nothing
+        UI.Answer(Sub()
+                      F = CType(Open("GENEL_ORTALAMA_HESAPLAMA_DT"), GENEL_ORTALAMA_HESAPLAMA_DT)
+                      F.Button1.PerformClick()
+                      F.Button2.PerformClick()
+                      Before = Rows(F.DataGridView1)
+                      F.KAYDETToolStripMenuItem.PerformClick()
+                  End Sub)
+        Dim Bytes = IO.File.ReadAllBytes(IO.Path.Combine(D, "NOTLAR.TXT"))
+        Assert.Equal({&HEF, &HBB, &HBF}, Bytes.Take(3).Select(Function(b) CInt(b)))
+        Dim Lines = IO.File.ReadAllLines(IO.Path.Combine(D, "NOTLAR.TXT")).Where(Function(l) l.Trim() <> "").ToList()
+        Assert.Equal(33, Lines.Count)
+        Assert.All(Lines, Sub(l) Assert.Equal(7, l.Split(ChrW(9)).Length))
+        UI.Answer(Sub()
+                      CType(F.DataGridView1.DataSource, DataTable).Rows.Clear()
+                      F.AÇToolStripMenuItem.PerformClick()
+                      Assert.Equal(Before, Rows(F.DataGridView1))
+                      F.Close()
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Arasinav_every_topic_fills_the_link_list()
+        UI.Run(Sub()
+                   Dim F = CType(Open("ARASINAV"), ARASINAV)
+                   Assert.Equal(27, F.ListBox1.Items.Count)
+                   For I = F.ListBox1.Items.Count - 1 To 0 Step -1
+                       F.ListView1.Items.Clear()
+                       F.ListBox1.SelectedIndex = I
+                       Assert.True(F.ListView1.Items.Count > 1, CStr(F.ListBox1.Items(I)))
+                   Next
+                   F.ListBox1.SelectedItem = "VB NET UYGULAMALARI(YOUTUBE-TT)"
+                   Assert.Equal(29, F.ListView1.Items.Count)
+                   F.ListBox1.SelectedItem = "HTML Tutorial(www.w3schools.com)"
+                   Assert.Equal(89, F.ListView1.Items.Count)
+                   Assert.StartsWith("http", F.ListView1.Items(1).SubItems(1).Text)
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
