@@ -178,4 +178,38 @@ Public Class MySqlTests
                    UI.Forms.KODGÖSTER_KOPYALANIR.Close()
                End Sub)
     End Sub
+
+    ' Presses the mouse button on the control (the form builds its ContextMenuStrip1 then) and clicks the item.
+    Private Shared Sub MenuItem(C As Control, Button As MouseButtons, Item As String)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New MouseEventArgs(Button, 1, 0, 0, 0)})
+        Dim Strip As ContextMenuStrip = C.FindForm().GetType().GetProperty("ContextMenuStrip1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(C.FindForm())
+        Dim T = Strip.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = Item)
+        Strip.Close()
+        T.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub VtOtomasyon_server_menu_and_pasted_rows_to_insert_statements()
+        UI.Run(Sub()
+                   Dim F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                   MenuItem(F.TB1_SERVER, MouseButtons.Left, "SERVER_LINUX_www_dbhost11_example_11")
+                   Assert.Equal({"203.0.113.66", "demo111_db", "demo111_User1"}, {F.TB1_SERVER.Text, F.TB2_DATABASE.Text, F.TB4_USER.Text})
+                   MenuItem(F.TB1_SERVER, MouseButtons.Left, "SERVER_LOCALHOST")
+                   Assert.Equal("localhost", F.TB1_SERVER.Text)
+                   F.CB01_TABLOLAR.Text = "PERSONEL"
+                   F.TabControl1.SelectedTab = F.TP_SQLEKLE
+                   Clipboard.SetText("1" & vbTab & "ALİ" & vbTab & "KAYA" & vbTab & "ANKARA" & vbTab & "555" & vbTab & "a@b.c" & vbCrLf &
+                                     "2" & vbTab & "O'NUR" & vbTab & "ER" & vbTab & "" & vbTab & "" & vbTab & "" & vbCrLf)
+                   MenuItem(F.DG2_SQL_EKLE, MouseButtons.Right, "YAPIŞTIR")
+                   Assert.Equal(6, F.DG2_SQL_EKLE.Columns.Count)
+                   Assert.Equal(2, F.DG2_SQL_EKLE.Rows.Count)
+                   F.TabControl1.SelectedTab = F.TP_MYSQL
+                   F.CB1_MYSQL.Text = "SQL_EKLE"
+                   Dim T = Flat(F.RT1_MYSQL.Text)
+                   Assert.Contains("`ZAMAN` VARCHAR(255) ) ENGINE=myisam DEFAULT CHARSET=utf8; SET autocommit=1;", T)
+                   Assert.Contains("VALUES ('1', 'ALİ', 'KAYA', 'ANKARA', '555', 'a@b.c', ''), ('2', 'O''NUR', 'ER', '', '', '', '');", T)
+                   Assert.Contains("ALTER TABLE `PERSONEL` ADD PRIMARY KEY (`TC NO`);", T)
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
