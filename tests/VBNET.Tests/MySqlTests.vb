@@ -212,4 +212,29 @@ Public Class MySqlTests
                    F.Close()
                End Sub)
     End Sub
+
+    ' The page sets of the ASP + SQL Server and ASP.NET tabs (their database steps run through the SQL Server part).
+    <Fact>
+    Public Sub VtOtomasyon_asp_and_aspx_web_folders()
+        Dim D = Folder("VT_OTOMASYON_ASP")
+        Dim F As VT_OTOMASYON = Nothing
+        Dim Files = Function() IO.Directory.GetFiles(IO.Path.Combine(D, "PERSONEL")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal).ToArray()
+        WebSave(Sub()
+                    F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                    F.CB01_TABLOLAR.Text = "PERSONEL"
+                    My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
+                    F.TabControl1.SelectedTab = F.TP_ASPMSSQL
+                    F.CB1_ASPMSSQL.Text = "ASP WEB KAYDET"
+                End Sub)
+        Assert.Equal({"CNNDB.ASP", "SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "tabloekle.asp", "up.asp"}, Files())
+        IO.Directory.Delete(IO.Path.Combine(D, "PERSONEL"), True)
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_ASPX
+                                  F.CB1_ASPX.Text = "ASPX WEB KAYDET"
+                              End Sub)
+        Assert.StartsWith("PERSONEL", Texts(0))
+        Assert.Equal({"Default.aspx", "Default.aspx.designer.vb", "Default.aspx.vb", "SQLTABLO.TXT", "Web.config"}, Files())
+        Assert.Contains("Inherits=""PERSONEL._Default""", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "Default.aspx")))
+        UI.Run(Sub() F.Close())
+    End Sub
 End Class
