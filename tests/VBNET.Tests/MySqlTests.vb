@@ -237,4 +237,62 @@ Public Class MySqlTests
         Assert.Contains("Inherits=""PERSONEL._Default""", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "Default.aspx")))
         UI.Run(Sub() F.Close())
     End Sub
+
+    ' Runs a command of DG1_ALANLAR's right-click list (a popup form with a ListBox) as Enter on the item does.
+    Private Shared Sub DG1Command(F As VT_OTOMASYON, Command As String)
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.DG1_ALANLAR, {New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+        Dim L = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Text = "KOMUTLAR").Controls.OfType(Of ListBox)().First()
+        L.SelectedItem = Command
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(L, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ' The Access jobs run through the Access part's stand-ins (ADOX.Catalog, OleDb).
+    <Fact>
+    Public Sub VtOtomasyon_asp_access_site_and_access_table_with_its_key()
+        Dim D = Folder("VT_OTOMASYON_MDB")
+        Dim F As VT_OTOMASYON = Nothing
+        WebSave(Sub()
+                    F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                    F.CB01_TABLOLAR.Text = "PERSONEL"
+                    F.TB2_DATABASE.Text = "ornek_db"
+                    My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
+                    F.TabControl1.SelectedTab = F.TP_ASPMDB
+                    F.CB1_ASPMDB.Text = "ASP WEB KAYDET"
+                End Sub)
+        Dim Site = IO.Path.Combine(D, "PERSONEL")
+        Assert.Equal({"SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "ornek_db.mdb", "up.asp"},
+                     IO.Directory.GetFiles(Site).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
+        ' The table of the new database, read back by the grid's MDB_DOSYASINDAN_TABLO_AL (the file chosen as DOSYA.MDB).
+        IO.File.Copy(IO.Path.Combine(Site, "ornek_db.mdb"), IO.Path.Combine(D, "DOSYA.MDB"))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", D)
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_DB
+                                  DG1Command(F, "MDB_DOSYASINDAN_TABLO_AL")
+                              End Sub, "", "Yes")
+        UI.Run(Sub()
+                   Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL", "ZAMAN9"},
+                                F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                   Assert.Equal("PERSONEL", F.TB3_TABLOADI.Text)
+               End Sub)
+        ' VB.NET + Access: the table's key is the field chosen in CB2_VBACCDB_PRIMARY.
+        ' (its save dialog opens in the program folder, with <TB2_DATABASE>.mdb)
+        Dim Mdb = IO.Path.Combine(Application.StartupPath, "ornek_db.mdb")
+        IO.File.Delete(Mdb)
+        Try
+            UI.Answer(Sub()
+                          F.CB01_TABLOLAR.Text = "STAJ"
+                          F.CB01_TABLOLAR.Text = "PERSONEL"
+                          F.TabControl1.SelectedTab = F.TP_VBACCDB
+                          F.CB2_VBACCDB_PRIMARY.SelectedItem = "AD"
+                          F.BT2_MDB_KAYDET.PerformClick()
+                      End Sub)
+            Assert.True(IO.File.Exists(Mdb))
+            UI.Run(Sub()
+                       Assert.StartsWith("CREATE TABLE [PERSONEL]( [TC NO] TEXT(64) ,[AD] TEXT(64) PRIMARY KEY ,[SOYAD] TEXT(64) ,", Flat(Clipboard.GetText()))
+                       F.Close()
+                   End Sub)
+        Finally
+            IO.File.Delete(Mdb)
+        End Try
+    End Sub
 End Class
