@@ -295,4 +295,34 @@ Public Class MySqlTests
             IO.File.Delete(Mdb)
         End Try
     End Sub
+
+    ' Through the Access part's stand-ins (CreateObject("ADOX.Catalog"), OleDb); read back by VT_OTOMASYON's grid command.
+    <Fact>
+    Public Sub Mysql_saves_the_field_list_as_an_access_table()
+        Dim Mdb = IO.Path.Combine(Application.StartupPath, "weldaria_db.mdb")
+        Dim D = Folder("MYSQL_MDB")
+        IO.File.Delete(Mdb)
+        Try
+            UI.Answer(Sub()
+                          Dim F = CType(Open("MYSQL"), MYSQL)
+                          F.ComboBox1.SelectedItem = "MESAJLAR"
+                          MenuItem(F.DG1_ALANLAR, MouseButtons.Right, "SAVE_MDB")
+                          F.Close()
+                      End Sub)
+            IO.File.Copy(Mdb, IO.Path.Combine(D, "DOSYA.MDB"))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", D)
+            Dim V As VT_OTOMASYON = Nothing
+            UI.Answer(Sub()
+                          V = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                          DG1Command(V, "MDB_DOSYASINDAN_TABLO_AL")
+                      End Sub, "", "Yes")
+            UI.Run(Sub()
+                       Assert.Equal("MESAJLAR", V.TB3_TABLOADI.Text)
+                       Assert.Equal("ID", V.DG1_ALANLAR(0, 0).Value)
+                       V.Close()
+                   End Sub)
+        Finally
+            IO.File.Delete(Mdb)
+        End Try
+    End Sub
 End Class
