@@ -1,0 +1,328 @@
+Imports System.Reflection
+Imports MySql.Data.MySqlClient
+
+' Issue 14: VT_MY_SQL, VT_OTOMASYON and MYSQL against the local MariaDB (the setup makes its users), each job
+' through the form as the menu opens it.
+Public Class MySqlTests
+
+    Private Shared Function Open(Name As String) As Form
+        Dim M = UI.Forms.ANAMENU
+        M.Show()
+        M.ListBox1.SelectedItem = Name
+        M.Button26.PerformClick()
+        Return Application.OpenForms.Cast(Of Form)().First(Function(f) f.GetType().Name = Name)
+    End Function
+
+    ' Runs SQL on the local server as a user the setup made (arranging or reading the server's state).
+    Private Shared Function Sql(Text As String, Optional Database As String = "") As DataTable
+        Using C As New MySqlConnection("host=localhost;user=db_user;password=YOUR_PASSWORD;" & If(Database = "", "", "database=" & Database & ";"))
+            C.Open()
+            Dim T As New DataTable
+            Using A As New MySqlDataAdapter(Text, C)
+                A.Fill(T)
+            End Using
+            Return T
+        End Using
+    End Function
+
+    ' The save dialog used as a folder picker opens in a fresh folder of the test (Mono remembers the last one).
+    Private Shared Function Folder(Name As String) As String
+        Dim D = IO.Path.Combine(IO.Path.GetTempPath(), "MySqlTests", Name)
+        If IO.Directory.Exists(D) Then IO.Directory.Delete(D, True)
+        IO.Directory.CreateDirectory(D)
+        Return D
+    End Function
+
+    ' Runs a web-save job: it writes its files, then hands the folder to Process.Start, which Mono 6.8 can't pass to
+    ' xdg-open (a Win32Exception until the program's Process stand-in of another part is in).
+    Private Shared Sub WebSave(Action As Action)
+        Try
+            UI.Answer(Action)
+        Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
+        End Try
+    End Sub
+
+    ' Generated text with its line breaks and runs of spaces as one space.
+    Private Shared Function Flat(Text As String) As String
+        Return System.Text.RegularExpressions.Regex.Replace(Text, "\s+", " ")
+    End Function
+
+    <Fact>
+    Public Sub VtMySql_create_add_search_update_delete_round_trip()
+        Dim F As VT_MY_SQL = Nothing
+        UI.Answer(Sub() F = CType(Open("VT_MY_SQL"), VT_MY_SQL))
+        Dim Texts = UI.Answer(Sub() F.Button5.PerformClick(), "Yes", "", "Yes", "")
+        Assert.Equal("PERSONEL ADLIL TABLO BAŞARIYLA OLUŞTURULDU...", Texts.Last())
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "1" : F.TextBox2.Text = "AHMET" : F.TextBox3.Text = "DEMO"
+                              F.TextBox4.Text = "ANKARA" : F.TextBox5.Text = "5551234" : F.TextBox6.Text = "a@b.c"
+                              F.Button1.PerformClick()
+                              F.TextBox1.Text = "2" : F.TextBox2.Text = "AYŞE" : F.TextBox3.Text = "" : F.TextBox4.Text = "" : F.TextBox5.Text = "" : F.TextBox6.Text = ""
+                              F.Button1.PerformClick()
+                              F.Button1.PerformClick()
+                          End Sub)
+        Assert.Equal({"KAYIT BAŞARI İLE EKLENDİ...", "KAYIT BAŞARI İLE EKLENDİ...", "Duplicate entry '2' for key 'PRIMARY'"}, Texts)
+        UI.Run(Sub()
+                   Assert.Equal(2, F.DataGridView1.Rows.Count)
+                   F.TextBox7.Text = "AY"
+                   Assert.Equal({"2"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells("ID").Value)))
+                   F.TextBox7.Text = ""
+                   F.DataGridView1.CurrentCell = F.DataGridView1(0, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells("ID").Value) = "1").Index)
+                   GetType(DataGridView).GetMethod("OnCellDoubleClick", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.DataGridView1, {New DataGridViewCellEventArgs(0, F.DataGridView1.CurrentRow.Index)})
+                   Assert.Equal({"1", "AHMET", "a@b.c"}, {F.TextBox1.Text, F.TextBox2.Text, F.TextBox6.Text})
+               End Sub)
+        Texts = UI.Answer(Sub()
+                              F.TextBox2.Text = "MEHMET"
+                              F.Button2.PerformClick()
+                              F.TextBox1.Text = "2"
+                              F.Button3.PerformClick()
+                          End Sub, "Yes", "", "Yes", "")
+        Assert.Equal({"KAYIT güncellendi...", "KAYIT SİLİNDİ..."}, {Texts(1), Texts(3)})
+        UI.Run(Sub()
+                   Assert.Equal({"1|MEHMET|DEMO|ANKARA|5551234|a@b.c"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().
+                       Select(Function(r) String.Join("|", Enumerable.Range(0, 6).Select(Function(i) CStr(r.Cells(i).Value)))))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VtOtomasyon_template_sql_text_and_cell_move()
+        UI.Answer(Sub()
+                      Dim F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                      F.CB01_TABLOLAR.Text = "PERSONEL"
+                      Dim Fields = Function() F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+                      Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL"}, Fields())
+                      Assert.Equal({"PERSONEL", "TC NO"}, {F.TB3_TABLOADI.Text, F.TB4_PRIMARY_KEY.Text})
+                      F.CB02_SQL_DİLİ.Text = "MYSQL"
+                      F.CB03_METNİ.Text = "MYSQL_KAYIT_EKLE"
+                      Assert.Contains("INSERT INTO `PERSONEL` (`TC NO`, `AD`, `SOYAD`, `ADRES`, `TELEFON`, `EMA", Flat(F.RT1_DB.Text))
+                      Assert.Contains("VALUES ('TC NO1', 'AD1', 'SOYAD1', 'ADRES1', 'TELEFON1', 'EMA", Flat(F.RT1_DB.Text))
+                      F.CB02_SQL_DİLİ.Text = "MSSQL"
+                      Assert.Equal("MSSQL_KAYIT_EKLE", F.CB03_METNİ.Text)
+                      F.CB03_METNİ.Text = "MSSQL_TABLO_EKLE"
+                      Assert.Contains("CREATE TABLE [PERSONEL]( [TC NO] [varchar](64) NOT NULL PRIMARY KEY,", Flat(F.RT1_DB.Text))
+                      F.DG1_ALANLAR.CurrentCell = F.DG1_ALANLAR(0, 1)
+                      F.Button5.PerformClick()
+                      Assert.Equal({"AD", "TC NO"}, Fields().Take(2))
+                      F.Close()
+                  End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub VtOtomasyon_php_web_folder_mysql_database_and_table_and_help()
+        Dim D = Folder("VT_OTOMASYON")
+        Sql("DROP DATABASE IF EXISTS sample_db")
+        Dim F As VT_OTOMASYON = Nothing
+        WebSave(Sub()
+                      F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                      F.CB01_TABLOLAR.Text = "PERSONEL"
+                      F.TB1_SERVER.Text = "localhost" : F.TB2_DATABASE.Text = "sample_db" : F.TB4_USER.Text = "sample_user" : F.TB5_PWD.Text = "YOUR_PASSWORD"
+                      F.TabControl1.SelectedTab = F.TP_MYSQL
+                      My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_MYSQL", "SaveFileDialog1.FileName", D)
+                      F.CB1_MYSQL.Text = "MYSQL WEB KAYDET"
+                  End Sub)
+        Assert.Equal({".htaccess", "SQL.TXT", "SQL_EKLE.php", "cnn.php", "ekleform.php", "index.html", "oku.php", "tabloekle.php", "tablosil.php", "up.php"},
+                     IO.Directory.GetFiles(IO.Path.Combine(D, "PERSONEL")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
+        Assert.Contains("`EMAİL`", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "SQL_EKLE.php")))
+        Dim Texts = UI.Answer(Sub() F.BT2_MYSQLSERVER_TABLOEKLE.PerformClick(), "Yes", "", "Yes", "")
+        Assert.Equal({"sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", "PERSONEL VERİ TABANI BAŞARIYLA OLUŞTURULDU..."}, {Texts(1), Texts(3)})
+        Dim Table = CStr(Sql("SHOW CREATE TABLE PERSONEL", "sample_db").Rows(0)(1))
+        Assert.Contains("`EMAİL` varchar(100)", Table)
+        Assert.Contains("`ZAMAN` varchar(255)", Table)
+        Assert.Contains("PRIMARY KEY (`TC NO`)", Table)
+        Assert.Contains("ENGINE=MyISAM", Table)
+        UI.Run(Sub()
+                   F.Button8.PerformClick()
+                   Assert.Contains("GRANT ALL ON sample_db.* TO 'sample_user'@'%'", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   F.TabControl1.SelectedTab = F.TP_ASPX
+                   F.Button2.PerformClick()
+                   Assert.Contains("Inherits=""PERSONEL._Default""", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Mysql_template_web_folder_field_list_and_database_table()
+        Dim D = Folder("MYSQL")
+        Dim F As MYSQL = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MYSQL"), MYSQL)
+                   F.ComboBox1.SelectedItem = "MESAJLAR"
+                   Assert.Equal({"MESAJLAR", "ID"}, {F.TB2_TABLO_ADI.Text, F.TB4_PRIMARY_KEY.Text})
+                   Assert.Equal("ID", F.DG1_ALANLAR(0, 0).Value)
+                   F.TabControl1.SelectedIndex = 1
+                   Assert.StartsWith("DROP TABLE IF EXISTS `MESAJLAR`;", F.RT1_SQL.Text)
+                   F.TabControl1.SelectedIndex = 0
+                   F.SaveFileDialog1.InitialDirectory = D
+               End Sub)
+        WebSave(Sub() F.Button1.PerformClick())
+        Assert.Equal({".htaccess", "SQL.TXT", "ekleform.php", "index.html", "oku.php", "tabloekle.php", "tablosil.php", "upmy.php"},
+                     IO.Directory.GetFiles(IO.Path.Combine(D, "MESAJLAR")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
+        Dim Before As String() = Nothing
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "MESAJLAR.txt"))
+        UI.Answer(Sub()
+                      Before = F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray()
+                      F.Button3.PerformClick()
+                      F.DG1_ALANLAR.Rows.Clear()
+                      F.Button2.PerformClick()
+                      Assert.Equal(Before, F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                  End Sub)
+        IO.File.Delete(IO.Path.Combine(Application.StartupPath, "MESAJLAR.txt"))
+        Sql("DROP TABLE IF EXISTS MESAJLAR", "weldaria_db")
+        Dim Texts = UI.Answer(Sub() F.BT1_MYSQLSERVER_TABLOEKLE.PerformClick(), "Yes", "", "Yes", "")
+        Assert.Equal("MESAJLAR VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts.Last())
+        Assert.Contains("PRIMARY KEY (`ID`)", CStr(Sql("SHOW CREATE TABLE MESAJLAR", "weldaria_db").Rows(0)(1)))
+        UI.Run(Sub()
+                   F.Close()
+                   UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+               End Sub)
+    End Sub
+
+    ' Presses the mouse button on the control (the form builds its ContextMenuStrip1 then) and clicks the item.
+    Private Shared Sub MenuItem(C As Control, Button As MouseButtons, Item As String)
+        GetType(Control).GetMethod("OnMouseDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New MouseEventArgs(Button, 1, 0, 0, 0)})
+        Dim Strip As ContextMenuStrip = C.FindForm().GetType().GetProperty("ContextMenuStrip1", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(C.FindForm())
+        Dim T = Strip.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = Item)
+        Strip.Close()
+        T.PerformClick()
+    End Sub
+
+    <Fact>
+    Public Sub VtOtomasyon_server_menu_and_pasted_rows_to_insert_statements()
+        UI.Run(Sub()
+                   Dim F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                   MenuItem(F.TB1_SERVER, MouseButtons.Left, "SERVER_LINUX_www_dbhost11_example_11")
+                   Assert.Equal({"203.0.113.66", "demo111_db", "demo111_User1"}, {F.TB1_SERVER.Text, F.TB2_DATABASE.Text, F.TB4_USER.Text})
+                   MenuItem(F.TB1_SERVER, MouseButtons.Left, "SERVER_LOCALHOST")
+                   Assert.Equal("localhost", F.TB1_SERVER.Text)
+                   F.CB01_TABLOLAR.Text = "PERSONEL"
+                   F.TabControl1.SelectedTab = F.TP_SQLEKLE
+                   Clipboard.SetText("1" & vbTab & "ALİ" & vbTab & "KAYA" & vbTab & "ANKARA" & vbTab & "555" & vbTab & "a@b.c" & vbCrLf &
+                                     "2" & vbTab & "O'NUR" & vbTab & "ER" & vbTab & "" & vbTab & "" & vbTab & "" & vbCrLf)
+                   MenuItem(F.DG2_SQL_EKLE, MouseButtons.Right, "YAPIŞTIR")
+                   Assert.Equal(6, F.DG2_SQL_EKLE.Columns.Count)
+                   Assert.Equal(2, F.DG2_SQL_EKLE.Rows.Count)
+                   F.TabControl1.SelectedTab = F.TP_MYSQL
+                   F.CB1_MYSQL.Text = "SQL_EKLE"
+                   Dim T = Flat(F.RT1_MYSQL.Text)
+                   Assert.Contains("`ZAMAN` VARCHAR(255) ) ENGINE=myisam DEFAULT CHARSET=utf8; SET autocommit=1;", T)
+                   Assert.Contains("VALUES ('1', 'ALİ', 'KAYA', 'ANKARA', '555', 'a@b.c', ''), ('2', 'O''NUR', 'ER', '', '', '', '');", T)
+                   Assert.Contains("ALTER TABLE `PERSONEL` ADD PRIMARY KEY (`TC NO`);", T)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    ' The page sets of the ASP + SQL Server and ASP.NET tabs (their database steps run through the SQL Server part).
+    <Fact>
+    Public Sub VtOtomasyon_asp_and_aspx_web_folders()
+        Dim D = Folder("VT_OTOMASYON_ASP")
+        Dim F As VT_OTOMASYON = Nothing
+        Dim Files = Function() IO.Directory.GetFiles(IO.Path.Combine(D, "PERSONEL")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal).ToArray()
+        WebSave(Sub()
+                    F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                    F.CB01_TABLOLAR.Text = "PERSONEL"
+                    My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
+                    F.TabControl1.SelectedTab = F.TP_ASPMSSQL
+                    F.CB1_ASPMSSQL.Text = "ASP WEB KAYDET"
+                End Sub)
+        Assert.Equal({"CNNDB.ASP", "SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "tabloekle.asp", "up.asp"}, Files())
+        IO.Directory.Delete(IO.Path.Combine(D, "PERSONEL"), True)
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_ASPX
+                                  F.CB1_ASPX.Text = "ASPX WEB KAYDET"
+                              End Sub)
+        Assert.StartsWith("PERSONEL", Texts(0))
+        Assert.Equal({"Default.aspx", "Default.aspx.designer.vb", "Default.aspx.vb", "SQLTABLO.TXT", "Web.config"}, Files())
+        Assert.Contains("Inherits=""PERSONEL._Default""", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "Default.aspx")))
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    ' Runs a command of DG1_ALANLAR's right-click list (a popup form with a ListBox) as Enter on the item does.
+    Private Shared Sub DG1Command(F As VT_OTOMASYON, Command As String)
+        GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.DG1_ALANLAR, {New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
+        Dim L = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Text = "KOMUTLAR").Controls.OfType(Of ListBox)().First()
+        L.SelectedItem = Command
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(L, {New KeyEventArgs(Keys.Enter)})
+    End Sub
+
+    ' The Access jobs run through the Access part's stand-ins (ADOX.Catalog, OleDb).
+    <Fact>
+    Public Sub VtOtomasyon_asp_access_site_and_access_table_with_its_key()
+        Dim D = Folder("VT_OTOMASYON_MDB")
+        Dim F As VT_OTOMASYON = Nothing
+        WebSave(Sub()
+                    F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                    F.CB01_TABLOLAR.Text = "PERSONEL"
+                    F.TB2_DATABASE.Text = "ornek_db"
+                    My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
+                    F.TabControl1.SelectedTab = F.TP_ASPMDB
+                    F.CB1_ASPMDB.Text = "ASP WEB KAYDET"
+                End Sub)
+        Dim Site = IO.Path.Combine(D, "PERSONEL")
+        Assert.Equal({"SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "ornek_db.mdb", "up.asp"},
+                     IO.Directory.GetFiles(Site).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
+        ' The table of the new database, read back by the grid's MDB_DOSYASINDAN_TABLO_AL (the file chosen as DOSYA.MDB).
+        IO.File.Copy(IO.Path.Combine(Site, "ornek_db.mdb"), IO.Path.Combine(D, "DOSYA.MDB"))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", D)
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_DB
+                                  DG1Command(F, "MDB_DOSYASINDAN_TABLO_AL")
+                              End Sub, "", "Yes")
+        UI.Run(Sub()
+                   Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL", "ZAMAN9"},
+                                F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+                   Assert.Equal("PERSONEL", F.TB3_TABLOADI.Text)
+               End Sub)
+        ' VB.NET + Access: the table's key is the field chosen in CB2_VBACCDB_PRIMARY.
+        ' (its save dialog opens in the program folder, with <TB2_DATABASE>.mdb)
+        Dim Mdb = IO.Path.Combine(Application.StartupPath, "ornek_db.mdb")
+        IO.File.Delete(Mdb)
+        Try
+            UI.Answer(Sub()
+                          F.CB01_TABLOLAR.Text = "STAJ"
+                          F.CB01_TABLOLAR.Text = "PERSONEL"
+                          F.TabControl1.SelectedTab = F.TP_VBACCDB
+                          F.CB2_VBACCDB_PRIMARY.SelectedItem = "AD"
+                          F.BT2_MDB_KAYDET.PerformClick()
+                      End Sub)
+            Assert.True(IO.File.Exists(Mdb))
+            UI.Run(Sub()
+                       Assert.StartsWith("CREATE TABLE [PERSONEL]( [TC NO] TEXT(64) ,[AD] TEXT(64) PRIMARY KEY ,[SOYAD] TEXT(64) ,", Flat(Clipboard.GetText()))
+                       F.Close()
+                   End Sub)
+        Finally
+            IO.File.Delete(Mdb)
+        End Try
+    End Sub
+
+    ' Through the Access part's stand-ins (CreateObject("ADOX.Catalog"), OleDb); read back by VT_OTOMASYON's grid command.
+    <Fact>
+    Public Sub Mysql_saves_the_field_list_as_an_access_table()
+        Dim Mdb = IO.Path.Combine(Application.StartupPath, "weldaria_db.mdb")
+        Dim D = Folder("MYSQL_MDB")
+        IO.File.Delete(Mdb)
+        Try
+            UI.Answer(Sub()
+                          Dim F = CType(Open("MYSQL"), MYSQL)
+                          F.ComboBox1.SelectedItem = "MESAJLAR"
+                          MenuItem(F.DG1_ALANLAR, MouseButtons.Right, "SAVE_MDB")
+                          F.Close()
+                      End Sub)
+            IO.File.Copy(Mdb, IO.Path.Combine(D, "DOSYA.MDB"))
+            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", D)
+            Dim V As VT_OTOMASYON = Nothing
+            UI.Answer(Sub()
+                          V = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                          DG1Command(V, "MDB_DOSYASINDAN_TABLO_AL")
+                      End Sub, "", "Yes")
+            UI.Run(Sub()
+                       Assert.Equal("MESAJLAR", V.TB3_TABLOADI.Text)
+                       Assert.Equal("ID", V.DG1_ALANLAR(0, 0).Value)
+                       V.Close()
+                   End Sub)
+        Finally
+            IO.File.Delete(Mdb)
+        End Try
+    End Sub
+End Class
