@@ -64,7 +64,7 @@ Namespace Global.System.Data.OleDb
     End Class
 
     Public Class OleDbCommand
-        Friend ReadOnly CommandText As String
+        Public Property CommandText As String
         Friend ReadOnly Connection As OleDbConnection
         Public ReadOnly Property Parameters As New OleDbParameterCollection
 
