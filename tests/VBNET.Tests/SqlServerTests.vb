@@ -1,0 +1,85 @@
+Imports System.IO
+
+' The SQL Server forms (issue 9), opened from the menu as a user opens them. Their databases are files in the program
+' folder (the working directory); each test starts without them.
+Public Class SqlServerTests
+
+    Private Shared Sub Clean()
+        For Each F In {"master.db", "sample_db.db", "prirevia_db.db", "DB_fabrika.db"}
+            File.Delete(F)
+        Next
+    End Sub
+
+    ''' <summary>Opens a form from the main menu, answering the dialogs its Load opens.</summary>
+    Private Shared Function Open(Name As String, ParamArray Answers() As String) As List(Of String)
+        Return UI.Answer(Sub()
+                             UI.Forms.ANAMENU.Show()
+                             UI.Forms.ANAMENU.ListBox1.SelectedItem = Name
+                             UI.Forms.ANAMENU.Button26.PerformClick()
+                         End Sub, Answers)
+    End Function
+
+    Private Shared Function Rows(Grid As DataGridView) As String()
+        Return Grid.Rows.Cast(Of DataGridViewRow)().Select(Function(R) String.Join("|", R.Cells.Cast(Of DataGridViewCell)().Select(Function(C) C.Value))).ToArray()
+    End Function
+
+    ' VT_SQL: the database, then the PERSONEL table, each after a Yes.
+    <Fact>
+    Public Sub VT_SQL_creates_the_database_and_the_table()
+        Clean()
+        Dim Texts = Open("VT_SQL")
+        Assert.Equal(1, Texts.Count)
+        Assert.Contains("sample_db", Texts(0))
+        Texts = UI.Answer(Sub() UI.Forms.VT_SQL.Button1.PerformClick(), "Yes", "")
+        Assert.Equal("sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts(1))
+        Texts = UI.Answer(Sub() UI.Forms.VT_SQL.Button2.PerformClick(), "Yes", "")
+        Assert.Equal("PERSONEL VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts(1))
+        UI.Run(Sub()
+                   Assert.Equal({"ID", "AD", "SOYAD", "ADRES", "TELEFON", "EMAIL"}, UI.Forms.VT_SQL.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name).ToArray())
+                   Assert.Empty(Rows(UI.Forms.VT_SQL.DataGridView1))
+               End Sub)
+        ' A second time, the database exists: the error is shown.
+        Texts = UI.Answer(Sub() UI.Forms.VT_SQL.Button1.PerformClick(), "Yes", "")
+        Assert.Contains("already exists", Texts(1))
+        UI.Run(Sub() UI.Forms.VT_SQL.Close())
+    End Sub
+
+    ' VT_SQL: add, search, update, delete.
+    <Fact>
+    Public Sub VT_SQL_adds_searches_updates_and_deletes_records()
+        Clean()
+        Open("VT_SQL")
+        UI.Answer(Sub()
+                      UI.Forms.VT_SQL.Button1.PerformClick()
+                      UI.Forms.VT_SQL.Button2.PerformClick()
+                  End Sub, "Yes", "", "Yes", "")
+        Dim F As VT_SQL = Nothing
+        UI.Run(Sub() F = UI.Forms.VT_SQL)
+        Dim Texts = UI.Answer(Sub()
+                                  F.TextBox1.Text = "1" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "VELİ"
+                                  F.Button4.PerformClick()
+                                  F.TextBox1.Text = "2" : F.TextBox2.Text = "AYŞE" : F.TextBox3.Text = "KAYA"
+                                  F.Button4.PerformClick()
+                              End Sub)
+        Assert.Equal({"KAYIT EKLENDİ...", "KAYIT EKLENDİ..."}, Texts)
+        UI.Run(Sub()
+                   Assert.Equal({"1|ALİ|VELİ|||", "2|AYŞE|KAYA|||"}, Rows(F.DataGridView1))
+                   F.TextBox7.Text = "AL"
+                   Assert.Equal({"1|ALİ|VELİ|||"}, Rows(F.DataGridView1))
+                   F.TextBox7.Text = "KA"
+                   Assert.Equal({"2|AYŞE|KAYA|||"}, Rows(F.DataGridView1))
+               End Sub)
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "1" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "KAYA"
+                              F.Button5.PerformClick()
+                          End Sub)
+        Assert.Equal({"KAYIT GÜNCELLENDİ..."}, Texts)
+        UI.Run(Sub() Assert.Equal({"1|ALİ|KAYA|||", "2|AYŞE|KAYA|||"}, Rows(F.DataGridView1)))
+        Texts = UI.Answer(Sub() F.Button6.PerformClick())
+        Assert.Equal({"KAYIT SİLİNDİ..."}, Texts)
+        UI.Run(Sub()
+                   Assert.Equal({"2|AYŞE|KAYA|||"}, Rows(F.DataGridView1))
+                   F.Close()
+               End Sub)
+    End Sub
+End Class
