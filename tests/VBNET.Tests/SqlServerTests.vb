@@ -4,8 +4,11 @@ Imports System.IO
 ' folder (the working directory); each test starts without them.
 Public Class SqlServerTests
 
+    ' VB_MDF_FILE's file, beside the program (under the test runner: beside the runner).
+    Private Shared ReadOnly Mdf As String = Path.Combine(Application.StartupPath, "FABRİKA.mdf")
+
     Private Shared Sub Clean()
-        For Each F In {"master.db", "sample_db.db", "prirevia_db.db", "DB_fabrika.db"}
+        For Each F In {"master.db", "sample_db.db", "prirevia_db.db", "DB_fabrika.db", Mdf}
             File.Delete(F)
         Next
     End Sub
@@ -81,5 +84,61 @@ Public Class SqlServerTests
                    Assert.Equal({"2|AYŞE|KAYA|||"}, Rows(F.DataGridView1))
                    F.Close()
                End Sub)
+    End Sub
+
+    ' VB_MDF_FILE: the .mdf database (dropped and made again on a second click), then the ELEMANLAR table.
+    <Fact>
+    Public Sub VB_MDF_FILE_creates_the_mdf_database_and_the_table()
+        Clean()
+        Dim Texts = Open("VB_MDF_FILE")
+        Assert.Equal(1, Texts.Count)
+        Assert.Contains("FABRİKA.MDF", Texts(0))
+        For i = 1 To 2
+            Texts = UI.Answer(Sub() UI.Forms.VB_MDF_FILE.Button1.PerformClick())
+            Assert.Equal("FABRİKA.mdf" & vbCrLf & "   OLUŞTURULDU...", Texts(0))
+            Assert.True(File.Exists(Mdf))
+        Next
+        Texts = UI.Answer(Sub() UI.Forms.VB_MDF_FILE.Button2.PerformClick())
+        Assert.Empty(Texts)
+        UI.Run(Sub()
+                   Dim F = UI.Forms.VB_MDF_FILE
+                   Assert.Equal({"AD SOYAD", "ŞEHİR", "TELEFON", "YAŞ", "MAAŞ", "GİRİŞ"}, F.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name).ToArray())
+                   Assert.Equal({"YAŞ", "MAAŞ", "GİRİŞ", ""}, {F.Label4.Text, F.Label5.Text, F.Label6.Text, F.Label7.Text})
+                   Assert.Equal({F.TextBox4.Top, F.TextBox5.Top, F.TextBox6.Top}, {F.Label4.Top, F.Label5.Top, F.Label6.Top})
+                   F.Close()
+               End Sub)
+        File.Delete(Mdf)
+    End Sub
+
+    ' VB_MDF_FILE: add, search, update, delete with SqlParameter.
+    <Fact>
+    Public Sub VB_MDF_FILE_adds_searches_updates_and_deletes_records()
+        Clean()
+        Open("VB_MDF_FILE")
+        Dim F As VB_MDF_FILE = Nothing
+        Dim Texts = UI.Answer(Sub()
+                                  F = UI.Forms.VB_MDF_FILE
+                                  F.Button1.PerformClick()
+                                  F.Button2.PerformClick()
+                                  F.TextBox1.Text = "ALİ VELİ" : F.TextBox2.Text = "BİLECİK" : F.TextBox4.Text = "30"
+                                  F.Button3.PerformClick()
+                                  F.TextBox1.Text = "AYŞE KAYA" : F.TextBox2.Text = "ZONGULDAK" : F.TextBox4.Text = "25"
+                                  F.Button3.PerformClick()
+                              End Sub)
+        Assert.Equal("FABRİKA.mdf" & vbCrLf & "   OLUŞTURULDU...", Texts(0))
+        UI.Run(Sub()
+                   Assert.Equal({"ALİ VELİ|BİLECİK||30||", "AYŞE KAYA|ZONGULDAK||25||"}, Rows(F.DataGridView1))
+                   F.TextBox8.Text = "Bİ"
+                   Assert.Equal({"ALİ VELİ|BİLECİK||30||"}, Rows(F.DataGridView1))
+                   F.TextBox8.Text = "AY"
+                   Assert.Equal({"AYŞE KAYA|ZONGULDAK||25||"}, Rows(F.DataGridView1))
+                   F.TextBox1.Text = "ALİ VELİ" : F.TextBox2.Text = "BOLU" : F.TextBox4.Text = "31"
+                   F.Button4.PerformClick()
+                   Assert.Equal({"ALİ VELİ|BOLU||31||", "AYŞE KAYA|ZONGULDAK||25||"}, Rows(F.DataGridView1))
+                   F.Button5.PerformClick()
+                   Assert.Equal({"AYŞE KAYA|ZONGULDAK||25||"}, Rows(F.DataGridView1))
+                   F.Close()
+               End Sub)
+        File.Delete(Mdf)
     End Sub
 End Class
