@@ -141,4 +141,62 @@ Public Class SqlServerTests
                End Sub)
         File.Delete(Mdf)
     End Sub
+
+    ' VT_ODBC_SQLSERVER: the database through SqlClient, then the PERSONEL table through the DSN DB_fabrika (its file).
+    <Fact>
+    Public Sub VT_ODBC_SQLSERVER_creates_the_database_and_the_table_behind_the_DSN()
+        Clean()
+        Dim Texts = Open("VT_ODBC_SQLSERVER")
+        Assert.Equal(1, Texts.Count)
+        Assert.False(File.Exists("DB_fabrika.db"))
+        Texts = UI.Answer(Sub() UI.Forms.VT_ODBC_SQLSERVER.Button1.PerformClick(), "Yes", "")
+        Assert.Equal("DB_fabrika VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts(1))
+        Texts = UI.Answer(Sub() UI.Forms.VT_ODBC_SQLSERVER.Button3.PerformClick(), "Yes", "")
+        Assert.Equal({"PERSONEL" & vbCrLf & "  ADLI TABLO EKLENECEKTİR?", "PERSONEL BAŞARI İLE OLUŞTURULDU"}, Texts)
+        UI.Run(Sub()
+                   ' (unixODBC gives the name EMAİL with a NUL after it: the length of its UTF-8 bytes, in UTF-16.)
+                   Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL"}, UI.Forms.VT_ODBC_SQLSERVER.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name.TrimEnd(ChrW(0))).ToArray())
+                   UI.Forms.VT_ODBC_SQLSERVER.Close()
+               End Sub)
+    End Sub
+
+    ' VT_ODBC_SQLSERVER: add, search, update, delete through the DSN.
+    <Fact>
+    Public Sub VT_ODBC_SQLSERVER_adds_searches_updates_and_deletes_records()
+        Clean()
+        Open("VT_ODBC_SQLSERVER")
+        Dim F As VT_ODBC_SQLSERVER = Nothing
+        UI.Answer(Sub()
+                      F = UI.Forms.VT_ODBC_SQLSERVER
+                      F.Button1.PerformClick()
+                      F.Button3.PerformClick()
+                  End Sub, "Yes", "", "Yes", "")
+        Dim Texts = UI.Answer(Sub()
+                                  F.TextBox1.Text = "5" : F.TextBox2.Text = "Ayşe" : F.TextBox3.Text = "Kaya"
+                                  F.Button5.PerformClick()
+                                  F.TextBox1.Text = "12345678901" : F.TextBox2.Text = "MEHMET" : F.TextBox3.Text = "YILMAZ"
+                                  F.Button5.PerformClick()
+                              End Sub)
+        Assert.Equal({"Kayıt başarı ile eklenmiştir...", "Kayıt başarı ile eklenmiştir..."}, Texts)
+        UI.Run(Sub()
+                   Assert.Equal({"5|Ayşe|Kaya|||", "12345678901|MEHMET|YILMAZ|||"}, Rows(F.DataGridView1))
+                   F.TextBox7.Text = "Ay"
+                   Assert.Equal({"5|Ayşe|Kaya|||"}, Rows(F.DataGridView1))
+               End Sub)
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "5" : F.TextBox2.Text = "AYŞE" : F.TextBox3.Text = "KAYA"
+                              F.Button6.PerformClick()
+                          End Sub)
+        Assert.Equal({"Kayıt güncellendi"}, Texts)
+        UI.Run(Sub() Assert.Equal({"5|AYŞE|KAYA|||", "12345678901|MEHMET|YILMAZ|||"}, Rows(F.DataGridView1)))
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "5"
+                              F.Button7.PerformClick()
+                          End Sub, "Yes")
+        Assert.Equal({"5 NOLU KAYIT SİLİNECEKTİR!!!"}, Texts)
+        UI.Run(Sub()
+                   Assert.Equal({"12345678901|MEHMET|YILMAZ|||"}, Rows(F.DataGridView1))
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
