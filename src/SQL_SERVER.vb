@@ -62,7 +62,7 @@ Partial Public Class SQL_SERVER
         If TB3_TABLOADI.Text <> "" Then
             Return TB3_TABLOADI.Text
         Else
-            Return "ELAMANLAR"
+            Return "ELEMANLAR"
         End If
     End Function
     Public Function VT() As String
@@ -230,7 +230,7 @@ Partial Public Class SQL_SERVER
         AL2.Add("DROP TABLE [ELEMANLAR2]")
         AL2.Add("DROP TABLE [ELEMANLAR3]")
         AL2.Add("DROP INDEX NewIndex ON [ELEMANLAR]")
-        AL2.Add("CREATE TABLE [[ELEMANLAR]]([AD SOYAD] [varchar](50) NOT NULL,[ŞEHİR] [varchar](50) NULL,[TELEFON] [varchar](50) NULL,[YAŞ] [int] NULL,[MAAŞ] [real] NULL,[GİRİŞ] [varchar](8) NULL)")
+        AL2.Add("CREATE TABLE [ELEMANLAR]([AD SOYAD] [varchar](50) NOT NULL,[ŞEHİR] [varchar](50) NULL,[TELEFON] [varchar](50) NULL,[YAŞ] [int] NULL,[MAAŞ] [real] NULL,[GİRİŞ] [varchar](8) NULL)")
         AL2.Add("DELETE FROM [ELEMANLAR] WHERE [AD SOYAD] LIKE 'KEMAL%'")
         AL2.Add("DELETE FROM [ELEMANLAR] WHERE [AD SOYAD]='KEMAL ARSLAN'")
         AL2.Add("DELETE FROM [ELEMANLAR]")
@@ -271,7 +271,7 @@ Partial Public Class SQL_SERVER
         SB_TABLO.AppendLine("[TELEFON] [varchar](50) NULL,")
         SB_TABLO.AppendLine("[YAŞ] [int] NULL,")
         SB_TABLO.AppendLine("[MAAŞ] [real] NULL,")
-        SB_TABLO.AppendLine("[GİRİŞ] [varchar](8) NULL)")
+        SB_TABLO.AppendLine("[GİRİŞ] [varchar](10) NULL)")
 
         Dim ADLAR As Collection = C1_ADLAR()
         Dim SOYADLAR As Collection = C1_SOYAD()
@@ -338,7 +338,7 @@ Partial Public Class SQL_SERVER
         SB_TABLO.AppendLine("[TELEFON] [varchar](50) NULL,")
         SB_TABLO.AppendLine("[YAŞ] [int] NULL,")
         SB_TABLO.AppendLine("[MAAŞ] [real] NULL,")
-        SB_TABLO.AppendLine("[GİRİŞ] [varchar](8) NULL)")
+        SB_TABLO.AppendLine("[GİRİŞ] [varchar](10) NULL)")
 
         Dim ADLAR As Collection = C1_ADLAR()
         Dim SOYADLAR As Collection = C1_SOYAD()
