@@ -199,4 +199,51 @@ Public Class SqlServerTests
                    F.Close()
                End Sub)
     End Sub
+
+    ' SQL_SERVER: opens without error; Button4 makes the database, the table and N records; the lesson queries.
+    <Fact>
+    Public Sub SQL_SERVER_makes_the_sample_database_and_runs_the_lesson_queries()
+        Clean()
+        Dim Texts = Open("SQL_SERVER")
+        Assert.Empty(Texts)
+        Dim F As SQL_SERVER = Nothing
+        UI.Run(Sub()
+                   F = UI.Forms.SQL_SERVER
+                   Assert.Equal(My.Computer.Name, F.TB1_SERVER.Text)
+                   Assert.Equal("0 adet", F.Label2.Text)
+               End Sub)
+        Texts = UI.Answer(Sub() F.Button4.PerformClick(), "Yes", "", "Yes", "", "Yes", "", "Yes", "8")
+        Assert.Equal(" ADLI VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts(1))
+        Assert.Contains("no such table", Texts(3))
+        Assert.Equal("ELEMANLAR TABLOSU BAŞARIYLA OLUŞTURULDU...", Texts(5))
+        Assert.Equal(8, Texts.Count)
+        UI.Run(Sub()
+                   Assert.Equal("8 adet", F.Label2.Text)
+                   F.ComboBox1.SelectedItem = "SELECT [ŞEHİR],'SAYI'=COUNT([MAAŞ]),'TOP'=SUM([MAAŞ]), 'ORT' = AVG([YAŞ]) FROM [ELEMANLAR] GROUP BY [ŞEHİR]"
+                   Assert.Equal({"ŞEHİR", "SAYI", "TOP", "ORT"}, F.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name).ToArray())
+                   Assert.Equal(8, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Sum(Function(R) CInt(R.Cells("SAYI").Value)))
+                   F.ComboBox1.SelectedItem = "SELECT TOP 5 * FROM [ELEMANLAR] ORDER BY [MAAŞ]"
+                   Assert.Equal("5 adet", F.Label2.Text)
+                   Dim Pay = F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CDbl(R.Cells("MAAŞ").Value)).ToList()
+                   Assert.Equal(Pay.OrderBy(Function(x) x), Pay)
+               End Sub)
+        ' Changes: SELECT ... INTO, then UPDATE, run by Button3, and the select box run again.
+        Texts = UI.Answer(Sub()
+                              F.ComboBox2.SelectedItem = "SELECT * INTO [ELEMANLAR1] FROM [ELEMANLAR]"
+                              F.Button3.PerformClick()
+                              F.RichTextBox1.Text = "SELECT * FROM [ELEMANLAR1]"
+                              F.Button2.PerformClick()
+                          End Sub)
+        Assert.Empty(Texts)
+        UI.Run(Sub()
+                   Assert.Equal("8 adet", F.Label2.Text)
+                   F.RichTextBox1.Text = "SELECT SUM([YAŞ]) AS S FROM [ELEMANLAR]"
+                   F.Button2.PerformClick()
+                   Dim Age = CLng(F.DataGridView1.Rows(0).Cells(0).Value)
+                   F.RichTextBox2.Text = "UPDATE [ELEMANLAR] SET [YAŞ]=[YAŞ]+1"
+                   F.Button3.PerformClick()
+                   Assert.Equal(Age + 8, CLng(F.DataGridView1.Rows(0).Cells(0).Value))
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
