@@ -246,4 +246,46 @@ Public Class SqlServerTests
                    F.Close()
                End Sub)
     End Sub
+
+    ' SQL_SERVER: Button1's menu (opened by a mouse press) writes the yyyy-MM-dd script to the file its dialog suggests,
+    ' beside the program, and to the clipboard.
+    <Fact>
+    Public Sub SQL_SERVER_writes_the_sql_script()
+        Open("SQL_SERVER")
+        Dim Script = Path.Combine(Application.StartupPath, "fabrika_yyyy_MM_dd.sql")
+        File.Delete(Script)
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.SQL_SERVER
+                                  GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Button1, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                  F.ContextMenuStrip1.Items(1).PerformClick()
+                              End Sub, "", "5")
+        Assert.Equal("KAYIT SAYISI", Texts(1))
+        Dim Text = File.ReadAllText(Script)
+        File.Delete(Script)
+        UI.Run(Sub()
+                   Assert.Equal(Text.TrimEnd(), Clipboard.GetText().TrimEnd())
+                   UI.Forms.SQL_SERVER.Close()
+               End Sub)
+        Assert.Contains("[GİRİŞ] [varchar](10) NULL)", Text)
+        Dim Inserts = Text.Split({vbCrLf, vbLf}, StringSplitOptions.RemoveEmptyEntries).Where(Function(L) L.StartsWith("INSERT INTO ELEMANLAR(")).ToList()
+        Assert.Equal(5, Inserts.Count)
+        Assert.All(Inserts, Sub(L) Assert.Matches("'\d{4}-\d{2}-\d{2}'\)$", L))
+    End Sub
+
+    ' SQL_SERVER: the last item of Button1's menu writes fabrika2.mdb (an Access file, here SQLite) with N records.
+    <Fact>
+    Public Sub SQL_SERVER_writes_the_mdb_file()
+        Open("SQL_SERVER")
+        Dim Mdb = Path.Combine(Application.StartupPath, "fabrika2.mdb")
+        File.Delete(Mdb)
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.SQL_SERVER
+                                  GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Button1, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                                  F.ContextMenuStrip1.Items(3).PerformClick()
+                                  F.Close()
+                              End Sub, "", "5")
+        Assert.Equal({"KAYIT SAYISI", "DOSYA OLUŞTURULDU..."}, Texts.Skip(1))
+        Assert.True(File.Exists(Mdb))
+        File.Delete(Mdb)
+    End Sub
 End Class
