@@ -288,4 +288,68 @@ Public Class SqlServerTests
         Assert.True(File.Exists(Mdb))
         File.Delete(Mdb)
     End Sub
+
+    ' SQL_SERVER: the server-name menu of TB1_SERVER (left press) and the KOD GÖSTER listing.
+    <Fact>
+    Public Sub SQL_SERVER_server_name_menu_and_listing()
+        Open("SQL_SERVER")
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SQL_SERVER
+                   GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TB1_SERVER, {New MouseEventArgs(MouseButtons.Left, 1, 5, 5, 0)})
+                   Assert.Equal("SERVER ADI: local", F.ContextMenuStrip1.Items(1).Text)
+                   F.ContextMenuStrip1.Items(1).PerformClick()
+                   Assert.Equal("(local)", F.TB1_SERVER.Text)
+                   F.Button5.PerformClick()
+                   Assert.True(UI.Forms.KODGÖSTER_KOPYALANIR.Visible)
+                   Assert.Equal("SQL_SERVER.DOC", UI.Forms.KODGÖSTER_KOPYALANIR.SaveFileDialog1.FileName)
+                   Assert.StartsWith("Imports ADOX", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    ' SQL_SERVER: the change statements of the list (SELECT ... INTO with columns, CREATE TABLE, DROP INDEX ... ON) run;
+    ' a failing change is shown, a failing query leaves an empty grid.
+    <Fact>
+    Public Sub SQL_SERVER_change_statements_and_errors()
+        Clean()
+        Open("SQL_SERVER")
+        Dim F As SQL_SERVER = Nothing
+        Dim Texts = UI.Answer(Sub()
+                                  F = UI.Forms.SQL_SERVER
+                                  F.Button4.PerformClick()
+                              End Sub, "Yes", "", "Yes", "", "Yes", "", "No")
+        Assert.Equal(7, Texts.Count)
+        Texts = UI.Answer(Sub()
+                              F.ComboBox2.SelectedItem = F.ComboBox2.Items.Cast(Of String)().First(Function(S) S.StartsWith("INSERT INTO"))
+                              F.Button3.PerformClick()
+                              Assert.Equal("1 adet", F.Label2.Text)
+                              F.ComboBox2.SelectedItem = "SELECT [AD SOYAD],[ŞEHİR] INTO [ELEMANLAR3] FROM [ELEMANLAR] WHERE [AD SOYAD] LIKE 'KEMAL%'"
+                              F.Button3.PerformClick()
+                              F.RichTextBox1.Text = "SELECT * FROM [ELEMANLAR3]"
+                              F.Button2.PerformClick()
+                              Assert.Equal({"KEMAL ARSLAN|KARAMAN"}, Rows(F.DataGridView1))
+                              F.RichTextBox2.Text = "DROP TABLE [ELEMANLAR]"
+                              F.Button3.PerformClick()
+                              F.ComboBox2.SelectedItem = F.ComboBox2.Items.Cast(Of String)().First(Function(S) S.StartsWith("CREATE TABLE"))
+                              F.Button3.PerformClick()
+                              F.RichTextBox2.Text = "CREATE INDEX NewIndex ON [ELEMANLAR]([YAŞ])"
+                              F.Button3.PerformClick()
+                              F.ComboBox2.SelectedItem = "DROP INDEX NewIndex ON [ELEMANLAR]"
+                              F.Button3.PerformClick()
+                          End Sub)
+        Assert.Empty(Texts)
+        Texts = UI.Answer(Sub() F.Button3.PerformClick())
+        Assert.Equal(1, Texts.Count)
+        Assert.Contains("NewIndex", Texts(0))
+        Texts = UI.Answer(Sub()
+                              F.RichTextBox1.Text = "SELECT * FROM [ELEMANLAR9]"
+                              F.Button2.PerformClick()
+                          End Sub)
+        Assert.Empty(Texts)
+        UI.Run(Sub()
+                   Assert.Equal("0 adet", F.Label2.Text)
+                   F.Close()
+               End Sub)
+    End Sub
 End Class
