@@ -219,6 +219,12 @@ Public Class SqlServerTests
         Assert.Equal(8, Texts.Count)
         UI.Run(Sub()
                    Assert.Equal("8 adet", F.Label2.Text)
+                   ' Right press on the grid: TÜMÜNÜ KOPYALA copies the headers and every row.
+                   GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DataGridView1, {New MouseEventArgs(MouseButtons.Right, 1, 5, 5, 0)})
+                   F.ContextMenuStrip1.Items(1).PerformClick()
+                   Dim Lines = Clipboard.GetText().Split({vbCr, vbLf}, StringSplitOptions.RemoveEmptyEntries)
+                   Assert.Equal(9, Lines.Length)
+                   Assert.Contains("AD SOYAD" & vbTab & "ŞEHİR", Lines(0))
                    F.ComboBox1.SelectedItem = "SELECT [ŞEHİR],'SAYI'=COUNT([MAAŞ]),'TOP'=SUM([MAAŞ]), 'ORT' = AVG([YAŞ]) FROM [ELEMANLAR] GROUP BY [ŞEHİR]"
                    Assert.Equal({"ŞEHİR", "SAYI", "TOP", "ORT"}, F.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name).ToArray())
                    Assert.Equal(8, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Sum(Function(R) CInt(R.Cells("SAYI").Value)))
