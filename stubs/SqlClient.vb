@@ -25,9 +25,7 @@ Namespace Global.System.Data.SqlClient
         ''' <summary>Opens the database the connection string names; a database that does not exist fails at once.</summary>
         Public Sub Open()
             If Db IsNot Nothing Then Throw New InvalidOperationException("The connection was not closed. The connection's current state is open.")
-            Dim Cnn As New SqliteConnection("Data Source=" & SqlServer.FileOf(ConnectionString))
-            Cnn.Open()
-            Db = Cnn
+            Db = SqlServer.Connect(SqlServer.FileOf(ConnectionString))
         End Sub
 
         Public Sub Close()
@@ -147,11 +145,17 @@ Namespace Global.System.Data.SqlClient
             Return DbFile
         End Function
 
+        ''' <summary>An open SQLite connection to the file (made when missing).</summary>
+        Function Connect(DbFile As String) As SqliteConnection
+            Dim Cnn As New SqliteConnection(New SqliteConnectionStringBuilder With {.DataSource = DbFile}.ToString())
+            Cnn.Open()
+            Return Cnn
+        End Function
+
         ''' <summary>master.db in the program folder, made on first use, with its list of databases.</summary>
         Function Master() As String
             Dim F As String = VBNET.SqliteFile.LocalPath("master.db")
-            Using Cnn As New SqliteConnection("Data Source=" & F)
-                Cnn.Open()
+            Using Cnn As SqliteConnection = Connect(F)
                 Using C As New SqliteCommand("CREATE TABLE IF NOT EXISTS sysdatabases (name TEXT, filename TEXT)", Cnn)
                     C.ExecuteNonQuery()
                 End Using
@@ -169,8 +173,7 @@ Namespace Global.System.Data.SqlClient
         End Function
 
         Private Function ListedFile(Name As String) As String
-            Using Cnn As New SqliteConnection("Data Source=" & Master())
-                Cnn.Open()
+            Using Cnn As SqliteConnection = Connect(Master())
                 Using C As New SqliteCommand("SELECT name, filename FROM sysdatabases", Cnn), R As SqliteDataReader = C.ExecuteReader()
                     While R.Read()
                         If String.Equals(R.GetString(0), Name, StringComparison.OrdinalIgnoreCase) Then Return R.GetString(1)
@@ -181,8 +184,7 @@ Namespace Global.System.Data.SqlClient
         End Function
 
         Private Sub ListChange(Sql As String, Name As String, Optional FileName As String = "")
-            Using Cnn As New SqliteConnection("Data Source=" & Master())
-                Cnn.Open()
+            Using Cnn As SqliteConnection = Connect(Master())
                 Using C As New SqliteCommand(Sql, Cnn)
                     C.Parameters.AddWithValue("@name", Name)
                     C.Parameters.AddWithValue("@filename", FileName)

@@ -232,6 +232,11 @@ Public Class SqlServerTests
                    Assert.Equal("5 adet", F.Label2.Text)
                    Dim Pay = F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CDbl(R.Cells("MAAŞ").Value)).ToList()
                    Assert.Equal(Pay.OrderBy(Function(x) x), Pay)
+                   ' Every query of the list runs (an error would leave the grid without columns).
+                   For Each Query As String In F.ComboBox1.Items
+                       F.ComboBox1.SelectedItem = Query
+                       Assert.True(F.DataGridView1.Columns.Count > 0, Query)
+                   Next
                End Sub)
         ' Changes: SELECT ... INTO, then UPDATE, run by Button3, and the select box run again.
         Texts = UI.Answer(Sub()
@@ -355,6 +360,7 @@ Public Class SqlServerTests
         Assert.Empty(Texts)
         UI.Run(Sub()
                    Assert.Equal("0 adet", F.Label2.Text)
+                   Assert.Equal(0, F.DataGridView1.Columns.Count)
                    F.Close()
                End Sub)
     End Sub
