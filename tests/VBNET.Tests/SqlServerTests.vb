@@ -65,6 +65,13 @@ Public Class SqlServerTests
                                   F.Button4.PerformClick()
                               End Sub)
         Assert.Equal({"KAYIT EKLENDİ...", "KAYIT EKLENDİ..."}, Texts)
+        ' The same ID again breaks the primary key: the error is shown, nothing is added.
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "2" : F.TextBox2.Text = "CAN"
+                              F.Button4.PerformClick()
+                          End Sub)
+        Assert.Equal(1, Texts.Count)
+        Assert.DoesNotContain("KAYIT EKLENDİ", Texts(0))
         UI.Run(Sub()
                    Assert.Equal({"1|ALİ|VELİ|||", "2|AYŞE|KAYA|||"}, Rows(F.DataGridView1))
                    F.TextBox7.Text = "AL"
