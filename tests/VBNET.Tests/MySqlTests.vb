@@ -33,15 +33,6 @@ Public Class MySqlTests
         Return D
     End Function
 
-    ' Runs a web-save job: it writes its files, then hands the folder to Process.Start, which Mono 6.8 can't pass to
-    ' xdg-open (a Win32Exception until the program's Process stand-in of another part is in).
-    Private Shared Sub WebSave(Action As Action)
-        Try
-            UI.Answer(Action)
-        Catch ex As Exception When TypeOf ex.InnerException Is ComponentModel.Win32Exception
-        End Try
-    End Sub
-
     ' Generated text with its line breaks and runs of spaces as one space.
     Private Shared Function Flat(Text As String) As String
         Return System.Text.RegularExpressions.Regex.Replace(Text, "\s+", " ")
@@ -113,7 +104,7 @@ Public Class MySqlTests
         Dim D = Folder("VT_OTOMASYON")
         Sql("DROP DATABASE IF EXISTS sample_db")
         Dim F As VT_OTOMASYON = Nothing
-        WebSave(Sub()
+        UI.Answer(Sub()
                       F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
                       F.CB01_TABLOLAR.Text = "PERSONEL"
                       F.TB1_SERVER.Text = "localhost" : F.TB2_DATABASE.Text = "sample_db" : F.TB4_USER.Text = "sample_user" : F.TB5_PWD.Text = "YOUR_PASSWORD"
@@ -156,7 +147,7 @@ Public Class MySqlTests
                    F.TabControl1.SelectedIndex = 0
                    F.SaveFileDialog1.InitialDirectory = D
                End Sub)
-        WebSave(Sub() F.Button1.PerformClick())
+        UI.Answer(Sub() F.Button1.PerformClick())
         Assert.Equal({".htaccess", "SQL.TXT", "ekleform.php", "index.html", "oku.php", "tabloekle.php", "tablosil.php", "upmy.php"},
                      IO.Directory.GetFiles(IO.Path.Combine(D, "MESAJLAR")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
         Dim Before As String() = Nothing
@@ -219,13 +210,13 @@ Public Class MySqlTests
         Dim D = Folder("VT_OTOMASYON_ASP")
         Dim F As VT_OTOMASYON = Nothing
         Dim Files = Function() IO.Directory.GetFiles(IO.Path.Combine(D, "PERSONEL")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal).ToArray()
-        WebSave(Sub()
-                    F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
-                    F.CB01_TABLOLAR.Text = "PERSONEL"
-                    My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
-                    F.TabControl1.SelectedTab = F.TP_ASPMSSQL
-                    F.CB1_ASPMSSQL.Text = "ASP WEB KAYDET"
-                End Sub)
+        UI.Answer(Sub()
+                      F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                      F.CB01_TABLOLAR.Text = "PERSONEL"
+                      My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
+                      F.TabControl1.SelectedTab = F.TP_ASPMSSQL
+                      F.CB1_ASPMSSQL.Text = "ASP WEB KAYDET"
+                  End Sub)
         Assert.Equal({"CNNDB.ASP", "SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "tabloekle.asp", "up.asp"}, Files())
         IO.Directory.Delete(IO.Path.Combine(D, "PERSONEL"), True)
         Dim Texts = UI.Answer(Sub()
@@ -251,14 +242,14 @@ Public Class MySqlTests
     Public Sub VtOtomasyon_asp_access_site_and_access_table_with_its_key()
         Dim D = Folder("VT_OTOMASYON_MDB")
         Dim F As VT_OTOMASYON = Nothing
-        WebSave(Sub()
-                    F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
-                    F.CB01_TABLOLAR.Text = "PERSONEL"
-                    F.TB2_DATABASE.Text = "ornek_db"
-                    My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
-                    F.TabControl1.SelectedTab = F.TP_ASPMDB
-                    F.CB1_ASPMDB.Text = "ASP WEB KAYDET"
-                End Sub)
+        UI.Answer(Sub()
+                      F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                      F.CB01_TABLOLAR.Text = "PERSONEL"
+                      F.TB2_DATABASE.Text = "ornek_db"
+                      My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", D)
+                      F.TabControl1.SelectedTab = F.TP_ASPMDB
+                      F.CB1_ASPMDB.Text = "ASP WEB KAYDET"
+                  End Sub)
         Dim Site = IO.Path.Combine(D, "PERSONEL")
         Assert.Equal({"SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "ornek_db.mdb", "up.asp"},
                      IO.Directory.GetFiles(Site).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
