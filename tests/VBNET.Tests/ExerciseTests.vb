@@ -636,7 +636,7 @@ Public Class ExerciseTests
     <Fact>
     Public Sub HESAP_MAKINESI_first_open_shows_the_stored_inputs_result()
         ' The program's own product name (Application.ProductName as the program's code sees it).
-        Dim Key = "HKEY_CURRENT_USER\SOFTWARE\VBNET"
+        Dim Key = "HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName
         Microsoft.Win32.Registry.SetValue(Key, "TextBox1.Text", "9")
         Microsoft.Win32.Registry.SetValue(Key, "TextBox2.Text", "2")
         Microsoft.Win32.Registry.SetValue(Key, "ComboBox1.SelectedIndex", "0")
