@@ -4,7 +4,7 @@
 ' folder (the working directory), or the file given by CREATE DATABASE ... FILENAME; AttachDbFilename=<path> is that
 ' file; with neither, the default (master) database, master.db, which also keeps the list of databases. The T-SQL
 ' the program sends is translated where SQLite differs (TOP n, 'ALIAS'=expr, SELECT ... INTO, DROP INDEX ... ON,
-' @X + '...'); CREATE DATABASE and DROP DATABASE are carried out here.
+' @X + '...', IF OBJECT_ID(...) IS NOT NULL DROP TABLE); CREATE DATABASE and DROP DATABASE are carried out here.
 Imports System.IO
 Imports System.Text.RegularExpressions
 Imports Mono.Data.Sqlite
@@ -235,6 +235,8 @@ Namespace Global.System.Data.SqlClient
             Dim S As String = Sql
             ' @X + '%': string concatenation in T-SQL, || in SQLite (where + is numeric).
             S = Regex.Replace(S, "(@\w+)\s*\+\s*('(?:[^']|'')*')", "$1 || $2")
+            ' IF OBJECT_ID('[T]') IS NOT NULL DROP TABLE [T]: DROP TABLE IF EXISTS [T];
+            S = Regex.Replace(S, "^\s*IF\s+OBJECT_ID\s*\(\s*'(?:[^']|'')*'\s*\)\s+IS\s+NOT\s+NULL\s+(DROP\s+TABLE)\s+(\[(?:[^\]]|\]\])*\]|[^\s\[;]+)\s*;?", "$1 IF EXISTS $2;", Opts)
             ' DROP INDEX name ON table: SQLite index names are not per table.
             S = Regex.Replace(S, "^(\s*DROP\s+INDEX\s+(?:\[[^\]]*\]|[^\s\[]+))\s+ON\s+(?:\[[^\]]*\]|[^\s\[;]+)", "$1", Opts)
             ' SELECT [DISTINCT] TOP n ...: LIMIT n at the end.

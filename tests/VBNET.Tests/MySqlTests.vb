@@ -316,4 +316,82 @@ Public Class MySqlTests
             IO.File.Delete(Mdb)
         End Try
     End Sub
+
+    ' The SQL Server jobs run through the SQL Server part's stand-in (a database is a file in the working directory,
+    ' listed in master.db): read back through it too (reached through the program: its name is the framework's too).
+    Private Shared Function MsSql(Text As String, ConnectionString As String) As DataTable
+        Dim T As New DataTable
+        Dim A As Object = Activator.CreateInstance(GetType(VT_OTOMASYON).Assembly.GetType("System.Data.SqlClient.SqlDataAdapter"), Text, ConnectionString)
+        A.Fill(T)
+        Return T
+    End Function
+
+    Private Shared Function Columns(T As DataTable) As String()
+        Return T.Columns.Cast(Of DataColumn)().Select(Function(c) c.ColumnName).ToArray()
+    End Function
+
+    ' VT_OTOMASYON with the PERSONEL template and the server boxes, on a server without sample_db.
+    Private Shared Function SqlServerForm() As VT_OTOMASYON
+        IO.File.Delete("master.db") : IO.File.Delete("sample_db.db")
+        Dim F As VT_OTOMASYON = Nothing
+        UI.Answer(Sub()
+                      F = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
+                      F.CB01_TABLOLAR.Text = "PERSONEL"
+                      F.TB1_SERVER.Text = "localhost" : F.TB2_DATABASE.Text = "sample_db" : F.TB4_USER.Text = "sample_user" : F.TB5_PWD.Text = "YOUR_PASSWORD"
+                  End Sub)
+        Return F
+    End Function
+
+    ' VB.NET + SQL Server (BT2_SQLTABLE_KAYDET; Button11 and Button7 run the same): the database, then the table; a
+    ' second run reports that the database exists and makes the table anew.
+    <Fact>
+    Public Sub VtOtomasyon_sql_server_database_and_table()
+        Dim F = SqlServerForm()
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_VBMSSQL
+                                  F.BT2_SQLTABLE_KAYDET.PerformClick()
+                                  MsSql("INSERT INTO [PERSONEL] ([TC NO]) VALUES ('1')", "Database=sample_db")
+                                  F.BT2_SQLTABLE_KAYDET.PerformClick()
+                              End Sub, "Yes", "", "Yes", "", "Yes", "", "Yes", "")
+        Assert.Equal({"sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", "PERSONEL ADLI TABLO BAŞARIYLA OLUŞTURULDU..."}, {Texts(1), Texts(3)})
+        Assert.Contains("already exists", Texts(5))
+        Assert.Equal("PERSONEL ADLI TABLO BAŞARIYLA OLUŞTURULDU...", Texts(7))
+        Dim T = MsSql("SELECT * FROM [PERSONEL]", "Database=sample_db")
+        Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL"}, Columns(T))
+        Assert.Equal(0, T.Rows.Count)
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    ' ASP.NET + SQL Server: KAYDET ASPX SQL SERVER TABLE makes the database and the table, then lists its code.
+    <Fact>
+    Public Sub VtOtomasyon_aspx_sql_server_database_and_table()
+        Dim F = SqlServerForm()
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_ASPX
+                                  F.CB1_ASPX.Text = "KAYDET ASPX SQL SERVER TABLE"
+                              End Sub, "Yes", "", "Yes", "")
+        Assert.Equal({"sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", "PERSONEL VERİ TABLOSU BAŞARIYLA OLUŞTURULDU..."}, {Texts(1), Texts(3)})
+        Assert.Equal("TC NO", Columns(MsSql("SELECT * FROM [PERSONEL]", "Database=sample_db"))(0))
+        UI.Run(Sub()
+                   Assert.Contains("KAYDET_ASPX_SQL_SERVER_TABLE", UI.Forms.KOD_GÖSTER_RTF.RichTextBox1.Text)
+                   UI.Forms.KOD_GÖSTER_RTF.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    ' SAVE_MDF (grid command): a LocalDB database in the chosen .mdf file, then the table in that file.
+    <Fact>
+    Public Sub VtOtomasyon_saves_the_field_list_as_an_mdf_database()
+        Dim D = Folder("VT_OTOMASYON_MDF")
+        Dim F = SqlServerForm()
+        Dim Texts = UI.Answer(Sub()
+                                  F.TabControl1.SelectedTab = F.TP_DB
+                                  F.SaveFileDialog1.InitialDirectory = D
+                                  DG1Command(F, "SAVE_MDF")
+                              End Sub)
+        Dim Mdf = IO.Path.Combine(D, "sample_db.mdf")
+        Assert.Equal({Mdf & vbNewLine & "  ADLI VERİ TABANI OLUŞTURULDU...", "PERSONEL" & vbNewLine & "  ADLI TABLO EKLENDİ..."}, Texts.Skip(1))
+        Assert.Equal({"TC_NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL"}, Columns(MsSql("SELECT * FROM [PERSONEL]", "AttachDbFilename=" & Mdf)))
+        UI.Run(Sub() F.Close())
+    End Sub
 End Class
