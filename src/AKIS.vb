@@ -4,11 +4,11 @@
 ''' </summary>
 Public Class AKIS
     ''' <summary>
-    ''' Every paint builds a new bitmap the size of the picture box and assigns it as the image. All
+    ''' At load a bitmap the size of the picture box is drawn once and assigned as the image. All
     ''' coordinates are fixed pixels, so the drawing does not scale with the window. A zero width or
     ''' height, as when the box has no area, makes the Bitmap constructor throw ArgumentException.
     ''' </summary>
-    Private Sub PictureBox1_Paint(sender As Object, e As PaintEventArgs) Handles PictureBox1.Paint
+    Private Sub PictureBox1_Paint(sender As Object, e As EventArgs) Handles MyBase.Load
         Dim RESIM As New Bitmap(PictureBox1.Width, PictureBox1.Height)
         Dim CIZ As Graphics = Graphics.FromImage(RESIM)
         ' A new bitmap starts fully transparent, so it is filled white before anything is drawn.
@@ -109,7 +109,6 @@ Public Class AKIS
         CIZ.DrawString("KARAR VERME", New Font("ARIAL", 20), Brushes.Red, 483, 100)
         CIZ.DrawString("KARŞILAŞTIRMA", New Font("ARIAL", 20), Brushes.Red, 483, 67)
         CIZ.DrawLine(New Pen(Color.Black, 3), 407, 12, 471, 75)
-        Me.Refresh()
         PictureBox1.Image = RESIM
     End Sub
 

@@ -111,8 +111,8 @@ Public Class PISTON_ANIMASYON
                     MkDir(Application.StartupPath & "\resimler\")
                 End If
                 ' "000" pads the names to 001.JPG through 400.JPG so they sort in frame order.
-                RESIM.Save(Application.StartupPath & "\resimler\" & _
-               Format(DOSYA, "000") & ".JPG", System.Drawing.Imaging.ImageFormat.Jpeg)
+                RESIM.Save((Application.StartupPath & "\resimler\" & _
+               Format(DOSYA, "000") & ".JPG").Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Jpeg)
             End If
         End If
 

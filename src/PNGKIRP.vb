@@ -64,7 +64,7 @@ Public Class PNGKIRP
         Next
         For Each DOSYAADI As String In DOSYALARII
             ' FromFile keeps the source file locked until the Dispose at the end of this pass.
-            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI)
+            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             ' DrawImage(image, x, y) draws at the image's physical size. Forcing 96 dpi keeps it
             ' from rescaling a file saved at another resolution.
             RESIM.SetResolution(96.0F, 96.0F)
@@ -144,7 +144,7 @@ Public Class PNGKIRP
             G.DrawImage(RESIM, 0, 0)
             ' Keeps the source name and extension and overwrites any earlier result of the same
             ' name.
-            TARGET.Save(DIZIN2 & Path.GetFileName(DOSYAADI), Imaging.ImageFormat.Png)
+            TARGET.Save((DIZIN2 & Path.GetFileName(DOSYAADI)).Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
@@ -163,7 +163,7 @@ Public Class PNGKIRP
         TextBox1.Text = Application.StartupPath & "\"
         DIZIN1 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", DIZIN1)
         If Directory.Exists(DIZIN1) = True Then TextBox1.Text = DIZIN1
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", DIZIN1, TextBox1.Text)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
         ' With no saved value, the program's own folder is used, with the trailing backslash the
         ' other code expects.
         If DIZIN1 = Nothing Then DIZIN1 = Application.StartupPath & "\"
@@ -237,7 +237,7 @@ Public Class PNGKIRP
             If UCase(Path.GetExtension(FILE_NAME)) = ".JPG" Then DOSYALARII.Add(FILE_NAME)
         Next
         For Each DOSYAADI As String In DOSYALARII
-            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI)
+            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
             Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
@@ -299,7 +299,7 @@ Public Class PNGKIRP
             G.DrawImage(RESIM, 0, 0)
             ' The extension is replaced, so "a.JPG" becomes "a.PNG". A PNG of the same base name
             ' from CROP_PNG would be overwritten.
-            TARGET.Save(DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".PNG", Imaging.ImageFormat.Png)
+            TARGET.Save((DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".PNG").Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
@@ -341,7 +341,7 @@ Public Class PNGKIRP
             If UCase(Path.GetExtension(FILE_NAME)) = ".PNG" Then DOSYALARII.Add(FILE_NAME)
         Next
         For Each DOSYAADI As String In DOSYALARII
-            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI)
+            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
             Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
@@ -403,7 +403,7 @@ Public Class PNGKIRP
             G.DrawImage(RESIM, 0, 0)
             ' The JPEG format has no alpha channel, so transparency in the target is not kept in
             ' this file.
-            TARGET.Save(DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".JPG", Imaging.ImageFormat.Jpeg)
+            TARGET.Save((DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".JPG").Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Jpeg)
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
@@ -446,7 +446,7 @@ Public Class PNGKIRP
             If UCase(Path.GetExtension(FILE_NAME)) = ".JPG" Then DOSYALARII.Add(FILE_NAME)
         Next
         For Each DOSYAADI As String In DOSYALARII
-            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI)
+            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
             Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
@@ -507,7 +507,7 @@ Public Class PNGKIRP
             G.TranslateTransform(-LEFT_X, -TOP_Y)
             G.DrawImage(RESIM, 0, 0)
             ' Re-encodes as JPEG, so each run over the same files compresses them again.
-            TARGET.Save(DIZIN2 & Path.GetFileName(DOSYAADI), Imaging.ImageFormat.Jpeg)
+            TARGET.Save((DIZIN2 & Path.GetFileName(DOSYAADI)).Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Jpeg)
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
@@ -549,7 +549,7 @@ Public Class PNGKIRP
             If UCase(Path.GetExtension(FILE_NAME)) = ".BMP" Then DOSYALARII.Add(FILE_NAME)
         Next
         For Each DOSYAADI As String In DOSYALARII
-            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI)
+            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
             Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
@@ -609,7 +609,7 @@ Public Class PNGKIRP
             Dim G As Graphics = Graphics.FromImage(TARGET)
             G.TranslateTransform(-LEFT_X, -TOP_Y)
             G.DrawImage(RESIM, 0, 0)
-            TARGET.Save(DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".PNG", Imaging.ImageFormat.Png)
+            TARGET.Save((DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".PNG").Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Png)
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
@@ -651,7 +651,7 @@ Public Class PNGKIRP
             If UCase(Path.GetExtension(FILE_NAME)) = ".BMP" Then DOSYALARII.Add(FILE_NAME)
         Next
         For Each DOSYAADI As String In DOSYALARII
-            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI)
+            Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
             Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
@@ -711,7 +711,7 @@ Public Class PNGKIRP
             Dim G As Graphics = Graphics.FromImage(TARGET)
             G.TranslateTransform(-LEFT_X, -TOP_Y)
             G.DrawImage(RESIM, 0, 0)
-            TARGET.Save(DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".BMP", Imaging.ImageFormat.Bmp)
+            TARGET.Save((DIZIN2 & Path.GetFileNameWithoutExtension(DOSYAADI) & ".BMP").Replace("\"c, IO.Path.DirectorySeparatorChar), Imaging.ImageFormat.Bmp)
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default

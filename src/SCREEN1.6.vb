@@ -275,9 +275,9 @@ Partial Public Class SCREEN1
         Dim TM As String = ""
         ' The default True is returned when the value name is missing. If the key itself is
         ' missing, GetValue returns Nothing and the entry reads "TRANSPARENT ()".
-        If TabControl1.SelectedIndex = 0 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "Form2.AllowTransparency", True)
-        If TabControl1.SelectedIndex = 1 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "Form3.AllowTransparency", True)
-        If TabControl1.SelectedIndex = 2 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "Form4.AllowTransparency", True)
+        If TabControl1.SelectedIndex = 0 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "SCREEN2.AllowTransparency", True)
+        If TabControl1.SelectedIndex = 1 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "SCREEN3.AllowTransparency", True)
+        If TabControl1.SelectedIndex = 2 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "SCREEN4.AllowTransparency", True)
         LISTE.Add("TRANSPARENT (" & TM & ")")
         LISTE.Add("TRANSPARENT_TÜMÜ (" & TM & ")")
         LISTE.Add("ARKAPLAN_RENGİ_BELİRLE")
@@ -329,6 +329,7 @@ Partial Public Class SCREEN1
         If S1 = "RENK" Then RTB1_RENK()
         If S1 = "RTB1_RENK_KIRMIZI" Then SEÇİLEN_RENGİ_KIRMIZI()
         If S1 = "ARKAPLAN_SATIR_RENGİNİ_BELİRLE" Then ARKAPLAN_SATIR_RENGİNİ_BELİRLE()
+        If S1 = "ARKAPLAN_SATIR_RENK_BELİRLE" Then RTB1_ARKAPLAN_SATIR_RENK_BELİRLE()
         If S1 = "ARKAPLAN_SEÇİM_RENGİNİ_BELİRLE" Then ARKAPLAN_SEÇİM_RENGİNİ_BELİRLE()
         If S1 = "ARKAPLAN_RENGİ_BELİRLE" Then ARKAPLAN_RENGİNİ_BELİRLE()
         If S1 = "GETİR_ÜSTE" Then GETİR_ÜSTE()
@@ -336,9 +337,9 @@ Partial Public Class SCREEN1
         If S1 = "REGEDIT_SCREEN1" Then REGEDIT_SCREEN1()
         If S1 = "GÖZAT" Then GÖZAT()
         Dim TM As String = ""
-        If TabControl1.SelectedIndex = 0 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "Form2.AllowTransparency", True)
-        If TabControl1.SelectedIndex = 1 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "Form3.AllowTransparency", True)
-        If TabControl1.SelectedIndex = 2 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "Form4.AllowTransparency", True)
+        If TabControl1.SelectedIndex = 0 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "SCREEN2.AllowTransparency", True)
+        If TabControl1.SelectedIndex = 1 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "SCREEN3.AllowTransparency", True)
+        If TabControl1.SelectedIndex = 2 Then TM = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" + Name, "SCREEN4.AllowTransparency", True)
         ' The menu text carries the registry value read for the current tab, e.g. "TRANSPARENT
         ' (True)". It is rebuilt here the same way, so it only matches while the tab and the value
         ' are unchanged since A1 built the list.

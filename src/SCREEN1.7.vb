@@ -244,7 +244,7 @@ Partial Public Class SCREEN1
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Polled on a timer because the key state is read globally. The modifiers must equal
         ' Control alone, so Ctrl+Shift does not count.
-        If Control.ModifierKeys = (Keys.Control) And GetAsyncKeyState(Keys.Oem8) < 0 Then 'CTRL+OEM8 TUŞUNA BASILIRSA PROGRAMI TEKRAR AÇ
+        If Control.ModifierKeys = (Keys.Control) AndAlso GetAsyncKeyState(Keys.Oem8) < 0 Then 'CTRL+OEM8 TUŞUNA BASILIRSA PROGRAMI TEKRAR AÇ
             PROGRAM_GÖSTER_M1()
             Me.Activate()
         End If

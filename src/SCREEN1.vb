@@ -27,8 +27,7 @@ Partial Public Class SCREEN1
     Friend WithEvents Label3 As Label
     Friend WithEvents TB03_ZOOM As TextBox
     Friend WithEvents Label4 As Label
-    Friend WithEvents ButtonÖNCEKİ As Button
-    Friend WithEvents ButtonSONRAKİ As Button
+    Friend WithEvents Button2 As Button
     Friend WithEvents Timer1 As Timer
 
 #Region "DEGISKENLER"

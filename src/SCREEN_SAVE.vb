@@ -47,7 +47,7 @@ Public Class SCREEN_SAVE
         Dim g As Graphics = Graphics.FromImage(BM)
 
         g.CopyFromScreen(New Point(0, 0), New Point(0, 0), New Size(BM.Size))
-        BM.Save(DOSYA, System.Drawing.Imaging.ImageFormat.Png)
+        BM.Save(DOSYA.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
     End Sub
     Sub SAVE_SCREEN_AREA(DOSYA As String, X1 As Integer, Y1 As Integer, X2 As Integer, Y2 As Integer)
         ' The size is the absolute difference, but the copy starts at (X1, Y1), so X1,Y1 must be
@@ -61,7 +61,7 @@ Public Class SCREEN_SAVE
         Dim g As Graphics = Graphics.FromImage(BM)
 
         g.CopyFromScreen(New Point(X1, Y1), New Point(0, 0), New Size(WIDTH1, HEIGHT1))
-        BM.Save(DOSYA, System.Drawing.Imaging.ImageFormat.Png)
+        BM.Save(DOSYA.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
     End Sub
     ''' <summary>
     ''' The value names do not follow the box names: TextBox1 to TextBox5 hold X1, Y1, X2, Y2 and
@@ -185,9 +185,8 @@ Public Class SCREEN_SAVE
     End Sub
     Sub TABLO()
 
-        ' This reads from SOFTWARE\VB1 itself, not the per-form subkey that REGISTRY_SET writes
-        ' to; the startup folder is the fallback.
-        Dim DIZIN_ROOT As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "TextBox7.Text", Application.StartupPath)
+        ' The folder REGISTRY_SET saved under the form's subkey; the startup folder is the fallback.
+        Dim DIZIN_ROOT As String = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VB1\" & Me.Name, "TextBox7.Text", Application.StartupPath)
         OpenFileDialog1.InitialDirectory = DIZIN_ROOT
         ' The open-file dialog serves as a folder picker. Names are not validated and the file
         ' need not exist, so accepting the placeholder returns "<folder>\DİZİN SEÇİNİZ...", and
