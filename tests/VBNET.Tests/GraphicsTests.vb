@@ -1,0 +1,389 @@
+Imports System.IO
+
+Public Class GraphicsTests
+    ''' <summary>Runs Action on the UI thread while every modal form it opens is answered: the button whose text is
+    ''' one of Buttons is clicked, else the form is closed. Returns "type|text" of each dialog.</summary>
+    Private Shared Function Modal(Action As Action, ParamArray Buttons() As String) As List(Of String)
+        Dim Seen As New List(Of String)
+        UI.Run(Sub()
+                   Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 100}
+                   AddHandler Tmr.Tick, Sub()
+                                            For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
+                                                If Not F.Modal OrElse Not F.Visible Then Continue For
+                                                Seen.Add(F.GetType().Name & "|" & F.Text)
+                                                Dim B = UI.AllControls(F).OfType(Of Button).FirstOrDefault(Function(x) Buttons.Contains(x.Text.Replace("&", "")))
+                                                If B IsNot Nothing Then B.PerformClick() Else F.Close()
+                                            Next
+                                        End Sub
+                   Tmr.Start()
+                   Try
+                       Action()
+                   Finally
+                       Tmr.Dispose()
+                   End Try
+               End Sub)
+        Return Seen
+    End Function
+
+    ''' <summary>Lets the UI thread run its timers for the given time.</summary>
+    Private Shared Sub Wait(Ms As Integer)
+        UI.Run(Sub()
+                   Dim SW = Stopwatch.StartNew()
+                   While SW.ElapsedMilliseconds < Ms
+                       Application.DoEvents()
+                       Threading.Thread.Sleep(10)
+                   End While
+               End Sub)
+    End Sub
+
+    Private Shared Sub Open(Name As String)
+        UI.Run(Sub()
+                   UI.Forms.ANAMENU.Show()
+                   UI.Forms.ANAMENU.ListBox1.SelectedItem = Name
+                   UI.Forms.ANAMENU.Button26.PerformClick()
+               End Sub)
+    End Sub
+
+    Private Shared Function Cells(G As DataGridView, Row As Integer) As String
+        Return String.Join("|", G.Rows(Row).Cells.Cast(Of DataGridViewCell).Select(Function(c) CStr(c.Value)))
+    End Function
+
+    Private Shared ReadOnly PDF As String = Path.Combine(Environment.GetEnvironmentVariable("HOME"), "PDF")
+
+    Private Shared Function PdfCount() As Integer
+        Return If(Directory.Exists(PDF), Directory.GetFiles(PDF, "*.pdf").Length, 0)
+    End Function
+
+    Private Shared Function WaitPdfs(Before As Integer, N As Integer) As Integer
+        For I = 1 To 60
+            If PdfCount() >= Before + N Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Return PdfCount() - Before
+    End Function
+
+    <Fact>
+    Public Sub AKIS_draws_the_symbols_once_at_open()
+        Open("AKIS")
+        UI.Run(Sub()
+                   Dim P = UI.Forms.AKIS.PictureBox1
+                   Dim Img = P.Image
+                   Assert.Equal(P.Size, Img.Size)
+                   P.Refresh()
+                   Application.DoEvents()
+                   Assert.Same(Img, P.Image)
+                   UI.Forms.AKIS.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ALGO_AKIS_lists_nine_steps_and_copies_its_chart()
+        Open("ALGO_AKIS")
+        UI.Run(Sub()
+                   Dim F = UI.Forms.ALGO_AKIS
+                   Assert.Equal(9, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
+                   Assert.Contains("Başla", Cells(F.DataGridView1, 0))
+                   Assert.Contains("Dur", Cells(F.DataGridView1, 8))
+                   Clipboard.Clear()
+                   F.Button1.PerformClick()
+                   Assert.True(Clipboard.ContainsImage())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ANIMASYON_moves_the_figure_50_px_a_tick()
+        Dim L0 As Integer
+        Open("ANIMASYON")
+        UI.Run(Sub() L0 = UI.Forms.ANIMASYON.PictureBox1.Left)
+        Wait(1300)
+        UI.Run(Sub()
+                   Dim L1 = UI.Forms.ANIMASYON.PictureBox1.Left
+                   Assert.True(L1 <> L0 AndAlso (L1 - L0) Mod 50 = 0, L0 & " → " & L1)
+                   UI.Forms.ANIMASYON.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ATIS_fires_and_tabulates_the_path_until_the_ball_lands()
+        Open("ATIS")
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.ATIS
+                                  F.TextBox1.Text = "100" : F.TextBox2.Text = "45"
+                                  F.Button1.PerformClick()
+                                  Dim SW = Stopwatch.StartNew()
+                                  While SW.ElapsedMilliseconds < 3000 AndAlso Not F.Timer1.Enabled = False
+                                      Application.DoEvents() : Threading.Thread.Sleep(10)
+                                  End While
+                                  Application.DoEvents()
+                              End Sub)
+        Assert.Equal({"GÜLLE YERE DÜŞTÜ"}, Texts)
+        UI.Run(Sub()
+                   Dim G = UI.Forms.ATIS.DataGridView1
+                   Dim Rows = G.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).ToList()
+                   Assert.Equal(15, Rows.Count)
+                   Assert.Equal("1|21|334", Cells(G, 0))
+                   Assert.Equal("15|1011|464", Cells(G, 14))
+                   UI.Forms.ATIS.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BARCODE_codes_a_text_in_code_39()
+        Open("BARCODE")
+        UI.Run(Sub()
+                   Dim F = UI.Forms.BARCODE
+                   Assert.Equal(New Size(620, 250), F.KOD39_03("VBNET-2022").Size)
+                   F.TextBox1.Text = "AB-12"
+                   Assert.Equal("100101101101011010100101101011010010110100101011011011010010101101011001010110100101101101", F.TextBox2.Text)
+                   Assert.Equal(New Size(360, 250), F.KOD39_03("AB-12").Size)
+                   F.TextBox1.Text = "İ"
+                   Assert.Equal("", F.KOD39_02("İ").Trim("0"c, "1"c).Length.ToString().Replace("0", ""))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SATRANC_SAATI_runs_one_clock_at_a_time()
+        Open("SATRANC_SAATI")
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SATRANC_SAATI
+                   F.TextBox1.Text = "1" : F.TextBox2.Text = "5"
+                   F.Button1.PerformClick()
+                   F.Button4.PerformClick()
+               End Sub)
+        Wait(2600)
+        UI.Run(Sub() UI.Forms.SATRANC_SAATI.Button3.PerformClick())
+        Wait(1600)
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SATRANC_SAATI
+                   F.Button2.PerformClick()
+                   Assert.Equal("1:3", F.TextBox3.Text & ":" & F.TextBox4.Text)
+                   Assert.Equal("1:4", F.TextBox5.Text & ":" & F.TextBox6.Text)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GRAFIK_CHART_plots_both_series_and_copies_the_chart()
+        UI.Run(Sub() Clipboard.Clear())
+        Open("GRAFİK_CHART")
+        UI.Run(Sub()
+                   Dim C = UI.Forms.GRAFİK_CHART.Chart1
+                   Assert.Equal(21, C.Series("2X").Points.Count)
+                   Assert.Equal(100.0, C.Series("X^2").Points(0).YValues(0))
+                   Assert.True(Clipboard.ContainsImage())
+                   Dim B As New Bitmap(C.Width, C.Height)
+                   C.DrawToBitmap(B, New Rectangle(Point.Empty, C.Size))
+                   Dim Colors As New HashSet(Of Integer)
+                   For X = 0 To B.Width - 1 Step 2
+                       For Y = 0 To B.Height - 1 Step 2
+                           Colors.Add(B.GetPixel(X, Y).ToArgb())
+                       Next
+                   Next
+                   Assert.Contains(Color.Red.ToArgb(), Colors)
+                   Assert.Contains(Color.Blue.ToArgb(), Colors)
+                   UI.Forms.GRAFİK_CHART.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GRAFIK_CHART_POLAR_plots_the_rose()
+        UI.Run(Sub() Clipboard.Clear())
+        Open("GRAFİK_CHART_POLAR")
+        UI.Run(Sub()
+                   Dim C = UI.Forms.GRAFİK_CHART_POLAR.Chart1
+                   Assert.Equal(201, C.Series(0).Points.Count)
+                   Assert.Equal(Math.Sin(-30), C.Series(0).Points(0).YValues(0), 6)
+                   Assert.True(Clipboard.ContainsImage())
+                   UI.Forms.GRAFİK_CHART_POLAR.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub GRAFIK_CIZME_draws_previews_and_prints_to_the_pdf_queue()
+        Open("GRAFIK_CIZME")
+        UI.Run(Sub() Assert.Equal(New Size(800, 400), UI.Forms.GRAFIK_CIZME.PictureBox1.Image.Size))
+        Dim Seen = Modal(Sub() UI.Forms.GRAFIK_CIZME.Button1.PerformClick())
+        Assert.Equal("PrintPreviewDialog", Seen.Single().Split("|"c)(0))
+        Dim N = PdfCount()
+        Seen = Modal(Sub() UI.Forms.GRAFIK_CIZME.Button2.PerformClick(), "OK", "Print", "Yazdır", "Tamam")
+        Assert.Equal({"DialogForm|Print"}, Seen)
+        Assert.True(WaitPdfs(N, 1) >= 1)
+        UI.Run(Sub() UI.Forms.GRAFIK_CIZME.Close())
+    End Sub
+
+    <Fact>
+    Public Sub YAZICI_BILGISI_shows_the_chosen_printer()
+        Dim Seen = Modal(Sub() Open("YAZICI_BILGISI"), "OK", "Print", "Yazdır", "Tamam")
+        UI.Run(Sub()
+                   Dim G = UI.Forms.YAZICI_BILGISI.DataGridView1
+                   Assert.Equal("PrintDialog1.PrinterSettings.PrinterName|PDF", Cells(G, 0))
+                   Dim Rows = G.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Cells(G, r.Index)).ToList()
+                   Assert.Contains(Rows, Function(r) r.EndsWith("PaperSize.Width|827"))
+                   Assert.Contains(Rows, Function(r) r.EndsWith("|210,058"))
+                   UI.Forms.YAZICI_BILGISI.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub KAGIDA_previews_the_table_then_prints()
+        Open("KAGIDA_BASMA_UYGULAMASI")
+        Dim Seen = Modal(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Button1.PerformClick())
+        Assert.Equal("PrintPreviewDialog", Seen.Single().Split("|"c)(0))
+        Dim N = PdfCount()
+        Seen = Modal(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Button2.PerformClick(), "OK")
+        Assert.Equal({"PrintPreviewDialog", "DialogForm"}, Seen.Select(Function(x) x.Split("|"c)(0)))
+        Assert.True(WaitPdfs(N, 1) >= 1)
+        UI.Run(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Close())
+    End Sub
+
+    <Fact>
+    Public Sub YAZI_YAZMA_draws_and_prints()
+        Open("YAZI_YAZMA_YAZDIRMA")
+        UI.Run(Sub() Assert.Equal(New Size(800, 400), UI.Forms.YAZI_YAZMA_YAZDIRMA.PictureBox1.Image.Size))
+        Dim N = PdfCount()
+        Dim Seen = Modal(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Button2.PerformClick(), "OK")
+        Assert.True(WaitPdfs(N, 1) >= 1)
+        UI.Run(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Close())
+    End Sub
+
+    <Fact>
+    Public Sub TEBRIK_prints_a_job_per_row_and_sets_the_autosave_values()
+        Const KEY As String = "HKEY_CURRENT_USER\SOFTWARE\PDFCreator\Program"
+        Open("TEBRIK")
+        Dim N = PdfCount()
+        Modal(Sub() UI.Forms.TEBRIK.Button3.PerformClick(), "OK")
+        Assert.True(WaitPdfs(N, 3) >= 3)
+        Dim DIZIN = Application.StartupPath & "\ÇIKTI\ÇIKTI-" & Now.ToString("yyyy-MM-dd")
+        Assert.Equal("1", My.Computer.Registry.GetValue(KEY, "UseAutosave", Nothing))
+        Assert.Equal(DIZIN, My.Computer.Registry.GetValue(KEY, "AutosaveDirectory", Nothing))
+        Assert.True(Directory.Exists(DIZIN))
+        UI.Run(Sub()
+                   GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(UI.Forms.TEBRIK, {EventArgs.Empty})
+                   UI.Forms.TEBRIK.Close()
+               End Sub)
+        Assert.Equal("0", My.Computer.Registry.GetValue(KEY, "UseAutosave", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub PISTON_saves_the_frames_in_the_resimler_folder()
+        Dim DIR = Path.Combine(Application.StartupPath, "resimler")
+        If Directory.Exists(DIR) Then Directory.Delete(DIR, True)
+        Open("PISTON_ANIMASYON")
+        UI.Run(Sub()
+                   UI.Forms.PISTON_ANIMASYON.NumericUpDown1.Value = 10
+                   UI.Forms.PISTON_ANIMASYON.CheckBox1.Checked = True
+               End Sub)
+        Wait(1500)
+        UI.Run(Sub() UI.Forms.PISTON_ANIMASYON.Close())
+        Assert.True(File.Exists(Path.Combine(DIR, "002.JPG")))
+        Using B As New Bitmap(Path.Combine(DIR, "001.JPG"))
+            Assert.Equal(New Size(846, 244), B.Size)
+        End Using
+        Assert.Empty(Directory.GetFiles(Application.StartupPath, "*resimler*"))
+    End Sub
+
+    <Fact>
+    Public Sub PNGKIRP_crops_to_the_drawing_and_keeps_the_folder()
+        Dim NAME = Application.StartupPath & "\"
+        Dim DIR = Path.Combine(Path.GetTempPath(), "pngkirp-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(DIR)
+        Using B As New Bitmap(100, 50), G = Graphics.FromImage(B)
+            G.Clear(Color.White)
+            G.FillRectangle(Brushes.Black, 10, 5, 80, 35)
+            B.Save(Path.Combine(DIR, "A.PNG"), Imaging.ImageFormat.Png)
+        End Using
+        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\vbnet", False)
+        Open("PNGKIRP")
+        UI.Run(Sub() Assert.Contains(UI.Forms.PNGKIRP.ListBox1.Items.Cast(Of Object), Function(x) CStr(x).Contains("VBNET.exe")))
+        Assert.Equal(NAME, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Nothing))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, DIR & "\")
+        UI.Run(Sub()
+                   UI.Forms.PNGKIRP.Button2.PerformClick()
+                   UI.Forms.PNGKIRP.Close()
+               End Sub)
+        Using B As New Bitmap(Path.Combine(DIR, "PNG", "A.PNG"))
+            Assert.Equal(New Size(81, 36), B.Size)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SCREEN1_mirrors_the_text_shrinks_and_saves()
+        Open("SCREEN1")
+        Wait(1200)
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SCREEN1
+                   F.TabControl1.SelectedIndex = 0
+                   F.RichTextBox1.Text = "Merhaba"
+                   F.CheckBox1.Checked = True
+                   Assert.True(UI.Forms.SCREEN2.Visible)
+                   Assert.Equal("Merhaba", UI.Forms.SCREEN2.RichTextBox1.Text)
+                   Dim S = F.Size
+                   F.Button2.PerformClick()
+                   Assert.Equal(New Size(550, 90), F.Size)
+                   F.Button2.PerformClick()
+                   Assert.NotEqual(New Size(550, 90), F.Size)
+                   GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {New KeyEventArgs(Keys.A)})
+                   F.CheckBox1.Checked = False
+                   F.Hide()
+               End Sub)
+        Assert.Contains("Merhaba", File.ReadAllText(Path.Combine(Application.StartupPath, "r1.rtf")))
+    End Sub
+
+    <Fact>
+    Public Sub SCREEN1_commands_toggle_transparency_and_highlight_a_line()
+        Open("SCREEN1")
+        Dim Pick = Sub(Text As String)
+                       Dim F = UI.Forms.SCREEN1
+                       F.FARESAĞ_FORM_LİSTBOX_GÖSTER(F.A1())
+                       Dim LB = Application.OpenForms.Cast(Of Form).Last(Function(x) x.Name = "F1").Controls.OfType(Of ListBox).Single()
+                       LB.SelectedItem = LB.Items.Cast(Of String).First(Function(x) x.StartsWith(Text))
+                       F.KOMUTÇALIŞTIR(LB)
+                   End Sub
+        Dim Before As Boolean
+        UI.Run(Sub()
+                   UI.Forms.SCREEN1.TabControl1.SelectedIndex = 0
+                   UI.Forms.SCREEN1.RichTextBox1.Text = "bir" & vbLf & "iki"
+                   Before = UI.Forms.SCREEN2.AllowTransparency
+                   Pick("TRANSPARENT (")
+                   Assert.Equal(Not Before, UI.Forms.SCREEN2.AllowTransparency)
+                   Assert.Contains("TRANSPARENT (" & (Not Before).ToString() & ")", UI.Forms.SCREEN1.A1().Cast(Of String))
+               End Sub)
+        Dim Texts = UI.Answer(Sub() Pick("ARKAPLAN_SATIR_RENK_BELİRLE"), "2")
+        Assert.Contains("SATIR SAYISI (2)", Texts(0))
+        UI.Run(Sub()
+                   Pick("TRANSPARENT (")
+                   UI.Forms.SCREEN1.Hide()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub SCREEN_SAVE_captures_the_screen_and_tabulates_the_names()
+        Open("SCREEN_SAVE")
+        Dim DIR = Path.Combine(Path.GetTempPath(), "ekran-" & Guid.NewGuid().ToString("N"))
+        Directory.CreateDirectory(DIR)
+        UI.Run(Sub() UI.Forms.SCREEN_SAVE.SAVE_SCREEN_BM(DIR & "\x.png"))
+        Using B As New Bitmap(Path.Combine(DIR, "x.png"))
+            Assert.Equal(Screen.PrimaryScreen.Bounds.Size, B.Size)
+        End Using
+        File.Delete(Path.Combine(DIR, "x.png"))
+        File.WriteAllText(Path.Combine(DIR, "20240105_1030_50.PNG"), "")
+        File.WriteAllText(Path.Combine(DIR, "20240104_0915_45.PNG"), "")
+        Dim Seen As New List(Of String)
+        Modal(Sub()
+                  UI.Forms.SCREEN_SAVE.TB_KLASÖR.Text = DIR & "\"
+                  UI.Forms.SCREEN_SAVE.REGISTRY_SET()
+                  Dim D = UI.Forms.SCREEN_SAVE.OpenFileDialog1
+                  UI.Forms.SCREEN_SAVE.TABLO()
+                  Seen.Add(D.InitialDirectory)
+              End Sub, "Open", "OK")
+        Assert.Equal(DIR & "\", Seen.Last())
+        UI.Run(Sub()
+                   Dim G = UI.Forms.SCREEN_SAVE.DataGridView1
+                   Assert.Equal("1|20240104|0915|45", Cells(G, 0).TrimEnd("|"c))
+                   Assert.Equal("2|20240105|1030|50", Cells(G, 1).TrimEnd("|"c))
+                   UI.Forms.SCREEN_SAVE.Close()
+               End Sub)
+    End Sub
+End Class
