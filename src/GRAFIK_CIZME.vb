@@ -44,6 +44,8 @@ Public Class GRAFIK_CIZME
     ' PrintDialog1 is not linked to PrintDocument1, so the chosen printer has to be copied over.
     ' Only the name is carried across, not the other choices made in the dialog.
     PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+    ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
+    If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
     PrintDocument1.Print()
   End Sub
 

@@ -22,6 +22,8 @@ Public Class KAGIDA_BASMA_UYGULAMASI
         ' Only the printer name is copied. PrintDialog1.Document is never set, so copies and page
         ' range chosen in the dialog are not applied.
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+        ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
+        If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
     End Sub
 

@@ -85,6 +85,8 @@ Public Class TEBRIK
         REGISTRY_PDF_CREATER_YAZICI_AÇ()
         ' One fixed title for the whole run, so every recipient's page goes into a single job.
         PrintDocument1.DocumentName = "TEBRİK MEKTUPLARI"
+        ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
+        If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click

@@ -136,6 +136,8 @@ Public Class YAZI_YAZMA_YAZDIRMA
         ' Only the printer name is taken from the dialog. Other choices made there are not applied
         ' to PrintDocument1.
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+        ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
+        If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
     End Sub
 

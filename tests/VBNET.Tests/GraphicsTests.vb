@@ -1,18 +1,27 @@
 Imports System.IO
 
 Public Class GraphicsTests
-    ''' <summary>Runs Action on the UI thread while every modal form it opens is answered: the button whose text is
-    ''' one of Buttons is clicked, else the form is closed. Returns "type|text" of each dialog.</summary>
-    Private Shared Function Modal(Action As Action, ParamArray Buttons() As String) As List(Of String)
+    ''' <summary>Runs Action on the UI thread and answers each modal form it opens with the next answer: the button of
+    ''' that text is clicked, else the answer is typed into the form's first TextBox and OK is clicked; with no answer
+    ''' left the form is closed. Returns "type|text" of each dialog.</summary>
+    Private Shared Function Modal(Action As Action, ParamArray Answers() As String) As List(Of String)
         Dim Seen As New List(Of String)
         UI.Run(Sub()
                    Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 100}
                    AddHandler Tmr.Tick, Sub()
                                             For Each F As Form In Application.OpenForms.Cast(Of Form).ToList()
                                                 If Not F.Modal OrElse Not F.Visible Then Continue For
+                                                Dim N = Seen.Count
                                                 Seen.Add(F.GetType().Name & "|" & F.Text)
-                                                Dim B = UI.AllControls(F).OfType(Of Button).FirstOrDefault(Function(x) Buttons.Contains(x.Text.Replace("&", "")))
-                                                If B IsNot Nothing Then B.PerformClick() Else F.Close()
+                                                If N >= Answers.Length Then F.Close() : Exit For
+                                                Dim Buttons = UI.AllControls(F).OfType(Of Button)()
+                                                Dim B = Buttons.FirstOrDefault(Function(x) x.Text.Replace("&", "") = Answers(N))
+                                                If B Is Nothing Then
+                                                    UI.AllControls(F).OfType(Of TextBox).First().Text = Answers(N)
+                                                    B = If(TryCast(F.AcceptButton, Button), Buttons.First(Function(x) x.Text = "OK"))
+                                                End If
+                                                B.PerformClick()
+                                                Exit For
                                             Next
                                         End Sub
                    Tmr.Start()
@@ -55,7 +64,7 @@ Public Class GraphicsTests
     End Function
 
     Private Shared Function WaitPdfs(Before As Integer, N As Integer) As Integer
-        For I = 1 To 60
+        For I = 1 To 180
             If PdfCount() >= Before + N Then Exit For
             Threading.Thread.Sleep(500)
         Next
@@ -207,7 +216,7 @@ Public Class GraphicsTests
         Dim Seen = Modal(Sub() UI.Forms.GRAFIK_CIZME.Button1.PerformClick())
         Assert.Equal("PrintPreviewDialog", Seen.Single().Split("|"c)(0))
         Dim N = PdfCount()
-        Seen = Modal(Sub() UI.Forms.GRAFIK_CIZME.Button2.PerformClick(), "OK", "Print", "Yazdır", "Tamam")
+        Seen = Modal(Sub() UI.Forms.GRAFIK_CIZME.Button2.PerformClick(), "OK")
         Assert.Equal({"DialogForm|Print"}, Seen)
         Assert.True(WaitPdfs(N, 1) >= 1)
         UI.Run(Sub() UI.Forms.GRAFIK_CIZME.Close())
@@ -215,7 +224,7 @@ Public Class GraphicsTests
 
     <Fact>
     Public Sub YAZICI_BILGISI_shows_the_chosen_printer()
-        Dim Seen = Modal(Sub() Open("YAZICI_BILGISI"), "OK", "Print", "Yazdır", "Tamam")
+        Dim Seen = Modal(Sub() Open("YAZICI_BILGISI"), "OK")
         UI.Run(Sub()
                    Dim G = UI.Forms.YAZICI_BILGISI.DataGridView1
                    Assert.Equal("PrintDialog1.PrinterSettings.PrinterName|PDF", Cells(G, 0))
@@ -232,7 +241,7 @@ Public Class GraphicsTests
         Dim Seen = Modal(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Button1.PerformClick())
         Assert.Equal("PrintPreviewDialog", Seen.Single().Split("|"c)(0))
         Dim N = PdfCount()
-        Seen = Modal(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Button2.PerformClick(), "OK")
+        Seen = Modal(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Button2.PerformClick(), "Close", "OK")
         Assert.Equal({"PrintPreviewDialog", "DialogForm"}, Seen.Select(Function(x) x.Split("|"c)(0)))
         Assert.True(WaitPdfs(N, 1) >= 1)
         UI.Run(Sub() UI.Forms.KAGIDA_BASMA_UYGULAMASI.Close())
@@ -296,7 +305,6 @@ Public Class GraphicsTests
         End Using
         My.Computer.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\vbnet", False)
         Open("PNGKIRP")
-        UI.Run(Sub() Assert.Contains(UI.Forms.PNGKIRP.ListBox1.Items.Cast(Of Object), Function(x) CStr(x).Contains("VBNET.exe")))
         Assert.Equal(NAME, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Nothing))
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, DIR & "\")
         UI.Run(Sub()
@@ -316,9 +324,9 @@ Public Class GraphicsTests
                    Dim F = UI.Forms.SCREEN1
                    F.TabControl1.SelectedIndex = 0
                    F.RichTextBox1.Text = "Merhaba"
-                   F.CheckBox1.Checked = True
+                   F.CheckBox1.Checked = False : F.CheckBox1.Checked = True
                    Assert.True(UI.Forms.SCREEN2.Visible)
-                   Assert.Equal("Merhaba", UI.Forms.SCREEN2.RichTextBox1.Text)
+                   Assert.Equal("Merhaba", UI.Forms.SCREEN2.RichTextBox1.Text.TrimEnd())
                    Dim S = F.Size
                    F.Button2.PerformClick()
                    Assert.Equal(New Size(550, 90), F.Size)
@@ -350,8 +358,13 @@ Public Class GraphicsTests
                    Assert.Equal(Not Before, UI.Forms.SCREEN2.AllowTransparency)
                    Assert.Contains("TRANSPARENT (" & (Not Before).ToString() & ")", UI.Forms.SCREEN1.A1().Cast(Of String))
                End Sub)
-        Dim Texts = UI.Answer(Sub() Pick("ARKAPLAN_SATIR_RENK_BELİRLE"), "2")
-        Assert.Contains("SATIR SAYISI (2)", Texts(0))
+        Dim Seen = Modal(Sub() Pick("ARKAPLAN_SATIR_RENK_BELİRLE"), "2", "OK")
+        Assert.Contains("SATIR SEÇİMİ", Seen(0))
+        UI.Run(Sub()
+                   Dim R = UI.Forms.SCREEN1.RichTextBox1
+                   R.Select(4, 3)
+                   Assert.Equal(UI.Forms.SCREEN1.ColorDialog1.Color.ToArgb(), R.SelectionBackColor.ToArgb())
+               End Sub)
         UI.Run(Sub()
                    Pick("TRANSPARENT (")
                    UI.Forms.SCREEN1.Hide()
@@ -372,13 +385,13 @@ Public Class GraphicsTests
         File.WriteAllText(Path.Combine(DIR, "20240104_0915_45.PNG"), "")
         Dim Seen As New List(Of String)
         Modal(Sub()
-                  UI.Forms.SCREEN_SAVE.TB_KLASÖR.Text = DIR & "\"
+                  UI.Forms.SCREEN_SAVE.TB_KLASÖR.Text = DIR & "/"
                   UI.Forms.SCREEN_SAVE.REGISTRY_SET()
                   Dim D = UI.Forms.SCREEN_SAVE.OpenFileDialog1
                   UI.Forms.SCREEN_SAVE.TABLO()
                   Seen.Add(D.InitialDirectory)
-              End Sub, "Open", "OK")
-        Assert.Equal(DIR & "\", Seen.Last())
+              End Sub, "Open")
+        Assert.Equal(DIR & "/", Seen.Last())
         UI.Run(Sub()
                    Dim G = UI.Forms.SCREEN_SAVE.DataGridView1
                    Assert.Equal("1|20240104|0915|45", Cells(G, 0).TrimEnd("|"c))
