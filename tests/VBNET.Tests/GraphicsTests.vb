@@ -146,8 +146,7 @@ Public Class GraphicsTests
                    F.TextBox1.Text = "AB-12"
                    Assert.Equal("100101101101011010100101101011010010110100101011011011010010101101011001010110100101101101", F.TextBox2.Text)
                    Assert.Equal(New Size(360, 250), F.KOD39_03("AB-12").Size)
-                   F.TextBox1.Text = "İ"
-                   Assert.Equal("", F.KOD39_02("İ").Trim("0"c, "1"c).Length.ToString().Replace("0", ""))
+                   Assert.Equal("", F.KOD39_01("İ"))
                    F.Close()
                End Sub)
     End Sub
@@ -224,7 +223,7 @@ Public Class GraphicsTests
 
     <Fact>
     Public Sub YAZICI_BILGISI_shows_the_chosen_printer()
-        Dim Seen = Modal(Sub() Open("YAZICI_BILGISI"), "OK")
+        Modal(Sub() Open("YAZICI_BILGISI"), "OK")
         UI.Run(Sub()
                    Dim G = UI.Forms.YAZICI_BILGISI.DataGridView1
                    Assert.Equal("PrintDialog1.PrinterSettings.PrinterName|PDF", Cells(G, 0))
@@ -252,7 +251,7 @@ Public Class GraphicsTests
         Open("YAZI_YAZMA_YAZDIRMA")
         UI.Run(Sub() Assert.Equal(New Size(800, 400), UI.Forms.YAZI_YAZMA_YAZDIRMA.PictureBox1.Image.Size))
         Dim N = PdfCount()
-        Dim Seen = Modal(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Button2.PerformClick(), "OK")
+        Modal(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Button2.PerformClick(), "OK")
         Assert.True(WaitPdfs(N, 1) >= 1)
         UI.Run(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Close())
     End Sub
