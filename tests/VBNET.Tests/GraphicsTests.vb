@@ -302,7 +302,9 @@ Public Class GraphicsTests
             G.FillRectangle(Brushes.Black, 10, 5, 80, 35)
             B.Save(Path.Combine(DIR, "A.PNG"), Imaging.ImageFormat.Png)
         End Using
-        My.Computer.Registry.CurrentUser.DeleteSubKeyTree("SOFTWARE\vbnet", False)
+        Using K = My.Computer.Registry.CurrentUser.CreateSubKey("SOFTWARE\vbnet")
+            K.DeleteValue(NAME, False)
+        End Using
         Open("PNGKIRP")
         Assert.Equal(NAME, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Nothing))
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, DIR & "\")
@@ -313,6 +315,13 @@ Public Class GraphicsTests
         Using B As New Bitmap(Path.Combine(DIR, "PNG", "A.PNG"))
             Assert.Equal(New Size(81, 36), B.Size)
         End Using
+    End Sub
+
+    ' SCREEN1 ends the program when it closes (End): hide it and its overlays instead.
+    Private Shared Sub HideScreens()
+        For Each S In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name.StartsWith("SCREEN")).ToList()
+            S.Hide()
+        Next
     End Sub
 
     <Fact>
@@ -333,7 +342,7 @@ Public Class GraphicsTests
                    Assert.NotEqual(New Size(550, 90), F.Size)
                    GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {New KeyEventArgs(Keys.A)})
                    F.CheckBox1.Checked = False
-                   F.Hide()
+                   HideScreens()
                End Sub)
         Assert.Contains("Merhaba", File.ReadAllText(Path.Combine(Application.StartupPath, "r1.rtf")))
     End Sub
@@ -366,7 +375,7 @@ Public Class GraphicsTests
                End Sub)
         UI.Run(Sub()
                    Pick("TRANSPARENT (")
-                   UI.Forms.SCREEN1.Hide()
+                   HideScreens()
                End Sub)
     End Sub
 
