@@ -259,6 +259,57 @@ Partial Public Class KODLAR
 
     End Function
 
+    Function SQL_LINQ_EĞİTİMİ_ELEMANLAR() As Collection
+        Dim C As New Collection
+        C.Add({"SQL_LINQ_EĞİTİMİ_ELEMANLAR"})
+        C.Add({"REM |ADSOYAD0|ŞEHİR1|TELEFON2|YAŞ3|MAAŞ4|GİRİŞ5|"})
+        C.Add({"Dim DT As New DataTable"})
+        C.Add({"DT.Columns.Add(""ADSOYAD"", GetType(String))"})
+        C.Add({"DT.Columns.Add(""ŞEHİR"", GetType(String))"})
+        C.Add({"DT.Columns.Add(""TELEFON"", GetType(String))"})
+        C.Add({"DT.Columns.Add(""YAŞ"", GetType(Double))"})
+        C.Add({"DT.Columns.Add(""MAAŞ"", GetType(Double))"})
+        C.Add({"DT.Columns.Add(""GİRİŞ"", GetType(String))"})
+        C.Add({"DT.Rows.Add(""BURCU ÇAYIR"", ""ZONGULDAK"", ""212 03 43"", ""16"", ""8448"", ""9.01.2022"")"})
+        C.Add({"DT.Rows.Add(""ERSİN ALP"", ""ZONGULDAK"", ""212 21 17"", ""35"", ""1148"", ""27.05.2024"")"})
+        C.Add({"DT.Rows.Add(""RAMAZAN BURGAZ"", ""BİLECİK"", ""212 32 40"", ""32"", ""4677"", ""26.05.2010"")"})
+        C.Add({"DT.Rows.Add(""NİHAT ULUER"", ""BİLECİK"", ""212 38 85"", ""18"", ""7467"", ""25.04.2015"")"})
+        C.Add({"DT.Rows.Add(""NAZLI ERDİL"", ""ZONGULDAK"", ""212 53 70"", ""35"", ""1115"", ""17.09.2023"")"})
+        C.Add({"DT.Rows.Add(""NİHAT EREL"", ""ZONGULDAK"", ""212 56 50"", ""25"", ""6833"", ""25.07.2022"")"})
+        C.Add({"DT.Rows.Add(""YAVUZ HORUZ"", ""BİLECİK"", ""212 56 57"", ""12"", ""7322"", ""19.06.2014"")"})
+        C.Add({"DT.Rows.Add(""UĞUR ÖRS"", ""BİLECİK"", ""212 57 60"", ""16"", ""6559"", ""3.04.2023"")"})
+        C.Add({"DT.Rows.Add(""AYTAÇ EKER"", ""BİLECİK"", ""212 64 30"", ""30"", ""3087"", ""19.04.2018"")"})
+        C.Add({"DT.Rows.Add(""ÇİĞDEM OVALI"", ""ZONGULDAK"", ""212 83 14"", ""33"", ""10077"", ""15.07.2016"")"})
+        C.Add({""})
+        C.Add({"Dim E = From R As DataRow In DT.Rows Select ADSOYAD = CStr(R(0)), ŞEHİR = CStr(R(1)), TELEFON = CStr(R(2)), YAŞ = CDbl(R(3)), MAAŞ = CDbl(R(4)), GİRİŞ = CStr(R(5))"})
+        C.Add({""})
+        C.Add({"REM SELECT * FROM [ELEMANLAR] WHERE [ŞEHİR]='BİLECİK'"})
+        C.Add({"DataGridView1.DataSource = (From X In E Where X.ŞEHİR = ""BİLECİK"").ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT * FROM [ELEMANLAR] WHERE [AD SOYAD] LIKE 'KEMAL%'"})
+        C.Add({"DataGridView1.DataSource = (From X In E Where X.ADSOYAD.StartsWith(""KEMAL"")).ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT TOP 5 * FROM [ELEMANLAR] ORDER BY [MAAŞ] DESC"})
+        C.Add({"DataGridView1.DataSource = (From X In E Order By X.MAAŞ Descending Take 5).ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT DISTINCT [ŞEHİR] FROM [ELEMANLAR]"})
+        C.Add({"DataGridView1.DataSource = (From X In E Select New With {Key X.ŞEHİR} Distinct).ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT * FROM [ELEMANLAR] WHERE [YAŞ] BETWEEN 18 AND 22 ORDER BY [YAŞ]"})
+        C.Add({"DataGridView1.DataSource = (From X In E Where X.YAŞ >= 18 And X.YAŞ <= 22 Order By X.YAŞ).ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT [ŞEHİR],COUNT([MAAŞ]),SUM([MAAŞ]),AVG([YAŞ]) FROM [ELEMANLAR] GROUP BY [ŞEHİR]"})
+        C.Add({"DataGridView1.DataSource = (From X In E Group By X.ŞEHİR Into SAYI = Count(), TOPLAM = Sum(X.MAAŞ), ORTALAMA = Average(X.YAŞ)).ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT [ŞEHİR],COUNT([MAAŞ]),SUM([MAAŞ]),AVG([YAŞ]) FROM [ELEMANLAR] GROUP BY [ŞEHİR] HAVING AVG([YAŞ])>20"})
+        C.Add({"DataGridView1.DataSource = (From X In E Group By X.ŞEHİR Into SAYI = Count(), TOPLAM = Sum(X.MAAŞ), ORTALAMA = Average(X.YAŞ) Where ORTALAMA > 20).ToList"})
+        C.Add({""})
+        C.Add({"REM SELECT SUM([MAAŞ]), COUNT([MAAŞ]), MIN([MAAŞ]), MAX([MAAŞ]), AVG([YAŞ]) FROM [ELEMANLAR]"})
+        C.Add({"Dim S = Aggregate X In E Into TOPLAM = Sum(X.MAAŞ), SAYI = Count(), ENKÜÇÜK = Min(X.MAAŞ), ENBÜYÜK = Max(X.MAAŞ), ORTALAMA = Average(X.YAŞ)"})
+        C.Add({"DataGridView1.DataSource = {S}.ToList"})
+        Return C
+    End Function
+
 #End Region
 
 End Class

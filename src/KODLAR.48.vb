@@ -196,8 +196,8 @@ Partial Public Class KODLAR
         On Error Resume Next
         ' Font size steps by 10 percent and the steps do not cancel out: 10 pt zoomed out and back
         ' in becomes 9.9 pt. A zero delta changes nothing.
-        If e.Delta < 0 Then RichTextBox1.Font = New System.Drawing.Font(ListBox1.Text, RichTextBox1.Font.Size * 0.9)
-        If e.Delta > 0 Then RichTextBox1.Font = New System.Drawing.Font(ListBox1.Text, RichTextBox1.Font.Size * 1.1)
+        If e.Delta < 0 Then RichTextBox1.Font = New System.Drawing.Font(RichTextBox1.Font.FontFamily, RichTextBox1.Font.Size * 0.9)
+        If e.Delta > 0 Then RichTextBox1.Font = New System.Drawing.Font(RichTextBox1.Font.FontFamily, RichTextBox1.Font.Size * 1.1)
     End Sub
 
     Private Sub TextBox1_MouseDown(sender As Object, e As MouseEventArgs)
@@ -448,6 +448,9 @@ Partial Public Class KODLAR
             ContextMenuStrip1.Font = Me.Font
             ContextMenuStrip1.Show(MousePosition.X, MousePosition.Y)
         End If
+    End Sub
+    Private Sub ContextMenuStrip1_Opening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles ContextMenuStrip1.Opening
+
     End Sub
     Private Sub KAYDET_TXT_UTF8()
         SaveFileDialog1.Filter = "TXT|*.TXT|*.*|*.*"
