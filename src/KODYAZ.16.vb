@@ -274,7 +274,7 @@ Partial Public Class KODYAZ
         Next
 
         Dim sb As New System.Text.StringBuilder
-        sb.AppendLine("Function L1_Add()As ArrayList")
+        sb.AppendLine("Function L1_Add()As List(Of String)")
         sb.AppendLine("Dim L1 As New List(Of String)")
         For Each ST As String In LO1
             ' Each line is trimmed, and a blank line still yields L1.Add("").

@@ -955,4 +955,14 @@ Partial Public Class KODYAZ
         ' The caller gets the same text that was placed on the clipboard.
         Return CMDLST.ToString
     End Function
+
+    ''' <summary>
+    ''' Both LISP programs in one text, VB_BL (command VB) and then VB_BL_CIZ (command VBCIZ); the
+    ''' clipboard gets the whole text last, over the parts each of them put there.
+    ''' </summary>
+    Function ACAD_LSP_VB_VBCIZ() As String
+        Dim LSP As String = VB_BL() & VB_BL_CIZ()
+        Clipboard.SetText(LSP)
+        Return LSP
+    End Function
 End Class

@@ -460,6 +460,194 @@ Partial Public Class KODYAZ
         RTB02_KOD.Text = SB.ToString
         Clipboard.SetText(SB.ToString)
     End Sub
+
+    ''' <summary>
+    ''' F01-F08: the source lines become a Sub that writes them to the file chosen in
+    ''' SaveFileDialog1. DEPO declares what holds the lines, EKLE adds one line ({0}, quotes
+    ''' doubled), YAZ writes the file.
+    ''' </summary>
+    Private Sub SATIRLARI_DOSYAYA_YAZ(AD As String, DEPO As String, EKLE As String, YAZ As String)
+        Dim SB As New System.Text.StringBuilder
+        SB.AppendLine("Sub " & AD & "()")
+        If DEPO <> "" Then SB.AppendLine(DEPO)
+        Dim SATIRLAR As New System.Text.StringBuilder
+        For Each SATIR As String In RTB01_KAYNAK.Lines
+            SATIRLAR.AppendLine(String.Format(EKLE, Replace(SATIR, """", """""")))
+        Next
+        If DEPO <> "" Then SB.Append(SATIRLAR.ToString)
+        SB.AppendLine("SaveFileDialog1.FileName = ""DOSYA.TXT""")
+        SB.AppendLine("If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub")
+        If DEPO = "" Then SB.AppendLine("FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)") : SB.Append(SATIRLAR.ToString)
+        SB.AppendLine(YAZ)
+        SB.AppendLine("End Sub")
+        RTB02_KOD.Text = SB.ToString
+        Clipboard.SetText(SB.ToString)
+    End Sub
+    Sub F01_SATIRLAR_OpenMode_Output()
+        SATIRLARI_DOSYAYA_YAZ("F01_SATIRLAR_OpenMode_Output", "", "PrintLine(1, ""{0}"")", "FileClose(1)")
+    End Sub
+    Sub F02_ARRAYLIST_OpenMode_Output()
+        SATIRLARI_DOSYAYA_YAZ("F02_ARRAYLIST_OpenMode_Output", "Dim A1 As New ArrayList", "A1.Add(""{0}"")", "FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)" & vbNewLine & "For Each S As String In A1" & vbNewLine & "PrintLine(1, S)" & vbNewLine & "Next" & vbNewLine & "FileClose(1)")
+    End Sub
+    Sub F03_COLLECTION_OpenMode_Output()
+        SATIRLARI_DOSYAYA_YAZ("F03_COLLECTION_OpenMode_Output", "Dim C1 As New Collection", "C1.Add(""{0}"")", "FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)" & vbNewLine & "For Each S As String In C1" & vbNewLine & "PrintLine(1, S)" & vbNewLine & "Next" & vbNewLine & "FileClose(1)")
+    End Sub
+    Sub F04_SB_OpenMode_Output()
+        SATIRLARI_DOSYAYA_YAZ("F04_SB_OpenMode_Output", "Dim SB As New System.Text.StringBuilder", "SB.AppendLine(""{0}"")", "FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)" & vbNewLine & "Print(1, SB.ToString)" & vbNewLine & "FileClose(1)")
+    End Sub
+    Private Sub SB_StreamWriter(AD As String, ENCODING As String)
+        SATIRLARI_DOSYAYA_YAZ(AD, "Dim SB As New System.Text.StringBuilder", "SB.AppendLine(""{0}"")", "Dim writer As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, " & ENCODING & ")" & vbNewLine & "writer.Write(SB.ToString)" & vbNewLine & "writer.Close()")
+    End Sub
+    Sub F05_SB_DOSYAYA_YAZ_StreamWriter_Encoding_Default()
+        SB_StreamWriter("F05_SB_DOSYAYA_YAZ_StreamWriter_Encoding_Default", "System.Text.Encoding.Default")
+    End Sub
+    Sub F06_SB_DOSYAYA_YAZ_StreamWriter_Encoding_ASCII()
+        SB_StreamWriter("F06_SB_DOSYAYA_YAZ_StreamWriter_Encoding_ASCII", "System.Text.Encoding.ASCII")
+    End Sub
+    Sub F07_SB_DOSYAYA_YAZ_StreamWriter_Encoding_UTF8()
+        SB_StreamWriter("F07_SB_DOSYAYA_YAZ_StreamWriter_Encoding_UTF8", "New System.Text.UTF8Encoding(False)")
+    End Sub
+    Sub F08_SB_DOSYAYA_YAZ_StreamWriter_Encoding_BOM_UTF8()
+        SB_StreamWriter("F08_SB_DOSYAYA_YAZ_StreamWriter_Encoding_BOM_UTF8", "New System.Text.UTF8Encoding(True)")
+    End Sub
+
+    ''' <summary>
+    ''' D01-D08: the file chosen in OpenFileDialog1 becomes a Sub. VERİ is the data part of the
+    ''' emitted Sub (0: the bytes as a Byte array B, 1: the bytes as Chr() in a String S, 2: the
+    ''' text lines in a Collection C1, 3: B read from the file's path); YAZ is its last part.
+    ''' </summary>
+    Private Sub DOSYADAN_KOD_YAZ(AD As String, VERİ As Integer, YAZ As String)
+        OpenFileDialog1.CheckFileExists = True
+        OpenFileDialog1.Title = AD
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        REGISTRY_SETVALUE()
+        Dim B() As Byte = File.ReadAllBytes(OpenFileDialog1.FileName)
+        Dim SB As New System.Text.StringBuilder
+        SB.AppendLine("Sub " & AD & "()")
+        If VERİ = 0 Then SB.Append("Dim B() As Byte = {")
+        If VERİ = 1 Then SB.Append("Dim S As String = """"")
+        For X1 = 0 To B.Length - 1
+            ' Twenty values a line; a line may break after a comma or an & without a _.
+            If X1 Mod 20 = 0 Then SB.AppendLine()
+            If VERİ = 0 Then SB.Append(B(X1) & If(X1 < B.Length - 1, ", ", ""))
+            If VERİ = 1 Then SB.Append(" & Chr(" & B(X1) & ")")
+        Next
+        If VERİ = 0 Then SB.AppendLine("}")
+        If VERİ = 1 Then SB.AppendLine()
+        If VERİ = 2 Then
+            SB.AppendLine("Dim C1 As New Collection")
+            For Each SATIR As String In File.ReadAllLines(OpenFileDialog1.FileName, System.Text.Encoding.Default)
+                SB.AppendLine("C1.Add(""" & Replace(SATIR, """", """""") & """)")
+            Next
+        End If
+        If VERİ = 3 Then SB.AppendLine("Dim B() As Byte = IO.File.ReadAllBytes(""" & OpenFileDialog1.FileName & """)")
+        If YAZ.StartsWith("Dim MS") = False Then
+            SB.AppendLine("SaveFileDialog1.FileName = """ & Path.GetFileName(OpenFileDialog1.FileName) & """")
+            SB.AppendLine("If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub")
+        End If
+        SB.AppendLine(YAZ)
+        SB.AppendLine("End Sub")
+        RTB02_KOD.Text = SB.ToString
+        Clipboard.SetText(SB.ToString)
+    End Sub
+    Sub D01_DOSYA_AÇ_DOSYAYA_YAZ_BYTES()
+        ' Binary mode writes over the old bytes without cutting the file, so it is deleted first.
+        DOSYADAN_KOD_YAZ("D01_DOSYA_AÇ_DOSYAYA_YAZ_BYTES", 0, "If IO.File.Exists(SaveFileDialog1.FileName) Then IO.File.Delete(SaveFileDialog1.FileName)" & vbNewLine & "FileOpen(1, SaveFileDialog1.FileName, OpenMode.Binary)" & vbNewLine & "FilePut(1, B)" & vbNewLine & "FileClose(1)")
+    End Sub
+    Sub D02_DOSYA_AÇ_DOSYAYA_YAZ_CHR()
+        DOSYADAN_KOD_YAZ("D02_DOSYA_AÇ_DOSYAYA_YAZ_CHR", 1, "If IO.File.Exists(SaveFileDialog1.FileName) Then IO.File.Delete(SaveFileDialog1.FileName)" & vbNewLine & "FileOpen(1, SaveFileDialog1.FileName, OpenMode.Binary)" & vbNewLine & "FilePut(1, S)" & vbNewLine & "FileClose(1)")
+    End Sub
+    Sub D03_DOSYA_AÇ_DOSYAYA_BYTES_YAZ()
+        DOSYADAN_KOD_YAZ("D03_DOSYA_AÇ_DOSYAYA_BYTES_YAZ", 0, "IO.File.WriteAllBytes(SaveFileDialog1.FileName, B)")
+    End Sub
+    Sub D04_DOSYADAN_COLLECTION_AL_DOSYAYA_YAZ()
+        DOSYADAN_KOD_YAZ("D04_DOSYADAN_COLLECTION_AL_DOSYAYA_YAZ", 2, "Dim writer As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)" & vbNewLine & "For Each S As String In C1" & vbNewLine & "writer.WriteLine(S)" & vbNewLine & "Next" & vbNewLine & "writer.Close()")
+    End Sub
+    Sub D05_DOSYADAN_BYTES_AL_DOSYAYA_YAZ()
+        DOSYADAN_KOD_YAZ("D05_DOSYADAN_BYTES_AL_DOSYAYA_YAZ", 0, "Dim FS As New IO.FileStream(SaveFileDialog1.FileName, IO.FileMode.Create)" & vbNewLine & "FS.Write(B, 0, B.Length)" & vbNewLine & "FS.Close()")
+    End Sub
+    Sub D06_DOSYADAN_DIZI_AL_DOSYAYA_RANDOM_YAZ()
+        ' Random mode with 1-byte records: byte i goes to record i + 1.
+        DOSYADAN_KOD_YAZ("D06_DOSYADAN_DIZI_AL_DOSYAYA_RANDOM_YAZ", 0, "If IO.File.Exists(SaveFileDialog1.FileName) Then IO.File.Delete(SaveFileDialog1.FileName)" & vbNewLine & "FileOpen(1, SaveFileDialog1.FileName, OpenMode.Random, , , 1)" & vbNewLine & "For i As Integer = 0 To B.Length - 1" & vbNewLine & "FilePut(1, B(i), i + 1)" & vbNewLine & "Next" & vbNewLine & "FileClose(1)")
+    End Sub
+    Sub D07_DOSYADAN_BYTES_OKU_PICTUREBOXDA_BYTE_RESİM_GÖSTER()
+        DOSYADAN_KOD_YAZ("D07_DOSYADAN_BYTES_OKU_PICTUREBOXDA_BYTE_RESİM_GÖSTER", 0, "Dim MS As New IO.MemoryStream(B)" & vbNewLine & "PictureBox1.Image = Image.FromStream(MS)")
+    End Sub
+    Sub D07_DOSYADAN_BYTES_OKU_FORMDA_ICON_OLARAK_GÖSTER()
+        DOSYADAN_KOD_YAZ("D07_DOSYADAN_BYTES_OKU_FORMDA_ICON_OLARAK_GÖSTER", 0, "Dim MS As New IO.MemoryStream(B)" & vbNewLine & "Me.Icon = New Icon(MS)")
+    End Sub
+    Sub D08_DOSYADAN_BYTES_OKU_DOSYAYA_YAZ()
+        DOSYADAN_KOD_YAZ("D08_DOSYADAN_BYTES_OKU_DOSYAYA_YAZ", 3, "IO.File.WriteAllBytes(SaveFileDialog1.FileName, B)")
+    End Sub
+
+    ''' <summary>
+    ''' The pattern of DİZİN_OKU_TEK_DOSYAYA_YAZ_SB: the file's lines (spaces collapsed, quotes
+    ''' doubled) as SB.AppendLine calls.
+    ''' </summary>
+    Private Sub DOSYA_SB_SATIRLARI(SB As System.Text.StringBuilder, DOSYA As String)
+        SB.AppendLine("Dim SB As New System.Text.StringBuilder")
+        For Each D As String In File.ReadAllLines(DOSYA, System.Text.Encoding.Default)
+            For X1 = 1 To 10
+                D = Replace(D, "  ", " ")
+            Next
+            SB.AppendLine("SB.AppendLine (""" & Replace(D, """", """""") & """)")
+        Next
+    End Sub
+    Public Sub DOSYA_OKU_DOSYA_YAZ_SB()
+        OpenFileDialog1.CheckFileExists = True
+        OpenFileDialog1.Title = "DOSYA_OKU_DOSYA_YAZ_SB"
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        REGISTRY_SETVALUE()
+        Dim SB As New System.Text.StringBuilder
+        SB.AppendLine("Sub KAYDET_DOSYA()")
+        DOSYA_SB_SATIRLARI(SB, OpenFileDialog1.FileName)
+        SB.AppendLine("SaveFileDialog1.FileName = """ & Path.GetFileName(OpenFileDialog1.FileName) & """")
+        SB.AppendLine("If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub")
+        SB.AppendLine("Dim writer As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)")
+        SB.AppendLine("writer.Write(SB.ToString)")
+        SB.AppendLine("writer.Close()")
+        SB.AppendLine("End Sub")
+        RTB02_KOD.Text = SB.ToString
+        Clipboard.SetText(SB.ToString)
+    End Sub
+    ''' <summary>
+    ''' Like DİZİN_OKU_TEK_DOSYAYA_YAZ_SB, but each file of the folder gets its own Sub with its
+    ''' own writer; KAYDET_DOSYALAR asks for the folder and calls them all.
+    ''' </summary>
+    Public Sub DİZİN_OKU_AYRI_DOSYALARA_YAZ_SB()
+        OpenFileDialog1.ValidateNames = False
+        OpenFileDialog1.CheckFileExists = False
+        OpenFileDialog1.CheckPathExists = True
+        OpenFileDialog1.FileName = " DİZİN SEÇİNİZ..."
+        OpenFileDialog1.Title = " DİZİN SEÇİNİZ..."
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
+        Dim DIZIN = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)
+        Dim SB, SUBLAR As New System.Text.StringBuilder
+        SB.AppendLine("Sub KAYDET_DOSYALAR()")
+        SB.AppendLine("OpenFileDialog1.ValidateNames = False")
+        SB.AppendLine("OpenFileDialog1.CheckFileExists = False")
+        SB.AppendLine("OpenFileDialog1.CheckPathExists = True")
+        SB.AppendLine("OpenFileDialog1.FileName = ""DİZİN SEÇİNİZ...""")
+        SB.AppendLine("OpenFileDialog1.Title = ""DİZİN SEÇİNİZ...""")
+        SB.AppendLine("If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub")
+        SB.AppendLine("Dim DIZIN = IO.Path.GetDirectoryName(OpenFileDialog1.FileName)")
+        For Each DOSYA As String In System.IO.Directory.GetFiles(DIZIN)
+            Dim AD As String = "KAYDET_" & DOSYA_ADI_DUZELT_TÜRKÇE(Path.GetFileName(DOSYA))
+            SB.AppendLine(AD & "(DIZIN)")
+            SUBLAR.AppendLine()
+            SUBLAR.AppendLine("Sub " & AD & "(DIZIN As String)")
+            DOSYA_SB_SATIRLARI(SUBLAR, DOSYA)
+            SUBLAR.AppendLine("Dim writer As New System.IO.StreamWriter(DIZIN & ""\"" & """ & Path.GetFileName(DOSYA) & """, False, System.Text.Encoding.Default)")
+            SUBLAR.AppendLine("writer.Write(SB.ToString)")
+            SUBLAR.AppendLine("writer.Close()")
+            SUBLAR.AppendLine("End Sub")
+        Next
+        SB.AppendLine("Process.Start(DIZIN, MaximizeBox)")
+        SB.AppendLine("End Sub")
+        SB.Append(SUBLAR.ToString)
+        RTB02_KOD.Text = SB.ToString
+        Clipboard.SetText(SB.ToString)
+    End Sub
 #End Region
 
 #End Region

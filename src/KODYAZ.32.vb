@@ -1,6 +1,10 @@
 Partial Public Class KODYAZ
     Inherits System.Windows.Forms.Form
 
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+
+    End Sub
+
     Private Sub Button4_MouseDown(sender As Object, e As MouseEventArgs) Handles Button4.MouseDown
         ' Both the left and the right button open the menu at the pointer.
         If e.Button = MouseButtons.Right Or e.Button = MouseButtons.Left Then

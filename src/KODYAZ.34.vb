@@ -164,7 +164,7 @@ Partial Public Class KODYAZ
             Dim KX As Integer = Len(TÜRKÇE_KARAKTER)
             ' This runs once per character in TÜRKÇE_KARAKTER, and each pass strips one of those
             ' characters. Spaces, dashes and tabs become "_".
-            For X = 1 To KX
+            For X As Integer = 1 To KX
                 KOMUT_ADI = Replace(KOMUT_ADI, " ", "_")
                 KOMUT_ADI = Replace(KOMUT_ADI, "-", "_")
                 KOMUT_ADI = Replace(KOMUT_ADI, vbTab, "_")

@@ -6,8 +6,6 @@ Imports System.Diagnostics.Eventing
 Partial Public Class KODYAZ
     Inherits System.Windows.Forms.Form
 
-    Dim FRM_BULDEĞİŞTİR_FRM As Form
-    Dim FRM_BULDEĞİŞTİR_DGV As DataGridView
     Private Sub Button5_MouseDown(sender As Object, e As MouseEventArgs) Handles Button5.MouseDown
         If e.Button = MouseButtons.Right Or e.Button = MouseButtons.Left Then
             Me.ContextMenuStrip1.Font = Font

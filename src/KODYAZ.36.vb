@@ -3,10 +3,8 @@ Imports System.Management
 Partial Public Class KODYAZ
     Inherits Form
 
-    Private FRM_BULDEĞİŞTİR_FRM As Form
-    Private FRM_BULDEĞİŞTİR_DGV As DataGridView
-    Private FRM_BULDEĞİŞTİR_CEVAP$
     Public Function FRM_BULDEĞİŞTİR_FRM_SHOW() As Boolean
+        FRM_BULDEĞİŞTİR_CEVAP = False
 
         ' The grid must already exist; this method builds the form and buttons anew on each call
         ' but never creates the grid.

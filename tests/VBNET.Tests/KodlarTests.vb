@@ -12,7 +12,7 @@ Public Class KodlarTests
     End Function
 
     ' Raises a mouse event on a control as the user's click or wheel does.
-    Private Shared Sub Mouse(C As Control, Name As String, Button As MouseButtons, Delta As Integer)
+    Friend Shared Sub Mouse(C As Control, Name As String, Button As MouseButtons, Delta As Integer)
         GetType(Control).GetMethod(Name, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New MouseEventArgs(Button, 1, 10, 10, Delta)})
     End Sub
 
