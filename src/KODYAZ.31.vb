@@ -518,7 +518,6 @@ Partial Public Class KODYAZ
     ''' </summary>
     Private Sub DOSYADAN_KOD_YAZ(AD As String, VERİ As Integer, YAZ As String)
         OpenFileDialog1.CheckFileExists = True
-        OpenFileDialog1.Title = AD
         If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         REGISTRY_SETVALUE()
         Dim B() As Byte = File.ReadAllBytes(OpenFileDialog1.FileName)
@@ -595,7 +594,6 @@ Partial Public Class KODYAZ
     End Sub
     Public Sub DOSYA_OKU_DOSYA_YAZ_SB()
         OpenFileDialog1.CheckFileExists = True
-        OpenFileDialog1.Title = "DOSYA_OKU_DOSYA_YAZ_SB"
         If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         REGISTRY_SETVALUE()
         Dim SB As New System.Text.StringBuilder

@@ -30,7 +30,7 @@ Public Class KodyazTests
     End Sub
 
     ' Runs Action on the UI thread and hands each modal window it opens, in turn, to the next step;
-    ' a window with no step left gets its accept button, else its first button, clicked.
+    ' a window with no step left is cancelled, or else gets its accept button, else its first button, clicked.
     Private Shared Sub Modal(Action As Action, ParamArray Steps() As Action(Of Form))
         UI.Run(Sub()
                    Dim N As Integer = 0
@@ -44,7 +44,9 @@ Public Class KodyazTests
                                             F.BeginInvoke(Sub()
                                                               Tmr.Start()
                                                               If N <= Steps.Length Then Steps(N - 1)(F) : Exit Sub
-                                                              If F.AcceptButton IsNot Nothing Then F.AcceptButton.PerformClick() Else UI.AllControls(F).OfType(Of Button)().First().PerformClick()
+                                                              Dim B = UI.AllControls(F).OfType(Of Button)().FirstOrDefault(Function(x) x.Text = "Cancel" OrElse x.Text = "İPTAL")
+                                                              If B Is Nothing Then B = If(F.AcceptButton, UI.AllControls(F).OfType(Of Button)().First())
+                                                              B.PerformClick()
                                                           End Sub)
                                         End Sub
                    Tmr.Start()
@@ -111,7 +113,7 @@ Public Class KodyazTests
         File.WriteAllText(Tablo, Sample.Replace(vbLf, vbCrLf), System.Text.Encoding.UTF8)
         ' A file dialog gets the sample table; any other window (menu name, find form) its default.
         Dim Answer As Action(Of Form) = Sub(D)
-                                            If D.Text = "Open" Then Pick(Tablo)(D) Else If D.AcceptButton IsNot Nothing Then D.AcceptButton.PerformClick() Else Click("OK")(D)
+                                            If UI.AllControls(D).OfType(Of Button)().Any(Function(x) x.Text = "Open") Then Pick(Tablo)(D) Else If D.AcceptButton IsNot Nothing Then D.AcceptButton.PerformClick() Else Click("OK")(D)
                                         End Sub
         UI.Run(Sub()
                    F = Open("KODYAZ")
@@ -136,5 +138,187 @@ Public Class KodyazTests
         Next
         Assert.Equal(32, Done.Count)
         UI.Run(Sub() F.Close())
+    End Sub
+
+    ' Fills the find/replace form's BUL and DEĞİŞTİR values and presses the named button.
+    Private Shared Function BulDeğiştir(Bul As String, Yeni As String, Düğme As String) As Action(Of Form)
+        Return Sub(D)
+                   Dim G = UI.AllControls(D).OfType(Of DataGridView)().First()
+                   G.Item(1, 0).Value = Bul
+                   G.Item(1, 1).Value = Yeni
+                   Click(Düğme)(D)
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub Source_commands_fill_and_sort_the_source_lines()
+        UI.Run(Sub()
+                   Dim F As VBNET.KODYAZ = Open("KODYAZ")
+                   KodlarTests.Mouse(F.RTB01_KAYNAK, "OnMouseUp", MouseButtons.Right, 0)
+                   Assert.Equal(37, UI.AllControls(F.F1_LB01).OfType(Of ListBox)().First().Items.Count)
+                   F.F1_LB01.Dispose()
+                   Komut(F, "AYLAR")
+                   Komut(F, "SIRALA_METİN_ARTAN")
+                   Assert.Equal({"AĞUSTOS", "ARALIK", "AY ADI"}, F.RTB01_KAYNAK.Lines.Take(3).ToArray())
+                   Assert.Equal("TEMMUZ", F.RTB01_KAYNAK.Lines.Last())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Find_replace_replaces_and_cancel_changes_nothing_first_or_later()
+        Dim F As VBNET.KODYAZ = Nothing
+        UI.Run(Sub()
+                   F = Open("KODYAZ")
+                   Komut(F, "AYLAR")
+               End Sub)
+        Modal(Sub() Komut(F, "FRM_BULDEĞİŞTİR_KOMUT_ÇALIŞTIR"), BulDeğiştir("OCAK", "JAN", "İPTAL"))
+        UI.Run(Sub() Assert.Equal("OCAK", F.RTB01_KAYNAK.Lines(1)))
+        Modal(Sub() Komut(F, "FRM_BULDEĞİŞTİR_KOMUT_ÇALIŞTIR"), BulDeğiştir("OCAK", "JAN", "DEĞİŞTİR"))
+        UI.Run(Sub() Assert.Equal("JAN", F.RTB01_KAYNAK.Lines(1)))
+        Modal(Sub() Komut(F, "FRM_BULDEĞİŞTİR_KOMUT_ÇALIŞTIR"), BulDeğiştir("ŞUBAT", "FEB", "İPTAL"))
+        UI.Run(Sub()
+                   Assert.Equal("ŞUBAT", F.RTB01_KAYNAK.Lines(2))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub File_templates_give_a_sub_for_the_lines_the_file_or_the_folder()
+        Dim F As VBNET.KODYAZ = Nothing
+        Dim Dizin As String = Path.Combine(Path.GetTempPath(), "KODYAZ_DIZIN")
+        If Directory.Exists(Dizin) Then Directory.Delete(Dizin, True)
+        Directory.CreateDirectory(Dizin)
+        Dim Dosya As String = Path.Combine(Dizin, "ABC.TXT")
+        File.WriteAllText(Dosya, "ABC")
+        File.WriteAllText(Path.Combine(Dizin, "İKİ SATIR.TXT"), "1" & vbCrLf & "2 ""2""")
+        Dim Items As String() = Nothing
+        UI.Run(Sub()
+                   F = Open("KODYAZ")
+                   KodlarTests.Mouse(F.Button6, "OnMouseDown", MouseButtons.Left, 0)
+                   Items = UI.AllControls(F.F1_LB01_FILE).OfType(Of ListBox)().First().Items.Cast(Of String)().ToArray()
+                   F.F1_LB01_FILE.Dispose()
+               End Sub)
+        Assert.Equal(21, Items.Length)
+        Dim Kod As New Dictionary(Of String, String)
+        For Each It In Items
+            Modal(Sub()
+                      F.RTB02_KOD.Text = ""
+                      F.RTB01_KAYNAK.Text = Sample
+                      KodlarTests.Mouse(F.Button6, "OnMouseDown", MouseButtons.Left, 0)
+                      Dim LB = UI.AllControls(F.F1_LB01_FILE).OfType(Of ListBox)().First()
+                      LB.SelectedItem = It
+                      KodlarTests.Mouse(LB, "OnMouseUp", MouseButtons.Left, 0)
+                      Kod(It) = Clipboard.GetText()
+                  End Sub, Pick(If(It.StartsWith("DİZİN"), Path.Combine(Dizin, " DİZİN SEÇİNİZ..."), Dosya)))
+        Next
+        Assert.All(Items, Sub(x) Assert.Matches("^Sub \w+\(\)", Kod(x)))
+        Dim F01 = Kod("F01_SATIRLAR_OpenMode_Output").Split(vbLf)
+        Assert.Contains("FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)", F01)
+        Assert.Equal(3, F01.Where(Function(x) x.StartsWith("PrintLine(1, ""A")).Count())
+        Assert.Contains("New System.Text.UTF8Encoding(False))", Kod("F07_SB_DOSYAYA_YAZ_StreamWriter_Encoding_UTF8"))
+        Assert.Contains("New System.Text.UTF8Encoding(True))", Kod("F08_SB_DOSYAYA_YAZ_StreamWriter_Encoding_BOM_UTF8"))
+        Assert.Contains("Dim B() As Byte = {" & Environment.NewLine & "65, 66, 67}", Kod("D03_DOSYA_AÇ_DOSYAYA_BYTES_YAZ"))
+        Assert.Contains("Dim S As String = """"" & Environment.NewLine & " & Chr(65) & Chr(66) & Chr(67)", Kod("D02_DOSYA_AÇ_DOSYAYA_YAZ_CHR"))
+        Dim Ayri = Kod("DİZİN_OKU_AYRI_DOSYALARA_YAZ_SB")
+        Assert.Contains("KAYDET_İKİ_SATIRTXT(DIZIN)", Ayri)
+        Assert.Contains("Sub KAYDET_İKİ_SATIRTXT(DIZIN As String)" & Environment.NewLine & "Dim SB As New System.Text.StringBuilder" & Environment.NewLine & "SB.AppendLine (""1"")" & Environment.NewLine & "SB.AppendLine (""2 """"2"""""")", Ayri)
+        Assert.Equal(2, Ayri.Split(vbLf).Where(Function(x) x.StartsWith("Dim writer")).Count())
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    ' Types a key on the List(Of) button, as the user does to unlock its right-press menu.
+    Private Shared Sub Key(C As Control, K As Keys)
+        GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(C, {New KeyEventArgs(K)})
+    End Sub
+
+    Private Shared Function MenuTexts(Items As ToolStripItemCollection) As IEnumerable(Of String)
+        Return Items.Cast(Of ToolStripItem)().SelectMany(Function(x) {x.Text}.Concat(If(TypeOf x Is ToolStripMenuItem, MenuTexts(CType(x, ToolStripMenuItem).DropDownItems), {})))
+    End Function
+
+    <Fact>
+    Public Sub Lsp_menu_behind_the_key_puts_the_programs_on_the_clipboard()
+        Dim F As VBNET.KODYAZ = Nothing
+        Dim Texts As List(Of String) = Nothing
+        UI.Run(Sub()
+                   F = Open("KODYAZ")
+                   For Each K In {Keys.T, Keys.L, Keys.S, Keys.P}
+                       Key(F.Button33, K)
+                   Next
+                   KodlarTests.Mouse(F.Button33, "OnMouseDown", MouseButtons.Right, 0)
+                   F.ContextMenuStrip1.Close()
+                   Dim Submenus = F.ContextMenuStrip1.Items.OfType(Of ToolStripMenuItem)().Where(Function(x) x.DropDownItems.Count > 0).Count()
+                   Assert.Equal(61, MenuTexts(F.ContextMenuStrip1.Items).Count() - Submenus)
+                   F.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = "LSP_TEXT NO").PerformClick()
+                   Assert.Equal(317, Clipboard.GetText().Length)
+                   Dim Dwg = CType(F.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = "DWG_TO_VB"), ToolStripMenuItem)
+                   Dwg.DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "ACAD_LSP_VB_VBCIZ").PerformClick()
+                   Dim Vbciz = Clipboard.GetText()
+                   Assert.Equal(F.VB_BL() & F.VB_BL_CIZ(), Vbciz)
+               End Sub)
+        Texts = UI.Answer(Sub()
+                              Dim Torna = CType(F.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) TypeOf x Is ToolStripMenuItem AndAlso CType(x, ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem)().Any(Function(y) y.Text = "PL_G91_TORNA")), ToolStripMenuItem)
+                              Torna.DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "PL_G91_TORNA").PerformClick()
+                          End Sub)
+        Assert.Equal({"PROGRAM HAFIZAYA ALINDI"}, Texts)
+        UI.Run(Sub()
+                   Dim G91 = Clipboard.GetText()
+                   Assert.StartsWith("(defun c:PL_G91_TORNA()", G91)
+                   Assert.EndsWith(Environment.NewLine & "PL_G91_TORNA" & Environment.NewLine, G91)
+                   ' A segment (10,5)-(30,8) is turned as X 2*(8-5) = 6, Z 30-10 = 20.
+                   Assert.Contains("(SETQ X1(-(NTH 4 O)(NTH 2 O)))(SETQ Z1(-(NTH 3 O)(NTH 1 O)))" & Environment.NewLine & "(SETQ X1(* X1 2))", G91)
+                   Assert.Contains("""\nG91""", G91)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Right_press_without_the_key_shows_no_lsp_menu()
+        UI.Run(Sub()
+                   Dim F As VBNET.KODYAZ = Open("KODYAZ")
+                   For Each K In {Keys.T, Keys.L, Keys.Back, Keys.S, Keys.P}
+                       Key(F.Button33, K)
+                   Next
+                   KodlarTests.Mouse(F.Button33, "OnMouseDown", MouseButtons.Right, 0)
+                   Assert.DoesNotContain("LSP_TEXT NO", MenuTexts(F.ContextMenuStrip1.Items))
+                   F.ContextMenuStrip1.Close()
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Quick_lsp_keys_copy_the_program_and_close_only_after_right_and_down()
+        UI.Run(Sub()
+                   Dim F As VBNET.KODYAZ = Open("KODYAZ")
+                   Clipboard.Clear()
+                   Key(F, Keys.B Or Keys.Control Or Keys.Shift)
+                   Assert.False(F.IsDisposed)
+                   Key(F, Keys.Right)
+                   Key(F, Keys.Down)
+                   Key(F, Keys.B Or Keys.Control Or Keys.Shift)
+                   Assert.StartsWith("(defun c:B5()", Clipboard.GetText())
+                   Assert.True(F.IsDisposed)
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Output_box_menu_copies_all_and_pastes_over_it()
+        UI.Run(Sub()
+                   Dim F As VBNET.KODYAZ = Open("KODYAZ")
+                   Menu(F, F.Button7, "SB Function")
+                   Dim Kod As String = F.RTB02_KOD.Text
+                   Clipboard.Clear()
+                   KodlarTests.Mouse(F.RTB02_KOD, "OnMouseDown", MouseButtons.Right, 0)
+                   Assert.Equal({"SEÇİLENİ_KOPYALA", "TÜMÜNÜ_KOPYALA", "YAPIŞTIR", "RENKLE"}, MenuTexts(F.ContextMenuStrip1.Items).ToArray())
+                   F.ContextMenuStrip1.Close()
+                   F.ContextMenuStrip1.Items(1).PerformClick()
+                   Assert.Equal(Kod, Clipboard.GetText())
+                   Clipboard.SetText("YENİ")
+                   KodlarTests.Mouse(F.RTB02_KOD, "OnMouseDown", MouseButtons.Right, 0)
+                   F.ContextMenuStrip1.Close()
+                   F.ContextMenuStrip1.Items(2).PerformClick()
+                   Assert.Equal("YENİ", F.RTB02_KOD.Text)
+                   F.Close()
+               End Sub)
     End Sub
 End Class
