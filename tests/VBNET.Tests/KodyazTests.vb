@@ -187,7 +187,6 @@ Public Class KodyazTests
     Public Sub File_templates_give_a_sub_for_the_lines_the_file_or_the_folder()
         Dim F As VBNET.KODYAZ = Nothing
         Dim Dizin As String = Path.Combine(Path.GetTempPath(), "KODYAZ_DIZIN")
-        If Directory.Exists(Dizin) Then Directory.Delete(Dizin, True)
         Directory.CreateDirectory(Dizin)
         Dim Dosya As String = Path.Combine(Dizin, "ABC.TXT")
         File.WriteAllText(Dosya, "ABC")
@@ -205,6 +204,8 @@ Public Class KodyazTests
             Modal(Sub()
                       F.RTB02_KOD.Text = ""
                       F.RTB01_KAYNAK.Text = Sample
+                      F.OpenFileDialog1.InitialDirectory = Dizin
+                      F.OpenFileDialog1.FileName = ""
                       KodlarTests.Mouse(F.Button6, "OnMouseDown", MouseButtons.Left, 0)
                       Dim LB = UI.AllControls(F.F1_LB01_FILE).OfType(Of ListBox)().First()
                       LB.SelectedItem = It
@@ -319,6 +320,86 @@ Public Class KodyazTests
                    F.ContextMenuStrip1.Items(2).PerformClick()
                    Assert.Equal("YENİ", F.RTB02_KOD.Text)
                    F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Rtf_viewer_shows_the_callers_listing_view_only_while_the_list_is_unreachable()
+        Dim V As VBNET.KOD_GÖSTER_RTF = Nothing
+        UI.Run(Sub()
+                   Dim C As VBNET.DENKLEM2_INPUTBOX = Open("DENKLEM2_INPUTBOX")
+                   Clipboard.SetText("ESKİ")
+                   C.KODUGÖSTERToolStripMenuItem.PerformClick()
+                   V = UI.Forms.KOD_GÖSTER_RTF
+                   Assert.True(V.Visible)
+                   Assert.Matches("^KOD_GÖSTER_RTF ?\(DENKLEM2_INPUTBOX\)$", V.Text)
+                   Assert.NotEqual("", V.RichTextBox1.Text)
+                   Assert.Equal("GÖRÜNTÜLER", V.WEBOKU())
+                   Assert.False(Clipboard.ContainsText())
+                   KodlarTests.Mouse(V.RichTextBox1, "OnMouseDown", MouseButtons.Right, 0)
+                   V.ContextMenuStrip1.Close()
+                   Assert.Equal({"Arama Aşağı(F3)", "Arama Yukarı (F4)", "ARAMA_F3_SUB)", "ARAMA_F4_SUB", "ARAMA_F3_FUNCTION)", "ARAMA_F4_FUNCTION"}, MenuTexts(V.ContextMenuStrip1.Items).ToArray())
+                   C.Close()
+                   V.RichTextBox1.Text = "Sub BİR()" & vbLf & "' BİR, İKİ" & vbLf & "End Sub"
+               End Sub)
+        Dim Texts = UI.Answer(Sub() Key(V.RichTextBox1, Keys.F3), "İKİ")
+        Assert.Equal({"ARAMA METNİNİ GİRİNİZ"}, Texts)
+        UI.Run(Sub()
+                   ' Mono's RichTextBox.Find does not move the selection; on .NET it selects 17, length 3.
+                   Assert.Equal(17, V.RichTextBox1.Find("İKİ", 1, V.RichTextBox1.TextLength, RichTextBoxFinds.None))
+                   V.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Copyable_viewer_shows_the_callers_listing_copies_saves_and_colours_it()
+        Dim V As VBNET.KODGÖSTER_KOPYALANIR = Nothing
+        UI.Run(Sub()
+                   Dim C As VBNET.ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA = Open("ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA")
+                   C.Button2.PerformClick()
+                   V = UI.Forms.KODGÖSTER_KOPYALANIR
+                   Assert.True(V.Visible)
+                   Assert.Contains("HARFKATSAYISI", V.RichTextBox1.Text)
+                   KodlarTests.Mouse(V.RichTextBox1, "OnMouseDown", MouseButtons.Right, 0)
+                   V.ContextMenuStrip1.Close()
+                   Assert.Equal(8, V.ContextMenuStrip1.Items.Count)
+                   Clipboard.Clear()
+                   V.ContextMenuStrip1.Items(1).PerformClick()
+                   ' Mono's RichTextBox.Copy puts RTF only on the clipboard (and of this listing not all of it).
+                   Assert.True(Clipboard.ContainsData(DataFormats.Rtf))
+                   C.Close()
+               End Sub)
+        Dim Doc As String = Path.Combine(Application.StartupPath, "ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA.doc")
+        File.Delete(Doc)
+        Modal(Sub() V.ContextMenuStrip1.Items(2).PerformClick(), Click("Save"))
+        ' Mono's RichTextBox.SaveFile writes RTF only for an .rtf name, so the .doc holds the text.
+        Assert.Contains("HARFKATSAYISI", File.ReadAllText(Doc))
+        File.Delete(Doc)
+        UI.Run(Sub()
+                   V.RichTextBox1.Text = "Sub ONE()"
+                   Assert.DoesNotContain("\colortbl", V.RichTextBox1.Rtf)
+                   V.RENKLE()
+                   Assert.Contains("\colortbl", V.RichTextBox1.Rtf)
+                   V.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Colouring_samples_open_with_their_listing_and_reset_restores_it()
+        UI.Run(Sub()
+                   Dim L As VBNET.RENKLE_LSP = Open("RENKLE_LSP")
+                   Dim V As VBNET.RENKLE_VB = Open("RENKLE_VB")
+                   For Each T In {Tuple.Create(CType(L, Form), L.RichTextBox1, L.ContextMenuStrip1, "(defun c:E1()", 21), Tuple.Create(CType(V, Form), V.RichTextBox1, V.ContextMenuStrip1, "Sub RES", 33)}
+                       Dim Sample As String = T.Item2.Text
+                       Assert.StartsWith(T.Item4, Sample)
+                       Assert.Equal(T.Item5, Sample.TrimEnd(vbLf).Split(vbLf).Length)
+                       T.Item2.Text = "X"
+                       KodlarTests.Mouse(T.Item2, "OnMouseDown", MouseButtons.Right, 0)
+                       T.Item3.Close()
+                       T.Item3.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = "RESET").PerformClick()
+                       Assert.Equal(Sample.TrimEnd(vbLf), T.Item2.Text.TrimEnd(vbLf))
+                       T.Item1.Close()
+                   Next
                End Sub)
     End Sub
 End Class
