@@ -527,9 +527,10 @@ Partial Public Class KODYAZ
         If VERİ = 1 Then SB.Append("Dim S As String = """"")
         For X1 = 0 To B.Length - 1
             ' Twenty values a line; a line may break after a comma or an & without a _.
-            If X1 Mod 20 = 0 Then SB.AppendLine()
+            If VERİ = 1 Then SB.Append(" &")
+            If X1 Mod 20 = 0 Then SB.AppendLine() Else If VERİ = 1 Then SB.Append(" ")
             If VERİ = 0 Then SB.Append(B(X1) & If(X1 < B.Length - 1, ", ", ""))
-            If VERİ = 1 Then SB.Append(" & Chr(" & B(X1) & ")")
+            If VERİ = 1 Then SB.Append("Chr(" & B(X1) & ")")
         Next
         If VERİ = 0 Then SB.AppendLine("}")
         If VERİ = 1 Then SB.AppendLine()

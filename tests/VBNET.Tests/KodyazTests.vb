@@ -220,7 +220,7 @@ Public Class KodyazTests
         Assert.Contains("New System.Text.UTF8Encoding(False))", Kod("F07_SB_DOSYAYA_YAZ_StreamWriter_Encoding_UTF8"))
         Assert.Contains("New System.Text.UTF8Encoding(True))", Kod("F08_SB_DOSYAYA_YAZ_StreamWriter_Encoding_BOM_UTF8"))
         Assert.Contains("Dim B() As Byte = {" & Environment.NewLine & "65, 66, 67}", Kod("D03_DOSYA_AÇ_DOSYAYA_BYTES_YAZ"))
-        Assert.Contains("Dim S As String = """"" & Environment.NewLine & " & Chr(65) & Chr(66) & Chr(67)", Kod("D02_DOSYA_AÇ_DOSYAYA_YAZ_CHR"))
+        Assert.Contains("Dim S As String = """" &" & Environment.NewLine & "Chr(65) & Chr(66) & Chr(67)", Kod("D02_DOSYA_AÇ_DOSYAYA_YAZ_CHR"))
         Dim Ayri = Kod("DİZİN_OKU_AYRI_DOSYALARA_YAZ_SB")
         Assert.Contains("KAYDET_İKİ_SATIRTXT(DIZIN)", Ayri)
         Assert.Contains("Sub KAYDET_İKİ_SATIRTXT(DIZIN As String)" & Environment.NewLine & "Dim SB As New System.Text.StringBuilder" & Environment.NewLine & "SB.AppendLine (""1"")" & Environment.NewLine & "SB.AppendLine (""2 """"2"""""")", Ayri)
