@@ -117,6 +117,9 @@ Public Class KodyazTests
                                         End Sub
         UI.Run(Sub()
                    F = Open("KODYAZ")
+                   ' The dialogs start at the last file, kept in the registry: here the sample table.
+                   F.OpenFileDialog1.FileName = Tablo
+                   F.REGISTRY_SETVALUE()
                    Bs = {F.Button2, F.Button22, F.Button10, F.Button9, F.Button18, F.Button11}
                End Sub)
         Dim Done As New List(Of String)
