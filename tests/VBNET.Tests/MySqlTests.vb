@@ -232,7 +232,7 @@ Public Class MySqlTests
     ' Runs a command of DG1_ALANLAR's right-click list (a popup form with a ListBox) as Enter on the item does.
     Private Shared Sub DG1Command(F As VT_OTOMASYON, Command As String)
         GetType(Control).GetMethod("OnMouseUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.DG1_ALANLAR, {New MouseEventArgs(MouseButtons.Right, 1, 0, 0, 0)})
-        Dim L = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Text = "KOMUTLAR").Controls.OfType(Of ListBox)().First()
+        Dim L = Application.OpenForms.Cast(Of Form)().Last(Function(x) x.Text = "KOMUTLAR").Controls.OfType(Of ListBox)().First()
         L.SelectedItem = Command
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(L, {New KeyEventArgs(Keys.Enter)})
     End Sub
