@@ -8,7 +8,7 @@ from aiosmtpd.smtp import AuthResult
 
 port, cert, key, folder = int(sys.argv[1]), sys.argv[2], sys.argv[3], sys.argv[4]
 os.makedirs(folder, exist_ok=True)
-count = itertools.count(len(os.listdir(folder)) + 1)
+count = itertools.count(max([int(n[:-4]) for n in os.listdir(folder) if n[:-4].isdigit()], default=0) + 1)
 
 
 def accept_any(server, session, envelope, mechanism, auth_data):

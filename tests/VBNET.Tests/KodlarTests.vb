@@ -90,7 +90,7 @@ Public Class KodlarTests
         UI.Run(Sub()
                    F = OpenKodlar()
                    F.ListBox1.SelectedIndex = 166
-                   F.SaveFileDialog1.InitialDirectory = Path.GetTempPath()
+                   F.SaveFileDialog1.InitialDirectory = TempDir()
                    Assert.Equal("LINQ_DT1_COUNT_MIN_MAX_AVERAGE_SUM", F.ListBox1.Text)
                End Sub)
         UI.Answer(Sub() MenuClick(F, "KAYDET_TXT_UTF8"), "")

@@ -109,7 +109,8 @@ Public Class KodyazTests
     Public Sub Every_control_loader_gives_code_on_the_sample()
         Dim F As VBNET.KODYAZ = Nothing
         Dim Bs As Button() = Nothing
-        Dim Tablo As String = Path.Combine(Path.GetTempPath(), "KODYAZ_ORNEK.TXT")
+        ' A fresh folder without pictures: Mono's file dialog hangs when Open is pressed while it still makes their thumbnails.
+        Dim Tablo As String = Path.Combine(TempDir(), "KODYAZ_ORNEK.TXT")
         File.WriteAllText(Tablo, Sample.Replace(vbLf, vbCrLf), System.Text.Encoding.UTF8)
         ' A file dialog gets the sample table; any other window (menu name, find form) its default.
         Dim Answer As Action(Of Form) = Sub(D)
@@ -189,8 +190,7 @@ Public Class KodyazTests
     <Fact>
     Public Sub File_templates_give_a_sub_for_the_lines_the_file_or_the_folder()
         Dim F As VBNET.KODYAZ = Nothing
-        Dim Dizin As String = Path.Combine(Path.GetTempPath(), "KODYAZ_DIZIN")
-        Directory.CreateDirectory(Dizin)
+        Dim Dizin As String = TempDir()
         Dim Dosya As String = Path.Combine(Dizin, "ABC.TXT")
         File.WriteAllText(Dosya, "ABC")
         File.WriteAllText(Path.Combine(Dizin, "İKİ SATIR.TXT"), "1" & vbCrLf & "2 ""2""")

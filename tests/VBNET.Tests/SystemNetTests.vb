@@ -131,7 +131,7 @@ Public Class SystemNetTests
     <Fact>
     Public Sub POSTA_GONDER2_mails_each_task_to_its_teacher_through_the_local_server()
         Const Box = "/var/lib/vbnet-smtp/mail"
-        Dim Before = Directory.GetFiles(Box).Length
+        Dim Before = Directory.GetFiles(Box)
         Dim D = TempDir()
         ' The address list ships in the program's folder; under the test runner that folder is the runner's.
         Dim Lst = Path.Combine(Application.StartupPath, "DATA", "HOCA.LST")
@@ -168,7 +168,7 @@ Public Class SystemNetTests
                                   Assert.Equal({"EVET", "EVET"}, Cells(F.DataGridView1, 3).Where(Function(x) x <> "").ToArray())
                               End Sub)
         Assert.Equal({"Görevler gönderilecektir...", "2 adet görev gönderildi..."}, Texts)
-        Dim Mails = Directory.GetFiles(Box).OrderBy(Function(x) CInt(Path.GetFileNameWithoutExtension(x))).Skip(Before).Select(Function(x) File.ReadAllText(x)).ToArray()
+        Dim Mails = Directory.GetFiles(Box).Except(Before).Select(Function(x) File.ReadAllText(x)).ToArray()
         Assert.Equal(3, Mails.Length)
         Assert.All(Mails, Sub(M) Assert.StartsWith("X-Auth-Login: office@school.example", M))
         Assert.Equal({"hoca1@school.example", "hoca2@school.example", "office@school.example"}, Mails.Select(Function(M) M.Split({vbCrLf}, StringSplitOptions.None)(2).Substring(11)).OrderBy(Function(x) x))
