@@ -150,6 +150,9 @@ Public Class FATURA_MENU
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         FATURA_STOK_TANITIM_KARTI.ShowDialog()
+        ' Mono enables the forms that ShowDialog disabled only when the dialog closes, not when it hides itself as the
+        ' stock card does (Windows does both): they are enabled here.
+        For Each F As Form In Application.OpenForms : F.Enabled = True : Next
         DataGridView1.ClearSelection()
         DataGridView2.ClearSelection()
         DataGridView3.ClearSelection()

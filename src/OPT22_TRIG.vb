@@ -53,6 +53,8 @@ Public Class OPT22_TRIG
         ' The page is fixed to portrait for the layout ÇİZİM draws.
         PrintDocument1.DefaultPageSettings.Landscape = False
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
+        ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
+        If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
         PrintDocument1.Print()
     End Sub
 

@@ -270,15 +270,13 @@ Public Class AccessTests
         Dim F As VBNET.FATURA_MENU = Nothing
         UI.Run(Sub() F = UI.Forms.FATURA_MENU)
         PickRow(Sub() F.Button1.PerformClick(), 2)
-        ' Under Mono a modal dialog that ends by hiding itself (the stock card's Me.Hide) leaves every other form
-        ' disabled: the lines come from the stock card shown directly, not as STOK EKLE's dialog.
         For Each Row In {1, 4, 8}
-            UI.Run(Sub()
-                       UI.Forms.FATURA_STOK_TANITIM_KARTI.Show()
-                       PickRow(UI.Forms.FATURA_STOK_TANITIM_KARTI, Row)
-                   End Sub)
+            PickRow(Sub() F.Button2.PerformClick(), Row)
         Next
         UI.Run(Sub()
+                   ' The stock card hides itself: the forms are usable again.
+                   Assert.True(F.Enabled AndAlso UI.Forms.ANAMENU.Enabled)
+                   Assert.False(UI.Forms.FATURA_STOK_TANITIM_KARTI.Visible)
                    Assert.Equal({"STOK02", "STOK05", "STOK09"}, Column(F.DataGridView1, "MALIN ADI"))
                    Assert.Equal({"15", "30", "50"}, Column(F.DataGridView1, "TUTARI"))
                    Dim T = Totals(F)

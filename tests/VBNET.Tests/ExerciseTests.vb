@@ -353,9 +353,6 @@ Public Class ExerciseTests
                    Assert.Equal({"TANIMSIZ", "TANIMSIZ"}, {CStr(G(3, 90).Value), CStr(G(3, 270).Value)})
                    Assert.NotNull(UI.Forms.OPT22_TRIG.PictureBox1.Image)
                End Sub)
-        ' Printed before the preview: Mono's preview leaves its preview controller on the document.
-        AcceptDialogs(Sub() Click(UI.Forms.OPT22_TRIG.Button2))
-        Assert.True(LastPdfJob() > Jobs)
         UI.Run(Sub()
                    Dim G = UI.Forms.OPT22_TRIG.DataGridView1
                    Dim First = UI.Forms.OPT22_TRIG.PictureBox1.Image
@@ -374,8 +371,11 @@ Public Class ExerciseTests
                    Click(UI.Forms.OPT22_TRIG.Button1)
                    Tmr.Dispose()
                    Assert.Equal(10, Pages)
-                   UI.Forms.OPT22_TRIG.Close()
                End Sub)
+        ' Printed after the preview, which under Mono leaves its preview controller on the document.
+        AcceptDialogs(Sub() Click(UI.Forms.OPT22_TRIG.Button2))
+        Assert.True(LastPdfJob() > Jobs)
+        UI.Run(Sub() UI.Forms.OPT22_TRIG.Close())
     End Sub
 
     <Fact>
