@@ -783,6 +783,9 @@ Public Class POSTA_GONDER2
         RTB1.Select()
 
         F1.ShowDialog()
+        ' Mono enables the forms that ShowDialog disabled only when the dialog closes, not when it is hidden as F1 is
+        ' (Windows does both): they are enabled here.
+        For Each F As Form In Application.OpenForms : F.Enabled = True : Next
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, Me.Name & "\RTB1.Text", RTB1.Text)
 
         If DialogResult = Windows.Forms.DialogResult.Yes Then

@@ -1,5 +1,6 @@
 Imports System.IO
 Imports Microsoft.Win32
+Imports System.Runtime.InteropServices
 
 Public Class SystemNetTests
     Private Shared Function Cells(G As DataGridView, Col As Integer) As String()
@@ -174,6 +175,33 @@ Public Class SystemNetTests
         Assert.Equal({"hoca1@school.example", "hoca2@school.example", "office@school.example"}, Mails.Select(Function(M) M.Split({vbCrLf}, StringSplitOptions.None)(2).Substring(11)).OrderBy(Function(x) x))
         Assert.Contains("filename=hoca1.pdf", Mails.First(Function(M) M.Contains("X-Rcpt-To: hoca1@")))
         UI.Run(Sub() UI.Forms.POSTA_GONDER2.Close())
+    End Sub
+
+    <DllImport("libX11")>
+    Private Shared Function XSetInputFocus(Display As IntPtr, Window As IntPtr, RevertTo As Integer, Time As IntPtr) As Integer
+    End Function
+
+    <Fact>
+    Public Sub POSTA_GONDER2_loads_the_addresses_of_a_list_column_and_leaves_the_forms_usable()
+        Dim D = TempDir()
+        Dim Lst = Path.Combine(D, "EMAIL.LST")
+        File.WriteAllLines(Lst, {"ALİ" & vbTab & "VELİ" & vbTab & "ali@school.example", "AYŞE" & vbTab & "x" & vbTab & "yok", "KISA"}, System.Text.Encoding.Default)
+        Modal(Sub()
+                  Open("POSTA_GONDER2")
+                  Menu(UI.Forms.POSTA_GONDER2.DataGridView1, UI.Forms.POSTA_GONDER2.ContextMenuStrip1, "EPOSTA_YÜKLE")
+              End Sub, FileName(Lst), Sub(Box)
+                                          UI.AllControls(Box).OfType(Of RichTextBox)().First(Function(x) x.Name = "RTB1").Text = "3"
+                                          ' The answer buttons hide the active form: with no window manager the box gets the X input focus here.
+                                          Dim X11 = GetType(Form).Assembly.GetType("System.Windows.Forms.XplatUIX11")
+                                          XSetInputFocus(X11.GetField("DisplayHandle", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Static).GetValue(Nothing), Box.Handle, 2, IntPtr.Zero)
+                                          UI.AllControls(Box).OfType(Of Button)().First(Function(b) b.Text = "EVET").PerformClick()
+                                      End Sub)
+        UI.Run(Sub()
+                   Dim F = UI.Forms.POSTA_GONDER2
+                   Assert.Equal({"ali@school.example"}, Cells(F.DataGridView1, 2))
+                   Assert.True(F.Enabled AndAlso UI.Forms.ANAMENU.Enabled)
+                   F.Close()
+               End Sub)
     End Sub
 
     <Fact>
