@@ -205,9 +205,20 @@ Public Class ExerciseTests
         UI.Run(Sub() Assert.True(Clipboard.ContainsImage()))
         AcceptDialogs(Sub() UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(3).PerformClick())
         Assert.True(LastPdfJob() > Jobs)
+        ' DOSYAYA_KAYDET, RESİM TEMİZLE, DOSYADAN RESİM AÇ; the dialogs start in a folder without pictures.
+        Dim PNG = Path.Combine(Act.TempDir(), "b.png"), Empty = Act.TempDir()
+        Act.Modal(Sub()
+                      UI.Forms.Opt13_bayrak.SaveFileDialog1.InitialDirectory = Empty
+                      UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(1).PerformClick()
+                  End Sub, Act.FileName(PNG))
+        Act.Modal(Sub()
+                      UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(4).PerformClick()
+                      Assert.Null(UI.Forms.Opt13_bayrak.PictureBox1.Image)
+                      UI.Forms.Opt13_bayrak.OpenFileDialog1.InitialDirectory = Empty
+                      UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(5).PerformClick()
+                  End Sub, Act.FileName(PNG))
         UI.Run(Sub()
-                   UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(4).PerformClick()
-                   Assert.Null(UI.Forms.Opt13_bayrak.PictureBox1.Image)
+                   Assert.Equal(New Size(600, 400), UI.Forms.Opt13_bayrak.PictureBox1.Image.Size)
                    UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(0).PerformClick()
                    Assert.NotNull(UI.Forms.Opt13_bayrak.PictureBox1.Image)
                    UI.Forms.Opt13_bayrak.Close()
@@ -243,7 +254,18 @@ Public Class ExerciseTests
                        Assert.Equal({"1", "-1"}, {F.TextBox4.Text, F.TextBox5.Text})
                        Assert.StartsWith("-0,666666", F.TextBox6.Text)
                    Next
-                   F.Close()
+               End Sub)
+        ' DOSYA → KAYDET, the boxes cleared from the form's right-click menu, DOSYA → AÇ.
+        Dim TXT = Path.Combine(Act.TempDir(), "K.TXT")
+        Act.Modal(Sub() UI.Forms.Opt14_2D.KAYDETToolStripMenuItem.PerformClick(), Act.FileName(TXT))
+        Assert.Equal({"3", "5", "2", "1", "-1", "-0,6666667"}, File.ReadAllLines(TXT).Take(6).ToArray())
+        Act.Modal(Sub()
+                      Act.Menu(UI.Forms.Opt14_2D, UI.Forms.Opt14_2D.ContextMenuStrip1, "DEĞERLERİ_TEMİZLE")
+                      UI.Forms.Opt14_2D.AÇToolStripMenuItem.PerformClick()
+                  End Sub, Act.FileName(TXT))
+        UI.Run(Sub()
+                   Assert.Equal({"3", "-0,6666667"}, {UI.Forms.Opt14_2D.TextBox1.Text, UI.Forms.Opt14_2D.TextBox6.Text})
+                   UI.Forms.Opt14_2D.Close()
                End Sub)
     End Sub
 

@@ -250,6 +250,8 @@ Public Class GraphicsTests
     Public Sub YAZI_YAZMA_draws_and_prints()
         Open("YAZI_YAZMA_YAZDIRMA")
         UI.Run(Sub() Assert.Equal(New Size(800, 400), UI.Forms.YAZI_YAZMA_YAZDIRMA.PictureBox1.Image.Size))
+        ' Printed after the preview, which under Mono leaves its preview controller on the document.
+        Modal(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Button1.PerformClick())
         Dim N = PdfCount()
         Modal(Sub() UI.Forms.YAZI_YAZMA_YAZDIRMA.Button2.PerformClick(), "OK")
         Assert.True(WaitPdfs(N, 1) >= 1)
@@ -267,11 +269,49 @@ Public Class GraphicsTests
         Assert.Equal("1", My.Computer.Registry.GetValue(KEY, "UseAutosave", Nothing))
         Assert.Equal(DIZIN, My.Computer.Registry.GetValue(KEY, "AutosaveDirectory", Nothing))
         Assert.True(Directory.Exists(DIZIN))
+        ' TÜMÜNÜ YAZDIR (TEK BELGE) after the preview of the same document: one job.
+        Modal(Sub() UI.Forms.TEBRIK.Button5.PerformClick(), "OK")
+        N = PdfCount()
+        Modal(Sub() UI.Forms.TEBRIK.Button2.PerformClick(), "OK")
+        Assert.Equal(1, WaitPdfs(N, 1))
         UI.Run(Sub()
                    GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(UI.Forms.TEBRIK, {EventArgs.Empty})
                    UI.Forms.TEBRIK.Close()
                End Sub)
         Assert.Equal("0", My.Computer.Registry.GetValue(KEY, "UseAutosave", Nothing))
+    End Sub
+
+    <Fact>
+    Public Sub TEBRIK_saves_and_loads_the_addresses()
+        Dim ADR = Path.Combine(Act.TempDir(), "A.ADR")
+        Dim OK As Action(Of Form) = Sub(F) UI.AllControls(F).OfType(Of Button)().First().PerformClick()
+        Open("TEBRIK")
+        Act.Modal(Sub() UI.Forms.TEBRIK.KAYDETToolStripMenuItem.PerformClick(), Act.FileName(ADR), OK)
+        Assert.Equal("SAYIN" & vbTab & "MEHMET" & vbTab & "KARACA", String.Join(vbTab, File.ReadAllLines(ADR)(0).Split(CChar(vbTab)).Take(3)))
+        File.AppendAllText(ADR, "SAYIN" & vbTab & "AYŞE" & vbTab & "KAYA" & vbTab & "A" & vbTab & "B" & vbCrLf)
+        Act.Modal(Sub() UI.Forms.TEBRIK.AÇToolStripMenuItem.PerformClick(), Act.FileName(ADR), OK)
+        UI.Run(Sub()
+                   Assert.Equal("AYŞE", CStr(UI.Forms.TEBRIK.DataGridView1(1, 3).Value))
+                   UI.Forms.TEBRIK.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub BEYAZ_TAHTA_colours_copies_and_hides_on_Esc()
+        Open("BEYAZ_TAHTA")
+        UI.Run(Sub()
+                   Dim F = UI.Forms.BEYAZ_TAHTA
+                   Dim R = F.RichTextBox1
+                   R.Text = "Dim x As Integer = 5 ' yorum" & vbLf & "MsgBox(""merhaba"")"
+                   Act.Menu(R, F.ContextMenuStrip1, "RENKLE")
+                   R.Select(R.Text.IndexOf("merhaba"), 7)
+                   Assert.Equal(Color.Magenta.ToArgb(), R.SelectionColor.ToArgb())
+                   Act.Menu(R, F.ContextMenuStrip1, "RTB1_TÜMÜNÜ_KOPYALA")
+                   Assert.Contains("MsgBox(""merhaba"")", Clipboard.GetText())
+                   ExerciseTests.Raise(R, "OnKeyDown", New KeyEventArgs(Keys.Escape))
+                   Assert.False(F.Visible)
+                   F.Close()
+               End Sub)
     End Sub
 
     <Fact>
@@ -350,12 +390,10 @@ Public Class GraphicsTests
     <Fact>
     Public Sub SCREEN1_commands_toggle_transparency_and_highlight_a_line()
         Open("SCREEN1")
+        ' The command list as the user opens it: right button up on the editor, the entry picked with the left button.
         Dim Pick = Sub(Text As String)
-                       Dim F = UI.Forms.SCREEN1
-                       F.FARESAĞ_FORM_LİSTBOX_GÖSTER(F.A1())
-                       Dim LB = Application.OpenForms.Cast(Of Form).Last(Function(x) x.Name = "F1").Controls.OfType(Of ListBox).Single()
-                       LB.SelectedItem = LB.Items.Cast(Of String).First(Function(x) x.StartsWith(Text))
-                       F.KOMUTÇALIŞTIR(LB)
+                       Dim R = UI.Forms.SCREEN1.RichTextBox1
+                       Act.PopUp(R, Act.PopUp(R, Nothing).First(Function(x) x.StartsWith(Text)))
                    End Sub
         Dim Before As Boolean
         UI.Run(Sub()
