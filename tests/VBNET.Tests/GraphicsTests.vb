@@ -142,10 +142,13 @@ Public Class GraphicsTests
         Open("BARCODE")
         UI.Run(Sub()
                    Dim F = UI.Forms.BARCODE
-                   Assert.Equal(New Size(620, 250), F.KOD39_03("VBNET-2022").Size)
+                   Assert.Equal(New Size(620, 250), F.PictureBox1.Image.Size)
                    F.TextBox1.Text = "AB-12"
                    Assert.Equal("100101101101011010100101101011010010110100101011011011010010101101011001010110100101101101", F.TextBox2.Text)
-                   Assert.Equal(New Size(360, 250), F.KOD39_03("AB-12").Size)
+                   Assert.Equal(New Size(360, 250), F.PictureBox1.Image.Size)
+                   Clipboard.Clear()
+                   F.Button1.PerformClick()
+                   Assert.True(Clipboard.ContainsImage())
                    Assert.Equal("", F.KOD39_01("İ"))
                    F.Close()
                End Sub)
@@ -347,7 +350,9 @@ Public Class GraphicsTests
         End Using
         Open("PNGKIRP")
         Assert.Equal(NAME, My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Nothing))
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, DIR & "\")
+        ' The folder is chosen by a click on the path box (its dialog starts in the program's folder).
+        Act.Modal(Sub() ExerciseTests.Raise(UI.Forms.PNGKIRP.TextBox1, "OnClick", EventArgs.Empty), Act.FileName(Path.Combine(DIR, " DIZIN1SEÇİNİZ...")))
+        Assert.Equal(DIR & "\", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Nothing))
         UI.Run(Sub()
                    UI.Forms.PNGKIRP.Button2.PerformClick()
                    UI.Forms.PNGKIRP.Close()
@@ -429,20 +434,20 @@ Public Class GraphicsTests
         File.Delete(Path.Combine(DIR, "x.png"))
         File.WriteAllText(Path.Combine(DIR, "20240105_1030_50.PNG"), "")
         File.WriteAllText(Path.Combine(DIR, "20240104_0915_45.PNG"), "")
-        Dim Seen As New List(Of String)
-        Modal(Sub()
-                  UI.Forms.SCREEN_SAVE.TB_KLASÖR.Text = DIR & "/"
-                  UI.Forms.SCREEN_SAVE.REGISTRY_SET()
-                  Dim D = UI.Forms.SCREEN_SAVE.OpenFileDialog1
-                  UI.Forms.SCREEN_SAVE.TABLO()
-                  Seen.Add(D.InitialDirectory)
-              End Sub, "Open")
-        Assert.Equal(DIR & "/", Seen.Last())
+        ' KLASÖR SEÇİMİ, then TABLO HAZIRLA on that folder; the next TABLO HAZIRLA opens in the folder saved by the first.
+        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button1.PerformClick(), Act.FileName(Path.Combine(DIR, " DİZİN SEÇİNİZ...")))
+        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button7.PerformClick(), Act.FileName(Path.Combine(DIR, "DİZİN SEÇİNİZ...")))
         UI.Run(Sub()
                    Dim G = UI.Forms.SCREEN_SAVE.DataGridView1
                    Assert.Equal("1|20240104|0915|45", Cells(G, 0).TrimEnd("|"c))
                    Assert.Equal("2|20240105|1030|50", Cells(G, 1).TrimEnd("|"c))
-                   UI.Forms.SCREEN_SAVE.Close()
                End Sub)
+        Dim Seen = ""
+        Modal(Sub()
+                  UI.Forms.SCREEN_SAVE.Button7.PerformClick()
+                  Seen = UI.Forms.SCREEN_SAVE.OpenFileDialog1.InitialDirectory
+              End Sub, "Open")
+        Assert.Equal(DIR & "\", Seen)
+        UI.Run(Sub() UI.Forms.SCREEN_SAVE.Close())
     End Sub
 End Class
