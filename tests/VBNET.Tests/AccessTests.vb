@@ -287,11 +287,12 @@ Public Class AccessTests
                    Assert.Equal(104.4, CDbl(T("GENEL TOPLAM")), 6)
                    Assert.Equal("yüzdört TL kırk kuruş", T("YALNIZ"))
                    Assert.Equal({"SAYIN", "İSİM03", "ADRESA3", "ADRESB3"}, F.DataGridView3.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)).ToArray())
+                   ' The quantity typed in and Enter released, then SATIR SİL of the right-click menu.
                    F.DataGridView1.Rows(0).Cells(4).Value = 3
-                   F.HESAPLA()
+                   GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DataGridView1, {New KeyEventArgs(Keys.Enter)})
                    Assert.Equal(137.4, CDbl(Totals(F)("GENEL TOPLAM")), 6)
                    F.DataGridView1.CurrentCell = F.DataGridView1.Rows(2).Cells(1)
-                   F.SATIR_SİL()
+                   Act.Menu(F.DataGridView1, F.ContextMenuStrip1, "SATIR SİL")
                    Assert.Equal({"1", "2"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.HeaderCell.Value)).ToArray())
                    F.Close()
                End Sub)
@@ -305,13 +306,16 @@ Public Class AccessTests
     <Fact>
     Public Sub FATURA_customer_card_keeps_its_list_in_MÜŞTERİ_TXT_on_each_key_release()
         IO.File.Delete("MÜŞTERİ.TXT")
-        UI.Run(Sub()
-                   Dim Card = UI.Forms.FATURA_MÜŞTERİ_TANITIM_KARTI
-                   Card.Show()
-                   Card.DataGridView1.Rows(0).Cells(1).Value = "YENİ İSİM"
-                   GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Card, {New KeyEventArgs(Keys.A)})
-                   Card.Close()
-               End Sub)
+        OpenFromMenu("FATURA_MENU")
+        ' MÜŞTERİ SEÇİMİ shows the card; a key released in its grid reaches the card's KeyUp through KeyPreview.
+        Act.Modal(Sub() UI.Forms.FATURA_MENU.Button1.PerformClick(),
+                  Sub(Card)
+                      Dim Grid = CType(Card, VBNET.FATURA_MÜŞTERİ_TANITIM_KARTI).DataGridView1
+                      Grid.Rows(0).Cells(1).Value = "YENİ İSİM"
+                      GetType(Control).GetMethod("ProcessKeyMessage", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Grid, {Message.Create(Grid.Handle, &H101, New IntPtr(Keys.A), IntPtr.Zero)})
+                      Card.Close()
+                  End Sub)
+        UI.Run(Sub() UI.Forms.FATURA_MENU.Close())
         Dim Lines = IO.File.ReadAllLines("MÜŞTERİ.TXT").Where(Function(x) x <> "").ToArray()
         Assert.Equal(10, Lines.Length)
         Assert.Equal(10, Lines(0).Split(ChrW(9)).Length)
