@@ -269,7 +269,8 @@ Partial Public Class VT_OTOMASYON
     Sub MDB_DOSYASINDAN_TABLO_AL()
 
         OpenFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", Application.StartupPath + "\")
-        OpenFileDialog1.Filter = "accdb|*.accdb;*.MDB|*.*|*.*"
+        ' *.mdb too: Mono's file dialog matches the patterns case-sensitively (the program's own files end in .mdb).
+        OpenFileDialog1.Filter = "accdb|*.accdb;*.MDB;*.mdb|*.*|*.*"
         OpenFileDialog1.FileName = "DOSYA.MDB"
 
         If OpenFileDialog1.ShowDialog = Windows.Forms.DialogResult.OK Then

@@ -237,6 +237,17 @@ Public Class MySqlTests
         GetType(Control).GetMethod("OnKeyDown", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(L, {New KeyEventArgs(Keys.Enter)})
     End Sub
 
+    ' MDB_DOSYASINDAN_TABLO_AL: the file Name is picked from the open dialog's list in Folder, its first table taken (Yes).
+    Private Shared Sub TableFromMdb(F As VT_OTOMASYON, Folder As String, Name As String)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", Folder)
+        Act.Modal(Sub() DG1Command(F, "MDB_DOSYASINDAN_TABLO_AL"),
+                  Sub(Dialog)
+                      UI.AllControls(Dialog).OfType(Of ListView)().First().Items.Cast(Of ListViewItem)().First(Function(x) x.Text = Name).Selected = True
+                      Dialog.AcceptButton.PerformClick()
+                  End Sub,
+                  Sub(Box) UI.AllControls(Box).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "") = "Yes").PerformClick())
+    End Sub
+
     ' The Access jobs run through the Access part's stand-ins (ADOX.Catalog, OleDb).
     <Fact>
     Public Sub VtOtomasyon_asp_access_site_and_access_table_with_its_key()
@@ -253,13 +264,9 @@ Public Class MySqlTests
         Dim Site = IO.Path.Combine(D, "PERSONEL")
         Assert.Equal({"SQLTABLO.TXT", "ekleform.asp", "index.html", "oku.asp", "ornek_db.mdb", "up.asp"},
                      IO.Directory.GetFiles(Site).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
-        ' The table of the new database, read back by the grid's MDB_DOSYASINDAN_TABLO_AL (the file chosen as DOSYA.MDB).
-        IO.File.Copy(IO.Path.Combine(Site, "ornek_db.mdb"), IO.Path.Combine(D, "DOSYA.MDB"))
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", D)
-        Dim Texts = UI.Answer(Sub()
-                                  F.TabControl1.SelectedTab = F.TP_DB
-                                  DG1Command(F, "MDB_DOSYASINDAN_TABLO_AL")
-                              End Sub, "", "Yes")
+        ' The table of the new database, read back by the grid's MDB_DOSYASINDAN_TABLO_AL.
+        UI.Run(Sub() F.TabControl1.SelectedTab = F.TP_DB)
+        TableFromMdb(F, Site, "ornek_db.mdb")
         UI.Run(Sub()
                    Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL", "ZAMAN9"},
                                 F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
@@ -300,13 +307,10 @@ Public Class MySqlTests
                           MenuItem(F.DG1_ALANLAR, MouseButtons.Right, "SAVE_MDB")
                           F.Close()
                       End Sub)
-            IO.File.Copy(Mdb, IO.Path.Combine(D, "DOSYA.MDB"))
-            My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", D)
+            IO.File.Copy(Mdb, IO.Path.Combine(D, "weldaria_db.mdb"))
             Dim V As VT_OTOMASYON = Nothing
-            UI.Answer(Sub()
-                          V = CType(Open("VT_OTOMASYON"), VT_OTOMASYON)
-                          DG1Command(V, "MDB_DOSYASINDAN_TABLO_AL")
-                      End Sub, "", "Yes")
+            UI.Answer(Sub() V = CType(Open("VT_OTOMASYON"), VT_OTOMASYON))
+            TableFromMdb(V, D, "weldaria_db.mdb")
             UI.Run(Sub()
                        Assert.Equal("MESAJLAR", V.TB3_TABLOADI.Text)
                        Assert.Equal("ID", V.DG1_ALANLAR(0, 0).Value)
