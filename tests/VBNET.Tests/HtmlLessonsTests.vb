@@ -312,14 +312,17 @@ Public Class HtmlLessonsTests
 
     <Fact>
     Public Sub KONU_LINK_a_clicked_address_opens()
-        UI.Run(Sub()
-                   Open("KONU_LINK")
-                   Dim F = UI.Forms.KONU_LINK
-                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(1).Cells(1)
-                   Assert.StartsWith("http", CStr(F.DataGridView1.CurrentCell.Value))
-                   Press(F.DataGridView1, MouseButtons.Left, True)
-                   F.Close()
-               End Sub)
+        Dim Url As String = Nothing
+        Dim Shown = Opened(Sub()
+                               Open("KONU_LINK")
+                               Dim F = UI.Forms.KONU_LINK
+                               F.DataGridView1.CurrentCell = F.DataGridView1.Rows(1).Cells(1)
+                               Url = CStr(F.DataGridView1.CurrentCell.Value)
+                               Press(F.DataGridView1, MouseButtons.Left, True)
+                               F.Close()
+                           End Sub)
+        Assert.StartsWith("http", Url)
+        Assert.Equal(Url, Shown)
     End Sub
 
     <Fact>
@@ -355,11 +358,10 @@ Public Class HtmlLessonsTests
         Modal(Sub()
                   Open("KELİME_AYIKLAMA_PROGRAMI")
                   Dim F = UI.Forms.KELİME_AYIKLAMA_PROGRAMI
-                  F.ListBox1.Items.Add(Path.Combine(D, "durak.txt"))
-                  F.ListBox2.Items.Add(Path.Combine(D, "metin.txt"))
-                  F.ListBox2.SelectedIndex = 0
+                  F.Button1.PerformClick()
+                  F.Button2.PerformClick()
                   F.Button3.PerformClick()
-              End Sub, FileName(Path.Combine(D, "SONUÇ (metin.txt)")))
+              End Sub, FileName(Path.Combine(D, "durak.txt")), FileName(Path.Combine(D, "metin.txt")), FileName(Path.Combine(D, "SONUÇ (metin.txt)")))
         Assert.Equal({"Ali Veli okula gitti.", "Kitap defter, masada.", "Son satır : İstanbul İzmir."}, File.ReadAllLines(Path.Combine(D, "SONUÇ (metin.txt)")))
         UI.Run(Sub() UI.Forms.KELİME_AYIKLAMA_PROGRAMI.Close())
     End Sub
