@@ -365,6 +365,8 @@ Public Class GOREVYAZ
         PrintLine(1, "Bilgilerinize arz ederim.")
         PrintLine(1, "</CENTER>")
         FileClose()
+        ' Mono: FileOpen writes Encoding.Default (UTF-8 here), not the windows-1254 the page declares.
+        IO.File.WriteAllText(SaveFileDialog1.FileName, IO.File.ReadAllText(SaveFileDialog1.FileName, System.Text.Encoding.Default), System.Text.Encoding.GetEncoding(1254))
 
         ' The quotes keep a path with spaces as one argument. Explorer opens the file with the
         ' program tied to its extension. The 1 is the normal window with focus.

@@ -152,8 +152,6 @@ Public Class FormulaCardsTests
         Dim Pages As Integer = 0
         UI.Run(Sub()
                    F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
-                   ' Pages are drawn, not sent to the printer.
-                   F.PrintDocument1.PrintController = New Printing.PreviewPrintController()
                    AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
                End Sub)
         ArduinoCamTests.Dialogs(Sub() F.Button4.PerformClick(), "")

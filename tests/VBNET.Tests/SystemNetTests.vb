@@ -276,6 +276,21 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub GOREVYAZ_saves_the_roster_as_a_windows_1254_page()
+        Dim P = Path.Combine(TempDir(), "G.DOC")
+        Modal(Sub()
+                  Open("GOREVYAZ")
+                  UI.Forms.GOREVYAZ.GÖREVLERİ_HAZIRLA.PerformClick()
+                  UI.Forms.GOREVYAZ.Button1.PerformClick()
+              End Sub, FileName(P))
+        UI.Run(Sub() UI.Forms.GOREVYAZ.Close())
+        Dim S = System.Text.Encoding.GetEncoding(1254).GetString(File.ReadAllBytes(P))
+        Assert.Contains("charset=windows-1254", S)
+        Assert.Contains("T.C. Örnek Meslek Okulu", S)
+        Assert.Contains("ÖĞR01", S)
+    End Sub
+
+    <Fact>
     Public Sub KURULUM_VBNET_lists_the_installers_of_a_folder_by_size()
         Dim D = TempDir()
         File.WriteAllBytes(Path.Combine(D, "a.exe"), New Byte(10239) {})
