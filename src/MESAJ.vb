@@ -119,6 +119,8 @@ Public Class MESAJ
         ' BLOCK CONTROL+ARROW KEYS'
         ' BLOCK SHIFT+ARROW KEYS'
         ' BLOCK ARROW KEYS'
+        ' Mono: user32 has no GetAsyncKeyState; uncaught, the key's exception closes every form.
+        Try
         If My.Computer.Keyboard.CtrlKeyDown And GetAsyncKeyState(37) Then
             e.Handled = True
         ElseIf My.Computer.Keyboard.CtrlKeyDown And GetAsyncKeyState(39) Then
@@ -136,6 +138,8 @@ Public Class MESAJ
         ElseIf GetAsyncKeyState(40) Then
             e.Handled = True
         End If
+        Catch ex As EntryPointNotFoundException
+        End Try
     End Sub
     ''' <summary>
     ''' With scroll bars off, the wheel moves the whole window 10 px instead of scrolling.
@@ -746,7 +750,8 @@ Public Class MESAJ
         End If
         ' HideCaret lasts only until the caret is shown or created again, which the box does on
         ' focus, so it is repeated every tick.
-        HideCaret(RichTextBox1.Handle())
+        ' Mono: user32 has no HideCaret; the exception would leave the tick and end the program.
+        Try : HideCaret(RichTextBox1.Handle()) : Catch ex As EntryPointNotFoundException : End Try
         RichTextBox1.Cursor = Cursors.Hand
         Dim ÜSTTE As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "ÜSTTE", "0")
         If ÜSTTE Then

@@ -291,6 +291,23 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub MESAJ_stays_open_as_its_timer_ticks_and_a_key_is_typed_in_its_box()
+        UI.Run(Sub()
+                   Open("MESAJ")
+                   Dim F = UI.Forms.MESAJ
+                   Dim Till = Now.AddSeconds(2.5)
+                   While Now < Till
+                       Application.DoEvents()
+                   End While
+                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.RichTextBox1, {New KeyEventArgs(Keys.A)})
+                   Assert.True(F.Visible)
+                   ' Closing MESAJ ends the program (End): its timer is stopped and the form disposed instead.
+                   F.Timer1.Enabled = False
+                   F.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub KURULUM_VBNET_lists_the_installers_of_a_folder_by_size()
         Dim D = TempDir()
         File.WriteAllBytes(Path.Combine(D, "a.exe"), New Byte(10239) {})
