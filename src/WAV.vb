@@ -1,5 +1,7 @@
 Public Class WAV
     Private Sub WAV_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' Mono/Linux has no C:\WINDOWS\MEDIA: the form opens with an empty list instead of failing to open.
+        On Error Resume Next
 
         FolderBrowserDialog1.SelectedPath = "C:\WINDOWS\MEDIA"
         Label1.Text = FolderBrowserDialog1.SelectedPath

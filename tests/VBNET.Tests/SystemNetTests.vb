@@ -308,6 +308,25 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub WAV_opens_without_the_windows_media_folder_and_lists_the_wav_files_of_a_chosen_one()
+        Dim D = TempDir()
+        For Each N In {"chimes.wav", "ding.WAV", "note.txt"}
+            File.WriteAllText(Path.Combine(D, N), "")
+        Next
+        Modal(Sub()
+                  Open("WAV")
+                  Assert.Equal("C:\WINDOWS\MEDIA", UI.Forms.WAV.Label1.Text)
+                  ' The folder dialog starts where the user has gone to.
+                  UI.Forms.WAV.FolderBrowserDialog1.SelectedPath = D
+                  UI.Forms.WAV.KLASÖRDEĞİŞTİRToolStripMenuItem.PerformClick()
+              End Sub, Sub(F) F.AcceptButton.PerformClick())
+        UI.Run(Sub()
+                   Assert.Equal({"chimes.wav", "ding.WAV"}, UI.Forms.WAV.ListBox1.Items.Cast(Of String)().OrderBy(Function(x) x))
+                   UI.Forms.WAV.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub KURULUM_VBNET_lists_the_installers_of_a_folder_by_size()
         Dim D = TempDir()
         File.WriteAllBytes(Path.Combine(D, "a.exe"), New Byte(10239) {})
