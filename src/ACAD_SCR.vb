@@ -840,7 +840,8 @@ Public Class ACAD_SCR
     ''' Shows the chosen paper's size and regenerates the routine.
     ''' </summary>
     Private Sub CB1_A4_A3_SelectedIndexChanged(sender As Object, e As EventArgs) Handles CB1_A4_A3.SelectedIndexChanged
-        PrintDocument1.PrinterSettings.CreateMeasurementGraphics.PageUnit = Drawing.GraphicsUnit.Millimeter
+        ' Mono: PrinterSettings.CreateMeasurementGraphics is not implemented (the Graphics is not used here).
+        Try : PrintDocument1.PrinterSettings.CreateMeasurementGraphics.PageUnit = Drawing.GraphicsUnit.Millimeter : Catch ex As NotImplementedException : End Try
         Dim sb As New System.Text.StringBuilder
         sb.Append("YATAY: ")
         ' PaperSize Width and Height are in hundredths of an inch, so multiplying by 0.254 gives

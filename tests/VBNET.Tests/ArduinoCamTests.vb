@@ -171,6 +171,20 @@ Public Class ArduinoCamTests
     End Sub
 
     <Fact>
+    Public Sub AcadScr_printer_choice_lists_its_papers_and_writes_the_plot_command()
+        Dim F As ACAD_SCR = Nothing
+        UI.Run(Sub() F = CType(Open("ACAD_SCR"), ACAD_SCR))
+        Dialogs(Sub() F.Button17.PerformClick(), "")
+        UI.Run(Sub()
+                   Assert.Equal("PDF", F.Label2.Text)
+                   Assert.True(F.CB1_A4_A3.Items.Count > 0)
+                   Assert.StartsWith("(Defun c:YY()", F.RichTextBox1.Text)
+                   Assert.Contains("-PLOT", F.RichTextBox1.Text)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Disli20_animates_the_gears()
         UI.Run(Sub()
                    Dim F = CType(Open("DISLI20"), DISLI20)
