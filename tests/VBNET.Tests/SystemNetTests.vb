@@ -276,6 +276,57 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub GOREVYAZ_saves_the_roster_as_a_windows_1254_page()
+        Dim P = Path.Combine(TempDir(), "G.DOC")
+        Modal(Sub()
+                  Open("GOREVYAZ")
+                  UI.Forms.GOREVYAZ.GÖREVLERİ_HAZIRLA.PerformClick()
+                  UI.Forms.GOREVYAZ.Button1.PerformClick()
+              End Sub, FileName(P))
+        UI.Run(Sub() UI.Forms.GOREVYAZ.Close())
+        Dim S = System.Text.Encoding.GetEncoding(1254).GetString(File.ReadAllBytes(P))
+        Assert.Contains("charset=windows-1254", S)
+        Assert.Contains("T.C. Örnek Meslek Okulu", S)
+        Assert.Contains("ÖĞR01", S)
+    End Sub
+
+    <Fact>
+    Public Sub MESAJ_stays_open_as_its_timer_ticks_and_a_key_is_typed_in_its_box()
+        UI.Run(Sub()
+                   Open("MESAJ")
+                   Dim F = UI.Forms.MESAJ
+                   Dim Till = Now.AddSeconds(2.5)
+                   While Now < Till
+                       Application.DoEvents()
+                   End While
+                   GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.RichTextBox1, {New KeyEventArgs(Keys.A)})
+                   Assert.True(F.Visible)
+                   ' Closing MESAJ ends the program (End): its timer is stopped and the form disposed instead.
+                   F.Timer1.Enabled = False
+                   F.Dispose()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub WAV_opens_without_the_windows_media_folder_and_lists_the_wav_files_of_a_chosen_one()
+        Dim D = TempDir()
+        For Each N In {"chimes.wav", "ding.WAV", "note.txt"}
+            File.WriteAllText(Path.Combine(D, N), "")
+        Next
+        Modal(Sub()
+                  Open("WAV")
+                  Assert.Equal("C:\WINDOWS\MEDIA", UI.Forms.WAV.Label1.Text)
+                  ' The folder dialog starts where the user has gone to.
+                  UI.Forms.WAV.FolderBrowserDialog1.SelectedPath = D
+                  UI.Forms.WAV.KLASÖRDEĞİŞTİRToolStripMenuItem.PerformClick()
+              End Sub, Sub(F) F.AcceptButton.PerformClick())
+        UI.Run(Sub()
+                   Assert.Equal({"chimes.wav", "ding.WAV"}, UI.Forms.WAV.ListBox1.Items.Cast(Of String)().OrderBy(Function(x) x))
+                   UI.Forms.WAV.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub KURULUM_VBNET_lists_the_installers_of_a_folder_by_size()
         Dim D = TempDir()
         File.WriteAllBytes(Path.Combine(D, "a.exe"), New Byte(10239) {})
