@@ -289,7 +289,7 @@ Public Class ACAD_SCR
             ' lineweights Y, shading AS, plot to file N, save page setup Y, proceed Y. Adding or
             ' dropping one answer shifts every later one. The paper name must match a size the
             ' device offers.
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A4" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A4" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
         Next
 
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -334,7 +334,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A4" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A4" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
         Next
 
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -389,7 +389,7 @@ Public Class ACAD_SCR
 
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """TV HDTV 1920x1080" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "TV HDTV 1920x1080" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
 
         Next
 
@@ -436,7 +436,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A8" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A8" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
 
         Next
 
@@ -484,7 +484,7 @@ Public Class ACAD_SCR
 
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """TV HDTV 1920x1080" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "TV HDTV 1920x1080" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
 
         Next
 
@@ -532,7 +532,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A8" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A8" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
 
         Next
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -580,7 +580,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A5" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A5" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
 
         Next
 
@@ -627,7 +627,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A5" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A5" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
 
         Next
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -675,7 +675,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A7" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A7" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
         Next
 
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -721,7 +721,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A7" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A7" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")
         Next
 
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -909,7 +909,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A3" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A3" + """ ""M"" ""L"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
 
         Next
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)
@@ -954,7 +954,7 @@ Public Class ACAD_SCR
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""b""))")
             sb.AppendLine("(setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))")
             sb.AppendLine("(if sec(command ""draworder"" sec """" ""f""))")
-            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + """A3" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
+            sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + "PDFCREATOR" + """ """ + "A3" + """ ""M"" ""P"" ""N"" ""E"" ""F"" ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"" )")
 
         Next
         FileOpen(1, SaveFileDialog1.FileName, OpenMode.Output)

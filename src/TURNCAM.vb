@@ -689,7 +689,7 @@ Public Class TURNCAM
             TB01_CAP.Text = HEADER.Item(0)(0)
             TB02_İÇ_ÇAP.Text = HEADER.Item(0)(1)
             TB03_BOY.Text = HEADER.Item(0)(2)
-            For I = 15 To HEADER.Count - 1
+            For I = 14 To HEADER.Count - 1
                 SATIR = HEADER.Item(I - 1)
                 ROW = HEADER.Item(I)
                 If IsNumeric(SATIR.Item(SATIR.Count - 1)) Then

@@ -257,11 +257,11 @@ Public Class formul
         RichTextBox2.SelectionFont = New Font("Symbol", RichTextBox2.Font.Size)
     End Sub
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button4.Click
         RichTextBox2.SelectionFont = New Font("Arial", RichTextBox2.Font.Size)
     End Sub
 
-    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+    Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button3.Click
         RichTextBox2.SelectionFont = New Font("Times New Roman", RichTextBox2.Font.Size)
     End Sub
 
@@ -469,11 +469,11 @@ Public Class formul
         text.AppendLine("  RichTextBox2.SelectionFont = \cf1 New\cf3  \cf4 Font\cf3 (\cf5 ""Symbol""\cf3 , RichTextBox2.Font.Size)\par")
         text.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         text.AppendLine("\par")
-        text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button3_Click(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button3.Click\par")
+        text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button3_Click(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button4.Click\par")
         text.AppendLine("  RichTextBox2.SelectionFont = \cf1 New\cf3  \cf4 Font\cf3 (\cf5 ""Arial""\cf3 , RichTextBox2.Font.Size)\par")
         text.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         text.AppendLine("\par")
-        text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button4_Click(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button4.Click\par")
+        text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button4_Click(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button3.Click\par")
         text.AppendLine("  RichTextBox2.SelectionFont = \cf1 New\cf3  \cf4 Font\cf3 (\cf5 ""Times New Roman""\cf3 , RichTextBox2.Font.Size)\par")
         text.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         text.AppendLine("\cf1 End\cf3  \cf1 Class\cf3\par")

@@ -152,6 +152,37 @@ Public Class ArduinoCamTests
     End Sub
 
     <Fact>
+    Public Sub Turncam_program_saved_as_PT1_opens_with_every_row()
+        Dim Dir = Act.TempDir()
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "DOSYA_TURNCAM", Path.Combine(Dir, "P.PT1"))
+        Dim F As TURNCAM = Nothing
+        ' Cells G to S of each row (Mono keeps a read row's values past the 9 columns as extra cells).
+        Dim Rows = Function() F.DataGridView2.Rows.Cast(Of DataGridViewRow)().Select(Function(R) String.Join("|", R.Cells.Cast(Of DataGridViewCell)().Skip(1).Take(8).Select(Function(C) CStr(C.Value)))).ToList()
+        Dim Before As List(Of String) = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("TURNCAM"), TURNCAM)
+                   With F.DataGridView2
+                       .Rows.Clear()
+                       .Rows.Add("", "90", "", "", "", "", "", "", "")
+                       .Rows.Add("", "71", "", "", "", "", "", "", "")
+                       .Rows.Add("", "", "", "22", "2", "2", "", "", "")
+                       .Rows.Add("", "", "03", "", "", "", "", "", "1000")
+                       .Rows.Add("", "01", "", "20", "-30", "", "", "60", "")
+                       .Rows.Add("", "00", "", "25", "5", "", "", "", "")
+                       .Rows.Add("", "", "30", "", "", "", "", "", "")
+                   End With
+                   Before = Rows()
+                   F.SaveFileDialog1.InitialDirectory = Dir
+               End Sub)
+        Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "SAVE_TURNCAM"), Act.FileName(Path.Combine(Dir, "P.PT1")))
+        Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "OPEN_TURNCAM"), Act.FileName(Path.Combine(Dir, "P.PT1")))
+        UI.Run(Sub()
+                   Assert.Equal(Before, Rows())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AcadScr_script_opens_every_drawing_whatever_the_case_of_its_extension()
         Dim Dir = Path.Combine(Path.GetTempPath(), "cam_dwg")
         If Directory.Exists(Dir) Then Directory.Delete(Dir, True)
@@ -167,6 +198,20 @@ Public Class ArduinoCamTests
         Assert.Equal(15, SCR.Length)
         Assert.Equal(3, SCR.Count(Function(L) L.Contains("OPEN """)))
         Assert.Contains(SCR, Function(L) L.Contains("sub/c.dwg"))
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
+    Public Sub AcadScr_preset_plot_button_writes_closed_quotes()
+        Dim Dir = Act.TempDir()
+        File.WriteAllText(Path.Combine(Dir, "a.DWG"), "")
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN1", Dir)
+        Dim F As ACAD_SCR = Nothing
+        UI.Run(Sub() F = CType(Open("ACAD_SCR"), ACAD_SCR))
+        Dialogs(Sub() F.Button6.PerformClick(), "", "")
+        Dim L = File.ReadAllLines(Path.Combine(Dir, "DWG_OPEN_PLOT_PDFCreator_A4_P.SCR")).Single(Function(X) X.Contains("-PLOT"))
+        Assert.Contains("""PDFCREATOR"" ""A4"" ""M"" ""P""", L)
+        Assert.Equal(0, L.Count(Function(C) C = """"c) Mod 2)
         UI.Run(Sub() F.Close())
     End Sub
 

@@ -45,6 +45,17 @@ Public Class FormulaCardsTests
     End Sub
 
     <Fact>
+    Public Sub Formula_font_button_applies_the_font_of_its_caption()
+        UI.Run(Sub()
+                   Dim F = CType(Open("formul"), formul)
+                   F.RichTextBox2.SelectAll()
+                   UI.AllControls(F).OfType(Of Button)().Single(Function(B) B.Text = "Arial").PerformClick()
+                   Assert.Equal(New Font("Arial", 9).Name, F.RichTextBox2.SelectionFont.Name)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Font_map_shows_the_chosen_family_remembers_it_and_lists_its_code()
         UI.Run(Sub()
                    Dim F = CType(Open("fontlar"), fontlar)
