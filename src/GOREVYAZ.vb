@@ -202,8 +202,9 @@ Public Class GOREVYAZ
 
         FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
         DataGridView1.Rows.Clear()
+        ' Only the first two fields of a line are loaded: a saved roster's week fields are dropped.
         Do While Not EOF(1)
-            DataGridView1.Rows.Add(Split(LineInput(1), Chr(9)))
+            DataGridView1.Rows.Add(Split(LineInput(1), Chr(9)).Take(2).ToArray())
         Loop
         FileClose()
         TabControl1.SelectedIndex = 0

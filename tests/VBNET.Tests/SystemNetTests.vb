@@ -67,6 +67,69 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub ADDEGISTIR_and_ADDEGISTIR_DIZIN_rename_past_names_that_do_not_change()
+        For Each N In {"ADDEGISTIR", "ADDEGISTIR_DIZIN"}
+            Dim D = TempDir()
+            For Each X In {"ağaç", "kitap"}
+                If N = "ADDEGISTIR" Then File.WriteAllText(Path.Combine(D, X), "") Else Directory.CreateDirectory(Path.Combine(D, X))
+            Next
+            UI.Run(Sub()
+                       Open(N)
+                       Dim C As Func(Of String, Object) = Function(x) Application.OpenForms(N).Controls(x)
+                       C("DIZIN_SEÇ").Text = D
+                       C("Button8").PerformClick()
+                       C("Button11").PerformClick()
+                       Assert.Equal({"agac", "kitap"}, Cells(C("DataGridView1"), 0).OrderBy(Function(x) x))
+                       C("TextBox2").Text = "agac"
+                       C("TextBox3").Text = "AGAC"
+                       C("Button1").PerformClick()
+                       Assert.Equal({"AGAC", "kitap"}, Directory.GetFileSystemEntries(D).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+                       Assert.Equal({"AGAC", "kitap"}, Cells(C("DataGridView1"), 0).OrderBy(Function(x) x))
+                       Application.OpenForms(N).Close()
+                   End Sub)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ADDEGISTIR_and_ADDEGISTIR_DIZIN_show_their_listing()
+        For Each N In {"ADDEGISTIR", "ADDEGISTIR_DIZIN"}
+            UI.Run(Sub()
+                       Open(N)
+                       CType(Application.OpenForms(N).Controls("Button7"), Button).PerformClick()
+                       Assert.Equal("Public Class " & N, UI.Forms.KOD_GÖSTER_RTF.RichTextBox1.Lines(0))
+                       UI.Forms.KOD_GÖSTER_RTF.Close()
+                       Application.OpenForms(N).Close()
+                   End Sub)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub ADDEGISTIR_GOZAT_hands_explorer_the_folder_as_typed()
+        ' A wrapper first on PATH runs the stand-in next on PATH and keeps what it prints.
+        Dim D = TempDir()
+        Dim Note = Path.Combine(D, "shown")
+        File.WriteAllText(Path.Combine(D, "EXPLORER"), "#!/bin/sh" & vbLf & "PATH=${PATH#*:}" & vbLf & "EXPLORER ""$@"" > """ & Note & ".tmp"" && mv """ & Note & ".tmp"" """ & Note & """" & vbLf)
+        Shell("chmod +x """ & Path.Combine(D, "EXPLORER") & """", AppWinStyle.Hide, True)
+        Dim OldPath = Environment.GetEnvironmentVariable("PATH")
+        Environment.SetEnvironmentVariable("PATH", D & ":" & OldPath)
+        Try
+            UI.Run(Sub()
+                       Open("ADDEGISTIR")
+                       UI.Forms.ADDEGISTIR.DIZIN_SEÇ.Text = "C:\resimler\120"
+                       UI.Forms.ADDEGISTIR.Button3.PerformClick()
+                       UI.Forms.ADDEGISTIR.Close()
+                   End Sub)
+            For I = 1 To 100
+                If File.Exists(Note) Then Exit For
+                Threading.Thread.Sleep(100)
+            Next
+            Assert.Equal("C:\resimler\120" & vbLf, File.ReadAllText(Note))
+        Finally
+            Environment.SetEnvironmentVariable("PATH", OldPath)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub REGISTRY_GET_keeps_the_typed_key_and_points_the_registry_editor_at_it()
         Const K = "HKEY_CURRENT_USER\SOFTWARE\VBNET\REGISTRY_GET"
         UI.Run(Sub()
@@ -288,6 +351,28 @@ Public Class SystemNetTests
         Assert.Contains("charset=windows-1254", S)
         Assert.Contains("T.C. Örnek Meslek Okulu", S)
         Assert.Contains("ÖĞR01", S)
+    End Sub
+
+    <Fact>
+    Public Sub GOREVYAZ_opens_the_names_it_saved_and_then_the_tasks()
+        Dim D = TempDir()
+        Dim Names = Path.Combine(D, "ISIM.TXT"), Tasks = Path.Combine(D, "GOREV.TXT")
+        Modal(Sub()
+                  Open("GOREVYAZ")
+                  Dim F = UI.Forms.GOREVYAZ
+                  F.GÖREVLERİ_HAZIRLA.PerformClick()
+                  F.KAYDETToolStripMenuItem.PerformClick()
+                  F.GÖREVLERİKAYDETToolStripMenuItem.PerformClick()
+                  F.AÇToolStripMenuItem.PerformClick()
+                  F.GÖREVLERİAÇToolStripMenuItem.PerformClick()
+              End Sub, FileName(Names), FileName(Tasks), FileName(Names), FileName(Tasks))
+        UI.Run(Sub()
+                   Dim F = UI.Forms.GOREVYAZ
+                   Assert.Equal(2, F.DataGridView1.ColumnCount)
+                   Assert.Equal("ÖĞR01", F.DataGridView1(1, 0).Value)
+                   Assert.Equal(20, Cells(F.DataGridView2, 1).Length)
+                   F.Close()
+               End Sub)
     End Sub
 
     <Fact>
