@@ -48,7 +48,8 @@ Public Class KODGÖSTER_KOPYALANIR
             ARA_TEXT = InputBox("ARAMA METNİNİ GİRİNİZ", "METİN ARAMA", ARA_TEXT)
         End If
         ' Case is ignored because MatchCase is not given.
-        RichTextBox1.Find(ARA_TEXT, P1, RichTextBox1.TextLength, RichTextBoxFinds.None)
+        Dim N As Integer = RichTextBox1.Find(ARA_TEXT, P1, RichTextBox1.TextLength, RichTextBoxFinds.None)
+        If N >= 0 Then RichTextBox1.Select(N, ARA_TEXT.Length)
         ' The next forward search starts one past this match; a match at 40 gives P1 = 41.
         P1 = RichTextBox1.SelectionStart + 1
         RichTextBox1.ScrollToCaret()
@@ -60,7 +61,8 @@ Public Class KODGÖSTER_KOPYALANIR
         If RichTextBox1.SelectionLength = 0 Then
             ARA_TEXT = InputBox("ARAMA METNİNİ GİRİNİZ", "METİN ARAMA", ARA_TEXT)
         End If
-        RichTextBox1.Find(ARA_TEXT, 1, P1, RichTextBoxFinds.Reverse)
+        Dim N As Integer = RichTextBox1.Find(ARA_TEXT, 1, P1, RichTextBoxFinds.Reverse)
+        If N >= 0 Then RichTextBox1.Select(N, ARA_TEXT.Length)
         ' The next backward search ends one before this match; a match at 40 gives P1 = 39.
         P1 = RichTextBox1.SelectionStart - 1
         RichTextBox1.ScrollToCaret()
@@ -82,8 +84,8 @@ Public Class KODGÖSTER_KOPYALANIR
         SaveFileDialog1.Filter = "DOC|*.DOC|*.*|*.*"
         SaveFileDialog1.FileName = FORM_CALL & ".doc"
         If SaveFileDialog1.ShowDialog() = DialogResult.OK Then
-            ' SaveFile with only a path writes RTF, so the .doc file holds RTF text.
-            RichTextBox1.SaveFile(SaveFileDialog1.FileName) 'kaydediliyor
+            ' RichText makes the .doc file hold RTF text whatever its extension.
+            RichTextBox1.SaveFile(SaveFileDialog1.FileName, RichTextBoxStreamType.RichText) 'kaydediliyor
             ' Quotes keep paths with spaces as a single argument.
             Shell("EXPLORER """ & SaveFileDialog1.FileName & """", AppWinStyle.MaximizedFocus)
         End If

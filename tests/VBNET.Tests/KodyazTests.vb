@@ -348,14 +348,40 @@ Public Class KodyazTests
         Dim Texts = UI.Answer(Sub() Key(V.RichTextBox1, Keys.F3), "İKİ")
         Assert.Equal({"ARAMA METNİNİ GİRİNİZ"}, Texts)
         UI.Run(Sub()
-                   ' Mono's RichTextBox.Find does not move the selection; on .NET it selects 17, length 3.
-                   Assert.Equal(17, V.RichTextBox1.Find("İKİ", 1, V.RichTextBox1.TextLength, RichTextBoxFinds.None))
+                   Assert.Equal({17, 3}, {V.RichTextBox1.SelectionStart, V.RichTextBox1.SelectionLength})
                    V.Close()
                End Sub)
     End Sub
 
     <Fact>
-    Public Sub Copyable_viewer_shows_the_callers_listing_copies_saves_and_colours_it()
+    Public Sub Rtf_viewer_saves_the_listing_as_rtf_for_a_user_allowed_to_copy()
+        Dim V As VBNET.KOD_GÖSTER_RTF = Nothing
+        Dim Doc As String = Path.Combine(Application.StartupPath, "DENKLEM2_INPUTBOX.doc")
+        File.Delete(Doc)
+        UI.Run(Sub()
+                   Dim C As VBNET.DENKLEM2_INPUTBOX = Open("DENKLEM2_INPUTBOX")
+                   C.KODUGÖSTERToolStripMenuItem.PerformClick()
+                   V = UI.Forms.KOD_GÖSTER_RTF
+                   C.Close()
+                   ' The menu's COPY tag is the code's own grant of the copy and save items.
+                   UI.Forms.ANAMENU.Button26.Tag = "COPY"
+                   KodlarTests.Mouse(V.RichTextBox1, "OnMouseDown", MouseButtons.Right, 0)
+                   V.ContextMenuStrip1.Close()
+               End Sub)
+        Try
+            Modal(Sub() V.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = "SAVE (DENKLEM2_INPUTBOX.doc)").PerformClick(), Click("Save"))
+        Finally
+            UI.Run(Sub()
+                       UI.Forms.ANAMENU.Button26.Tag = Nothing
+                       V.Close()
+                   End Sub)
+        End Try
+        Assert.StartsWith("{\rtf", File.ReadAllText(Doc))
+        File.Delete(Doc)
+    End Sub
+
+    <Fact>
+    Public Sub Copyable_viewer_shows_the_callers_listing_copies_saves_searches_and_colours_it()
         Dim V As VBNET.KODGÖSTER_KOPYALANIR = Nothing
         UI.Run(Sub()
                    Dim C As VBNET.ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA = Open("ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA")
@@ -375,10 +401,12 @@ Public Class KodyazTests
         Dim Doc As String = Path.Combine(Application.StartupPath, "ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA.doc")
         File.Delete(Doc)
         Modal(Sub() V.ContextMenuStrip1.Items(2).PerformClick(), Click("Save"))
-        ' Mono's RichTextBox.SaveFile writes RTF only for an .rtf name, so the .doc holds the text.
-        Assert.Contains("HARFKATSAYISI", File.ReadAllText(Doc))
+        Assert.StartsWith("{\rtf", File.ReadAllText(Doc))
         File.Delete(Doc)
+        UI.Run(Sub() V.RichTextBox1.Text = "Sub BİR()" & vbLf & "' BİR, İKİ" & vbLf & "End Sub")
+        UI.Answer(Sub() Key(V.RichTextBox1, Keys.F3), "İKİ")
         UI.Run(Sub()
+                   Assert.Equal({17, 3}, {V.RichTextBox1.SelectionStart, V.RichTextBox1.SelectionLength})
                    V.RichTextBox1.Text = "Sub ONE()"
                    Assert.DoesNotContain("\colortbl", V.RichTextBox1.Rtf)
                    V.RENKLE()
