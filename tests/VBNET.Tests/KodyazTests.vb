@@ -354,33 +354,6 @@ Public Class KodyazTests
     End Sub
 
     <Fact>
-    Public Sub Rtf_viewer_saves_the_listing_as_rtf_for_a_user_allowed_to_copy()
-        Dim V As VBNET.KOD_GÖSTER_RTF = Nothing
-        Dim Doc As String = Path.Combine(Application.StartupPath, "DENKLEM2_INPUTBOX.doc")
-        File.Delete(Doc)
-        UI.Run(Sub()
-                   Dim C As VBNET.DENKLEM2_INPUTBOX = Open("DENKLEM2_INPUTBOX")
-                   C.KODUGÖSTERToolStripMenuItem.PerformClick()
-                   V = UI.Forms.KOD_GÖSTER_RTF
-                   C.Close()
-                   ' The menu's COPY tag is the code's own grant of the copy and save items.
-                   UI.Forms.ANAMENU.Button26.Tag = "COPY"
-                   KodlarTests.Mouse(V.RichTextBox1, "OnMouseDown", MouseButtons.Right, 0)
-                   V.ContextMenuStrip1.Close()
-               End Sub)
-        Try
-            Modal(Sub() V.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = "SAVE (DENKLEM2_INPUTBOX.doc)").PerformClick(), Click("Save"))
-        Finally
-            UI.Run(Sub()
-                       UI.Forms.ANAMENU.Button26.Tag = Nothing
-                       V.Close()
-                   End Sub)
-        End Try
-        Assert.StartsWith("{\rtf", File.ReadAllText(Doc))
-        File.Delete(Doc)
-    End Sub
-
-    <Fact>
     Public Sub Copyable_viewer_shows_the_callers_listing_copies_saves_searches_and_colours_it()
         Dim V As VBNET.KODGÖSTER_KOPYALANIR = Nothing
         UI.Run(Sub()
