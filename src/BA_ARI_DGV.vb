@@ -256,15 +256,19 @@ Public Class BAŞARI_DGV
     Sub AZALAN_SIRALA()
         ' Sorts on the column of the current cell. Cells holding text compare as text, so "9"
         ' comes after "10". Row header numbers move with their rows and are renumbered only by
-        ' SATIR_NUMARALARINI_GÜNCELLE.
-        DataGridView1.Sort(DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex),
-                           System.ComponentModel.ListSortDirection.Descending)
+        ' SATIR_NUMARALARINI_GÜNCELLE. The rows are compared here by their cell values (Mono's own
+        ' column sort counts numbers less than 1 apart as equal); the current cell is kept, which
+        ' Mono's Sort(IComparer) drops.
+        Dim C = DataGridView1.CurrentCell
+        DataGridView1.Sort(Comparer(Of DataGridViewRow).Create(Function(A, B) Comparer.Default.Compare(B.Cells(C.ColumnIndex).Value, A.Cells(C.ColumnIndex).Value)))
+        DataGridView1.CurrentCell = C
     End Sub
 
     Sub ARTAN_SIRALAMA()
         ' Works like AZALAN_SIRALA but in ascending order.
-        DataGridView1.Sort(DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex),
-                           System.ComponentModel.ListSortDirection.Ascending)
+        Dim C = DataGridView1.CurrentCell
+        DataGridView1.Sort(Comparer(Of DataGridViewRow).Create(Function(A, B) Comparer.Default.Compare(A.Cells(C.ColumnIndex).Value, B.Cells(C.ColumnIndex).Value)))
+        DataGridView1.CurrentCell = C
     End Sub
 
     Sub SATIR_SİL()
@@ -361,8 +365,10 @@ Public Class BAŞARI_DGV
             R.Cells(7).Value = BAŞARI_NOTU
         Next
         'BAŞARI SIRALAMASI
-        DataGridView1.Sort(DataGridView1.Columns(7),
-                            System.ComponentModel.ListSortDirection.Descending)
+        ' By value, highest first, keeping the current cell, as in AZALAN_SIRALA.
+        Dim C = DataGridView1.CurrentCell
+        DataGridView1.Sort(Comparer(Of DataGridViewRow).Create(Function(A, B) Comparer.Default.Compare(B.Cells(7).Value, A.Cells(7).Value)))
+        DataGridView1.CurrentCell = C
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

@@ -343,14 +343,18 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
     End Sub
     Sub AZALAN_SIRALA()
         ' This sorts by the column of the current cell. Typed or loaded cells hold strings, so
-        ' sorting compares text, and credit "10" comes before "2".
-        DataGridView1.Sort(DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex), _
-                           System.ComponentModel.ListSortDirection.Descending)
+        ' sorting compares text, and credit "10" comes before "2". The rows are compared here by
+        ' their cell values (Mono's own column sort counts numbers less than 1 apart as equal); the
+        ' current cell is kept, which Mono's Sort(IComparer) drops.
+        Dim C = DataGridView1.CurrentCell
+        DataGridView1.Sort(Comparer(Of DataGridViewRow).Create(Function(A, B) Comparer.Default.Compare(B.Cells(C.ColumnIndex).Value, A.Cells(C.ColumnIndex).Value)))
+        DataGridView1.CurrentCell = C
     End Sub
 
     Sub ARTAN_SIRALAMA()
-        DataGridView1.Sort(DataGridView1.Columns(DataGridView1.CurrentCell.ColumnIndex), _
-                           System.ComponentModel.ListSortDirection.Ascending)
+        Dim C = DataGridView1.CurrentCell
+        DataGridView1.Sort(Comparer(Of DataGridViewRow).Create(Function(A, B) Comparer.Default.Compare(A.Cells(C.ColumnIndex).Value, B.Cells(C.ColumnIndex).Value)))
+        DataGridView1.CurrentCell = C
     End Sub
     Sub DERS_SİL()
         ' A current row is required, and it is removed without confirmation.

@@ -82,11 +82,12 @@ Public Class OPT19_FAIZ
     Next
 
     DataGridView1.ClearSelection()
-    ' DataGridView1 keeps AllowUserToAddRows at its default, so the last row is the new-row
-    ' placeholder. This loop numbers rows 1 to Count-2, which are the instalments. Row 0 (opening
-    ' balance) and the placeholder row are left unnumbered.
+    ' The totals get a row of their own after the last instalment (DataGridView1 has no new-row
+    ' placeholder: Mono shows no values in it). This loop numbers rows 1 to Count-2, which are the
+    ' instalments. Row 0 (opening balance) and the totals row are left unnumbered.
+    DataGridView1.Rows.Add()
     For r As Integer = 1 To DataGridView1.Rows.Count - 2 : DataGridView1.Rows(r).HeaderCell.Value = (r).ToString : Next
-    ' The placeholder row becomes the totals row, so totals always land after the last instalment.
+    ' The last row is the totals row.
     DataGridView1.Rows(DataGridView1.Rows.Count - 1).HeaderCell.Value() = "TOP"
     DataGridView1(0, DataGridView1.Rows.Count - 1).Value = Math.Round(AYLIK_ÖDEME_TOP, 2)
     DataGridView1(1, DataGridView1.Rows.Count - 1).Value = Math.Round(ANA_PARA_AYLIK_TOP, 2)

@@ -18,6 +18,11 @@ Public Class soru10_grafik
         Dim XBOYUT = PictureBox1.Width / 20
         Dim YBOYUT = PictureBox1.Height / 20
         Çİ.TranslateTransform(PictureBox1.Width / 2, PictureBox1.Height / 2)
+        ' GDI+ y grows downward, so scaling y by -1 makes positive Y appear above the centre (a
+        ' RotateFlip of the finished bitmap does nothing under Mono once a Graphics was made on it).
+        ' The axes are symmetric and come through unchanged, but any text drawn would come out
+        ' mirrored.
+        Çİ.ScaleTransform(1, -1)
 
         ' Each item of NOKTALAR is a two-item Collection holding x and then y, in pixels.
         ' Collections are indexed from 1, so item (1) is x and item (2) is y, as the DrawLine loop
@@ -41,11 +46,6 @@ Public Class soru10_grafik
 
         Çİ.DrawLine(New Pen(Color.Blue, 3), 0, 200, 0, -200)
         Çİ.DrawLine(New Pen(Color.Blue, 3), -200, 0, 200, 0)
-        ' Rotating 180 degrees and then flipping horizontally is the same as one vertical flip.
-        ' GDI+ y grows downward, so this step is what makes positive Y appear above the centre. It
-        ' must come after all drawing. The axes are symmetric and come through unchanged, but any
-        ' text drawn before it would come out mirrored.
-        RESIM.RotateFlip(RotateFlipType.Rotate180FlipX)
         ' Button7 copies whatever image is assigned here, so every graph handler must set
         ' PictureBox1.Image.
         PictureBox1.Image = RESIM
@@ -64,6 +64,7 @@ Public Class soru10_grafik
         Dim XBOYUT = PictureBox1.Width / 20
         Dim YBOYUT = PictureBox1.Height / 20
         Çİ.TranslateTransform(PictureBox1.Width / 2, PictureBox1.Height / 2)
+        Çİ.ScaleTransform(1, -1)
 
         Dim NOKTALAR As New Collection
         Dim TEMP As Collection
@@ -83,7 +84,6 @@ Public Class soru10_grafik
 
         Çİ.DrawLine(New Pen(Color.Blue, 3), 0, 200, 0, -200)
         Çİ.DrawLine(New Pen(Color.Blue, 3), -200, 0, 200, 0)
-        RESIM.RotateFlip(RotateFlipType.Rotate180FlipX)
         PictureBox1.Image = RESIM
         Label1.Text = "Y=2X"
 
@@ -115,6 +115,7 @@ Public Class soru10_grafik
         ' and bottom borders.
         Dim YBOYUT = PictureBox1.Height / 2
         Çİ.TranslateTransform(PictureBox1.Width / 2, PictureBox1.Height / 2)
+        Çİ.ScaleTransform(1, -1)
 
         Dim NOKTALAR As New Collection
         Dim TEMP As Collection
@@ -135,7 +136,6 @@ Public Class soru10_grafik
 
         Çİ.DrawLine(New Pen(Color.Blue, 3), 0, 200, 0, -200)
         Çİ.DrawLine(New Pen(Color.Blue, 3), -200, 0, 200, 0)
-        RESIM.RotateFlip(RotateFlipType.Rotate180FlipX)
         PictureBox1.Image = RESIM
 
         Label1.Text = "Y=Sin(X)"
@@ -153,6 +153,7 @@ Public Class soru10_grafik
         Dim XBOYUT = PictureBox1.Width / (180 * 2)
         Dim YBOYUT = PictureBox1.Height / 2
         Çİ.TranslateTransform(PictureBox1.Width / 2, PictureBox1.Height / 2)
+        Çİ.ScaleTransform(1, -1)
 
         Dim NOKTALAR As New Collection
         Dim TEMP As Collection
@@ -171,7 +172,6 @@ Public Class soru10_grafik
 
         Çİ.DrawLine(New Pen(Color.Blue, 3), 0, 200, 0, -200)
         Çİ.DrawLine(New Pen(Color.Blue, 3), -200, 0, 200, 0)
-        RESIM.RotateFlip(RotateFlipType.Rotate180FlipX)
         PictureBox1.Image = RESIM
         Label1.Text = "Y=Cos(X)"
 
@@ -190,6 +190,7 @@ Public Class soru10_grafik
         Dim XBOYUT = PictureBox1.Width / 100
         Dim YBOYUT = PictureBox1.Height / 100
         Çİ.TranslateTransform(PictureBox1.Width / 2, PictureBox1.Height / 2)
+        Çİ.ScaleTransform(1, -1)
 
         Dim NOKTALAR As New Collection
         Dim TEMP As Collection
@@ -209,7 +210,6 @@ Public Class soru10_grafik
 
         Çİ.DrawLine(New Pen(Color.Blue, 3), 0, 200, 0, -200)
         Çİ.DrawLine(New Pen(Color.Blue, 3), -200, 0, 200, 0)
-        RESIM.RotateFlip(RotateFlipType.Rotate180FlipX)
         PictureBox1.Image = RESIM
         Label1.Text = "Y=X^2"
     End Sub
@@ -227,6 +227,7 @@ Public Class soru10_grafik
         Dim XBOYUT = PictureBox1.Width / 100
         Dim YBOYUT = PictureBox1.Height / 100
         Çİ.TranslateTransform(PictureBox1.Width / 2, PictureBox1.Height / 2)
+        Çİ.ScaleTransform(1, -1)
 
         Dim NOKTALAR As New Collection
         Dim TEMP As Collection
@@ -246,7 +247,6 @@ Public Class soru10_grafik
 
         Çİ.DrawLine(New Pen(Color.Blue, 3), 0, 200, 0, -200)
         Çİ.DrawLine(New Pen(Color.Blue, 3), -200, 0, 200, 0)
-        RESIM.RotateFlip(RotateFlipType.Rotate180FlipX)
         PictureBox1.Image = RESIM
         Label1.Text = "Y=X^2-5"
 

@@ -60,6 +60,25 @@ Public Class AveragesTests
     End Sub
 
     <Fact>
+    Public Sub GenelOrtalama_DGV_sorts_grade_points_by_value_and_deletes_the_current_row()
+        UI.Run(Sub()
+                   Dim F = CType(Open("GENEL_ORTALAMA_HESAPLAMA_DGV"), GENEL_ORTALAMA_HESAPLAMA_DGV)
+                   Dim G = F.DataGridView1
+                   G.Rows.Clear()
+                   G.Rows.Add("1", "A101", "X", "4", "BB")
+                   G.Rows.Add("1", "A102", "Y", "2", "BA")
+                   G.Rows.Add("1", "A103", "Z", "3", "AB")
+                   F.Button2.PerformClick()
+                   G.CurrentCell = G(5, 0)
+                   ContextMenu(G, "AZALAN SIRALA")
+                   Assert.Equal({"A103", "A102", "A101"}, Rows(G).Select(Function(x) x.Split("|"c)(1)).ToArray())
+                   ContextMenu(G, "DERS SİL")
+                   Assert.Equal({"A103", "A102"}, Rows(G).Select(Function(x) x.Split("|"c)(1)).ToArray())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GenelOrtalama_DT_delete_and_insert_act_on_the_current_row_after_a_sort()
         UI.Run(Sub()
                    Dim F = CType(Open("GENEL_ORTALAMA_HESAPLAMA_DT"), GENEL_ORTALAMA_HESAPLAMA_DT)
@@ -98,6 +117,10 @@ Public Class AveragesTests
                    Dim R = Rows(F.DataGridView1)
                    Assert.Equal({"FATMA GÜNER", "MEHMET KAYA", "AHMET YILDIZ", "AYŞE GÜNDÜZ", "VELİ GÜNEY"}, R.Select(Function(x) x.Split("|"c)(0)).ToArray())
                    Assert.Equal({85, 67.5, 65.25, 62.5, 61.25}, R.Select(Function(x) CDbl(x.Split("|"c)(7))).ToArray())
+                   ' VELİ's ALES 78,3 gives 62,9, which ranks above AYŞE's 62,5.
+                   F.DataGridView1(5, 4).Value = "78,3"
+                   F.Button2.PerformClick()
+                   Assert.Equal({"VELİ GÜNEY", "AYŞE GÜNDÜZ"}, Rows(F.DataGridView1).Skip(3).Select(Function(x) x.Split("|"c)(0)).ToArray())
                    F.Close()
                End Sub)
     End Sub

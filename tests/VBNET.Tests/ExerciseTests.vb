@@ -287,6 +287,11 @@ Public Class ExerciseTests
                        Names.Add(F.Label1.Text)
                    Next
                    Assert.Equal({"Y=X", "Y=2X", "Y=Sin(X)", "Y=Cos(X)", "Y=X^2", "Y=X^2-5"}, Names.ToArray())
+                   ' Y=X rises: its line runs from the bottom-left corner to the top-right one.
+                   Click(F.Button1)
+                   Dim P As Bitmap = F.PictureBox1.Image
+                   Dim Ink = Function(X As Double, Y As Double) P.GetPixel(CInt(P.Width * X), CInt(P.Height * Y)).R < 128
+                   Assert.Equal({True, True, False}, {Ink(0.1, 0.9), Ink(0.9, 0.1), Ink(0.1, 0.1)})
                End Sub)
         Dim T = UI.Answer(Sub() Click(UI.Forms.soru10_grafik.Button7))
         Assert.StartsWith("Grafik hafızaya kopyalandı", T(0))
@@ -338,6 +343,7 @@ Public Class ExerciseTests
                    Assert.Equal({"353,14", "279,34", "61,5", "3,08", "9,22", "4720,66", "25/02/2012"}, Enumerable.Range(0, 7).Select(Function(c) CStr(G(c, 1).Value)).ToArray())
                    Assert.Equal("0", CStr(G(5, 16).Value))
                    Assert.Equal("TOP", CStr(G.Rows(17).HeaderCell.Value))
+                   Assert.Equal({"5650,26", "5000", "541,88", "27,09", "81,28"}, Enumerable.Range(0, 5).Select(Function(c) CStr(G(c, 17).FormattedValue)).ToArray())
                    F.Close()
                End Sub)
     End Sub
