@@ -198,7 +198,8 @@ Partial Public Class SCREEN1
         Dim SearchOption As IO.SearchOption = System.IO.SearchOption.TopDirectoryOnly
         ' If the folder no longer exists, GetFiles throws. If it holds no matching file, Item(0)
         ' below throws. There is no error handler here, so the exception reaches the caller.
-        ArrayList.AddRange(Directory.GetFiles(PATH1, "*" & UZANTI, SearchOption))
+        ' The extension matches in any case, as on Windows (Mono's GetFiles pattern is case-sensitive).
+        ArrayList.AddRange(Directory.GetFiles(PATH1, "*", SearchOption).Where(Function(F) UCase(F) Like "*" & UZANTI).ToArray)
         ' Sorting uses the default comparer, which follows the current culture. Previous and next
         ' therefore follow this sorted order, not the order GetFiles returns.
         ArrayList.Sort()
@@ -242,7 +243,7 @@ Partial Public Class SCREEN1
         Dim PATH1 = Path.GetDirectoryName(SONDOS)
         Dim ArrayList As New ArrayList
         Dim SearchOption As IO.SearchOption = System.IO.SearchOption.TopDirectoryOnly
-        ArrayList.AddRange(Directory.GetFiles(PATH1, "*" & UZANTI, SearchOption))
+        ArrayList.AddRange(Directory.GetFiles(PATH1, "*", SearchOption).Where(Function(F) UCase(F) Like "*" & UZANTI).ToArray)
         ArrayList.Sort()
         Dim SIRA As Integer = 0 : For Each Dosya_Name As String In ArrayList
             ' VB Mod keeps the sign of the left operand, so stepping back from the first file
@@ -285,7 +286,7 @@ Partial Public Class SCREEN1
         Dim PATH1 = Path.GetDirectoryName(SONDOS)
         Dim ArrayList As New ArrayList
         Dim SearchOption As IO.SearchOption = System.IO.SearchOption.TopDirectoryOnly
-        ArrayList.AddRange(Directory.GetFiles(PATH1, "*" & UZANTI, SearchOption))
+        ArrayList.AddRange(Directory.GetFiles(PATH1, "*", SearchOption).Where(Function(F) UCase(F) Like "*" & UZANTI).ToArray)
         ArrayList.Sort()
         Dim SIRA As Integer = 0 : For Each Dosya_Name As String In ArrayList
             ' Stepping past the last file wraps to the first. With 5 files, index 4 gives 5 Mod 5

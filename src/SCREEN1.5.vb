@@ -17,7 +17,8 @@ Partial Public Class SCREEN1
         Label1.Text = System.IO.Path.GetFileName(_KAYNAK)
         Dim Path As String = System.IO.Path.GetDirectoryName(_KAYNAK)
         Dim A As New ArrayList
-        A.AddRange(System.IO.Directory.GetFiles(Path, "*" + Ext, System.IO.SearchOption.TopDirectoryOnly))
+        ' The extension matches in any case, as on Windows (Mono's GetFiles pattern is case-sensitive).
+        A.AddRange(System.IO.Directory.GetFiles(Path, "*", System.IO.SearchOption.TopDirectoryOnly).Where(Function(F) UCase(F) Like "*" + Ext).ToArray)
         ' The sorted order of full paths defines what next and previous mean. The lookup below
         ' compares these paths with the stored path as whole strings.
         A.Sort()
@@ -65,7 +66,7 @@ Partial Public Class SCREEN1
         End If
         Dim Path As String = System.IO.Path.GetDirectoryName(Source)
         Dim A As New ArrayList
-        A.AddRange(System.IO.Directory.GetFiles(Path, "*" + Ext, System.IO.SearchOption.TopDirectoryOnly))
+        A.AddRange(System.IO.Directory.GetFiles(Path, "*", System.IO.SearchOption.TopDirectoryOnly).Where(Function(F) UCase(F) Like "*" + Ext).ToArray)
         A.Sort()
         Dim I As Integer = 0
         For Each TMP As String In A
@@ -107,7 +108,7 @@ Partial Public Class SCREEN1
         End If
         Dim Path As String = System.IO.Path.GetDirectoryName(_KAYNAK)
         Dim A As New ArrayList
-        A.AddRange(System.IO.Directory.GetFiles(Path, "*" + Ext, System.IO.SearchOption.TopDirectoryOnly))
+        A.AddRange(System.IO.Directory.GetFiles(Path, "*", System.IO.SearchOption.TopDirectoryOnly).Where(Function(F) UCase(F) Like "*" + Ext).ToArray)
         A.Sort()
         Dim I As Integer = 0
         For Each TMP As String In A
@@ -149,7 +150,7 @@ Partial Public Class SCREEN1
         Label1.Text = System.IO.Path.GetFileName(_KAYNAK)
         Dim Path As String = System.IO.Path.GetDirectoryName(_KAYNAK)
         Dim A As New ArrayList
-        A.AddRange(System.IO.Directory.GetFiles(Path, "*" + Ext, System.IO.SearchOption.TopDirectoryOnly))
+        A.AddRange(System.IO.Directory.GetFiles(Path, "*", System.IO.SearchOption.TopDirectoryOnly).Where(Function(F) UCase(F) Like "*" + Ext).ToArray)
         A.Sort()
         Dim I As Integer = 0
         For Each TMP As String In A
@@ -201,7 +202,8 @@ Partial Public Class SCREEN1
         End If
         Dim Path As String = System.IO.Path.GetDirectoryName(_KAYNAK)
         Dim A As New ArrayList
-        A.AddRange(System.IO.Directory.GetFiles(Path, "*" + Ext, System.IO.SearchOption.TopDirectoryOnly))
+        ' On Error Resume Next allows no lambda here: Filter keeps the paths holding Ext in any case.
+        A.AddRange(Filter(System.IO.Directory.GetFiles(Path, "*", System.IO.SearchOption.TopDirectoryOnly), Ext, , CompareMethod.Text))
         A.Sort()
         Dim I As Integer = 0
         For Each TMP As String In A
@@ -245,7 +247,7 @@ Partial Public Class SCREEN1
         If Ext = ".TXT" Or Ext = ".RTF" Or Ext = "" Then Exit Sub
         Dim Path As String = System.IO.Path.GetDirectoryName(_KAYNAK)
         Dim A As New ArrayList
-        A.AddRange(System.IO.Directory.GetFiles(Path, "*" + Ext, System.IO.SearchOption.TopDirectoryOnly))
+        A.AddRange(System.IO.Directory.GetFiles(Path, "*", System.IO.SearchOption.TopDirectoryOnly).Where(Function(F) UCase(F) Like "*" + Ext).ToArray)
         A.Sort()
         Dim I As Integer = 0
         For Each TMP As String In A

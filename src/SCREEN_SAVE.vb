@@ -25,9 +25,13 @@ Public Class SCREEN_SAVE
     ''' meanwhile; 138 steps spend about 13.8 s in these holds alone.
     ''' </summary>
     Public Sub LeftClick()
+        ' Mono: user32 has no mouse_event; uncaught, the capture stopped before its first file with the form hidden.
+        Try
         mouse_event(MOUSEEVENTF_LEFTDOWN, 0, 0, 0, 0)
         Threading.Thread.Sleep(100)
         mouse_event(MOUSEEVENTF_LEFTUP, 0, 0, 0, 0)
+        Catch ex As EntryPointNotFoundException
+        End Try
     End Sub
     ''' <summary>
     ''' Same pattern with a 300 ms hold.
@@ -204,8 +208,9 @@ Public Class SCREEN_SAVE
         Dim DOSYALAR As New ArrayList
         Dim DOSYA_TUR As String = "*.PNG"
         ' Subfolders are searched too. With no match DOSYALAR stays empty.
-        If System.IO.Directory.GetFiles(DIZIN_ROOT, DOSYA_TUR, IO.SearchOption.AllDirectories).Count > 0 Then _
-        DOSYALAR.AddRange(System.IO.Directory.GetFiles(DIZIN_ROOT, DOSYA_TUR, IO.SearchOption.AllDirectories))
+        ' UCase and Like: the extension in any case, as on Windows (Mono's GetFiles pattern is case-sensitive).
+        If System.IO.Directory.GetFiles(DIZIN_ROOT, "*", IO.SearchOption.AllDirectories).Where(Function(F) UCase(F) Like DOSYA_TUR).Count > 0 Then _
+        DOSYALAR.AddRange(System.IO.Directory.GetFiles(DIZIN_ROOT, "*", IO.SearchOption.AllDirectories).Where(Function(F) UCase(F) Like DOSYA_TUR).ToArray)
 
         ' Each character in this set splits a name into columns: it is replaced with a tab and the
         ' name is then split on tabs. "ab-001-" gives "ab", "001" and a trailing empty column;

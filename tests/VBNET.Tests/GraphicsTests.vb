@@ -422,32 +422,79 @@ Public Class GraphicsTests
                End Sub)
     End Sub
 
+    ''' <summary>Answers Mono's file dialog as Act.FileName does, once the dialog has listed its folder. A thread then
+    ''' hands the view a thumbnail of each picture, under a lock that Open takes too: Open pressed while the thread waits
+    ''' for the view deadlocks. So the lock is held while Open is pressed.</summary>
+    Private Shared Function Listed(Name As String) As Action(Of Form)
+        Return Sub(F)
+                   Const NP = Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance
+                   Dim View = UI.AllControls(F).First(Function(c) c.GetType().Name = "MWFFileView")
+                   Dim SW = Stopwatch.StartNew(), Lock As Object = Nothing
+                   Do
+                       Application.DoEvents()
+                       ' Set when the listing is in the view, and cleared when a new listing is asked for.
+                       Dim Thumbs = View.GetType().GetField("thumbCreator", NP).GetValue(View)
+                       If Thumbs IsNot Nothing Then Lock = Thumbs.GetType().GetField("lockobject", NP).GetValue(Thumbs)
+                       If Lock IsNot Nothing AndAlso Threading.Monitor.TryEnter(Lock) Then Exit Do
+                       If SW.ElapsedMilliseconds > 30000 Then Throw New TimeoutException(F.Text & ": the folder was not listed")
+                   Loop
+                   Try
+                       Act.FileName(Name)(F)
+                   Finally
+                       Threading.Monitor.Exit(Lock)
+                   End Try
+               End Sub
+    End Function
+
+    <Fact>
+    Public Sub SCREEN1_steps_through_the_text_files_whatever_their_case()
+        Dim DIR = Act.TempDir()
+        File.WriteAllText(Path.Combine(DIR, "a.txt"), "bir")
+        File.WriteAllText(Path.Combine(DIR, "b.txt"), "iki")
+        Open("SCREEN1")
+        UI.Run(Sub() UI.Forms.SCREEN1.TabControl1.SelectedIndex = 0)
+        ' The file is picked by a click on its name (Label1); ">>" (Button1) steps to the next, round to the first.
+        Act.Modal(Sub() ExerciseTests.Raise(UI.Forms.SCREEN1.Label1, "OnClick", EventArgs.Empty), Listed(Path.Combine(DIR, "b.txt")))
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SCREEN1
+                   Assert.Equal("iki", F.RichTextBox1.Text.TrimEnd())
+                   F.Button1.PerformClick()
+                   Assert.Equal("a.txt", F.Label1.Text)
+                   Assert.Equal("bir", F.RichTextBox1.Text.TrimEnd())
+                   HideScreens()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub SCREEN_SAVE_captures_the_screen_and_tabulates_the_names()
+        Dim DIR = Act.TempDir(), DAY = ""
         Open("SCREEN_SAVE")
-        Dim DIR = Path.Combine(Path.GetTempPath(), "ekran-" & Guid.NewGuid().ToString("N"))
-        Directory.CreateDirectory(DIR)
-        UI.Run(Sub() UI.Forms.SCREEN_SAVE.SAVE_SCREEN_BM(DIR & "\x.png"))
-        Using B As New Bitmap(Path.Combine(DIR, "x.png"))
+        ' KLASÖR SEÇİMİ, then KAYDET (TAM EKRAN) and KAYDET (BÖLGE) with X 0 to 10 in steps of 10: three captures each.
+        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button1.PerformClick(), Listed(Path.Combine(DIR, " DİZİN SEÇİNİZ...")))
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SCREEN_SAVE
+                   F.TB03_X2.Text = "10" : F.TB04_Y2.Text = "20" : F.TB05_ADIM.Text = "10"
+                   DAY = F.DateTimePicker1.Text
+                   F.Button2.PerformClick()
+                   Assert.True(F.Visible)
+               End Sub)
+        Using B As New Bitmap(Path.Combine(DIR, DAY & "-003-.png"))
             Assert.Equal(Screen.PrimaryScreen.Bounds.Size, B.Size)
         End Using
-        File.Delete(Path.Combine(DIR, "x.png"))
-        File.WriteAllText(Path.Combine(DIR, "20240105_1030_50.PNG"), "")
-        File.WriteAllText(Path.Combine(DIR, "20240104_0915_45.PNG"), "")
-        ' KLASÖR SEÇİMİ, then TABLO HAZIRLA on that folder; the next TABLO HAZIRLA opens in the folder saved by the first.
-        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button1.PerformClick(), Act.FileName(Path.Combine(DIR, " DİZİN SEÇİNİZ...")))
-        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button7.PerformClick(), Act.FileName(Path.Combine(DIR, "DİZİN SEÇİNİZ...")))
+        UI.Run(Sub()
+                   UI.Forms.SCREEN_SAVE.Button5.PerformClick()
+                   Assert.True(UI.Forms.SCREEN_SAVE.Visible)
+               End Sub)
+        Using B As New Bitmap(Path.Combine(DIR, DAY & "-003-.png"))
+            Assert.Equal(New Size(10, 20), B.Size)
+        End Using
+        ' TABLO HAZIRLA opens in the folder saved by KAYDET and tabulates the captures found there.
+        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button7.PerformClick(), Listed(Path.Combine(DIR, "DİZİN SEÇİNİZ...")))
         UI.Run(Sub()
                    Dim G = UI.Forms.SCREEN_SAVE.DataGridView1
-                   Assert.Equal("1|20240104|0915|45", Cells(G, 0).TrimEnd("|"c))
-                   Assert.Equal("2|20240105|1030|50", Cells(G, 1).TrimEnd("|"c))
+                   Assert.Equal(DIR & "\", UI.Forms.SCREEN_SAVE.OpenFileDialog1.InitialDirectory)
+                   Assert.Equal({DAY & "|001|", DAY & "|002|", DAY & "|003|"}, G.Rows.Cast(Of DataGridViewRow).Select(Function(r) Cells(G, r.Index).Substring(2)).OrderBy(Function(x) x))
+                   UI.Forms.SCREEN_SAVE.Close()
                End Sub)
-        Dim Seen = ""
-        Modal(Sub()
-                  UI.Forms.SCREEN_SAVE.Button7.PerformClick()
-                  Seen = UI.Forms.SCREEN_SAVE.OpenFileDialog1.InitialDirectory
-              End Sub, "Open")
-        Assert.Equal(DIR & "\", Seen)
-        UI.Run(Sub() UI.Forms.SCREEN_SAVE.Close())
     End Sub
 End Class
