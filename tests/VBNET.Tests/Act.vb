@@ -42,7 +42,7 @@ Friend Module Act
     End Sub
 
     ''' <summary>Runs Action on the UI thread; each modal form it opens is handed, in turn, to the next handler,
-    ''' which closes it.</summary>
+    ''' which closes it. A modal form past the handlers is closed and fails the test with its text.</summary>
     Sub Modal(Action As Action, ParamArray Handlers() As Action(Of Form))
         Dim Err As Exception = Nothing
         UI.Run(Sub()
@@ -51,8 +51,13 @@ Friend Module Act
                    Dim Tmr As New System.Windows.Forms.Timer With {.Interval = 50}
                    AddHandler Tmr.Tick, Sub()
                                             If Busy Then Exit Sub
-                                            Dim F = Application.OpenForms.Cast(Of Form)().FirstOrDefault(Function(x) x.Modal AndAlso x.Visible)
-                                            If F Is Nothing OrElse N >= Handlers.Length Then Exit Sub
+                                            Dim F = UI.Dialogs().FirstOrDefault()
+                                            If F Is Nothing Then Exit Sub
+                                            If N >= Handlers.Length Then
+                                                If Err Is Nothing Then Err = New Exception("Unexpected dialog: " & UI.Text(F))
+                                                F.Close()
+                                                Exit Sub
+                                            End If
                                             Busy = True
                                             N += 1
                                             Try
@@ -68,9 +73,9 @@ Friend Module Act
                        Action()
                    Finally
                        Tmr.Dispose()
+                       If Err IsNot Nothing Then Throw New Exception(Err.ToString(), Err)
                    End Try
                End Sub)
-        If Err IsNot Nothing Then Throw New Exception(Err.ToString(), Err)
     End Sub
 
     ''' <summary>Answers Mono's file dialog with a full path and its accept button.</summary>

@@ -238,6 +238,9 @@ Public Class MySqlTests
     End Sub
 
     ' MDB_DOSYASINDAN_TABLO_AL: the file Name is picked from the open dialog's list in Folder, its first table taken (Yes).
+    ' Then, when SQL METNİ is MYSQL_TABLO_EKLE (the form opens on the SQL language it was closed with; MYSQL on a new
+    ' machine), the grid's first new row warns "<key> ADLI ALAN BULUNAMADI": under Mono Rows.Add raises SelectionChanged
+    ' before the row has its value. That warning gets OK.
     Private Shared Sub TableFromMdb(F As VT_OTOMASYON, Folder As String, Name As String)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "OpenFileDialog1.FileName", Folder)
         Act.Modal(Sub() DG1Command(F, "MDB_DOSYASINDAN_TABLO_AL"),
@@ -245,7 +248,11 @@ Public Class MySqlTests
                       UI.AllControls(Dialog).OfType(Of ListView)().First().Items.Cast(Of ListViewItem)().First(Function(x) x.Text = Name).Selected = True
                       Dialog.AcceptButton.PerformClick()
                   End Sub,
-                  Sub(Box) UI.AllControls(Box).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "") = "Yes").PerformClick())
+                  Sub(Box) UI.AllControls(Box).OfType(Of Button)().First(Function(x) x.Text.Replace("&", "") = "Yes").PerformClick(),
+                  Sub(Box)
+                      Assert.EndsWith(" ADLI ALAN BULUNAMADI!!! (SQL KOMUTU ÇALIŞMAYACAKTIR", UI.Text(Box))
+                      UI.AllControls(Box).OfType(Of Button)().First().PerformClick()
+                  End Sub)
     End Sub
 
     ' The Access jobs run through the Access part's stand-ins (ADOX.Catalog, OleDb).
