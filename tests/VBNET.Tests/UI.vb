@@ -116,6 +116,18 @@ Public NotInheritable Class UI
         Return Texts
     End Function
 
+    ''' <summary>Asserts that every row of G is as tall as its text cells' font line plus the cell border and padding
+    ''' (4 px): Mono draws no text in a cell whose row is lower than that.</summary>
+    Friend Shared Sub RowsFitFont(G As DataGridView)
+        Assert.NotEmpty(G.Rows.Cast(Of DataGridViewRow)())
+        For Each R As DataGridViewRow In G.Rows
+            For Each C In R.Cells.OfType(Of DataGridViewTextBoxCell)().Where(Function(x) x.OwningColumn.Visible)
+                Dim Need = TextRenderer.MeasureText("Ag", C.InheritedStyle.Font).Height + 4
+                Assert.True(R.Height >= Need, String.Format("{0} row {1}: {2} px, its font needs {3} px", G.Name, R.Index, R.Height, Need))
+            Next
+        Next
+    End Sub
+
     Public Shared Function AllControls(Parent As Control) As IEnumerable(Of Control)
         Dim L As New List(Of Control)
         For Each C As Control In Parent.Controls
