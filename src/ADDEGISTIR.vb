@@ -30,6 +30,12 @@ Public Class ADDEGISTIR
 
     End Sub
 
+    Private Sub DataGridView1_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
+        ' Mono's AutoResizeRows makes the rows lower than the cell font needs, and Mono then draws
+        ' no text in them: a row is kept at least as tall as the font. .NET's rows already are.
+        e.Row.Height = Math.Max(e.Row.Height, TextRenderer.MeasureText("Ag", DataGridView1.DefaultCellStyle.Font).Height + 4)
+    End Sub
+
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         For sayi = 0 To DataGridView1.Rows.Count - 1
             Dim DOSYAADI_YOLU = DataGridView1.Item(1, sayi).Value & "\" & DataGridView1.Item(0, sayi).Value
@@ -160,7 +166,10 @@ Public Class ADDEGISTIR
             ' first row with RAKAM "000" becomes "001-AGAC.jpg".
             DOSYAADI = Format(sayi + 1, RAKAM.Text) & "-" & DOSYAADI
             Dim DEGISECEK_DOSYAADI_YOLU = DataGridView1.Item(1, sayi).Value & "\" & Trim(DOSYAADI)
-            Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)
+            ' A file whose name does not change is not renamed.
+            If DOSYAADI_YOLU <> DEGISECEK_DOSYAADI_YOLU Then
+                Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)
+            End If
         Next
 
         DataGridView1.Rows.Clear()
@@ -370,7 +379,10 @@ Public Class ADDEGISTIR
 
 
             DEGISECEK_VALUE = DataGridView1.Item(1, sayi).Value & "\" & Trim(DEGISECEK_VALUE)
-            Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)
+            ' A file whose name does not change is not renamed.
+            If DOSYAADI_YOLU <> DEGISECEK_VALUE Then
+                Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)
+            End If
         Next
 
         DataGridView1.Rows.Clear()
@@ -423,7 +435,10 @@ Public Class ADDEGISTIR
 
 
             DEGISECEK_VALUE = DataGridView1.Item(1, sayi).Value & "\" & Trim(DEGISECEK_VALUE)
-            Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)
+            ' A file whose name does not change is not renamed.
+            If DOSYAADI_YOLU <> DEGISECEK_VALUE Then
+                Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)
+            End If
         Next
 
         DataGridView1.Rows.Clear()
@@ -484,7 +499,10 @@ Public Class ADDEGISTIR
             DOSYAADI = Replace(DEGISECEK_VALUE & DOSYA_UZANTI, "  ", " ")
 
             Dim DEGISECEK_DOSYAADI_YOLU = DataGridView1.Item(1, sayi).Value & "\" & Trim(DOSYAADI)
-            Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)
+            ' A file whose name does not change is not renamed.
+            If DOSYAADI_YOLU <> DEGISECEK_DOSYAADI_YOLU Then
+                Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)
+            End If
         Next
 
         DataGridView1.Rows.Clear()
@@ -643,7 +661,9 @@ Public Class ADDEGISTIR
         generator.AppendLine("   DOSYAADI = Replace(DEGISECEK_VALUE & DOSYA_UZANTI, \cf4 ""  ""\cf2 , \cf4 "" ""\cf2 )\par")
         generator.AppendLine("   DOSYAADI = Format(sayi + 1, RAKAM.Text) & \cf4 ""-""\cf2  & DOSYAADI\par")
         generator.AppendLine("   \cf1 Dim\cf2  DEGISECEK_DOSYAADI_YOLU = DataGridView1.Item(1, sayi).Value & \cf4 ""\\""\cf2  & Trim(DOSYAADI)\par")
-        generator.AppendLine("   Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)\par")
+        generator.AppendLine("   \cf1 If\cf2  DOSYAADI_YOLU <> DEGISECEK_DOSYAADI_YOLU \cf1 Then\cf2\par")
+        generator.AppendLine("    Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)\par")
+        generator.AppendLine("   \cf1 End\cf2  \cf1 If\cf2\par")
         generator.AppendLine("  \cf1 Next\cf2\par")
         generator.AppendLine("\par")
         generator.AppendLine("  DataGridView1.Rows.Clear()\par")
@@ -830,7 +850,9 @@ Public Class ADDEGISTIR
         generator.AppendLine("   \cf1 Next\cf2\par")
         generator.AppendLine("\par")
         generator.AppendLine("   DEGISECEK_VALUE = DataGridView1.Item(1, sayi).Value & \cf4 ""\\""\cf2  & Trim(DEGISECEK_VALUE)\par")
-        generator.AppendLine("   Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)\par")
+        generator.AppendLine("   \cf1 If\cf2  DOSYAADI_YOLU <> DEGISECEK_VALUE \cf1 Then\cf2\par")
+        generator.AppendLine("    Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)\par")
+        generator.AppendLine("   \cf1 End\cf2  \cf1 If\cf2\par")
         generator.AppendLine("  \cf1 Next\cf2\par")
         generator.AppendLine("\par")
         generator.AppendLine("  DataGridView1.Rows.Clear()\par")
@@ -879,7 +901,9 @@ Public Class ADDEGISTIR
         generator.AppendLine("   \cf1 Next\cf2\par")
         generator.AppendLine("\par")
         generator.AppendLine("   DEGISECEK_VALUE = DataGridView1.Item(1, sayi).Value & \cf4 ""\\""\cf2  & Trim(DEGISECEK_VALUE)\par")
-        generator.AppendLine("   Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)\par")
+        generator.AppendLine("   \cf1 If\cf2  DOSYAADI_YOLU <> DEGISECEK_VALUE \cf1 Then\cf2\par")
+        generator.AppendLine("    Rename(DOSYAADI_YOLU, DEGISECEK_VALUE)\par")
+        generator.AppendLine("   \cf1 End\cf2  \cf1 If\cf2\par")
         generator.AppendLine("  \cf1 Next\cf2\par")
         generator.AppendLine("\par")
         generator.AppendLine("  DataGridView1.Rows.Clear()\par")
@@ -937,7 +961,9 @@ Public Class ADDEGISTIR
         generator.AppendLine("   DOSYAADI = Replace(DEGISECEK_VALUE & DOSYA_UZANTI, \cf4 ""  ""\cf2 , \cf4 "" ""\cf2 )\par")
         generator.AppendLine("\par")
         generator.AppendLine("   \cf1 Dim\cf2  DEGISECEK_DOSYAADI_YOLU = DataGridView1.Item(1, sayi).Value & \cf4 ""\\""\cf2  & Trim(DOSYAADI)\par")
-        generator.AppendLine("   Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)\par")
+        generator.AppendLine("   \cf1 If\cf2  DOSYAADI_YOLU <> DEGISECEK_DOSYAADI_YOLU \cf1 Then\cf2\par")
+        generator.AppendLine("    Rename(DOSYAADI_YOLU, DEGISECEK_DOSYAADI_YOLU)\par")
+        generator.AppendLine("   \cf1 End\cf2  \cf1 If\cf2\par")
         generator.AppendLine("  \cf1 Next\cf2\par")
         generator.AppendLine("\par")
         generator.AppendLine("  DataGridView1.Rows.Clear()\par")

@@ -21,6 +21,11 @@ Public Class ADDEGISTIR_DIZIN
         DataGridView1.AutoResizeColumns()
         DataGridView1.AutoResizeRows()
     End Sub
+    Private Sub DataGridView1_RowHeightChanged(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
+        ' Mono's AutoResizeRows makes the rows lower than the cell font needs, and Mono then draws
+        ' no text in them: a row is kept at least as tall as the font. .NET's rows already are.
+        e.Row.Height = Math.Max(e.Row.Height, TextRenderer.MeasureText("Ag", DataGridView1.DefaultCellStyle.Font).Height + 4)
+    End Sub
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
 
         ' AllowUserToAddRows is off, so there is no blank new-row placeholder and every index up
@@ -249,7 +254,10 @@ Public Class ADDEGISTIR_DIZIN
                 B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
             Next
             B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
-            Rename(A, B)
+            ' A name that does not change is not passed to Rename.
+            If A <> B Then
+                Rename(A, B)
+            End If
         Next
         DataGridView1.Rows.Clear()
         For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
@@ -286,7 +294,10 @@ Public Class ADDEGISTIR_DIZIN
                 B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))
             Next
             B = DataGridView1.Item(1, I).Value & "\" & Trim(B)
-            Rename(A, B)
+            ' A name that does not change is not passed to Rename.
+            If A <> B Then
+                Rename(A, B)
+            End If
         Next
         DataGridView1.Rows.Clear()
         For Each oFIL As String In IO.Directory.GetDirectories(DIZIN_SEÇ.Text)
@@ -738,7 +749,9 @@ Public Class ADDEGISTIR_DIZIN
         generator.AppendLine("    B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))\par")
         generator.AppendLine("   \cf1 Next\cf2\par")
         generator.AppendLine("   B = DataGridView1.Item(1, I).Value & \cf4 ""\\""\cf2  & Trim(B)\par")
-        generator.AppendLine("   Rename(A, B)\par")
+        generator.AppendLine("   \cf1 If\cf2  A <> B \cf1 Then\cf2\par")
+        generator.AppendLine("    Rename(A, B)\par")
+        generator.AppendLine("   \cf1 End\cf2  \cf1 If\cf2\par")
         generator.AppendLine("  \cf1 Next\cf2\par")
         generator.AppendLine("  DataGridView1.Rows.Clear()\par")
         generator.AppendLine("  \cf1 For\cf2  \cf1 Each\cf2  oFIL \cf1 As\cf2  \cf1 String\cf2  \cf1 In\cf2  IO.Directory.GetDirectories(DIZIN_SE\u199?.Text)\par")
@@ -773,7 +786,9 @@ Public Class ADDEGISTIR_DIZIN
         generator.AppendLine("    B = Replace(B, REPLACE_DIZI.Item(V)(0), REPLACE_DIZI.Item(V)(1))\par")
         generator.AppendLine("   \cf1 Next\cf2\par")
         generator.AppendLine("   B = DataGridView1.Item(1, I).Value & \cf4 ""\\""\cf2  & Trim(B)\par")
-        generator.AppendLine("   Rename(A, B)\par")
+        generator.AppendLine("   \cf1 If\cf2  A <> B \cf1 Then\cf2\par")
+        generator.AppendLine("    Rename(A, B)\par")
+        generator.AppendLine("   \cf1 End\cf2  \cf1 If\cf2\par")
         generator.AppendLine("  \cf1 Next\cf2\par")
         generator.AppendLine("  DataGridView1.Rows.Clear()\par")
         generator.AppendLine("  \cf1 For\cf2  \cf1 Each\cf2  oFIL \cf1 As\cf2  \cf1 String\cf2  \cf1 In\cf2  IO.Directory.GetDirectories(DIZIN_SE\u199?.Text)\par")

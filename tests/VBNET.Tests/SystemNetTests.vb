@@ -78,6 +78,7 @@ Public Class SystemNetTests
                        Dim C As Func(Of String, Object) = Function(x) Application.OpenForms(N).Controls(x)
                        C("DIZIN_SEÇ").Text = D
                        C("Button8").PerformClick()
+                       UI.RowsFitFont(C("DataGridView1"))
                        C("Button11").PerformClick()
                        Assert.Equal({"agac", "kitap"}, Cells(C("DataGridView1"), 0).OrderBy(Function(x) x))
                        C("TextBox2").Text = "agac"
@@ -85,6 +86,15 @@ Public Class SystemNetTests
                        C("Button1").PerformClick()
                        Assert.Equal({"AGAC", "kitap"}, Directory.GetFileSystemEntries(D).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
                        Assert.Equal({"AGAC", "kitap"}, Cells(C("DataGridView1"), 0).OrderBy(Function(x) x))
+                       ' BÜYÜK HARF meets AGAC, KÜÇÜK HARF and the numbering buttons their own names on a second run
+                       ' (rows sorted as by a click on the header, the numbers follow the rows).
+                       For Each B In If(N = "ADDEGISTIR", {"Button12", "Button14", "Button14", "Button13", "Button13", "Button5", "Button5"}, {"Button12", "Button13", "Button13"})
+                           C("DataGridView1").Sort(C("DataGridView1").Columns(0), ComponentModel.ListSortDirection.Ascending)
+                           C(B).PerformClick()
+                       Next
+                       Dim Names = If(N = "ADDEGISTIR", {"001-AGAC", "002-KITAP"}, {"agac", "kitap"})
+                       Assert.Equal(Names, Directory.GetFileSystemEntries(D).Select(Function(x) Path.GetFileName(x)).OrderBy(Function(x) x))
+                       Assert.Equal(Names, Cells(C("DataGridView1"), 0).OrderBy(Function(x) x))
                        Application.OpenForms(N).Close()
                    End Sub)
         Next
