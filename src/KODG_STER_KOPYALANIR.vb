@@ -70,12 +70,14 @@ Public Class KODGÖSTER_KOPYALANIR
     Public Sub ARAMA_F3_SUB()
         ' The trailing space keeps names that merely start with "sub" from matching, but "End Sub
         ' " still matches.
-        RichTextBox1.Find("SUB ", P1, RichTextBox1.TextLength, RichTextBoxFinds.None)
+        Dim N As Integer = RichTextBox1.Find("SUB ", P1, RichTextBox1.TextLength, RichTextBoxFinds.None)
+        If N >= 0 Then RichTextBox1.Select(N, 4)
         P1 = RichTextBox1.SelectionStart + 1
         RichTextBox1.ScrollToCaret()
     End Sub
     Public Sub ARAMA_F4_SUB()
-        RichTextBox1.Find("SUB ", 1, P1, RichTextBoxFinds.Reverse)
+        Dim N As Integer = RichTextBox1.Find("SUB ", 1, P1, RichTextBoxFinds.Reverse)
+        If N >= 0 Then RichTextBox1.Select(N, 4)
         P1 = RichTextBox1.SelectionStart - 1
         RichTextBox1.ScrollToCaret()
     End Sub

@@ -343,6 +343,14 @@ Public Class KodyazTests
                    V.ContextMenuStrip1.Close()
                    Assert.Equal({"Arama Aşağı(F3)", "Arama Yukarı (F4)", "ARAMA_F3_SUB)", "ARAMA_F4_SUB", "ARAMA_F3_FUNCTION)", "ARAMA_F4_FUNCTION"}, MenuTexts(V.ContextMenuStrip1.Items).ToArray())
                    C.Close()
+                   ' The right-click jumps select their match: on to a Sub, on to a Function, back to the Sub.
+                   V.RichTextBox1.Text = "Dim X" & vbLf & "Sub BİR()" & vbLf & "End Sub" & vbLf & "Function İKİ()" & vbLf & "End Function"
+                   Dim Jumps As New List(Of String)
+                   For Each J In {"ARAMA_F3_SUB)", "ARAMA_F3_FUNCTION)", "ARAMA_F4_SUB"}
+                       Act.Menu(V.RichTextBox1, V.ContextMenuStrip1, J)
+                       Jumps.Add(V.RichTextBox1.SelectionStart & " " & V.RichTextBox1.SelectedText)
+                   Next
+                   Assert.Equal({"6 Sub ", "24 Function ", "6 Sub "}, Jumps)
                    V.RichTextBox1.Text = "Sub BİR()" & vbLf & "' BİR, İKİ" & vbLf & "End Sub"
                End Sub)
         Dim Texts = UI.Answer(Sub() Key(V.RichTextBox1, Keys.F3), "İKİ")
@@ -369,6 +377,9 @@ Public Class KodyazTests
                    V.ContextMenuStrip1.Items(1).PerformClick()
                    ' Mono's RichTextBox.Copy puts RTF only on the clipboard (and of this listing not all of it).
                    Assert.True(Clipboard.ContainsData(DataFormats.Rtf))
+                   V.RichTextBox1.Text = "Dim X" & vbLf & "Sub BİR()" & vbLf & "End Sub"
+                   Act.Menu(V.RichTextBox1, V.ContextMenuStrip1, "ARAMA_F3_SUB")
+                   Assert.Equal("6 Sub ", V.RichTextBox1.SelectionStart & " " & V.RichTextBox1.SelectedText)
                    C.Close()
                End Sub)
         Dim Doc As String = Path.Combine(Application.StartupPath, "ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA.doc")
