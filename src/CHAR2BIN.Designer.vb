@@ -59,6 +59,7 @@ Partial Class CHAR2BIN
         Me.DataGridView1.Location = New System.Drawing.Point(21, 46)
         Me.DataGridView1.Name = "DataGridView1"
         Me.DataGridView1.RowHeadersVisible = False
+        Me.DataGridView1.RowTemplate.Height = 29
         Me.DataGridView1.Size = New System.Drawing.Size(1222, 440)
         Me.DataGridView1.TabIndex = 0
         '

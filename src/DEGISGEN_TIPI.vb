@@ -22,6 +22,11 @@ Public Class DEGISGEN_TIPI
         DataGridView1.AutoResizeColumns()
     End Sub
 
+    ' Mono's auto-size leaves the rows lower than the 20,25 pt text needs, and then draws no text.
+    Private Sub DataGridView1_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
+        If e.Row.Height < 37 Then e.Row.Height = 37
+    End Sub
+
     ''' <summary>
     ''' Builds an RTF copy of this form's code by hand and shows it in the viewer. The text is
     ''' fixed, so any edit to the Activated handler must be repeated here to keep the two in step.

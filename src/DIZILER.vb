@@ -62,6 +62,8 @@ Public Class DIZILER
         Dim SAYI As Integer
         SAYI = S1
         DataGridView1.Rows.Clear()
+        ' Rows tall enough for the 15,75 pt text: Mono draws no text in a row lower than its font needs.
+        DataGridView1.RowTemplate.Height = 29
         ' The grid has a single column, so each one-value Add fills Column1. Values are stored as
         ' text.
         DataGridView1.Rows.Add(SAYI.ToString)
@@ -132,6 +134,7 @@ Public Class DIZILER
         kodlar.AppendLine("  \cf1 Dim\cf2  SAYI \cf1 As\cf2  \cf1 Integer\cf2\par")
         kodlar.AppendLine("  SAYI = S1\par")
         kodlar.AppendLine("  DataGridView1.Rows.Clear()\par")
+        kodlar.AppendLine("  DataGridView1.RowTemplate.Height = 29\par")
         kodlar.AppendLine("  DataGridView1.Rows.Add(SAYI.ToString)\par")
         kodlar.AppendLine("  \cf1 For\cf2  K = 1 \cf1 To\cf2  S2\par")
         kodlar.AppendLine("   SAYI = SAYI * 3 - 2\par")

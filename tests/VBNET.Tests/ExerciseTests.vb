@@ -586,6 +586,7 @@ Public Class ExerciseTests
                    Assert.Equal({"1", "0", "-3"}, Column(G, 3))
                    Assert.Equal({"2", "-1", "YOK"}, Column(G, 4))
                    Assert.Equal({"1", "YOK", "YOK"}, Column(G, 5))
+                   UI.RowsFitFont(G)
                    UI.Forms.DENKLEM2_TABLO.Close()
                End Sub)
     End Sub
@@ -618,6 +619,7 @@ Public Class ExerciseTests
                    Dim G = UI.Forms.DEGISGEN_TIPI.DataGridView1
                    Assert.Equal(10, Column(G, 0).Length)
                    Assert.Equal({"Bayt", "TAMSAYI", "1", "Dim HARF As Byte"}, Enumerable.Range(0, 4).Select(Function(c) CStr(G(c, 0).Value)).ToArray())
+                   UI.RowsFitFont(G)
                    UI.Forms.DEGISGEN_TIPI.Close()
                    Open("DIZILER")
                    Click(UI.Forms.DIZILER.Button1)
@@ -629,6 +631,7 @@ Public Class ExerciseTests
         UI.Run(Sub()
                    Assert.Equal({"7", "15", "31", "63", "127", "255"}, Items(UI.Forms.DIZILER.ListBox2))
                    Assert.Equal({"7", "19", "55", "163", "487"}, Column(UI.Forms.DIZILER.DataGridView1, 0))
+                   UI.RowsFitFont(UI.Forms.DIZILER.DataGridView1)
                    UI.Forms.DIZILER.Close()
                End Sub)
     End Sub
@@ -716,6 +719,7 @@ Public Class ExerciseTests
                    Assert.Equal({"44", ","}, Edit(0, "300").Take(2).ToArray())
                    Assert.Equal({"255", "ÿ"}, Edit(5, "ff").Take(2).ToArray())
                    Assert.Equal("240", Edit(1, "ğ")(0))
+                   UI.RowsFitFont(G)
                    UI.Forms.CHAR2BIN.Close()
                End Sub)
     End Sub
