@@ -50,6 +50,7 @@ Partial Class OPT18_TOPLAOKU
         Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle16
         Me.DataGridView1.Location = New System.Drawing.Point(12, 44)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.RowTemplate.Height = 32
         Me.DataGridView1.Size = New System.Drawing.Size(355, 499)
         Me.DataGridView1.TabIndex = 2
         '

@@ -17,6 +17,8 @@ Public Class OPT19_FAIZ
     DataGridView2.Rows(0).HeaderCell.Value = "BSMV"
     DataGridView2.Rows(1).HeaderCell.Value = "KKDF"
     DataGridView2.AutoResizeRows()
+    ' Mono's AutoResizeRows leaves the rows lower than the font, and Mono draws no text in such a row.
+    For Each R As DataGridViewRow In DataGridView2.Rows : R.Height = Math.Max(R.Height, TextRenderer.MeasureText("Ag", DataGridView2.DefaultCellStyle.Font).Height + 4) : Next
     DataGridView2.AutoResizeColumns()
     DataGridView2.AutoResizeRowHeadersWidth(
         DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders)
@@ -118,6 +120,7 @@ Public Class OPT19_FAIZ
     Kod.AppendLine("  DataGridView2.Rows(0).HeaderCell.Value = \cf5 ""BSMV""\cf3\par")
     Kod.AppendLine("  DataGridView2.Rows(1).HeaderCell.Value = \cf5 ""KKDF""\cf3\par")
     Kod.AppendLine("  DataGridView2.AutoResizeRows()\par")
+    Kod.AppendLine("  \cf1 For\cf3  \cf1 Each\cf3  R \cf1 As\cf3  \cf4 DataGridViewRow\cf3  \cf1 In\cf3  DataGridView2.Rows : R.Height = \cf4 Math\cf3 .Max(R.Height, \cf4 TextRenderer\cf3 .MeasureText(\cf5 ""Ag""\cf3 , DataGridView2.DefaultCellStyle.Font).Height + 4) : \cf1 Next\cf3\par")
     Kod.AppendLine("  DataGridView2.AutoResizeColumns()\par")
     Kod.AppendLine("  DataGridView2.AutoResizeRowHeadersWidth( _\par")
     Kod.AppendLine("      \cf4 DataGridViewRowHeadersWidthSizeMode\cf3 .AutoSizeToDisplayedHeaders)\par")

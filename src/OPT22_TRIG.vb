@@ -37,6 +37,8 @@ Public Class OPT22_TRIG
         ' Stretches the grid to 50 px above the form's bottom edge.
         DGV.Height = Me.Height - DGV.Location.Y - 50
         DGV.AutoResizeRows() : DGV.AutoResizeColumns()
+        ' Mono's AutoResizeRows leaves the rows lower than the font, and Mono draws no text in such a row.
+        For Each R As DataGridViewRow In DGV.Rows : R.Height = Math.Max(R.Height, TextRenderer.MeasureText("Ag", DGV.DefaultCellStyle.Font).Height + 4) : Next
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -250,6 +252,7 @@ Public Class OPT22_TRIG
         SN.AppendLine("  \cf6 'DGV.Width = Me.Width - DGV.Location.X - 50\cf3\par")
         SN.AppendLine("  DGV.Height = \cf1 Me\cf3 .Height - DGV.Location.Y - 50\par")
         SN.AppendLine("  DGV.AutoResizeRows() : DGV.AutoResizeColumns()\par")
+        SN.AppendLine("  \cf1 For\cf3  \cf1 Each\cf3  R \cf1 As\cf3  \cf4 DataGridViewRow\cf3  \cf1 In\cf3  DGV.Rows : R.Height = \cf4 Math\cf3 .Max(R.Height, \cf4 TextRenderer\cf3 .MeasureText(\cf5 ""Ag""\cf3 , DGV.DefaultCellStyle.Font).Height + 4) : \cf1 Next\cf3\par")
         SN.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         SN.AppendLine("\par")
         SN.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button1_Click(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button1.Click\par")

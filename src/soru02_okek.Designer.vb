@@ -80,6 +80,7 @@ Partial Class soru02_okek
         Me.DataGridView1.DefaultCellStyle = DataGridViewCellStyle2
         Me.DataGridView1.Location = New System.Drawing.Point(12, 452)
         Me.DataGridView1.Name = "DataGridView1"
+        Me.DataGridView1.RowTemplate.Height = 32
         Me.DataGridView1.Size = New System.Drawing.Size(588, 220)
         Me.DataGridView1.TabIndex = 0
         '

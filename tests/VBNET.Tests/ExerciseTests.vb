@@ -312,6 +312,7 @@ Public Class ExerciseTests
                    G.CurrentCell = G(0, 1)
                    Assert.Equal("23.234,56 ₺", UI.Forms.OPT18_TOPLAOKU.TextBox1.Text)
                    Assert.Equal("yirmiüçbin  ikiyüzotuzdört TL ellialtı kuruş", UI.Forms.OPT18_TOPLAOKU.TextBox2.Text)
+                   UI.RowsFitFont(G)
                    Click(UI.Forms.OPT18_TOPLAOKU.Button2)
                    Assert.Equal({"1234,56", "", "1000", "21000"}, Column(G, 0))
                    G.CurrentCell = G(0, 2)
@@ -336,6 +337,7 @@ Public Class ExerciseTests
         UI.Run(Sub()
                    Open("OPT19_FAIZ")
                    Dim F = UI.Forms.OPT19_FAIZ
+                   UI.RowsFitFont(F.DataGridView2)
                    F.TextBox1.Text = "1,23" : F.ComboBox1.Text = "0,05" : F.ComboBox2.Text = "0,15"
                    F.TextBox2.Text = "16" : F.TextBox3.Text = "5000" : F.TextBox4.Text = "25/01/2012"
                    Click(F.Button1)
@@ -379,6 +381,7 @@ Public Class ExerciseTests
                    Dim G = UI.Forms.OPT22_TRIG.DataGridView1
                    Assert.Equal({"0,5", "0,866025", "0,57735"}, {CStr(G(1, 30).Value), CStr(G(2, 30).Value), CStr(G(3, 30).Value)})
                    Assert.Equal({"TANIMSIZ", "TANIMSIZ"}, {CStr(G(3, 90).Value), CStr(G(3, 270).Value)})
+                   UI.RowsFitFont(G)
                    Assert.NotNull(UI.Forms.OPT22_TRIG.PictureBox1.Image)
                End Sub)
         UI.Run(Sub()
@@ -510,6 +513,7 @@ Public Class ExerciseTests
                    Click(F.Button3)
                    Assert.Equal({"2", "2", "3", "3", "5"}, Column(F.DataGridView1, 2).Where(Function(x) x <> "").Select(Function(x) x.TrimEnd("*"c)).ToArray())
                    Assert.Equal({"2*2*3*3*5=180", "3*5=15", "2*2=4"}, {F.TextBox1.Text, F.TextBox2.Text, F.TextBox3.Text})
+                   UI.RowsFitFont(F.DataGridView1)
                    Click(F.Button4)
                    Assert.Equal("", F.TextBox1.Text)
                    Click(F.Button1)
