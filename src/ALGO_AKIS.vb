@@ -138,6 +138,12 @@ Public Class ALGO_AKIS
         SEMA()
     End Sub
 
+    ' Mono's AutoResizeRows and AutoSizeRowsMode make a row lower than the 20.25 pt font, and Mono draws no
+    ' text in such a row; the font's line plus 4 px is what .NET's auto-size gives, so there this changes nothing.
+    Private Sub DataGridView1_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
+        e.Row.Height = Math.Max(e.Row.Height, TextRenderer.MeasureText("Ag", DataGridView1.DefaultCellStyle.Font).Height + 4)
+    End Sub
+
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' PictureBox1.Image is set in Load, so it holds the flowchart by the time this button can
         ' be clicked.

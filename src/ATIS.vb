@@ -8,6 +8,8 @@ Public Class ATIS
         Timer1.Enabled = True
         Timer1.Interval = 100
         DataGridView1.Rows.Clear()
+        ' Rows made after this are tall enough for the 15.75 pt font (Mono draws no text in a lower row).
+        DataGridView1.RowTemplate.Height = 32
         YOL = New Collection
     End Sub
 
@@ -82,6 +84,7 @@ Public Class ATIS
         s.AppendLine("  Timer1.Enabled = \cf1 True\cf2\par")
         s.AppendLine("  Timer1.Interval = 100\par")
         s.AppendLine("  DataGridView1.Rows.Clear()\par")
+        s.AppendLine("  DataGridView1.RowTemplate.Height = 32\par")
         s.AppendLine("  YOL = \cf1 New\cf2  Collection\par")
         s.AppendLine(" \cf1 End\cf2  \cf1 Sub\cf2\par")
         s.AppendLine("\par")

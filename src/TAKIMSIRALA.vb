@@ -49,6 +49,12 @@ Public Class TAKIMSIRALA
         DataGridView1.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToDisplayedHeaders)
     End Sub
 
+    ' Mono's AutoResizeRows makes a row lower than the 14.25 pt font, and Mono draws no text in such a row;
+    ' the font's line plus 4 px is what .NET's AutoResizeRows gives, so there this changes nothing.
+    Private Sub DataGridView1_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
+        e.Row.Height = Math.Max(e.Row.Height, TextRenderer.MeasureText("Ag", DataGridView1.DefaultCellStyle.Font).Height + 4)
+    End Sub
+
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' Seeds Rnd from the system timer so each click draws a new set of scores.
         Randomize()
@@ -103,6 +109,8 @@ Public Class TAKIMSIRALA
         Dim AVERAGE As Integer
         Dim PUAN As Integer
         DataGridView2.Rows.Clear()
+        ' Rows made after this are tall enough for the 14.25 pt font (Mono draws no text in a lower row).
+        DataGridView2.RowTemplate.Height = 32
         For L = 0 To ListBox1.Items.Count - 1
             ' All four totals are reset for each team; otherwise one team's sums would carry into
             ' the next.
@@ -321,6 +329,7 @@ Public Class TAKIMSIRALA
         sourcecode.AppendLine("  \cf1 Dim\cf3  AVERAGE \cf1 As\cf3  \cf1 Integer\cf3\par")
         sourcecode.AppendLine("  \cf1 Dim\cf3  PUAN \cf1 As\cf3  \cf1 Integer\cf3\par")
         sourcecode.AppendLine("  DataGridView2.Rows.Clear()\par")
+        sourcecode.AppendLine("  DataGridView2.RowTemplate.Height = 32\par")
         sourcecode.AppendLine("  \cf1 For\cf3  L = 0 \cf1 To\cf3  ListBox1.Items.Count - 1\par")
         sourcecode.AppendLine("   TAKIMADI = ListBox1.Items(L) : PUAN = 0 : ATTIGI = 0 : YEDIGI = 0 : AVERAGE = 0\par")
         sourcecode.AppendLine("   \cf1 For\cf3  R = 0 \cf1 To\cf3  DataGridView1.Rows.Count - 1\par")

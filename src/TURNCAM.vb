@@ -932,6 +932,8 @@ Public Class TURNCAM
         DataGridView2.Height = Me.Height - DataGridView2.Top - 50
         DataGridView2.Width = Me.Width - DataGridView2.Left - 50
         TextBox1.Width = Me.Width - TextBox1.Left - 50
+        ' Rows made after this are tall enough for the 14.25 pt font (Mono draws no text in a lower row).
+        DataGridView2.RowTemplate.Height = 32
     End Sub
 
     Private Sub DataGridView1_MouseWheel(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles DataGridView2.MouseWheel

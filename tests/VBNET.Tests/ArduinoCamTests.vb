@@ -183,6 +183,20 @@ Public Class ArduinoCamTests
     End Sub
 
     <Fact>
+    Public Sub Turncam_table_opens_from_a_TAB_file_with_its_rows_readable()
+        Dim TAB = Path.Combine(Act.TempDir(), "P.TAB")
+        File.WriteAllLines(TAB, {vbTab & "90", vbTab & "01" & vbTab & vbTab & "20,5" & vbTab & "-30" & vbTab & vbTab & vbTab & "60"})
+        Dim F As TURNCAM = Nothing
+        UI.Run(Sub() F = CType(Open("TURNCAM"), TURNCAM))
+        Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "OPEN_TAB"), Act.FileName(TAB))
+        UI.Run(Sub()
+                   Assert.Equal("2|01||20.5|-30|||60", String.Join("|", F.DataGridView2.Rows(1).Cells.Cast(Of DataGridViewCell)().Take(8).Select(Function(C) CStr(C.Value))))
+                   UI.RowsFitFont(F.DataGridView2)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AcadScr_script_opens_every_drawing_whatever_the_case_of_its_extension()
         Dim Dir = Path.Combine(Path.GetTempPath(), "cam_dwg")
         If Directory.Exists(Dir) Then Directory.Delete(Dir, True)

@@ -278,11 +278,13 @@ Public Class AveragesTests
                                   F.Button2.PerformClick()
                                   Dim G = F.DataGridView1
                                   Assert.Equal(6, G.Rows.Cast(Of DataGridViewRow)().Count(Function(r) Not r.IsNewRow))
+                                  UI.RowsFitFont(G)
                                   Dim Goals = {{3, 1}, {2, 2}, {0, 1}, {3, 2}, {1, 2}, {2, 1}}
                                   For R = 0 To 5 : G(2, R).Value = Goals(R, 0) : G(3, R).Value = Goals(R, 1) : Next
                                   F.Button4.PerformClick()
                                   F.Button5.PerformClick()
                                   Assert.Equal({"TAKIM04|6|4|3|1|6001", "TAKIM01|4|5|4|1|4001", "TAKIM03|4|6|6|0|4000", "TAKIM02|3|5|7|-2|2998"}, Rows(F.DataGridView2))
+                                  UI.RowsFitFont(F.DataGridView2)
                                   F.Button7.PerformClick()
                                   Assert.Equal("TAKIM02", F.DataGridView2(0, 0).Value)
                                   Dim Before = Rows(G)

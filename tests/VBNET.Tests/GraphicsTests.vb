@@ -93,6 +93,7 @@ Public Class GraphicsTests
                    Assert.Equal(9, F.DataGridView1.Rows.Cast(Of DataGridViewRow).Count(Function(r) Not r.IsNewRow))
                    Assert.Contains("Başla", Cells(F.DataGridView1, 0))
                    Assert.Contains("Dur", Cells(F.DataGridView1, 8))
+                   UI.RowsFitFont(F.DataGridView1)
                    Clipboard.Clear()
                    F.Button1.PerformClick()
                    Assert.True(Clipboard.ContainsImage())
@@ -133,6 +134,7 @@ Public Class GraphicsTests
                    Assert.Equal(15, Rows.Count)
                    Assert.Equal("1|21|334", Cells(G, 0))
                    Assert.Equal("15|1011|464", Cells(G, 14))
+                   UI.RowsFitFont(G)
                    UI.Forms.ATIS.Close()
                End Sub)
     End Sub
