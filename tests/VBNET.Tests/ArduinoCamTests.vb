@@ -178,6 +178,7 @@ Public Class ArduinoCamTests
         Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "OPEN_TURNCAM"), Act.FileName(Path.Combine(Dir, "P.PT1")))
         UI.Run(Sub()
                    Assert.Equal(Before, Rows())
+                   UI.RowsFitFont(F.DataGridView2)
                    F.Close()
                End Sub)
     End Sub

@@ -117,11 +117,12 @@ Public NotInheritable Class UI
     End Function
 
     ''' <summary>Asserts that every row of G is as tall as its text cells' font line plus the cell border and padding
-    ''' (4 px): Mono draws no text in a cell whose row is lower than that.</summary>
+    ''' (4 px): Mono draws no text in a cell whose row is lower than that. Cells past the columns (Mono keeps a read
+    ''' row's extra values so) are not drawn.</summary>
     Friend Shared Sub RowsFitFont(G As DataGridView)
         Assert.NotEmpty(G.Rows.Cast(Of DataGridViewRow)())
         For Each R As DataGridViewRow In G.Rows
-            For Each C In R.Cells.OfType(Of DataGridViewTextBoxCell)().Where(Function(x) x.OwningColumn.Visible)
+            For Each C In R.Cells.OfType(Of DataGridViewTextBoxCell)().Where(Function(x) x.OwningColumn IsNot Nothing AndAlso x.OwningColumn.Visible)
                 Dim Need = TextRenderer.MeasureText("Ag", C.InheritedStyle.Font).Height + 4
                 Assert.True(R.Height >= Need, String.Format("{0} row {1}: {2} px, its font needs {3} px", G.Name, R.Index, R.Height, Need))
             Next
