@@ -24,7 +24,7 @@ Public Class DEGISGEN_TIPI
 
     ' Mono's auto-size leaves the rows lower than the 20,25 pt text needs, and then draws no text.
     Private Sub DataGridView1_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
-        If e.Row.Height < 37 Then e.Row.Height = 37
+        e.Row.Height = Math.Max(e.Row.Height, TextRenderer.MeasureText("Ag", DataGridView1.DefaultCellStyle.Font).Height + 4)
     End Sub
 
     ''' <summary>

@@ -39,7 +39,7 @@ Public Class DENKLEM2_TABLO
 
     ' Mono's auto-size leaves the rows lower than the 36 pt text needs, and then draws no text.
     Private Sub DataGridView1_RowHeightChanged(sender As Object, e As DataGridViewRowEventArgs) Handles DataGridView1.RowHeightChanged
-        If e.Row.Height < 53 Then e.Row.Height = 53
+        e.Row.Height = Math.Max(e.Row.Height, TextRenderer.MeasureText("Ag", DataGridView1.DefaultCellStyle.Font).Height + 4)
     End Sub
     ''' <summary>
     ''' Returns a fixed RTF listing of the handler above for the viewer; it does not follow edits to
