@@ -213,6 +213,7 @@ Public Class TAKIMSIRALA
             DataGridView1.Rows.Add(Split(LineInput(1).TrimEnd(Chr(9)), Chr(9)))
         Loop
         FileClose()
+        DataGridView1.AutoResizeRows()
         MsgBox("BİLGİLER YÜKLENDİ")
 
     End Sub
@@ -406,6 +407,7 @@ Public Class TAKIMSIRALA
         sourcecode.AppendLine("   DataGridView1.Rows.Add(Split(LineInput(1), Chr(9)))\par")
         sourcecode.AppendLine("  \cf1 Loop\cf3\par")
         sourcecode.AppendLine("  FileClose()\par")
+        sourcecode.AppendLine("  DataGridView1.AutoResizeRows()\par")
         sourcecode.AppendLine("  MsgBox(\cf5 ""B\f2\u304?\f0 LG\f2\u304?\f0 LER Y\f1\'dc\f0 KLEND\f2\u304?\f0 ""\cf3 )\par")
         sourcecode.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         sourcecode.AppendLine("\par")

@@ -627,7 +627,7 @@ Public Class TURNCAM
             For II = 1 To CELLS.Count - 1
                 If CELLS.Item(II) <> "" Then
                     If II = 1 Or II = 2 Then VALS.Add(CELLS.Item(II))
-                    If II >= 3 And II <= 7 Then VALS.Add(Val("0" & CELLS.Item(II)) * 1000)
+                    If II >= 3 And II <= 7 Then VALS.Add(Val(CELLS.Item(II)) * 1000)
                     If II = 8 Then VALS.Add(Format(Val(CELLS.Item(II)), "##"))
                 End If
             Next
@@ -949,6 +949,8 @@ Public Class TURNCAM
                 DataGridView2.RowsDefaultCellStyle.Font = New System.Drawing.Font(Me.Font.Name, A, FontStyle.Bold)
             End If
             DataGridView2.AutoResizeRows()
+            ' Mono's AutoResizeRows leaves the rows lower than the font, and Mono draws no text in such a row.
+            For Each R As DataGridViewRow In DataGridView2.Rows : R.Height = Math.Max(R.Height, TextRenderer.MeasureText("Ag", DataGridView2.RowsDefaultCellStyle.Font).Height + 4) : Next
             DataGridView2.AutoResizeColumns()
         End If
     End Sub

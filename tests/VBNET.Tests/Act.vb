@@ -1,8 +1,8 @@
 Imports System.Reflection
 
 ' Test helpers of the HTML/links and system/net/office tests: a form opened from the menu, a mouse button on a
-' control (the program's menus open on MouseDown/MouseUp), its pop-up list and context menus, and modal forms that
-' UI.Answer does not answer (file dialogs, WEBBROWSER11, the colour table).
+' control (the program's menus open on MouseDown/MouseUp), its pop-up list and context menus, modal forms that
+' UI.Answer does not answer (file dialogs, WEBBROWSER11, the colour table), and Ctrl + mouse wheel as X input.
 Friend Module Act
     ''' <summary>Opens form Name from the main menu, as a user does (inside UI.Run).</summary>
     Sub Open(Name As String)
@@ -85,6 +85,64 @@ Friend Module Act
                    F.AcceptButton.PerformClick()
                End Sub
     End Function
+
+    Private Declare Function XOpenDisplay Lib "libX11.so.6" (Name As IntPtr) As IntPtr
+    Private Declare Function XCloseDisplay Lib "libX11.so.6" (Display As IntPtr) As Integer
+    Private Declare Function XSync Lib "libX11.so.6" (Display As IntPtr, Discard As Integer) As Integer
+    Private Declare Function XSetInputFocus Lib "libX11.so.6" (Display As IntPtr, Window As IntPtr, RevertTo As Integer, Time As IntPtr) As Integer
+    Private Declare Function XKeysymToKeycode Lib "libX11.so.6" (Display As IntPtr, Keysym As IntPtr) As Byte
+    Private Declare Function XTestFakeMotionEvent Lib "libXtst.so.6" (Display As IntPtr, Screen As Integer, X As Integer, Y As Integer, Delay As IntPtr) As Integer
+    Private Declare Function XTestFakeKeyEvent Lib "libXtst.so.6" (Display As IntPtr, Keycode As UInteger, Press As Integer, Delay As IntPtr) As Integer
+    Private Declare Function XTestFakeButtonEvent Lib "libXtst.so.6" (Display As IntPtr, Button As UInteger, Press As Integer, Delay As IntPtr) As Integer
+
+    ''' <summary>Holds Ctrl and turns the mouse wheel Notches (up when positive) over the top left of C, as X input
+    ''' (the program reads Control.ModifierKeys, which Mono takes from the X key events). Call outside UI.Run.</summary>
+    Sub CtrlWheel(C As Control, Notches As Integer)
+        Dim P As Drawing.Point
+        Dim Turns As Integer = 0
+        Dim Count As MouseEventHandler = Sub(o, e) Turns += 1
+        UI.Run(Sub()
+                   P = C.PointToScreen(New Drawing.Point(10, 10))
+                   AddHandler C.MouseWheel, Count
+               End Sub)
+        Dim D = XOpenDisplay(IntPtr.Zero)
+        Dim Ctrl = XKeysymToKeycode(D, New IntPtr(&HFFE3))
+        ' X's focus as a new X server has it, the window under the pointer (a window closed by an earlier test may have
+        ' left it on none). The pointer's move takes X's focus from the window it leaves, and Mono then forgets its
+        ' focused control; so the pointer moves first, and then C gets the focus, as after the user's click on C: key
+        ' and wheel go to it.
+        XSetInputFocus(D, New IntPtr(1), 1, IntPtr.Zero)
+        XTestFakeMotionEvent(D, -1, P.X, P.Y, IntPtr.Zero)
+        XSync(D, 0)
+        Threading.Thread.Sleep(200)
+        UI.Run(Sub()
+                   Application.DoEvents()
+                   C.FindForm().Activate() : C.Focus()
+               End Sub)
+        ' Mono reads Ctrl's state as it reads the X events, so each step waits (10 s at most) till the UI thread has seen it.
+        Dim Await = Sub(Done As Func(Of Boolean), What As String)
+                        XSync(D, 0)
+                        Dim Till = Now.AddSeconds(10)
+                        Do Until Done()
+                            If Now > Till Then Throw New TimeoutException(What & " did not reach " & C.Name)
+                            Threading.Thread.Sleep(50)
+                        Loop
+                    End Sub
+        XTestFakeKeyEvent(D, Ctrl, 1, IntPtr.Zero)
+        Try
+            Await(Function() Control.ModifierKeys = Keys.Control, "Ctrl")
+            For I = 1 To Math.Abs(Notches)
+                XTestFakeButtonEvent(D, If(Notches > 0, 4UI, 5UI), 1, IntPtr.Zero)
+                XTestFakeButtonEvent(D, If(Notches > 0, 4UI, 5UI), 0, IntPtr.Zero)
+            Next
+            Await(Function() Turns = Math.Abs(Notches), "The wheel")
+        Finally
+            XTestFakeKeyEvent(D, Ctrl, 0, IntPtr.Zero)
+            Await(Function() Control.ModifierKeys = Keys.None, "Ctrl's release")
+            XCloseDisplay(D)
+            UI.Run(Sub() RemoveHandler C.MouseWheel, Count)
+        End Try
+    End Sub
 
     Function TempDir() As String
         Dim D = IO.Path.Combine(IO.Path.GetTempPath(), "vbnet-test-" & Guid.NewGuid().ToString("N"))

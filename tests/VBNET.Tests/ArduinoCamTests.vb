@@ -170,6 +170,7 @@ Public Class ArduinoCamTests
                        .Rows.Add("", "01", "", "20", "-30", "", "", "60", "")
                        .Rows.Add("", "00", "", "25", "5", "", "", "", "")
                        .Rows.Add("", "", "30", "", "", "", "", "", "")
+                       .Rows.Add("", "01", "", "-4", "-30", "", "", "60", "")
                    End With
                    Before = Rows()
                    F.SaveFileDialog1.InitialDirectory = Dir
@@ -192,6 +193,26 @@ Public Class ArduinoCamTests
         Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "OPEN_TAB"), Act.FileName(TAB))
         UI.Run(Sub()
                    Assert.Equal("2|01||20.5|-30|||60", String.Join("|", F.DataGridView2.Rows(1).Cells.Cast(Of DataGridViewCell)().Take(8).Select(Function(C) CStr(C.Value))))
+                   UI.RowsFitFont(F.DataGridView2)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Turncam_ctrl_wheel_zooms_the_table_up_and_down_with_its_rows_readable()
+        Dim TAB = Path.Combine(Act.TempDir(), "P.TAB")
+        File.WriteAllLines(TAB, {vbTab & "90", vbTab & "01" & vbTab & vbTab & "20,5" & vbTab & "-30"})
+        Dim F As TURNCAM = Nothing
+        UI.Run(Sub() F = CType(Open("TURNCAM"), TURNCAM))
+        Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "OPEN_TAB"), Act.FileName(TAB))
+        Act.CtrlWheel(F.DataGridView2, 3)
+        UI.Run(Sub()
+                   Assert.Equal(F.Font.Size + 6, F.DataGridView2.RowsDefaultCellStyle.Font.Size)
+                   UI.RowsFitFont(F.DataGridView2)
+               End Sub)
+        Act.CtrlWheel(F.DataGridView2, -2)
+        UI.Run(Sub()
+                   Assert.Equal(F.Font.Size + 2, F.DataGridView2.RowsDefaultCellStyle.Font.Size)
                    UI.RowsFitFont(F.DataGridView2)
                    F.Close()
                End Sub)

@@ -293,6 +293,7 @@ Public Class AveragesTests
                                   F.AÇToolStripMenuItem.PerformClick()
                                   IO.File.Delete(F.SaveFileDialog1.FileName)
                                   Assert.Equal(Before, Rows(G))
+                                  UI.RowsFitFont(G)
                                   F.Close()
                               End Sub)
         Assert.Contains("BİLGİLER YÜKLENDİ", Texts)

@@ -364,10 +364,12 @@ Public Class GraphicsTests
         End Using
     End Sub
 
-    ' SCREEN1 ends the program when it closes (End): hide it and its overlays instead.
+    ' SCREEN1 ends the program when it closes (End): hide it and its overlays instead, and stop its Timer1, which would
+    ' call user32 (not on Mono) when a later test holds Ctrl.
     Private Shared Sub HideScreens()
         For Each S In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name.StartsWith("SCREEN")).ToList()
             S.Hide()
+            If TypeOf S Is SCREEN1 Then CType(S, SCREEN1).Timer1.Stop()
         Next
     End Sub
 
