@@ -244,10 +244,14 @@ Partial Public Class SCREEN1
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' Polled on a timer because the key state is read globally. The modifiers must equal
         ' Control alone, so Ctrl+Shift does not count.
+        ' Mono: user32 has no GetAsyncKeyState; uncaught, the tick's exception closes every form.
+        Try
         If Control.ModifierKeys = (Keys.Control) AndAlso GetAsyncKeyState(Keys.Oem8) < 0 Then 'CTRL+OEM8 TUŞUNA BASILIRSA PROGRAMI TEKRAR AÇ
             PROGRAM_GÖSTER_M1()
             Me.Activate()
         End If
+        Catch ex As EntryPointNotFoundException
+        End Try
     End Sub
     ''' <summary>
     ''' A right click on either step button opens the list with A2(), while the screens use A1().

@@ -141,7 +141,7 @@ Public Class AccessTests
                    F.ComboBox1.SelectedItem = "[YAŞ]>=33"
                    F.Button5.PerformClick()
                    Dim Ages = Column(F.DataGridView1, "YAŞ")
-                   Assert.InRange(Ages.Length, 1, 29)
+                   Assert.Equal(IO.File.ReadAllLines("ELEMANLAR.tab").Count(Function(x) CInt(x.Split(vbTab)(3)) >= 33), Ages.Length)
                    Assert.All(Ages, Sub(a) Assert.True(CInt(a) >= 33))
                    F.ComboBox1.Text = "[İL] LIKE 'B%'"
                    F.Button5.PerformClick()

@@ -2,7 +2,7 @@ Imports System.Reflection
 
 ' Test helpers of the HTML/links and system/net/office tests: a form opened from the menu, a mouse button on a
 ' control (the program's menus open on MouseDown/MouseUp), its pop-up list and context menus, modal forms that
-' UI.Answer does not answer (file dialogs, WEBBROWSER11, the colour table), and Ctrl + mouse wheel as X input.
+' UI.Answer does not answer (file dialogs, WEBBROWSER11, the colour table), and Ctrl + mouse wheel or key as X input.
 Friend Module Act
     ''' <summary>Opens form Name from the main menu, as a user does (inside UI.Run).</summary>
     Sub Open(Name As String)
@@ -98,27 +98,53 @@ Friend Module Act
     ''' <summary>Holds Ctrl and turns the mouse wheel Notches (up when positive) over the top left of C, as X input
     ''' (the program reads Control.ModifierKeys, which Mono takes from the X key events). Call outside UI.Run.</summary>
     Sub CtrlWheel(C As Control, Notches As Integer)
-        Dim P As Drawing.Point
         Dim Turns As Integer = 0
         Dim Count As MouseEventHandler = Sub(o, e) Turns += 1
+        UI.Run(Sub() AddHandler C.MouseWheel, Count)
+        Try
+            HoldCtrl(C, False, Sub(D, Await)
+                            For I = 1 To Math.Abs(Notches)
+                                XTestFakeButtonEvent(D, If(Notches > 0, 4UI, 5UI), 1, IntPtr.Zero)
+                                XTestFakeButtonEvent(D, If(Notches > 0, 4UI, 5UI), 0, IntPtr.Zero)
+                            Next
+                            Await(Function() Turns = Math.Abs(Notches), "The wheel")
+                        End Sub)
+        Finally
+            UI.Run(Sub() RemoveHandler C.MouseWheel, Count)
+        End Try
+    End Sub
+
+    ''' <summary>Holds Ctrl, presses Key (a letter or digit) in C and keeps Ctrl down Hold ms longer, as X input. Call
+    ''' outside UI.Run.</summary>
+    Sub CtrlKey(C As Control, Key As Keys, Hold As Integer)
+        Dim Seen As Boolean = False
+        Dim Down As KeyEventHandler = Sub(o, e) If e.KeyCode = Key Then Seen = True
+        UI.Run(Sub() AddHandler C.KeyDown, Down)
+        Try
+            HoldCtrl(C, True, Sub(D, Await)
+                            Dim K = XKeysymToKeycode(D, New IntPtr(AscW(Char.ToLower(ChrW(Key)))))
+                            XTestFakeKeyEvent(D, K, 1, IntPtr.Zero)
+                            XTestFakeKeyEvent(D, K, 0, IntPtr.Zero)
+                            Await(Function() Seen, Key.ToString())
+                            Threading.Thread.Sleep(Hold)
+                        End Sub)
+        Finally
+            UI.Run(Sub() RemoveHandler C.KeyDown, Down)
+        End Try
+    End Sub
+
+    ''' <summary>Holds Ctrl over C, focused, while Inner sends its input to the display; Inner's second argument waits
+    ''' till what it names has reached the program.</summary>
+    Private Sub HoldCtrl(C As Control, Click As Boolean, Inner As Action(Of IntPtr, Action(Of Func(Of Boolean), String)))
+        Dim P As Drawing.Point
+        Dim Clicked As Boolean = False
+        Dim Down As MouseEventHandler = Sub(o, e) Clicked = True
         UI.Run(Sub()
                    P = C.PointToScreen(New Drawing.Point(10, 10))
-                   AddHandler C.MouseWheel, Count
+                   AddHandler C.MouseDown, Down
                End Sub)
         Dim D = XOpenDisplay(IntPtr.Zero)
         Dim Ctrl = XKeysymToKeycode(D, New IntPtr(&HFFE3))
-        ' X's focus as a new X server has it, the window under the pointer (a window closed by an earlier test may have
-        ' left it on none). The pointer's move takes X's focus from the window it leaves, and Mono then forgets its
-        ' focused control; so the pointer moves first, and then C gets the focus, as after the user's click on C: key
-        ' and wheel go to it.
-        XSetInputFocus(D, New IntPtr(1), 1, IntPtr.Zero)
-        XTestFakeMotionEvent(D, -1, P.X, P.Y, IntPtr.Zero)
-        XSync(D, 0)
-        Threading.Thread.Sleep(200)
-        UI.Run(Sub()
-                   Application.DoEvents()
-                   C.FindForm().Activate() : C.Focus()
-               End Sub)
         ' Mono reads Ctrl's state as it reads the X events, so each step waits (10 s at most) till the UI thread has seen it.
         Dim Await = Sub(Done As Func(Of Boolean), What As String)
                         XSync(D, 0)
@@ -128,19 +154,33 @@ Friend Module Act
                             Threading.Thread.Sleep(50)
                         Loop
                     End Sub
+        ' X's focus as a new X server has it, the window under the pointer (a window closed by an earlier test may have
+        ' left it on none). The pointer's move takes X's focus from the window it leaves, and Mono then forgets its
+        ' focused control; so the pointer moves first, and then C gets the focus, as after the user's click on C: key
+        ' and wheel go to it.
+        XSetInputFocus(D, New IntPtr(1), 1, IntPtr.Zero)
+        XTestFakeMotionEvent(D, -1, P.X, P.Y, IntPtr.Zero)
+        XSync(D, 0)
+        Threading.Thread.Sleep(200)
+        If Click Then
+            ' The user's click on C: it also closes a menu left open, which Mono's message loop would hand the keys to.
+            XTestFakeButtonEvent(D, 1UI, 1, IntPtr.Zero)
+            XTestFakeButtonEvent(D, 1UI, 0, IntPtr.Zero)
+            Await(Function() Clicked, "The click")
+        End If
+        UI.Run(Sub()
+                   Application.DoEvents()
+                   C.FindForm().Activate() : C.Focus()
+               End Sub)
         XTestFakeKeyEvent(D, Ctrl, 1, IntPtr.Zero)
         Try
             Await(Function() Control.ModifierKeys = Keys.Control, "Ctrl")
-            For I = 1 To Math.Abs(Notches)
-                XTestFakeButtonEvent(D, If(Notches > 0, 4UI, 5UI), 1, IntPtr.Zero)
-                XTestFakeButtonEvent(D, If(Notches > 0, 4UI, 5UI), 0, IntPtr.Zero)
-            Next
-            Await(Function() Turns = Math.Abs(Notches), "The wheel")
+            Inner(D, Await)
         Finally
             XTestFakeKeyEvent(D, Ctrl, 0, IntPtr.Zero)
             Await(Function() Control.ModifierKeys = Keys.None, "Ctrl's release")
             XCloseDisplay(D)
-            UI.Run(Sub() RemoveHandler C.MouseWheel, Count)
+            UI.Run(Sub() RemoveHandler C.MouseDown, Down)
         End Try
     End Sub
 

@@ -364,12 +364,10 @@ Public Class GraphicsTests
         End Using
     End Sub
 
-    ' SCREEN1 ends the program when it closes (End): hide it and its overlays instead, and stop its Timer1, which would
-    ' call user32 (not on Mono) when a later test holds Ctrl.
+    ' SCREEN1 ends the program when it closes (End): hide it and its overlays instead.
     Private Shared Sub HideScreens()
         For Each S In Application.OpenForms.Cast(Of Form)().Where(Function(x) x.Name.StartsWith("SCREEN")).ToList()
             S.Hide()
-            If TypeOf S Is SCREEN1 Then CType(S, SCREEN1).Timer1.Stop()
         Next
     End Sub
 
@@ -465,6 +463,18 @@ Public Class GraphicsTests
                    F.Button1.PerformClick()
                    Assert.Equal("a.txt", F.Label1.Text)
                    Assert.Equal("bir", F.RichTextBox1.Text.TrimEnd())
+               End Sub)
+        ' Ctrl+M in the X box steps on; Ctrl held past a tick of Timer1 (500 ms), which then asks user32 for Ctrl+Oem8,
+        ' leaves the program running.
+        Dim X As Control = Nothing
+        UI.Run(Sub()
+                   X = UI.Forms.SCREEN1.TB01_X
+                   Assert.True(UI.Forms.SCREEN1.Timer1.Enabled)
+               End Sub)
+        Act.CtrlKey(X, Keys.M, 1200)
+        UI.Run(Sub()
+                   Assert.Equal("b.txt", UI.Forms.SCREEN1.Label1.Text)
+                   Assert.Equal("iki", UI.Forms.SCREEN1.RichTextBox1.Text.TrimEnd())
                    HideScreens()
                End Sub)
     End Sub
