@@ -130,8 +130,8 @@ Public Class ACCESS_UYGULAMA
     End Sub
 
     ''' <summary>
-    ''' Every editor column is listed in grid order, and every row 0 value is sent as a quoted text
-    ''' literal, so an empty cell becomes '' rather than NULL. Errors are swallowed. Example: INSERT
+    ''' Every editor column is listed in grid order, and every non-empty row 0 value is sent as a quoted
+    ''' text literal, while an empty cell becomes NULL. Errors are swallowed. Example: INSERT
     ''' INTO [ELEMANLAR] ([ADSOYAD],[YAS])VALUES('X','30').
     ''' </summary>
     Sub SQL_KAYIT_EKLE()
@@ -151,7 +151,7 @@ Public Class ACCESS_UYGULAMA
         SB.Append(")VALUES(")
         ARRAY_SUTUN_NAMES = New ArrayList
         For I = 0 To DataGridView1.ColumnCount - 1
-            ARRAY_SUTUN_NAMES.Add("'" & CStr(Me.DataGridView1.Item(I, 0).Value & "").Replace("'", "''") & "'")
+            ARRAY_SUTUN_NAMES.Add(If(CStr(Me.DataGridView1.Item(I, 0).Value & "") = "", "NULL", "'" & CStr(Me.DataGridView1.Item(I, 0).Value & "").Replace("'", "''") & "'"))
         Next
         SB.Append(Microsoft.VisualBasic.Join(ARRAY_SUTUN_NAMES.ToArray, ","))
         SB.Append(")")
@@ -184,7 +184,7 @@ Public Class ACCESS_UYGULAMA
         ARRAY_SUTUN_NAMES = New ArrayList
 
         For I = 0 To DataGridView1.ColumnCount - 1
-            ARRAY_SUTUN_NAMES.Add("[" & Me.DataGridView1.Columns(I).Name & "]" & "=" & "'" & CStr(DataGridView1(I, 0).Value & "").Replace("'", "''") & "'")
+            ARRAY_SUTUN_NAMES.Add("[" & Me.DataGridView1.Columns(I).Name & "]" & "=" & If(CStr(DataGridView1(I, 0).Value & "") = "", "NULL", "'" & CStr(DataGridView1(I, 0).Value & "").Replace("'", "''") & "'"))
         Next
         SB.Append(Microsoft.VisualBasic.Join(ARRAY_SUTUN_NAMES.ToArray, ","))
 
@@ -342,8 +342,11 @@ Public Class ACCESS_UYGULAMA
         CNN.Open()
         Dim DAP As New OleDb.OleDbDataAdapter("select * from [" & ComboBox1.Text & "]", CNN)
         Dim TAB1 As New DataTable
-        DAP.Fill(TAB1)
-        CNN.Close()
+        Try
+            DAP.Fill(TAB1)
+        Finally
+            CNN.Close()
+        End Try
         Dim TAB_SUTUNLAR As New DataTable
         For Each COL As DataColumn In TAB1.Columns
             TAB_SUTUNLAR.Columns.Add(COL.ColumnName, GetType(String))
@@ -364,7 +367,7 @@ Public Class ACCESS_UYGULAMA
         ComboBox2.Items.Add("SELECT * FROM [" & ComboBox1.Text & "]") : ComboBox2.SelectedIndex = ComboBox2.Items.Count - 1
         ' Only this handler writes the registry, so a table picked later from the list is not
         ' remembered at the next start.
-        REGISTRY_SETVALUE()
+        If ComboBox1.Text <> "" Then REGISTRY_SETVALUE()
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged

@@ -116,7 +116,7 @@ Public Class AccessTests
                    Assert.Equal({"ADSOYAD", "SEHIR", "TELEFON", "YAS", "MAAS", "GIRIS"}, F.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(c) c.Name).ToArray())
                    F.DataGridView1.Item(0, 0).Value = "ALİ VELİ"
                    F.Button3.PerformClick()
-                   Assert.Equal("INSERT INTO [ELEMANLAR] ([ADSOYAD],[SEHIR],[TELEFON],[YAS],[MAAS],[GIRIS])VALUES('ALİ VELİ','','','','','')", F.RichTextBox1.Text)
+                   Assert.Equal("INSERT INTO [ELEMANLAR] ([ADSOYAD],[SEHIR],[TELEFON],[YAS],[MAAS],[GIRIS])VALUES('ALİ VELİ',NULL,NULL,NULL,NULL,NULL)", F.RichTextBox1.Text)
                    F.Button12.PerformClick()
                    Assert.Equal({"ALİ VELİ"}, Column(F.DataGridView2, "ADSOYAD"))
                    Assert.Equal({""}, Column(F.DataGridView2, "YAS"))
