@@ -104,17 +104,22 @@ Public Class ADODB_CNN
         Dim Rs As New ADODB.Recordset
         Rs.Open(TABLO(), cnn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
         ' Empty, non-numeric or duplicate ID text makes Update raise an error, because ID is an
-        ' INTEGER PRIMARY KEY. This method has no error handler, so the error goes to
-        ' Button1_Click.
-        Rs.AddNew()
-        Rs.Fields(0).Value = TextBox1.Text
-        Rs.Fields(1).Value = TextBox2.Text
-        Rs.Fields(2).Value = TextBox3.Text
-        Rs.Fields(3).Value = TextBox4.Text
-        Rs.Fields(4).Value = TextBox5.Text
-        Rs.Fields(5).Value = TextBox6.Text
-        ' A text value longer than 64 characters does not fit its TEXT(64) column.
-        Rs.Update()
+        ' INTEGER PRIMARY KEY. The error is shown in a message, and the recordset and connection
+        ' are still closed.
+        Try
+            Rs.AddNew()
+            Rs.Fields(0).Value = TextBox1.Text
+            Rs.Fields(1).Value = TextBox2.Text
+            Rs.Fields(2).Value = TextBox3.Text
+            Rs.Fields(3).Value = TextBox4.Text
+            Rs.Fields(4).Value = TextBox5.Text
+            Rs.Fields(5).Value = TextBox6.Text
+            ' A text value longer than 64 characters does not fit its TEXT(64) column.
+            Rs.Update()
+        Catch ex As Exception
+            If Rs.EditMode <> ADODB.EditModeEnum.adEditNone Then Rs.CancelUpdate()
+            MsgBox(ex.Message, MsgBoxStyle.Critical)
+        End Try
         Rs.Close()
         cnn.Close()
         ' This reload shows all records, even if TextBox7 holds a search text.
@@ -134,8 +139,8 @@ Public Class ADODB_CNN
         ' ID='O''B'.
         Rs.Filter = Rs.Fields(0).Name & "=" & "'" & TextBox1.Text.Replace("'", "''") & "'"
         ' Delete acts on the current record, which is the first one that passes the filter. With
-        ' no match the recordset is at EOF, and Delete raises an error.
-        Rs.Delete()
+        ' no match the recordset is at EOF, and nothing is deleted.
+        If Not Rs.EOF Then Rs.Delete()
         Rs.Close()
         cnn.Close()
         KAYIT_LISTELE()
@@ -150,9 +155,14 @@ Public Class ADODB_CNN
         cnn.Open("Provider='Microsoft.ACE.OLEDB.12.0';" & "Data Source= '" & VT() & "';")
         Dim Rs As New ADODB.Recordset
         Rs.Open(TABLO(), cnn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
-        ' If no record matches, the field assignments below raise an error, because there is no
-        ' current record.
+        ' If no record matches, the recordset is at EOF, so it is closed and nothing is written,
+        ' because there is no current record.
         Rs.Filter = Rs.Fields(0).Name & "=" & "'" & TextBox1.Text.Replace("'", "''") & "'"
+        If Rs.EOF Then
+            Rs.Close()
+            cnn.Close()
+            Exit Sub
+        End If
         Rs.Fields(0).Value = TextBox1.Text
         Rs.Fields(1).Value = TextBox2.Text
         Rs.Fields(2).Value = TextBox3.Text
@@ -209,6 +219,7 @@ Public Class ADODB_CNN
     ''' </summary>
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         'GÜNCELLEME AMACIYLA SATIR VERİLERİNİ METİN KUTULARINA ÇAĞIRMAK
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         TextBox1.Text = DataGridView1.CurrentRow.Cells("ID").Value
         ' CurrentRow is used, not e.RowIndex. A double-click on a column header therefore fills
         ' the boxes from whichever row is current. A DBNull cell value cannot be converted to
@@ -221,8 +232,8 @@ Public Class ADODB_CNN
     End Sub
 
     ''' <summary>
-    ''' The add, update and delete handlers have no error handling. Errors raised in KAYIT_EKLE,
-    ''' KAYIT_UPDATE or KAYIT_SİL reach these event handlers.
+    ''' KAYIT_EKLE shows its errors in a message. The update and delete handlers have no error
+    ''' handling, so other errors raised in KAYIT_UPDATE or KAYIT_SİL reach these event handlers.
     ''' </summary>
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         KAYIT_EKLE()
@@ -259,8 +270,9 @@ Public Class ADODB_CNN
     ''' not reloaded afterwards.
     ''' </summary>
     Sub MDB_TABLO_KAYDET()
-        ' Any failing step is skipped without a message, and the following steps still run. For
-        ' example, if Delete fails, Create and CREATE TABLE are still attempted on the same path.
+        ' A failing step does not stop the following steps, and the failure is reported before the
+        ' file would be opened. For example, if Delete fails, Create and CREATE TABLE are still
+        ' attempted on the same path.
         On Error Resume Next
 
         'DOSYA SEÇ
@@ -301,6 +313,11 @@ Public Class ADODB_CNN
         ' Three statements on one line. If ExecuteNonQuery fails, On Error Resume Next still
         ' reaches Close.
         CNN.Open() : KOMUT.ExecuteNonQuery() : CNN.Close()
+
+        If Err.Number <> 0 Then
+            MsgBox(Err.Description, MsgBoxStyle.Critical)
+            Exit Sub
+        End If
 
         ' Opens the new file with the program associated with its extension. The second argument
         ' is passed as the argument text.

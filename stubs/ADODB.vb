@@ -1,5 +1,5 @@
 ' Stand-in for ADODB (ActiveX Data Objects, COM) over an Access file: Connection, a keyset Recordset on one table with
-' Filter, AddNew, Update and Delete, and its Fields; the data is a SQLite file (stubs/SqliteFile.vb).
+' Filter, AddNew, Update, CancelUpdate and Delete, and its Fields; the data is a SQLite file (stubs/SqliteFile.vb).
 Imports Mono.Data.Sqlite
 
 Namespace Global.ADODB
@@ -9,6 +9,12 @@ Namespace Global.ADODB
 
     Public Enum LockTypeEnum
         adLockOptimistic = 3
+    End Enum
+
+    Public Enum EditModeEnum
+        adEditNone = 0
+        adEditInProgress = 1
+        adEditAdd = 2
     End Enum
 
     Public Class Connection
@@ -145,6 +151,19 @@ Namespace Global.ADODB
         Public Sub AddNew()
             Adding = True
             Pending = New Dictionary(Of Integer, Object)
+        End Sub
+
+        Public ReadOnly Property EditMode As EditModeEnum
+            Get
+                If Adding Then Return EditModeEnum.adEditAdd
+                Return If(Pending Is Nothing, EditModeEnum.adEditNone, EditModeEnum.adEditInProgress)
+            End Get
+        End Property
+
+        ''' <summary>Drops the pending field values and a record begun by AddNew.</summary>
+        Public Sub CancelUpdate()
+            Pending = Nothing
+            Adding = False
         End Sub
 
         ''' <summary>Writes the pending field values: a new row after AddNew, else the current row.</summary>

@@ -346,7 +346,7 @@ Public Class AccessTests
     End Sub
 
     <Fact>
-    Public Sub ADODB_CNN_update_and_delete_of_an_ID_that_is_not_there_raise_an_error()
+    Public Sub ADODB_CNN_update_and_delete_of_an_ID_that_is_not_there_change_nothing()
         IO.File.Delete("VT.accdb")
         OpenFromMenu("ADODB_CNN")
         Dim F As VBNET.ADODB_CNN = Nothing
@@ -354,8 +354,9 @@ Public Class AccessTests
         WithFile("VT.accdb", Function() UI.Answer(Sub() F.Button5.PerformClick(), ""))
         UI.Run(Sub()
                    F.TextBox1.Text = "8"
-                   Assert.ThrowsAny(Of Exception)(Sub() F.Button2.PerformClick())
-                   Assert.ThrowsAny(Of Exception)(Sub() F.Button3.PerformClick())
+                   F.Button2.PerformClick()
+                   F.Button3.PerformClick()
+                   Assert.Empty(Column(F.DataGridView1, "ID"))
                    F.Close()
                End Sub)
     End Sub
