@@ -29,6 +29,7 @@ Partial Public Class ALTYAZI
         For i = 0 To Altyazi_ArrayList.Count - 1
             Strr = Altyazi_ArrayList(i)
             If InStr(Strr, "-->") > 0 Then
+                Err.Clear()
                 Bolum = Split(Strr, " --> ")
                 ' Milliseconds after the comma are dropped: "00:01:02,500" gives 00, 01 and 02.
                 Bas = Split(Split(Bolum(0), ",")(0), ":")
@@ -39,6 +40,8 @@ Partial Public Class ALTYAZI
                 DoublebaşZaman = CDbl(Bas(0)) * 3600 + CDbl(Bas(1)) * 60 + CDbl(Bas(2))
                 DoubleSonZaman = CDbl(Son(0)) * 3600 + CDbl(Son(1)) * 60 + CDbl(Son(2))
                 Sure = DoubleSonZaman - DoublebaşZaman
+                ' A cue whose time line could not be read is not added to the grid.
+                If Err.Number <> 0 Then Continue For
                 Me.DataGridView1.Rows.Add(Bas(0), Bas(1), Bas(2), Sure)
 
                 For k = 1 To 10
@@ -79,11 +82,13 @@ Partial Public Class ALTYAZI
 
 
         Altyazi_ArrayList = SRT_Terminatör()
+        If Altyazi_ArrayList Is Nothing Then Exit Sub
 
 
         For i = 0 To Altyazi_ArrayList.Count - 1
             Strr = Altyazi_ArrayList(i)
             If InStr(Strr, "-->") > 0 Then
+                Err.Clear()
                 Bolum = Split(Strr, " --> ")
                 Bas = Split(Split(Bolum(0), ",")(0), ":")
                 Son = Split(Split(Bolum(1), ",")(0), ":")
@@ -91,6 +96,7 @@ Partial Public Class ALTYAZI
                 DoublebaşZaman = CDbl(Bas(0)) * 3600 + CDbl(Bas(1)) * 60 + CDbl(Bas(2))
                 DoubleSonZaman = CDbl(Son(0)) * 3600 + CDbl(Son(1)) * 60 + CDbl(Son(2))
                 Sure = DoubleSonZaman - DoublebaşZaman
+                If Err.Number <> 0 Then Continue For
                 Me.DataGridView1.Rows.Add(Bas(0), Bas(1), Bas(2), Sure)
 
                 For k = 1 To 10
