@@ -319,9 +319,8 @@ Public Class ADODB_CNN
             Exit Sub
         End If
 
-        ' Opens the new file with the program associated with its extension. The second argument
-        ' is passed as the argument text.
-        Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        ' Opens the new file with the program associated with its extension.
+        Process.Start(SaveFileDialog1.FileName)
     End Sub
 
     ''' <summary>

@@ -55,10 +55,10 @@ Partial Public Class ARASINAV
 		End If
 	End Sub
 	Sub ARASINAV_FİNAL_KONULARI()
-		Process.Start("https://drive.google.com/drive/folders/FOLDER_ID?usp=drive_link", Me.MaximizeBox)
+		Process.Start("https://drive.google.com/drive/folders/FOLDER_ID?usp=drive_link")
 	End Sub
 	Sub ARASINAV_ÇALIŞMASI()
-		Process.Start("http://www.course-depot.example/depo/02-VB_NET/D-ARASINAV%20HAZIRLIK/", Me.MaximizeBox)
+		Process.Start("http://www.course-depot.example/depo/02-VB_NET/D-ARASINAV%20HAZIRLIK/")
 	End Sub
 	''' <summary>
 	''' Builds a two-frame page: the topic list on the left (sol.html) and content on the right
@@ -170,7 +170,7 @@ Partial Public Class ARASINAV
 
 		sb.AppendLine("<html><head>")
 		sb.AppendLine("<meta http-equiv=""Content-Language"" content=""tr"">")
-		sb.AppendLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=windows-1254"">")
+		sb.AppendLine("<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"">")
 		sb.AppendLine("<title>DENIZ KAYA'nın sayfasına hoş geldiniz...</title>")
 		sb.AppendLine("</head>")
 		sb.AppendLine("")
@@ -202,6 +202,7 @@ Partial Public Class ARASINAV
 			' into a spreadsheet as columns.
 			sb.AppendLine(Join(ar.ToArray, Chr(9)))
 		Next
+		If sb.Length = 0 Then Exit Sub
 		Clipboard.SetText(sb.ToString)
 		MsgBox("KOPYALAMA TAMAMLANDI....", MsgBoxStyle.Information)
 
@@ -218,7 +219,8 @@ Partial Public Class ARASINAV
 			Next
 			sb.AppendLine(Join(ar.ToArray, Chr(9)))
 		Next
-		' Clipboard.SetText rejects an empty string, so this raises when nothing is selected.
+		' Clipboard.SetText rejects an empty string, so nothing is copied when nothing is selected.
+		If sb.Length = 0 Then Exit Sub
 		Clipboard.SetText(sb.ToString)
 		MsgBox("KOPYALAMA TAMAMLANDI....", MsgBoxStyle.Information)
 	End Sub
@@ -272,7 +274,7 @@ Partial Public Class ARASINAV
 		For I As Integer = 0 To AL.Count - 1
 			' Every collected row needs at least two subitems, because index 1 is read. Any
 			' further columns are not emitted.
-			sb.AppendLine("A1.Add(New ArrayList({""" & AL(I)(0) & """,""" & AL(I)(1) & """}))")
+			sb.AppendLine("A1.Add(New ArrayList({""" & Replace(AL(I)(0), """", """""") & """,""" & Replace(AL(I)(1), """", """""") & """}))")
 		Next
 		sb.AppendLine("ListView1.Items.Clear()")
 		sb.AppendLine("Dim L As New ListViewItem")
@@ -303,7 +305,7 @@ Partial Public Class ARASINAV
 
 		sb.AppendLine("Private Sub ListView1_MouseClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseClick")
 		sb.AppendLine("If e.Button = MouseButtons.Left Then")
-		sb.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
+		sb.AppendLine("If ListView1.SelectedItems(0).SubItems(1).Text <> """" Then Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
 		sb.AppendLine("End If")
 		sb.AppendLine("End Sub")
 
@@ -366,7 +368,7 @@ Partial Public Class ARASINAV
 		sb.AppendLine("")
 		sb.AppendLine("Dim A1, A2 As New ArrayList")
 		For I As Integer = 0 To AL.Count - 1
-			sb.AppendLine("A1.Add(New ArrayList({""" & AL(I)(0) & """,""" & AL(I)(1) & """}))")
+			sb.AppendLine("A1.Add(New ArrayList({""" & Replace(AL(I)(0), """", """""") & """,""" & Replace(AL(I)(1), """", """""") & """}))")
 		Next
 		sb.AppendLine("ListView1.Items.Clear()")
 		sb.AppendLine("Dim L As New ListViewItem")
@@ -394,7 +396,7 @@ Partial Public Class ARASINAV
 
 		sb.AppendLine("Private Sub ListView1_MouseClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseClick")
 		sb.AppendLine("If e.Button = MouseButtons.Left Then")
-		sb.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
+		sb.AppendLine("If ListView1.SelectedItems(0).SubItems(1).Text <> """" Then Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
 		sb.AppendLine("End If")
 		sb.AppendLine("End Sub")
 

@@ -191,7 +191,7 @@ Partial Public Class HTML
         SR = New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         SR.Write(SPP.ToString)
         SR.Close()
-        System.Diagnostics.Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
     End Sub
 
 
@@ -219,7 +219,7 @@ Partial Public Class HTML
         SR = New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
         SR.Write(SPP.ToString)
         SR.Close()
-        System.Diagnostics.Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
     End Sub
 
     Sub TÜMÜNÜ_SEÇİLEN_DİZİNE_KAYDET_TXT()
@@ -248,7 +248,7 @@ Partial Public Class HTML
             SR.Write(SPP.ToString)
             SR.Close()
         Next
-        System.Diagnostics.Process.Start(str, MaximizeBox)
+        System.Diagnostics.Process.Start(str)
     End Sub
 
     Public Function DOSYAADIDUZELT_TÜRKÇE(DOSYAADI As String) As String
@@ -351,11 +351,11 @@ Partial Public Class HTML
         Dim SR As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         SR.Write(SP.ToString)
         SR.Close()
-        System.Diagnostics.Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
     End Sub
 
     Private Sub RichTextBox1_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
-        System.Diagnostics.Process.Start(e.LinkText, MaximizeBox)
+        System.Diagnostics.Process.Start(e.LinkText)
     End Sub
 
     Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load

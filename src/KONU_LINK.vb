@@ -144,18 +144,18 @@ Public Class KONU_LINK
         SB.AppendLine("Private Sub ListView1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListView1.KeyDown")
         SB.AppendLine("If e.KeyCode = Keys.Enter Then")
         SB.AppendLine("On Error Resume Next")
-        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, AppWinStyle.MaximizedFocus)")
+        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
         SB.AppendLine("End If")
         SB.AppendLine("End Sub")
         SB.AppendLine("Private Sub ListView1_MouseClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseClick")
         SB.AppendLine("On Error Resume Next")
         SB.AppendLine("If e.Button = MouseButtons.Left Then")
-        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, AppWinStyle.MaximizedFocus)")
+        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
         SB.AppendLine("End If")
         SB.AppendLine("End Sub")
         SB.AppendLine("Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick")
         SB.AppendLine("On Error Resume Next")
-        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, AppWinStyle.MaximizedFocus)")
+        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
         SB.AppendLine("End Sub")
         SB.AppendLine("Private Sub ListView1_MouseDown(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDown")
         SB.AppendLine("ContextMenuStrip1.Font = Me.Font")
@@ -248,18 +248,18 @@ Public Class KONU_LINK
         SB.AppendLine("Private Sub ListView1_KeyDown(sender As Object, e As KeyEventArgs) Handles ListView1.KeyDown")
         SB.AppendLine("If e.KeyCode = Keys.Enter Then")
         SB.AppendLine("On Error Resume Next")
-        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, AppWinStyle.MaximizedFocus)")
+        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
         SB.AppendLine("End If")
         SB.AppendLine("End Sub")
         SB.AppendLine("Private Sub ListView1_MouseClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseClick")
         SB.AppendLine("On Error Resume Next")
         SB.AppendLine("If e.Button = MouseButtons.Left Then")
-        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, AppWinStyle.MaximizedFocus)")
+        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
         SB.AppendLine("End If")
         SB.AppendLine("End Sub")
         SB.AppendLine("Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick")
         SB.AppendLine("On Error Resume Next")
-        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, AppWinStyle.MaximizedFocus)")
+        SB.AppendLine("Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)")
         SB.AppendLine("End Sub")
         SB.AppendLine("Private Sub ListView1_MouseDown(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDown")
         SB.AppendLine("ContextMenuStrip1.Font = Me.Font")
@@ -1353,7 +1353,7 @@ FOR_BAŞLA:
         Dim SW As New IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         SW.Write(SB.ToString)
         SW.Close()
-        Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        Process.Start(SaveFileDialog1.FileName)
 
     End Sub
     Public Sub SAVE_NO_indexphp()
@@ -1790,7 +1790,7 @@ FOR_BAŞLA:
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If DataGridView1.CurrentCell.ColumnIndex = 1 Then
                 If DataGridView1.CurrentCell.Value = "" Then Exit Sub
-                Process.Start(DataGridView1.CurrentCell.Value, MaximizeBox)
+                Process.Start(DataGridView1.CurrentCell.Value)
             End If
         End If
 

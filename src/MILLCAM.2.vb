@@ -173,7 +173,7 @@ Partial Public Class MILLCAM
             ' 1.
             FileClose()
 
-            Process.Start(Path.GetDirectoryName(SaveFileDialog1.FileName), CStr(MaximizeBox))
+            Process.Start(Path.GetDirectoryName(SaveFileDialog1.FileName))
         End With
     End Sub
 

@@ -527,7 +527,7 @@ Partial Public Class SCREEN1
         ' Sends this form to the back first, so the folder window opened next is not covered by
         ' it.
         SendToBack()
-        System.Diagnostics.Process.Start(Application.StartupPath, 3)
+        System.Diagnostics.Process.Start(Application.StartupPath)
     End Sub
     Private Sub SCREEN1_Resize(sender As Object, e As EventArgs) Handles Me.Resize
         ' When the form is minimized its size is tiny, and the subtractions below would give zero

@@ -427,7 +427,7 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
 
-        System.Diagnostics.Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe", MaximizeBox)
+        System.Diagnostics.Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe")
 
     End Sub
 

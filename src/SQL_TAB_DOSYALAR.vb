@@ -217,7 +217,7 @@ Public Class SQL_TAB_DOSYALAR
 
   baglanti.Close()
   ' Opens the new database with the program associated with its extension.
-  Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+  Process.Start(SaveFileDialog1.FileName)
  End Sub
 
 

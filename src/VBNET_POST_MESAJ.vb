@@ -89,7 +89,7 @@ Public Class VBNET_POST_MESAJ
 
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
-        Process.Start("http://www.mesajdepo.example/depo/" & TABLO() & "/up.php", Me.MaximizeBox)
+        Process.Start("http://www.mesajdepo.example/depo/" & TABLO() & "/up.php")
     End Sub
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         Dim sb As New StringBuilder

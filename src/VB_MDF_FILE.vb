@@ -105,7 +105,7 @@ Public Class VB_MDF_FILE
             CM.ExecuteNonQuery()
             CNN.Close()
             MsgBox(DATABASE_NAME() & ".mdf" & vbCrLf & "   OLUŞTURULDU...", MsgBoxStyle.Information)
-            Process.Start(Application.StartupPath, MaximizeBox)
+            Process.Start(Application.StartupPath)
         Catch ex As Exception
             MsgBox(ex.Message)
         End Try
@@ -201,7 +201,7 @@ Public Class VB_MDF_FILE
         GÖZAT()
     End Sub
     Private Sub GÖZAT()
-        Process.Start(Application.StartupPath, MaximizeBox)
+        Process.Start(Application.StartupPath)
     End Sub
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         If DataGridView1.CurrentRow Is Nothing Then Exit Sub

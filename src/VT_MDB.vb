@@ -128,7 +128,7 @@ Public Class VT_MDB
         Dim CM As New OleDb.OleDbCommand(SQL.ToString, CNN)
         CNN.Open() : CM.ExecuteNonQuery() : CNN.Close()
 
-        Process.Start(SaveFileDialog1.FileName, Me.MaximizeBox)
+        Process.Start(SaveFileDialog1.FileName)
 
     End Sub
 

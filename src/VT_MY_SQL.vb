@@ -399,7 +399,7 @@ Public Class VT_MY_SQL
         KAYIT_LİSTELEME()
     End Sub
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click
-        Process.Start("C:\xampp\xampp-control.exe", MaximizeBox)
+        Process.Start("C:\xampp\xampp-control.exe")
     End Sub
     ''' <summary>
     ''' TextChanged runs on every keystroke, and also when the text is set from code, so each change

@@ -344,7 +344,7 @@ Public Class VT_ODBC_ACCDB
             MsgBox(SaveFileDialog1.FileName & vbCrLf & "  ADLI VERİ TABANI OLUŞTURULDU...")
             ' Starting a file path hands it to the shell, which opens it in the application
             ' associated with .accdb.
-            Process.Start(SaveFileDialog1.FileName, Me.MaximizeBox)
+            Process.Start(SaveFileDialog1.FileName)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -397,7 +397,7 @@ Public Class VT_ODBC_ACCDB
             ' ExecuteNonQuery needs the connection opened explicitly, unlike the adapter Fill
             ' calls used elsewhere.
             CNN.Open() : KOMUT.ExecuteNonQuery() : CNN.Close()
-            Process.Start(SaveFileDialog1.FileName, Me.MaximizeBox)
+            Process.Start(SaveFileDialog1.FileName)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -410,7 +410,7 @@ Public Class VT_ODBC_ACCDB
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
         ' On 64-bit Windows this path runs the 64-bit ODBC administrator. The DSN named by VT()
         ' has to be defined in the administrator of the same bitness as this process.
-        Process.Start("C:\Windows\system32\odbcad32.exe", Me.MaximizeBox)
+        Process.Start("C:\Windows\system32\odbcad32.exe")
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -446,7 +446,7 @@ Public Class VT_ODBC_ACCDB
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         'PROGRAM DİZİNİNE GÖZ ATMA
-        Process.Start(Application.StartupPath, Me.MaximizeBox)
+        Process.Start(Application.StartupPath)
     End Sub
 
     ''' <summary>

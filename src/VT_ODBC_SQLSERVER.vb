@@ -350,7 +350,7 @@ Public Class VT_ODBC_SQLSERVER
     Private Sub Button2_Click_1(sender As Object, e As EventArgs) Handles Button2.Click
         ' ODBC data sources are kept apart for 32-bit and 64-bit programs. On 64-bit Windows this
         ' System32 path opens the 64-bit administrator.
-        Process.Start("C:\Windows\system32\odbcad32.exe", MaximizeBox)
+        Process.Start("C:\Windows\system32\odbcad32.exe")
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         KAYIT_TABLOSU_EKLEME()
@@ -383,14 +383,14 @@ Public Class VT_ODBC_SQLSERVER
     ''' </summary>
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button8.Click
         'PROGRAM DİZİNİNE GÖZ ATMA
-        Process.Start(Application.StartupPath, MaximizeBox)
+        Process.Start(Application.StartupPath)
 
     End Sub
     ''' <summary>
     ''' Handles Button4, the SQL SERVER 2014 button.
     ''' </summary>
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button4.Click
-        Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe", MaximizeBox)
+        Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe")
     End Sub
 
     ''' <summary>

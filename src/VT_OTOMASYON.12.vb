@@ -271,7 +271,7 @@ Partial Public Class VT_OTOMASYON
             OKU.WriteLine(VT_ASP_MSSQL_index_html())
             OKU.Close()
 
-            Process.Start(DIZIN, Me.MaximizeBox)
+            Process.Start(DIZIN)
 
 
         End If

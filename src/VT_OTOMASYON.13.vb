@@ -505,7 +505,7 @@ Partial Public Class VT_OTOMASYON
             OKU.Close()
 
             VT_ASP_SAVE_MDB(DIZIN)
-            Process.Start(DIZIN, Me.MaximizeBox)
+            Process.Start(DIZIN)
         End If
     End Sub
 

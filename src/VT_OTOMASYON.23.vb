@@ -191,7 +191,7 @@ Partial Public Class VT_OTOMASYON
             Dim sw As New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
             sw.Write(SB.ToString)
             sw.Close()
-            Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+            Process.Start(SaveFileDialog1.FileName)
         End If
     End Sub
 
@@ -306,7 +306,7 @@ Partial Public Class VT_OTOMASYON
     Private Sub SQL_SERVER_2014_ÇALIŞTIR()
         ' The path is fixed. If the file is not there, Process.Start throws, and nothing in this
         ' method catches it.
-        Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe", MaximizeBox)
+        Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe")
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click

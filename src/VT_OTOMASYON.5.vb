@@ -137,7 +137,7 @@ Partial Public Class VT_OTOMASYON
             MsgBox(ex.Message)
         End Try
 
-        Process.Start(Path.GetDirectoryName(SaveFileDialog1.FileName), MaximizeBox)
+        Process.Start(Path.GetDirectoryName(SaveFileDialog1.FileName))
     End Sub
 
 
@@ -205,7 +205,7 @@ Partial Public Class VT_OTOMASYON
 
             MsgBox(TMP.ToString, vbCritical, "UYARI")
         End If
-        Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        Process.Start(SaveFileDialog1.FileName)
     End Sub
     Private Sub SAVE_MDB_2002_X64()
         On Error Resume Next
@@ -263,7 +263,7 @@ Partial Public Class VT_OTOMASYON
 
             MsgBox(TMP.ToString, vbCritical, "UYARI")
         End If
-        Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        Process.Start(SaveFileDialog1.FileName)
     End Sub
 
     Sub MDB_DOSYASINDAN_TABLO_AL()

@@ -430,7 +430,7 @@ Partial Public Class VT_OTOMASYON
             dosyaYaz.WriteLine(VT_MYSQL_SQL_EKLE())
             dosyaYaz.Close()
 
-            System.Diagnostics.Process.Start(outDosya, MaximizeBox)
+            System.Diagnostics.Process.Start(outDosya)
 
         End If
 

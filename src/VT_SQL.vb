@@ -312,7 +312,7 @@ Public Class VT_SQL
     End Sub
     Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
         ' The path to Ssms.exe is fixed. Process.Start throws when no file is found there.
-        Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe", Me.MaximizeBox)
+        Process.Start("C:\Program Files (x86)\Microsoft SQL Server\120\Tools\Binn\ManagementStudio\Ssms.exe")
     End Sub
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         'REM KAYIT GÜNCELLEME

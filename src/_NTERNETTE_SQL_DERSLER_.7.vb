@@ -135,7 +135,7 @@ Partial Public Class İNTERNETTE_SQL_DERSLERİ
             ' Error trapping starts only after Enter is confirmed. With no selected row,
             ' SelectedItems.Item(0) throws, and the line is then skipped.
             On Error Resume Next
-            Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text, 3)
+            Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text)
         End If
     End Sub
 
@@ -144,14 +144,14 @@ Partial Public Class İNTERNETTE_SQL_DERSLERİ
         ' Only the left button opens a lesson. The right button is handled in MouseDown to show
         ' the copy menu.
         If e.Button = Windows.Forms.MouseButtons.Left Then
-            Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text, 3)
+            Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text)
         End If
     End Sub
 
     Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick
         On Error Resume Next
         ' Errors are resumed here too, so a double-click with no selection does nothing.
-        Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text, 3)
+        Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text)
     End Sub
 
     Private Sub ListView1_MouseDown(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDown
