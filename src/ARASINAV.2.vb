@@ -42,23 +42,23 @@ Partial Public Class ARASINAV
 
         ' The first row of each list is its heading, marked only by the empty address.
         ALIST.Add(New ArrayList(New String() {"VBNET(YOUTUBE-TT)", ""}))
-        ' VB string literals do not decode entities, so these addresses hold "&amp;" as written,
-        ' not a single ampersand.
-        ALIST.Add(New ArrayList(New String() {"PISTON PROGRAMI", "https://videos.example/watch?v=lesson01&amp;list=playlist01&amp;index=1"}))
-        ALIST.Add(New ArrayList(New String() {"VBNET GRAFIK CIZIMI", "https://videos.example/watch?v=lesson02&amp;list=playlist01&amp;index=2"}))
-        ALIST.Add(New ArrayList(New String() {"SQL ACCESS01", "https://videos.example/watch?v=lesson03&amp;list=playlist01&amp;index=3"}))
-        ALIST.Add(New ArrayList(New String() {"SELECT CASE IF THEN-1", "https://videos.example/watch?v=lesson04&amp;list=playlist01&amp;index=4"}))
-        ALIST.Add(New ArrayList(New String() {"SELECT CASE IF THEN-2", "https://videos.example/watch?v=lesson05&amp;list=playlist01&amp;index=5"}))
-        ALIST.Add(New ArrayList(New String() {"ÇİZİM VE YAZDIRMA1", "https://videos.example/watch?v=lesson06&amp;list=playlist01&amp;index=6"}))
-        ALIST.Add(New ArrayList(New String() {"ÇİZİM VE YAZDIRMA2", "https://videos.example/watch?v=lesson07&amp;list=playlist01&amp;index=7"}))
-        ALIST.Add(New ArrayList(New String() {"SQL FROM TAB FILE-1", "https://videos.example/watch?v=lesson08&amp;list=playlist01&amp;index=8"}))
-        ALIST.Add(New ArrayList(New String() {"SQL FROM TAB FILE-2", "https://videos.example/watch?v=lesson09&amp;list=playlist01&amp;index=9"}))
-        ALIST.Add(New ArrayList(New String() {"SQL SERVER 1", "https://videos.example/watch?v=lesson10&amp;list=playlist01&amp;index=10"}))
-        ALIST.Add(New ArrayList(New String() {"SQL SERVER 2", "https://videos.example/watch?v=lesson11&amp;list=playlist01&amp;index=11"}))
-        ALIST.Add(New ArrayList(New String() {"SQL SERVER 3", "https://videos.example/watch?v=lesson12&amp;list=playlist01&amp;index=12"}))
-        ALIST.Add(New ArrayList(New String() {"SQL SERVER PROGRAM HAZIRLAMA 1", "https://videos.example/watch?v=lesson13&amp;list=playlist01&amp;index=13"}))
-        ALIST.Add(New ArrayList(New String() {"SQL SERVER PROGRAM HAZIRLAMA 2", "https://videos.example/watch?v=lesson14&amp;list=playlist01&amp;index=14"}))
-        ALIST.Add(New ArrayList(New String() {"SQL SERVER KULLANICI VE ŞİFRE İLE ERİŞİM", "https://videos.example/watch?v=lesson15&amp;list=playlist01&amp;index=15"}))
+        ' VB string literals do not decode entities, so these addresses are written with a plain
+        ' "&" separator.
+        ALIST.Add(New ArrayList(New String() {"PISTON PROGRAMI", "https://videos.example/watch?v=lesson01&list=playlist01&index=1"}))
+        ALIST.Add(New ArrayList(New String() {"VBNET GRAFIK CIZIMI", "https://videos.example/watch?v=lesson02&list=playlist01&index=2"}))
+        ALIST.Add(New ArrayList(New String() {"SQL ACCESS01", "https://videos.example/watch?v=lesson03&list=playlist01&index=3"}))
+        ALIST.Add(New ArrayList(New String() {"SELECT CASE IF THEN-1", "https://videos.example/watch?v=lesson04&list=playlist01&index=4"}))
+        ALIST.Add(New ArrayList(New String() {"SELECT CASE IF THEN-2", "https://videos.example/watch?v=lesson05&list=playlist01&index=5"}))
+        ALIST.Add(New ArrayList(New String() {"ÇİZİM VE YAZDIRMA1", "https://videos.example/watch?v=lesson06&list=playlist01&index=6"}))
+        ALIST.Add(New ArrayList(New String() {"ÇİZİM VE YAZDIRMA2", "https://videos.example/watch?v=lesson07&list=playlist01&index=7"}))
+        ALIST.Add(New ArrayList(New String() {"SQL FROM TAB FILE-1", "https://videos.example/watch?v=lesson08&list=playlist01&index=8"}))
+        ALIST.Add(New ArrayList(New String() {"SQL FROM TAB FILE-2", "https://videos.example/watch?v=lesson09&list=playlist01&index=9"}))
+        ALIST.Add(New ArrayList(New String() {"SQL SERVER 1", "https://videos.example/watch?v=lesson10&list=playlist01&index=10"}))
+        ALIST.Add(New ArrayList(New String() {"SQL SERVER 2", "https://videos.example/watch?v=lesson11&list=playlist01&index=11"}))
+        ALIST.Add(New ArrayList(New String() {"SQL SERVER 3", "https://videos.example/watch?v=lesson12&list=playlist01&index=12"}))
+        ALIST.Add(New ArrayList(New String() {"SQL SERVER PROGRAM HAZIRLAMA 1", "https://videos.example/watch?v=lesson13&list=playlist01&index=13"}))
+        ALIST.Add(New ArrayList(New String() {"SQL SERVER PROGRAM HAZIRLAMA 2", "https://videos.example/watch?v=lesson14&list=playlist01&index=14"}))
+        ALIST.Add(New ArrayList(New String() {"SQL SERVER KULLANICI VE ŞİFRE İLE ERİŞİM", "https://videos.example/watch?v=lesson15&list=playlist01&index=15"}))
 
         ' Clearing here makes each call replace the shown list instead of appending to it.
         ListView1.Items.Clear()
