@@ -267,7 +267,7 @@ Partial Public Class ARASINAV
 
     ''' <summary>
     ''' Turns the shown list into a standalone HTML page of numbered links and passes it to
-    ''' HTML_KOPYALA. The confirmation box appears only after that call returns.
+    ''' HTML_KOPYALA. The confirmation box appears only after that call returns, and only if it copied.
     ''' </summary>
     Sub KOPYALA_HTML_TEK()
 
@@ -351,7 +351,7 @@ Partial Public Class ARASINAV
 
         HTML_KOPYALA(sb.ToString)
 
-        MsgBox("HTML BİÇİMLİ METİN HAFIZAYA ALINDI...")
+        If KOPYALAMA_BASARILI Then MsgBox("HTML BİÇİMLİ METİN HAFIZAYA ALINDI...") Else MsgBox("HTML HAFIZAYA ALINAMADI...")
 
     End Sub
 

@@ -4,6 +4,7 @@ Imports System.IO
 Imports System.Text
 Partial Public Class ARASINAV
     Inherits System.Windows.Forms.Form
+    Private KOPYALAMA_BASARILI As Boolean
 
     ''' <summary>
     ''' Writes the category shown in ListBox1 to one HTML page chosen by the user, then opens that
@@ -154,7 +155,7 @@ Partial Public Class ARASINAV
         Next
         HTMLYAPISI.AppendLine("</body>")
         HTMLYAPISI.AppendLine("</html>")
-        Dim FILESTREAM As New StreamWriter(SaveFileDialog1.FileName, False, Encoding.Default)
+        Dim FILESTREAM As New StreamWriter(SaveFileDialog1.FileName, False, Encoding.UTF8)
         FILESTREAM.Write(HTMLYAPISI.ToString)
         FILESTREAM.Close()
     End Sub
@@ -202,7 +203,8 @@ Partial Public Class ARASINAV
     ''' the document and the fragment start and end.
     ''' </summary>
     Sub HTML_KOPYALA(ByVal HTML As String)
-        ' Any exception is caught and dropped, so callers get no signal when copying fails.
+        ' Any exception is caught; KOPYALAMA_BASARILI tells callers whether copying succeeded.
+        KOPYALAMA_BASARILI = False
         Try
             ' Each placeholder is exactly 10 characters and each value is padded to 10 digits.
             ' Replacing one therefore never shifts the offsets already computed. The header is 105
@@ -222,7 +224,7 @@ Partial Public Class ARASINAV
                     "StartFragment:cccccccccc" & vbCrLf & _
                     "EndFragment:dddddddddd" & vbCrLf).Length.ToString().PadLeft(10, "0"))
             'Replace bbb's
-            templateHTML = templateHTML.Replace("bbbbbbbbbb", templateHTML.Length.ToString().PadLeft(10, "0"))
+            templateHTML = templateHTML.Replace("bbbbbbbbbb", Encoding.UTF8.GetByteCount(templateHTML).ToString().PadLeft(10, "0"))
 
             'Replace ccc's
             templateHTML = templateHTML.Replace("cccccccccc", ("Version:0.9" & vbCrLf & _
@@ -240,14 +242,15 @@ Partial Public Class ARASINAV
                     "EndFragment:dddddddddd" & vbCrLf & _
                     "<HTML><BODY><!--StartFragment -->" & HTML
             ' With "<HTML><BODY><!--StartFragment -->" being 33 characters, StartFragment is 138
-            ' and EndFragment is 138 plus the length of HTML. EndHTML also counts the 33-character
+            ' and EndFragment is 138 plus the UTF-8 byte length of HTML. EndHTML also counts the 33-character
             ' closing tail, giving 171 plus that length.
-            templateHTML = templateHTML.Replace("dddddddddd", (htmlToCopy.Length.ToString().PadLeft(10, "0")))
+            templateHTML = templateHTML.Replace("dddddddddd", (Encoding.UTF8.GetByteCount(htmlToCopy).ToString().PadLeft(10, "0")))
 
             'Set the data oject to the clipboard.
             Dim dataObjectToCopy As New DataObject(DataFormats.Html, templateHTML)
             ' True keeps the data on the clipboard after the program exits.
             Clipboard.SetDataObject(dataObjectToCopy, True)
+            KOPYALAMA_BASARILI = True
 
         Catch ex As Exception
 
@@ -319,8 +322,8 @@ Partial Public Class ARASINAV
         HTMLYAPISI.AppendLine("</body>")
         HTMLYAPISI.AppendLine("</html>")
         HTML_KOPYALA(HTMLYAPISI.ToString)
-        ' This message is shown even when HTML_KOPYALA failed, because it reports no errors.
-        MsgBox("HTML BİÇİMLİ METİN HAFIZAYA ALINDI...")
+        ' The success message is shown only when HTML_KOPYALA reports that copying succeeded.
+        If KOPYALAMA_BASARILI Then MsgBox("HTML BİÇİMLİ METİN HAFIZAYA ALINDI...") Else MsgBox("HTML HAFIZAYA ALINAMADI...")
     End Sub
     ''' <summary>
     ''' Writes all categories into one file chosen by the user, then opens it.
@@ -391,7 +394,7 @@ Partial Public Class ARASINAV
         FILESTREAM.Write(HTMLYAPISI.ToString)
         FILESTREAM.Close()
         ' Process.Start opens the saved file with its associated program.
-        Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        Process.Start(SaveFileDialog1.FileName)
     End Sub
     ''' <summary>
     ''' Writes one page per category into a chosen folder, then the side, left and index pages.
@@ -473,6 +476,6 @@ Partial Public Class ARASINAV
         DOSYA_SAG_HTML(DIZIN)
         DOSYA_SOL_HTML(DIZIN, "sol.html")
         DOSYA_INDEX_HTML(DIZIN, "index.html")
-        Process.Start(DIZIN, MaximizeBox)
+        Process.Start(DIZIN)
     End Sub
 End Class
