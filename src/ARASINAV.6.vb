@@ -203,9 +203,9 @@ Partial Public Class ARASINAV
 
         ' Here the heading row also carries an address, so it fails the empty test and is drawn
         ' blue like the rest. No row in this list is red.
-        list_data.Add(New ArrayList(New String() {"Q-Z Statements", "https//learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/q-z-statements"}))
-        list_data.Add(New ArrayList(New String() {"RaiseEvent Statement", "https//learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/raiseevent-statement"}))
-        list_data.Add(New ArrayList(New String() {"ReDim Statement", "https//learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/redim-statement"}))
+        list_data.Add(New ArrayList(New String() {"Q-Z Statements", "https://learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/q-z-statements"}))
+        list_data.Add(New ArrayList(New String() {"RaiseEvent Statement", "https://learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/raiseevent-statement"}))
+        list_data.Add(New ArrayList(New String() {"ReDim Statement", "https://learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/redim-statement"}))
         list_data.Add(New ArrayList(New String() {"REM Statement", "https://learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/rem-statement"}))
         list_data.Add(New ArrayList(New String() {"RemoveHandler Statement", "https://learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/removehandler-statement"}))
         list_data.Add(New ArrayList(New String() {"Resume Statement", "https://learn.microsoft.com/en-us/dotnet/visual-basic/language-reference/statements/resume-statement"}))
