@@ -44,7 +44,7 @@ Partial Public Class ARASINAV
         ' Heading row: its empty address is what marks it as a heading in the loop below.
         dl.Add(New ArrayList(New String() {"Microsoft.VisualBasic.Strings Module", ""}))
         dl.Add(New ArrayList(New String() {"Asc", "https://learn.microsoft.com/en-us/dotnet/api/microsoft.visualbasic.strings.asc"}))
-        dl.Add(New ArrayList(New String() {"Asc", "https://learn.microsoft.com/en-us/dotnet/api/microsoft.visualbasic.strings.asc"}))
+        dl.Add(New ArrayList(New String() {"AscW", "https://learn.microsoft.com/en-us/dotnet/api/microsoft.visualbasic.strings.ascw"}))
         dl.Add(New ArrayList(New String() {"Chr", "https://learn.microsoft.com/en-us/dotnet/api/microsoft.visualbasic.strings.chr"}))
         dl.Add(New ArrayList(New String() {"ChrW", "https://learn.microsoft.com/en-us/dotnet/api/microsoft.visualbasic.strings.chrw"}))
         dl.Add(New ArrayList(New String() {"Filter", "https://learn.microsoft.com/en-us/dotnet/api/microsoft.visualbasic.strings.filter"}))
