@@ -281,7 +281,7 @@ Partial Public Class ARASINAV
             On Error Resume Next
             ' The address is passed to Process.Start as a file name, so the shell opens it with
             ' the default browser.
-            Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, 3)
+            Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)
             Exit Sub
         End If
     End Sub
@@ -294,16 +294,17 @@ Partial Public Class ARASINAV
         On Error Resume Next
         ' Only the left button opens a topic; right and middle clicks are ignored.
         If e.Button = MouseButtons.Left Then
-            Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, 3)
+            Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)
         End If
     End Sub
     ''' <summary>
-    ''' Double-click opens without checking which button was used.
+    ''' Double-click opens for buttons other than left; a left click already opened the topic.
     ''' </summary>
     Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick
         ' Errors are skipped here for the same reasons as in the other two handlers.
         On Error Resume Next
-        Process.Start(ListView1.SelectedItems(0).SubItems(1).Text, 3)
+        If e.Button = MouseButtons.Left Then Exit Sub
+        Process.Start(ListView1.SelectedItems(0).SubItems(1).Text)
     End Sub
 #End Region
 
