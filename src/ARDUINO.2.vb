@@ -289,6 +289,7 @@ Partial Public Class ARDUINO
         KUT1.AppendLine("return sol;")
         KUT1.AppendLine("if (okunan_deger < 790)")
         KUT1.AppendLine("return sec;")
+        KUT1.AppendLine("return yok;")
         KUT1.AppendLine("}")
         KUT1.AppendLine("")
         RichTextBox1.Text = KUT1.ToString
@@ -624,6 +625,6 @@ Partial Public Class ARDUINO
     End Sub
 
     Private Sub RichTextBox1_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
-        Process.Start(e.LinkText, Me.MaximizeBox)
+        Process.Start(e.LinkText)
     End Sub
 End Class
