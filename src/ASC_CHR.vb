@@ -143,6 +143,7 @@ Public Class ASC_CHR
         TextBox7.AppendText("Function UTF8_TURKCE(METIN)" & vbNewLine)
         TextBox7.AppendText("METIN = Replace(METIN, ""ï»¿"", """")" & vbNewLine)
 
+        DN.Clear()
         For Each s In TextBox1.Text
             DN.Add(New String() {s, utf8_decode(s)})
         Next
@@ -215,7 +216,7 @@ Public Class ASC_CHR
         Clipboard.Clear()
         ' RichTextBox separates lines with LF only, so they become CRLF for other programs.
         Dim copyText = Replace(Me.TextBox1.SelectedText, vbLf, vbNewLine)
-        Clipboard.SetText(copyText)
+        If copyText <> "" Then Clipboard.SetText(copyText)
     End Sub
 
     Sub TB1_TÜMÜNÜ_KOPYALA()
@@ -269,6 +270,7 @@ Public Class ASC_CHR
         Me.TextBox1.Clear()
         Dim SR As IO.StreamReader
         SR = New IO.StreamReader(OpenFileDialog1.FileName)
+        If SR Is Nothing Then Exit Sub
         Do While SR.EndOfStream = False
             ' Each line gets CRLF appended, so the loaded text ends with a line break.
             Me.TextBox1.SelectedText = SR.ReadLine & vbNewLine
@@ -313,6 +315,7 @@ Public Class ASC_CHR
 
         Me.TextBox1.Clear()
         Me.TextBox2.Clear()
+        Me.TextBox3.Clear()
         For i As Integer = 0 To FS.Count - 1
             ' Chr maps each byte through the ANSI code page, so the text has exactly one character
             ' per file byte.
