@@ -1,6 +1,6 @@
 Public Class ATIS
     ''' <summary>
-    ''' Counts ticks since launch and is reset only when the ball lands.
+    ''' Counts ticks since launch and is reset when the ball lands or the flight stops.
     ''' </summary>
     Dim T
     Dim YOL As Collection
@@ -17,9 +17,13 @@ Public Class ATIS
         ' Assigning the Double results to Long rounds them to whole pixels for both the table and
         ' the drawing.
         Dim X, Y As Long
+        If Not IsNumeric(TextBox1.Text) OrElse Not IsNumeric(TextBox2.Text) Then
+            T = 0 : Timer1.Enabled = False : Timer1.Stop()
+            Exit Sub
+        End If
         T += 1
-        ' The text is converted on every tick. Non-numeric or empty input raises an
-        ' InvalidCastException, and edits made during flight apply from the next step.
+        ' The text is converted on every tick. Non-numeric or empty input stops the flight,
+        ' and edits made during flight apply from the next step.
         Dim V0 As Double = TextBox1.Text
         Dim ACI As Double = TextBox2.Text
         ' One tick is one time unit. With 100 and 45, T = 1 gives 70.71 - 50, which is stored as
@@ -45,8 +49,11 @@ Public Class ATIS
             çiz.DrawLine(Pens.Black, YOL(R - 1)(0), YOL(R - 1)(1),
                          YOL(R)(0), YOL(R)(1))
         Next
+        çiz.Dispose()
 
+        Dim eski As Image = PictureBox1.Image
         PictureBox1.Image = resim
+        If eski IsNot Nothing Then eski.Dispose()
 
         ' Landing resets T so the next launch starts from zero, and the picture goes back to the
         ' starting ball.
@@ -56,7 +63,10 @@ Public Class ATIS
             Dim resim2 As New Bitmap(PictureBox1.Width, PictureBox1.Height)
             Dim çiz2 As Graphics = Graphics.FromImage(resim2)
             çiz2.FillEllipse(Brushes.Red, 0, 350, 50, 50)
+            çiz2.Dispose()
+            Dim eski2 As Image = PictureBox1.Image
             PictureBox1.Image = resim2
+            If eski2 IsNot Nothing Then eski2.Dispose()
         End If
 
     End Sub
