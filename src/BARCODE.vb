@@ -36,34 +36,42 @@ Public Class BARCODE
 
         Dim ÇİZGİ_KALINLIĞI As Integer = 4
         Dim YÜKSEKLİK As Integer = 200
-        Dim MARGIN_SOL As Integer = 0
+        Dim MARGIN_SOL As Integer = ÇİZGİ_KALINLIĞI \ 2
         ' The width is 4 px for each character of DEGER. The height adds a 50 px strip under the
         ' 200 px bars for the caption. For "VBNET-2022" there are 12 characters with the
         ' asterisks, so 12*12 + 11 gaps = 155 modules, giving a 620 x 250 bitmap.
         Dim RESIM As New Bitmap(A1.Count * ÇİZGİ_KALINLIĞI, YÜKSEKLİK + 50)
         Dim CIZ As Graphics = Graphics.FromImage(RESIM)
         CIZ.Clear(Color.White)
+        Dim BEYAZ_KALEM As New Pen(Color.White, ÇİZGİ_KALINLIĞI)
+        Dim SIYAH_KALEM As New Pen(Color.Black, ÇİZGİ_KALINLIĞI)
         For R = 0 To A1.Count - 1
             ' Option Strict is Off, so the one-character string is converted to a number for this
             ' comparison. Only "0" and "1" draw anything.
             If A1(R) = 0 Then
-                CIZ.DrawLine(New Pen(Color.White, ÇİZGİ_KALINLIĞI), _
+                CIZ.DrawLine(BEYAZ_KALEM, _
                                  New Point(MARGIN_SOL + R * ÇİZGİ_KALINLIĞI, 0), _
                                  New Point(MARGIN_SOL + R * ÇİZGİ_KALINLIĞI, YÜKSEKLİK))
             End If
             If A1(R) = 1 Then
-                CIZ.DrawLine(New Pen(Color.Black, ÇİZGİ_KALINLIĞI), _
+                CIZ.DrawLine(SIYAH_KALEM, _
                                  New Point(MARGIN_SOL + R * ÇİZGİ_KALINLIĞI, 0), _
                                  New Point(MARGIN_SOL + R * ÇİZGİ_KALINLIĞI, YÜKSEKLİK))
             End If
         Next
+        BEYAZ_KALEM.Dispose()
+        SIYAH_KALEM.Dispose()
         Dim YAZI_ORTA As New StringFormat
         YAZI_ORTA.LineAlignment = StringAlignment.Center
         YAZI_ORTA.Alignment = StringAlignment.Center
         ' The caption is always TextBox1.Text, not D1. It is centred horizontally and sits 20 px
         ' above the bottom edge, inside the strip below the bars.
-        CIZ.DrawString(TextBox1.Text, New Font("ARIAL", 20), _
+        Dim YAZI_FONT As New Font("ARIAL", 20)
+        CIZ.DrawString(TextBox1.Text, YAZI_FONT, _
                                        Brushes.Black, RESIM.Width \ 2, RESIM.Height - 20, YAZI_ORTA)
+        YAZI_FONT.Dispose()
+        YAZI_ORTA.Dispose()
+        CIZ.Dispose()
         ' The picture box is resized to the bitmap, so the designer size only holds until the
         ' first render.
         PictureBox1.Size = RESIM.Size
@@ -80,7 +88,7 @@ Public Class BARCODE
     ''' never zero.
     ''' </summary>
     Function KOD39_02(D1 As String) As String
-        D1 = "*" & UCase(D1) & "*"
+        D1 = "*" & If(D1, String.Empty).ToUpperInvariant() & "*"
         Dim A1 As New ArrayList
         For L = 1 To D1.Length
             ' A character missing from the table returns an empty pattern. The "0" gaps around it
