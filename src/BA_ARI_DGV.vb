@@ -185,13 +185,13 @@ Public Class BAŞARI_DGV
     ''' swaps with itself.
     ''' </summary>
     Sub SATIR_YUKARI_TAŞI()
-        Dim TEMP As String = ""
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
         For C = 0 To DataGridView1.Columns.Count - 1
-            ' Values pass through a String, so the value taken from R0 lands in R1 as text even
-            ' when it was a number.
+            ' Values pass through an Object, so the value taken from R0 lands in R1 with its
+            ' type kept.
             TEMP = DataGridView1(C, R0).Value
             DataGridView1(C, R0).Value = DataGridView1(C, R1).Value
             DataGridView1(C, R1).Value = TEMP
@@ -206,7 +206,7 @@ Public Class BAŞARI_DGV
     ''' index, and the row swaps with itself.
     ''' </summary>
     Sub SATIR_AŞAĞI_TAŞI()
-        Dim TEMP As String = ""
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
@@ -297,6 +297,7 @@ Public Class BAŞARI_DGV
         For Each R In S1
             DataGridView1.Rows.RemoveAt(R)
         Next
+        SATIR_NUMARALARINI_GÜNCELLE()
     End Sub
 
     Sub TÜM_SATIRLARI_SİL()
