@@ -151,6 +151,7 @@ Public Class BEYAZ_TAHTA
         Next
 
         RTB1.Rtf = RTB2.Rtf
+        RTB2.Dispose()
 
         ' Passing through 1.0 makes the saved zoom a change rather than the same value.
         RTB1.ZoomFactor = 1.0F
