@@ -243,7 +243,7 @@ Public Class CACLS
         Try
             Dim objMOS As New ManagementObjectSearcher("SELECT * FROM Win32_VideoController")
             For Each objMOB As ManagementObject In objMOS.Get()
-                graphicsMemory = objMOB.GetPropertyValue("AdapterRAM").ToString()
+                graphicsMemory = Convert.ToString(objMOB.GetPropertyValue("AdapterRAM"))
                 If Not String.IsNullOrEmpty(graphicsMemory) Then
                     Exit For
                 End If
@@ -466,9 +466,10 @@ Public Class CACLS
         Dim SB As New System.Text.StringBuilder
         TextBox3.Clear()
         Dim COLL1 As Collection = DIZIN_EXPLODE(TextBox1.Text)
-        ' The short form keeps spaces out of the path, which is written unquoted into the script
-        ' lines below.
+        ' The short form keeps spaces out of the path written into the script lines below. A path
+        ' with no short form is written quoted instead.
         Dim DIZIN_SHORTPATH As String = ShortPath(COLL1(COLL1.Count))
+        If DIZIN_SHORTPATH = "" Then DIZIN_SHORTPATH = Chr(34) & COLL1(COLL1.Count) & Chr(34)
         Dim CCA1 As String = "" : Dim CCA2 As String = "" : Dim CCA3 As String = ""
         ' /r makes TAKEOWN recurse and /T makes cacls cover the subtree. Both are used only when
         ' CheckBox1 is ticked.

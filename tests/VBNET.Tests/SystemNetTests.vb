@@ -191,7 +191,7 @@ Public Class SystemNetTests
                    Dim F = UI.Forms.CACLS
                    F.TextBox1.Text = "E:\11\22"
                    F.ComboBox1.SelectedIndex = 1
-                   Assert.Equal({"@TAKEOWN /f \.", "@TAKEOWN /f \*", "@ECHO Y| cacls \. /C /G everyone:F", "@ECHO Y| cacls \* /C /G everyone:F", "icacls  /setowner ""Everyone"" /T /C"},
+                   Assert.Equal({"@TAKEOWN /f ""E:\11\22""\.", "@TAKEOWN /f ""E:\11\22""\*", "@ECHO Y| cacls ""E:\11\22""\. /C /G everyone:F", "@ECHO Y| cacls ""E:\11\22""\* /C /G everyone:F", "icacls ""E:\11\22"" /setowner ""Everyone"" /T /C"},
                                 F.TextBox2.Lines.Where(Function(x) x <> "").ToArray())
                    F.ComboBox1.SelectedIndex = 4
                    Assert.Equal({"C:", "cd\", "wmic pagefileset where name=""c:\\pagefile.sys"" set InitialSize=400,MaximumSize=1000"}, F.TextBox2.Lines.Where(Function(x) x <> "").ToArray())
