@@ -169,16 +169,16 @@ TOPLAM_AKTSXHARFÇARPAN = CDbl(R(3)) * HARFNOTU_SAYISI(R(4))
         DGV1.Columns.Add("HARF NOTU", "HARF NOTU")
 
         Dim A1 As New ArrayList
-        ' Credits are stored as text and parsed later by CDbl.
+        ' Credits are stored as text, except the fractional one, and parsed later by CDbl.
         A1.Add(New ArrayList({"AHMET KAYA", "1", "ATA101 Atatürk İlkeleri ve İnkılap Tarihi I", "2", "BC"}))
         A1.Add(New ArrayList({"AHMET KAYA", "1", "ENG101 İngilizce I", "2", "DD"}))
         A1.Add(New ArrayList({"AHMET KAYA", "1", "İST101 İstatistik I", "5", "CC"}))
 
         A1.Add(New ArrayList({"BURAK TOPAL", "1", "ATA101 Atatürk İlkeleri ve İnkılap Tarihi I", "2", "AA"}))
         A1.Add(New ArrayList({"BURAK TOPAL", "1", "ENG101 İngilizce I", "2", "AA"}))
-        ' "5,2" is parsed with the current culture, so it becomes 5.2 only where the comma is the
-        ' decimal separator.
-        A1.Add(New ArrayList({"BURAK TOPAL", "1", "İST101 İstatistik I", "5,2", "CB"}))
+        ' The fractional credit 5.2 is stored as a number, not as the text "5,2", so it reads the
+        ' same whatever the culture's decimal separator.
+        A1.Add(New ArrayList(New Object() {"BURAK TOPAL", "1", "İST101 İstatistik I", 5.2, "CB"}))
         DGV1.Rows.Clear()
 
         For Each R As ArrayList In A1

@@ -132,13 +132,14 @@ TOPLAM_AKTSXHARFÇARPAN = CDbl(R(3)) * HARFNOTU_SAYISI(R(4))
         DGV1.Columns.Add("HARF NOTU", "HARF NOTU")
 
         Dim C1 As New Collection
-        ' All values are stored as strings. AKTS is parsed only at calculation time.
+        ' Values are stored as strings, except a fractional AKTS, which is stored as a number so it
+        ' reads the same in every locale. AKTS is parsed only at calculation time.
         C1.Add(New ArrayList({"MERT KAYA", "1", "ATA101 Atatürk İlkeleri ve İnkılap Tarihi I", "2", "BC"}))
         C1.Add(New ArrayList({"MERT KAYA", "1", "ENG101 İngilizce I", "2", "DD"}))
         C1.Add(New ArrayList({"MERT KAYA", "1", "İST101 İstatistik I", "5", "CC"}))
         C1.Add(New ArrayList({"BARAN TOSUN", "1", "ATA101 Atatürk İlkeleri ve İnkılap Tarihi I", "2", "AA"}))
         C1.Add(New ArrayList({"BARAN TOSUN", "1", "ENG101 İngilizce I", "2", "AA"}))
-        C1.Add(New ArrayList({"BARAN TOSUN", "1", "İST101 İstatistik I", "5,2", "CB"}))
+        C1.Add(New ArrayList(New Object() {"BARAN TOSUN", "1", "İST101 İstatistik I", 5.2, "CB"}))
         DGV1.Rows.Clear()
 
         For Each R As ArrayList In C1

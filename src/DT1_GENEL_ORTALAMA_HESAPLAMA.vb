@@ -80,10 +80,10 @@ Public Class DT1_GENEL_ORTALAMA_HESAPLAMA
         DT1.Rows.Add("MEHMET YILDIZ", "1", "İST101 İstatistik I", "5", "CC")
         DT1.Rows.Add("ZEYNEP ARSLAN", "1", "ATA101 Atatürk İlkeleri ve İnkılap Tarihi I", "2", "AA")
         DT1.Rows.Add("ZEYNEP ARSLAN", "1", "ENG101 İngilizce I", "2", "AA")
-        ' AKTS is a Double column, so this string is converted when the row is added. "5,2" is
-        ' read as 5.2 only under a culture whose decimal separator is a comma. With 5.2, ZEYNEP
+        ' AKTS is a Double column. The fractional credit 5.2 is given as a number, not as the text
+        ' "5,2", so it reads the same whatever the culture's decimal separator. With 5.2, ZEYNEP
         ' ARSLAN gets 27.96 / 9.2 = 3.0391.
-        DT1.Rows.Add("ZEYNEP ARSLAN", "1", "İST101 İstatistik I", "5,2", "CB")
+        DT1.Rows.Add("ZEYNEP ARSLAN", "1", "İST101 İstatistik I", 5.2, "CB")
         DataGridView1.DataSource = DT1
     End Sub
     ''' <summary>
