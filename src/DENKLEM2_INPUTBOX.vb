@@ -4,11 +4,11 @@ Public Class DENKLEM2_INPUTBOX
         ' Single precision: B ^ 2 yields Double and is narrowed when assigned to DELTA.
         Dim A, B, C, DELTA, X1, X2 As Single
 
-        ' Defaults 3, 6, 2 give DELTA=12, X1=-1.5774, X2=-0.4226. CSng reads the decimal separator
+        ' Defaults 3, 6, 2 give DELTA=12, X1=-1.5774, X2=-0.4226. Single.TryParse reads the decimal separator
         ' of the current culture.
-        A = CSng(InputBox("A DEĞERİNİ GİRİNİZ", "UYARI", 3))
-        B = CSng(InputBox("B DEĞERİNİ GİRİNİZ", "UYARI", 6))
-        C = CSng(InputBox("C DEĞERİNİ GİRİNİZ", "UYARI", 2))
+        If Not Single.TryParse(InputBox("A DEĞERİNİ GİRİNİZ", "UYARI", 3), A) Then Exit Sub
+        If Not Single.TryParse(InputBox("B DEĞERİNİ GİRİNİZ", "UYARI", 6), B) Then Exit Sub
+        If Not Single.TryParse(InputBox("C DEĞERİNİ GİRİNİZ", "UYARI", 2), C) Then Exit Sub
 
         DELTA = B ^ 2 - 4 * A * C
 
