@@ -12,8 +12,13 @@ Public Class DENKLEM2_TABLO
             ' Root cells are cleared first; if DELTA is NaN no branch below matches and they stay
             ' empty.
             DataGridView1(4, R).Value = "" : DataGridView1(5, R).Value = ""
-            A = DataGridView1(0, R).Value : B = DataGridView1(1, R).Value
-            C = DataGridView1(2, R).Value
+            Try
+                A = DataGridView1(0, R).Value : B = DataGridView1(1, R).Value
+                C = DataGridView1(2, R).Value
+            Catch ex As InvalidCastException
+                DataGridView1(3, R).Value = ""
+                Continue For
+            End Try
             ' Rounding to three places makes floating-point residue count as zero: A=1, B=0.2,
             ' C=0.01 gives about 7E-18 before rounding and 0 after, so the row shows a single
             ' root.

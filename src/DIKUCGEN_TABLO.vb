@@ -14,8 +14,13 @@ Public Class DIKUCGEN_TABLO
         ' 8 give 10, 24 and 24.
         For r = 0 To DataGridView1.RowCount - 2
             'HİPOTENÜS HESABI
-            DataGridView1(2, r).Value = Math.Sqrt(
-                DataGridView1(0, r).Value ^ 2 + DataGridView1(1, r).Value ^ 2)
+            Try
+                DataGridView1(2, r).Value = Math.Sqrt(
+                    DataGridView1(0, r).Value ^ 2 + DataGridView1(1, r).Value ^ 2)
+            Catch ex As InvalidCastException
+                DataGridView1(2, r).Value = "" : DataGridView1(3, r).Value = "" : DataGridView1(4, r).Value = ""
+                Continue For
+            End Try
             'ÇEVRE HESABI
             DataGridView1(3, r).Value = Math.Sqrt(
                DataGridView1(0, r).Value ^ 2 + DataGridView1(1, r).Value ^ 2) _
