@@ -60,16 +60,16 @@ Public Class DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA
     ''' Credit-weighted average per student: the sum of credits times grade points, divided by the
     ''' sum of credits. For AHMET YILMAZ: 2×2.7 + 2×1 + 5×2 = 17.4, and 17.4 / 9 = 1.9333. The
     ''' Select runs before the Where, so every grid row is converted, including the blank new-row
-    ''' placeholder. CDbl(Nothing) gives 0, so that row does not throw, but non-numeric credit text
-    ''' in any row does.
+    ''' placeholder. CDbl(Nothing) gives 0, so that row does not throw, and non-numeric credit text
+    ''' in any row is counted as 0 credits.
     ''' </summary>
     Private Sub DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA()
         'REM LINQ SQL İLE GENEL ORTALAMA HESAPLAMA
 
         Dim dt2 = From R As DataGridViewRow In DataGridView1.Rows
                   Select İSİM = R.Cells(0).Value,
-                         AKTS = CDbl(R.Cells(3).Value),
-                         TOPLAM_AKTSXHARFÇARPAN = CDbl(R.Cells(3).Value) * HARFNOTU_SAYISI(R.Cells(4).Value)
+                         AKTS = AKTS_SAYISI(R.Cells(3).Value),
+                         TOPLAM_AKTSXHARFÇARPAN = AKTS_SAYISI(R.Cells(3).Value) * HARFNOTU_SAYISI(R.Cells(4).Value)
                   Where İSİM <> ""
                   Group By İSİM Into Group
                   Select New With {
@@ -102,10 +102,10 @@ Public Class DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA
         DGV1.Rows.Add("AHMET YILMAZ", "1", "İST101 İstatistik I", "5", "CC")
         DGV1.Rows.Add("MEHMET KAYA", "1", "ATA101 Atatürk İlkeleri ve İnkılap Tarihi I", "2", "AA")
         DGV1.Rows.Add("MEHMET KAYA", "1", "ENG101 İngilizce I", "2", "AA")
-        ' The credit value "5,2" is parsed by CDbl using the current culture, so its value depends
-        ' on that culture's decimal separator. With a comma separator it is 5.2, and MEHMET KAYA
-        ' gets (8 + 8 + 11.96) / 9.2 = 3.0391.
-        DGV1.Rows.Add("MEHMET KAYA", "1", "İST101 İstatistik I", "5,2", "CB")
+        ' The fractional credit 5.2 is stored as a number, not as the text "5,2", so it reads the
+        ' same whatever the culture's decimal separator, and MEHMET KAYA gets
+        ' (8 + 8 + 11.96) / 9.2 = 3.0391.
+        DGV1.Rows.Add("MEHMET KAYA", "1", "İST101 İstatistik I", 5.2, "CB")
 
     End Sub
     ''' <summary>
@@ -132,6 +132,14 @@ Public Class DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA
         Return HARFKATSAYISI
     End Function
 
+    Private Function AKTS_SAYISI(ByVal akts As Object) As Double
+        Try
+            Return CDbl(akts)
+        Catch ex As InvalidCastException
+            Return 0
+        End Try
+    End Function
+
     ''' <summary>
     ''' Each selection recomputes for the chosen student and replaces the all-students table.
     ''' </summary>
@@ -147,8 +155,8 @@ Public Class DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA
 
         Dim dt2 = From R As DataGridViewRow In DataGridView1.Rows
                   Select İSİM = R.Cells(0).Value,
-                            AKTS = CDbl(R.Cells(3).Value),
-                            TOPLAM_AKTSXHARFÇARPAN = CDbl(R.Cells(3).Value) * HARFNOTU_SAYISI(R.Cells(4).Value)
+                            AKTS = AKTS_SAYISI(R.Cells(3).Value),
+                            TOPLAM_AKTSXHARFÇARPAN = AKTS_SAYISI(R.Cells(3).Value) * HARFNOTU_SAYISI(R.Cells(4).Value)
                   Where İSİM <> "" And İSİM = ComboBox1.Text
                   Group By İSİM Into Group
                   Select New With {
