@@ -1,14 +1,16 @@
 Public Class DIKUCGEN_INPUTBOX
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' A cancelled or non-numeric entry makes CSng throw; that line is skipped and the side
-        ' keeps its starting value 0, so all three message boxes still appear.
+        ' A cancelled or non-numeric entry makes CSng throw; that line is skipped, Err.Number is
+        ' set, and the sub ends before any message box appears.
         On Error Resume Next
         Dim A, B, HIPOTENUS, ÇEVRE, ALAN As Single
 
         ' The defaults 3 and 4 give hipotenüs 5, çevre 12 and alan 6.
         A = CSng(InputBox("A DEĞERİNİ GİRİNİZ", "UYARI", 3))
+        If Err.Number <> 0 Then Exit Sub
         B = CSng(InputBox("B DEĞERİNİ GİRİNİZ", "UYARI", 4))
+        If Err.Number <> 0 Then Exit Sub
 
         ' Math.Sqrt returns Double, which is narrowed to Single on assignment.
         HIPOTENUS = Math.Sqrt(A ^ 2 + CSng(B) ^ 2)
@@ -36,7 +38,9 @@ Public Class DIKUCGEN_INPUTBOX
                   "  \cf1 Dim\cf3  A, B, HIPOTENUS, \f1\'c7\f0 EVRE, ALAN \cf1 As\cf3  \cf1 Single\cf3\par " &
                   "\par " &
                   "  A = \cf1 CSng\cf3 (InputBox(\cf5 ""A DE\f2\u286?\f0 ER\f2\u304?\f0 N\f2\u304?\f0  G\f2\u304?\f0 R\f2\u304?\f0 N\f2\u304?\f0 Z""\cf3 , \cf5 ""UYARI""\cf3 , 3))\par " &
+                  "  \cf1 If\cf3  Err.Number <> 0 \cf1 Then\cf3  \cf1 Exit\cf3  \cf1 Sub\cf3\par " &
                   "  B = \cf1 CSng\cf3 (InputBox(\cf5 ""B DE\f2\u286?\f0 ER\f2\u304?\f0 N\f2\u304?\f0  G\f2\u304?\f0 R\f2\u304?\f0 N\f2\u304?\f0 Z""\cf3 , \cf5 ""UYARI""\cf3 , 4))\par " &
+                  "  \cf1 If\cf3  Err.Number <> 0 \cf1 Then\cf3  \cf1 Exit\cf3  \cf1 Sub\cf3\par " &
                   "\par " &
                   "  HIPOTENUS = \cf4 Math\cf3 .Sqrt(A ^ 2 + \cf1 CSng\cf3 (B) ^ 2)\par " &
                   "  \f1\'c7\f0 EVRE = A + B + HIPOTENUS\par " &
