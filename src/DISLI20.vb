@@ -39,7 +39,9 @@ Public Class DISLI20
         ' points straight into the right gear's facing gap. With a shift of 0, or any multiple of
         ' 18, the two gears' teeth land on each other and the outlines overlap. Only odd multiples
         ' of 9 keep a tooth opposite a gap.
-        CIZ.DrawImage(RESIM1(ACI - 9), 0, 0)
+        Using SOL As Bitmap = RESIM1(ACI - 9)
+            CIZ.DrawImage(SOL, 0, 0)
+        End Using
         ' The negated angle turns this gear the other way at the same rate, a 1:1 ratio because
         ' both gears have the same tooth count. It is drawn 185 pixels to the right, so the two
         ' centres sit at x = 100 and x = 285. The tips reach about 100 pixels from the centre and
@@ -47,8 +49,13 @@ Public Class DISLI20
         ' Since 185 - 100 = 85 is more than 80, each tip stays about 5 pixels clear of the other
         ' gear's root. Empty pixels of this bitmap are transparent, so the left gear shows through
         ' them. Where the teeth cross, this gear, drawn second, paints on top.
-        CIZ.DrawImage(RESIM1(ACI * -1), 185, 0)
+        Using SAG As Bitmap = RESIM1(ACI * -1)
+            CIZ.DrawImage(SAG, 185, 0)
+        End Using
+        CIZ.Dispose()
+        Dim ESKI As Image = PictureBox1.Image
         PictureBox1.Image = RESIM
+        If ESKI IsNot Nothing Then ESKI.Dispose()
     End Sub
 
     ''' <summary>
@@ -420,7 +427,9 @@ Public Class DISLI20
         ' The fill goes first so it cannot cover the outline. The 3-pixel pen is centred on the
         ' edge, spreading 1.5 pixels to each side.
         CIZ.FillPolygon(Brushes.LightSkyBlue, POL3.ToArray)
-        CIZ.DrawPolygon(New Pen(Brushes.Red, 3), POL3.ToArray)
+        Using KALEM As New Pen(Brushes.Red, 3)
+            CIZ.DrawPolygon(KALEM, POL3.ToArray)
+        End Using
 
 
         ' This shape is a circle of radius about 27 with a tab 22 pixels wide (x from -11 to 11)
@@ -481,7 +490,10 @@ Public Class DISLI20
         POL3.Add(New Point(11, 25))
         POL3.Add(New Point(11, 38))
         CIZ.FillPolygon(Brushes.White, POL3.ToArray)
-        CIZ.DrawPolygon(New Pen(Brushes.Red, 3), POL3.ToArray)
+        Using KALEM As New Pen(Brushes.Red, 3)
+            CIZ.DrawPolygon(KALEM, POL3.ToArray)
+        End Using
+        CIZ.Dispose()
         Return RESIM
     End Function
 
