@@ -33,13 +33,14 @@ Public Class DIZILER
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         REM 2X+1
         Dim S1 = InputBox("İLK SAYI", "SAYI GİRİNİZ", "7")
-        ' Text from InputBox is converted to Integer here, so non-numeric text, or the empty
-        ' string returned on Cancel, throws at this line.
-        Dim S2 As Integer = InputBox("AŞAMA SAYISI", "SAYI GİRİNİZ", "15")
+        ' Text from InputBox is parsed to Integer here, so non-numeric text, or the empty
+        ' string returned on Cancel, ends the handler without changing the list.
+        Dim S2 As Integer
+        If Not Integer.TryParse(InputBox("AŞAMA SAYISI", "SAYI GİRİNİZ", "15"), S2) Then Return
         Dim SAYI As Integer
-        ' The start value is converted from text in this assignment, so bad input fails here,
+        ' The start value is parsed from text here, so bad input returns at this line,
         ' before the list is cleared.
-        SAYI = S1
+        If Not Integer.TryParse(S1, SAYI) Then Return
         ListBox2.Items.Clear()
         ListBox2.Items.Add(SAYI)
         ' If the step count is zero or negative the loop does not run and only the start value is
@@ -56,11 +57,12 @@ Public Class DIZILER
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         REM 3X-2
         Dim S1 = InputBox("İLK SAYI", "SAYI GİRİNİZ", "7")
-        ' Same input rules as the 2x+1 handler: non-numeric text or Cancel throws during
-        ' conversion.
-        Dim S2 As Integer = InputBox("AŞAMA SAYISI", "SAYI GİRİNİZ", "15")
+        ' Same input rules as the 2x+1 handler: non-numeric text or Cancel ends the handler
+        ' before the grid is changed.
+        Dim S2 As Integer
+        If Not Integer.TryParse(InputBox("AŞAMA SAYISI", "SAYI GİRİNİZ", "15"), S2) Then Return
         Dim SAYI As Integer
-        SAYI = S1
+        If Not Integer.TryParse(S1, SAYI) Then Return
         DataGridView1.Rows.Clear()
         ' Rows tall enough for the 15,75 pt text: Mono draws no text in a row lower than its font needs.
         DataGridView1.RowTemplate.Height = 29
