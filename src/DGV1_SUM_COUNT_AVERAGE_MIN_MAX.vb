@@ -73,13 +73,14 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
 
         'REM |AD SOYAD|ŞEHİR|TELEFON|YAŞ|MAAŞ|GİRİŞ|
         Dim DT2 = From R As DataGridViewRow In DataGridView1.Rows
+                  Where IsNumeric(R.Cells(3).Value) AndAlso IsNumeric(R.Cells(4).Value)
                   Select AD_SOYAD = R.Cells(0).Value, ŞEHİR = R.Cells(1).Value, YAŞ = CDbl(R.Cells(3).Value),
                          MAAŞ = CDbl(R.Cells(4).Value), GİRİŞ = R.Cells(3).Value
                   Where ŞEHİR <> ""
                   Group By ŞEHİR Into Group
                   Select New With {
 ŞEHİR,
-.SAYI = Group.Count(Function(x) x.MAAŞ),
+.SAYI = Group.Count(),
   .YAŞ_ORTALAMASI = Group.Average(Function(x) x.YAŞ),
 .ENDÜŞÜK_MAAŞ = Group.Min(Function(x) x.MAAŞ),
 .ENYÜKSEK_MAAŞ = Group.Max(Function(x) x.MAAŞ),
@@ -156,13 +157,14 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
         'REM |AD SOYAD|ŞEHİR|TELEFON|YAŞ|MAAŞ|GİRİŞ|
         Dim DT2 = From R As DataGridViewRow In DataGridView1.Rows
+                  Where IsNumeric(R.Cells(3).Value) AndAlso IsNumeric(R.Cells(4).Value)
                   Select AD_SOYAD = R.Cells(0).Value, ŞEHİR = R.Cells(1).Value, YAŞ = CDbl(R.Cells(3).Value),
                          MAAŞ = CDbl(R.Cells(4).Value), GİRİŞ = R.Cells(3).Value
                   Where ŞEHİR = ComboBox1.Text
                   Group By ŞEHİR Into Group
                   Select New With {
 ŞEHİR,
-.SAYI = Group.Count(Function(x) x.MAAŞ),
+.SAYI = Group.Count(),
   .YAŞ_ORTALAMASI = Group.Average(Function(x) x.YAŞ),
 .ENDÜŞÜK_MAAŞ = Group.Min(Function(x) x.MAAŞ),
 .ENYÜKSEK_MAAŞ = Group.Max(Function(x) x.MAAŞ),

@@ -72,18 +72,19 @@ Public Class DT1_SUM_COUNT_AVERAGE_MIN_MAX
         'REM TÜM KAYITLAR İÇİN HESAPLAMALAR
         'REM |AD SOYAD|ŞEHİR|TELEFON|YAŞ|MAAŞ|GİRİŞ|
         Dim DT1 As DataTable = DataGridView1.DataSource
-        ' YAŞ and MAAŞ are stored as text and converted with CDbl under the current culture. A
-        ' missing or non-numeric value, such as one from a row the user added, makes CDbl throw.
-        ' SAYI counts rows whose salary converts to True, which means a salary of 0 is not
-        ' counted. With the sample data, BİLECİK gives SAYI 5, age average 132/5 = 26.4, min 2744,
+        ' YAŞ and MAAŞ are stored as text and converted with CDbl under the current culture. Rows
+        ' with a missing or non-numeric value, such as one from a row the user added, are skipped.
+        ' SAYI counts every remaining row in the city, including a salary of 0.
+        ' With the sample data, BİLECİK gives SAYI 5, age average 132/5 = 26.4, min 2744,
         ' max 8588, total 30908 and average 6181.6.
         Dim DT2 = From R As DataRow In DT1.Rows
+                Where IsNumeric(R(3)) AndAlso IsNumeric(R(4))
                 Select AD_SOYAD = R(0), ŞEHİR = R(1), YAŞ = CDbl(R(3)),
                        MAAŞ = CDbl(R(4)), GİRİŞ = R(3)
                 Group By ŞEHİR Into Group
             Select New With {
     ŞEHİR,
-    .SAYI = Group.Count(Function(x) x.MAAŞ),
+    .SAYI = Group.Count(),
      .YAŞ_ORTALAMASI = Group.Average(Function(x) x.YAŞ),
     .ENDÜŞÜK_MAAŞ = Group.Min(Function(x) x.MAAŞ),
     .ENYÜKSEK_MAAŞ = Group.Max(Function(x) x.MAAŞ),
@@ -166,13 +167,14 @@ Public Class DT1_SUM_COUNT_AVERAGE_MIN_MAX
         ' At most one group results. If no row matches, the list is empty and DataGridView2 shows
         ' no rows.
         Dim DT2 = From R As DataRow In DT1.Rows
+                Where IsNumeric(R(3)) AndAlso IsNumeric(R(4))
                 Select AD_SOYAD = R(0), ŞEHİR = R(1), YAŞ = CDbl(R(3)),
                    MAAŞ = CDbl(R(4)), GİRİŞ = R(3)
                 Where ŞEHİR = ComboBox1.Text
                 Group By ŞEHİR Into Group
             Select New With {
     ŞEHİR,
-    .SAYI = Group.Count(Function(x) x.MAAŞ),
+    .SAYI = Group.Count(),
      .YAŞ_ORTALAMASI = Group.Average(Function(x) x.YAŞ),
     .ENDÜŞÜK_MAAŞ = Group.Min(Function(x) x.MAAŞ),
     .ENYÜKSEK_MAAŞ = Group.Max(Function(x) x.MAAŞ),
