@@ -53,8 +53,10 @@ Partial Public Class ENGLISH_KART
             PrintDocument1.DefaultPageSettings.Landscape = False
             PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             ' Both text boxes are row indexes of the grid, and both ends are printed.
-            YAZILACAK_SAYFALAR = YAZILACAK(CType(TextBox1.Text, Short), CType(TextBox2.Text, Short))
-            PrintDocument1.Print()
+            Dim R1 As Short, R2 As Short
+            If Not Short.TryParse(TextBox1.Text, R1) OrElse Not Short.TryParse(TextBox2.Text, R2) OrElse R1 < 0 OrElse R2 >= DataGridView1.Rows.Count Then Return
+            YAZILACAK_SAYFALAR = YAZILACAK(R1, R2)
+            If YAZILACAK_SAYFALAR.Count > 0 Then PrintDocument1.Print()
 
         End If
     End Sub
@@ -194,7 +196,7 @@ Partial Public Class ENGLISH_KART
             PrintDocument1.DefaultPageSettings.Landscape = False
             PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
             YAZILACAK_SAYFALAR = YAZILACAK_SECILEN()
-            PrintDocument1.Print()
+            If YAZILACAK_SAYFALAR.Count > 0 Then PrintDocument1.Print()
 
         End If
     End Sub
