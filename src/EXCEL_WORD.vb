@@ -110,7 +110,7 @@ Public Class EXCEL_WORD
         T.AppendLine("Rem DİZİDE BULUNANLARI RENKLENDİR")
         T.AppendLine("For Each R In c1")
         T.AppendLine("R(0) = UCase(R(0))")
-        T.AppendLine("If InStr(1, TXT, """""""" & R(0) & """""""") > 0 Then")
+        T.AppendLine("If InStr(1, vbCrLf & TXT, vbCrLf & R(0) & vbCrLf) > 0 Then")
         T.AppendLine("Range(""a"" & R(1), ""q"" & R(1)).Interior.Color = 65535")
         T.AppendLine("End If")
         T.AppendLine("Next")
@@ -1004,6 +1004,7 @@ Public Class EXCEL_WORD
             Next
 
             .Rtf = rtbClone.Rtf
+            rtbClone.Dispose()
             ' Going through 1 first makes the saved factor a real change, so it is applied again
             ' after the Rtf replace.
             .ZoomFactor = 1
@@ -1119,6 +1120,6 @@ Public Class EXCEL_WORD
     End Sub
 
     Private Sub RichTextBox1_LinkClicked(sender As Object, e As LinkClickedEventArgs) Handles RichTextBox1.LinkClicked
-        System.Diagnostics.Process.Start(e.LinkText, MaximizeBox)
+        System.Diagnostics.Process.Start(e.LinkText)
     End Sub
 End Class
