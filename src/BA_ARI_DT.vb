@@ -188,9 +188,9 @@ Public Class BAŞARI_DT
     ''' itself.
     ''' </summary>
     Sub SATIR_YUKARI_TAŞI()
-        ' Every value passes through this String during the swap. The Double in column 7 is
-        ' therefore written back from its text form.
-        Dim TEMP As String = ""
+        ' Every value passes through this Object during the swap, so an empty (DBNull) cell and
+        ' the Double in column 7 are written back as they are.
+        Dim TEMP As Object = Nothing
         ' On the first row, R0 equals R1, so the swap leaves the table unchanged.
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
@@ -209,7 +209,7 @@ Public Class BAŞARI_DT
     ''' on that row the swap changes nothing.
     ''' </summary>
     Sub SATIR_AŞAĞI_TAŞI()
-        Dim TEMP As String = ""
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)

@@ -207,6 +207,11 @@ Public Class FATURA_MENU
             ContextMenuStrip1.Show(MousePosition.X, MousePosition.Y)
         End If
     End Sub
+    Private Function TABLO_SATIR_NO() As Integer
+        Dim DT1 As DataTable = DataGridView1.DataSource
+        Return DT1.Rows.IndexOf(DirectCast(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
+    End Function
+
     ''' <summary>
     ''' Row header values are plain text and are not tied to row positions. Every command that
     ''' inserts, removes or reorders rows must write 1 to n again.
@@ -231,9 +236,9 @@ Public Class FATURA_MENU
     Sub SATIR_BAŞA_TAŞI()
         On Error Resume Next
         Dim DT1 As DataTable = DataGridView1.DataSource
-        ' CurrentRow.Index is a grid position and is used directly as a DT1.Rows index. The two
-        ' line up while DefaultView has no Sort applied.
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        ' The current row's DT1.Rows index is looked up through its bound row, since the grid
+        ' position differs from it once DefaultView is sorted.
+        Dim R1 As Integer = TABLO_SATIR_NO()
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -259,13 +264,12 @@ Public Class FATURA_MENU
     ''' </summary>
     Sub SATIR_YUKARI_TAŞI()
         On Error Resume Next
-        Dim TEMP As String = ""
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
         For C = 0 To DataGridView1.Columns.Count - 1
-            ' Values pass through TEMP, a String, and are converted back by the bound column when
-            ' written.
+            ' Values pass through TEMP, an Object, so empty cells are carried over as they are.
             TEMP = DataGridView1.Item(C, R0).Value
             DataGridView1.Item(C, R0).Value = DataGridView1.Item(C, R1).Value
             DataGridView1.Item(C, R1).Value = TEMP
@@ -280,7 +284,7 @@ Public Class FATURA_MENU
     ''' </summary>
     Sub SATIR_AŞAĞI_TAŞI()
         On Error Resume Next
-        Dim TEMP As String = ""
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
@@ -298,7 +302,7 @@ Public Class FATURA_MENU
     Sub SATIR_SONA_TAŞI()
         On Error Resume Next
         Dim DT1 As DataTable = DataGridView1.DataSource
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = TABLO_SATIR_NO()
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -324,7 +328,7 @@ Public Class FATURA_MENU
     ''' exits.
     ''' </summary>
     Sub KOPYALA()
-        Clipboard.SetDataObject(DataGridView1.GetClipboardContent.GetText, False)
+        If DataGridView1.GetClipboardContent IsNot Nothing Then Clipboard.SetDataObject(DataGridView1.GetClipboardContent.GetText, False)
     End Sub
     ''' <summary>
     ''' Sorting works through DefaultView: the grid shows the new order while DT1.Rows keeps its
@@ -332,6 +336,7 @@ Public Class FATURA_MENU
     ''' </summary>
     Sub AZALAN_SIRALA()
         Dim DT1 As DataTable = DataGridView1.DataSource
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         DT1.DefaultView.Sort = DT1.Columns(DataGridView1.CurrentCell.ColumnIndex).ColumnName & " DESC"
         'REM SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -346,6 +351,7 @@ Public Class FATURA_MENU
     End Sub
     Sub ARTAN_SIRALAMA()
         Dim DT1 As DataTable = DataGridView1.DataSource
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         DT1.DefaultView.Sort = DT1.Columns(DataGridView1.CurrentCell.ColumnIndex).ColumnName & " ASC"
         'REM SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -363,7 +369,7 @@ Public Class FATURA_MENU
     Sub SATIR_SİL()
         On Error Resume Next
         Dim DT1 As DataTable = DataGridView1.DataSource
-        DT1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+        DT1.Rows.RemoveAt(TABLO_SATIR_NO())
         'REM SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -391,7 +397,7 @@ Public Class FATURA_MENU
         On Error Resume Next
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
-        DT1.Rows.InsertAt(R1, DataGridView1.CurrentRow.Index)
+        DT1.Rows.InsertAt(R1, TABLO_SATIR_NO())
         DataGridView1.CurrentCell = DataGridView1(0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0))
         'REM SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -409,7 +415,7 @@ Public Class FATURA_MENU
 
         ' An insert index equal to Rows.Count appends, so on the last row the new row goes to the
         ' end. Math.Min keeps the index within that bound.
-        DT1.Rows.InsertAt(R1, Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count))
+        DT1.Rows.InsertAt(R1, Math.Min(TABLO_SATIR_NO() + 1, DataGridView1.Rows.Count))
         ' The current cell moves down one row, clamped to the last row.
         DataGridView1.CurrentCell = DataGridView1(0,
         Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1))
@@ -448,7 +454,11 @@ Public Class FATURA_MENU
             ' Column indexes 3 to 6 are KDV, MİKTARI, FİYATI and TUTARI, in the order DT1_FATURA
             ' adds them. Changing that order changes what these lines read and write. Example: 3 ×
             ' 12.50 writes 37.50 into TUTARI.
-            R.Cells(6).Value = R.Cells(4).Value * R.Cells(5).Value
+            If IsDBNull(R.Cells(4).Value) OrElse IsDBNull(R.Cells(5).Value) Then
+                R.Cells(6).Value = DBNull.Value
+            Else
+                R.Cells(6).Value = R.Cells(4).Value * R.Cells(5).Value
+            End If
         Next
 
         ' Sorting puts the per-rate rows in ascending numeric order, such as 8 before 18.
@@ -462,6 +472,10 @@ Public Class FATURA_MENU
         Next
         ' The four placeholder rows from DGV2_FATURA_TOPLAM are removed here. They are replaced by
         ' TOPLAM, one row per rate, GENEL TOPLAM, YALNIZ and AÇIKLAMA.
+        Dim AÇIKLAMA As Object = ""
+        For Each R As DataGridViewRow In Me.DataGridView2.Rows
+            If "AÇIKLAMA".Equals(R.Cells(0).Value) Then AÇIKLAMA = R.Cells(1).Value
+        Next
         Me.DataGridView2.Rows.Clear()
         Me.DataGridView2.Rows.Add("TOPLAM", TOPLAM_KDVSİZ)
         TOPLAM_GENEL += TOPLAM_KDVSİZ
@@ -490,7 +504,7 @@ Public Class FATURA_MENU
 
         ' The grand total in words. From 10^12 up, YTLOKU returns its fixed sentence here instead.
         Me.DataGridView2.Rows.Add("YALNIZ", YTLOKU(TOPLAM_GENEL))
-        Me.DataGridView2.Rows.Add("AÇIKLAMA", "")
+        Me.DataGridView2.Rows.Add("AÇIKLAMA", AÇIKLAMA)
         ' Fill mode is turned off so that AutoResizeColumns can size the columns to their content
         ' and show the long YALNIZ text in full. The sizing happens once per call and does not
         ' follow later edits.
@@ -521,6 +535,7 @@ Public Class FATURA_MENU
         ' nearest whole number rather than cutting it off. So 344.75 gives D2 = 344 and KURUS =
         ' 75.
         Dim KURUS As Int16 = (D1 - D2) * 100
+        If KURUS >= 100 Then KURUS -= 100 : D2 = D2 + 1
         Dim SAYI = CDbl(D2)
         ' Each step takes one decimal digit from the top and keeps the rest in kalan, so every
         ' part is 0 to 9 and can index the word tables. Example: 1 234 567 gives milyon 1, yuzbin

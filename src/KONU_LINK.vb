@@ -658,7 +658,7 @@ Public Class KONU_LINK
     End Sub
     Public Sub TAŞI_SATIR_BAŞA()
         Dim D As DataTable = DataGridView1.DataSource
-        Dim CI As Integer = DataGridView1.CurrentRow.Index
+        Dim CI As Integer = D.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -677,7 +677,7 @@ Public Class KONU_LINK
         DataGridView1.RowHeadersWidth = 90
     End Sub
     Public Sub TAŞI_SATIR_YUKARI()
-        Dim YED As String = ""
+        Dim YED As Object = Nothing
         Dim SATIR1 = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim SATIR2 = DataGridView1.CurrentRow.Index
         Dim SATIR3 = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
@@ -689,7 +689,7 @@ Public Class KONU_LINK
         DataGridView1.CurrentCell = DataGridView1.Item(0, SATIR1)
     End Sub
     Public Sub TAŞI_SATIR_AŞAĞI()
-        Dim YED As String = ""
+        Dim YED As Object = Nothing
         Dim SATIR1 = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim SATIR2 = DataGridView1.CurrentRow.Index
         Dim SATIR3 = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
@@ -747,7 +747,7 @@ Public Class KONU_LINK
     End Sub
     Public Sub SİL_GEÇERLİ_SATIR()
         Dim D As DataTable = DataGridView1.DataSource
-        D.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+        D.Rows.Remove(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
 
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -766,7 +766,7 @@ Public Class KONU_LINK
         RL.Sort()
         RL.Reverse()
         For Each RII In RL
-            D.Rows.RemoveAt(RII)
+            D.Rows.Remove(CType(DataGridView1.Rows(RII).DataBoundItem, DataRowView).Row)
         Next
 
     End Sub
@@ -779,7 +779,7 @@ Public Class KONU_LINK
     Public Sub EKLE_SATIR_ÖNE()
         Dim D As DataTable = DataGridView1.DataSource
         Dim DR As DataRow = D.NewRow
-        D.Rows.InsertAt(DR, DataGridView1.CurrentRow.Index)
+        D.Rows.InsertAt(DR, D.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row))
         DataGridView1.CurrentCell = DataGridView1.Item(0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0))
 
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -792,7 +792,7 @@ Public Class KONU_LINK
     Public Sub EKLE_SATIR_ALTA()
         Dim D As DataTable = DataGridView1.DataSource
         Dim DR As DataRow = D.NewRow
-        D.Rows.InsertAt(DR, Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count))
+        D.Rows.InsertAt(DR, Math.Min(D.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row) + 1, DataGridView1.Rows.Count))
         DataGridView1.CurrentCell = DataGridView1.Item(0, Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1))
 
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
