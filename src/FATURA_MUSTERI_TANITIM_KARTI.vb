@@ -3,10 +3,11 @@ Imports System.IO
 
 ''' <summary>
 ''' Customer card form. The grid is bound to a DataTable whose rows are stored as tab-separated
-''' lines in MÜŞTERİ.TXT. Grid row indexes are used directly as DataTable row indexes in the move,
-''' insert and delete helpers.
+''' lines in MÜŞTERİ.TXT. Grid row indexes are used directly as DataTable row indexes in the
+''' insert helpers.
 ''' </summary>
 Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
+    Private DOSYA_OKUNAMADI As Boolean
     ''' <summary>
     ''' KeyPreview is set in Load, so every key released anywhere on the form, including while a
     ''' cell is being edited, rewrites the whole file. Changes made only through the context menu
@@ -184,8 +185,9 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' row.
     ''' </summary>
     Sub SATIR_BAŞA_TAŞI()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         ' Grid cells come in DataTable column order, because the columns were generated from the
         ' table, so the list lines up with ItemArray.
@@ -196,7 +198,7 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
         RV1.ItemArray = A1.ToArray
         ' Inserting at 0 shifts every existing row down by one.
         DT1.Rows.InsertAt(RV1, 0)
-        ' The original is now one index lower on screen, so it is removed at R1 + 1. For example,
+        ' The original is now one index lower in the table, so it is removed at R1 + 1. For example,
         ' with R1 = 4 the copy goes to 0 and the original, now at 5, is removed. With R1 = 0 the
         ' order does not change.
         DT1.Rows.RemoveAt(R1 + 1)
@@ -215,12 +217,13 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' place in the table, so the header numbers need no update.
     ''' </summary>
     Sub SATIR_YUKARI_TAŞI()
-        Dim TEMP As String = ""
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim TEMP As Object = ""
         ' Clamped at 0, so on the first row R0 equals R1 and the swap changes nothing.
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
-        ' Swaps column by column through a String temporary. For example, with the current row at
+        ' Swaps column by column through an Object temporary. For example, with the current row at
         ' 3, row 2 takes row 3's values and row 3 takes row 2's.
         For C = 0 To DataGridView1.Columns.Count - 1
             TEMP = DataGridView1(C, R0).Value
@@ -235,7 +238,8 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' Mirror of SATIR_YUKARI_TAŞI that swaps with the row below.
     ''' </summary>
     Sub SATIR_AŞAĞI_TAŞI()
-        Dim TEMP As String = ""
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim TEMP As Object = ""
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
@@ -253,8 +257,9 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' current row.
     ''' </summary>
     Sub SATIR_SONA_TAŞI()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -284,7 +289,7 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' </summary>
     Sub KOPYALA()
         ' With copy set to False, the text stays on the clipboard only while this program runs.
-        Clipboard.SetDataObject(DataGridView1.GetClipboardContent.GetText, False)
+        If DataGridView1.GetClipboardContent IsNot Nothing Then Clipboard.SetDataObject(DataGridView1.GetClipboardContent.GetText, False)
     End Sub
     ''' <summary>
     ''' Sorts the view by the column of the current cell. The table's own row order is unchanged.
@@ -293,6 +298,7 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
         Dim DT1 As DataTable = DataGridView1.DataSource
         ' The sort is on text, so codes sort as strings. Descending gives 9, 8, …, 2, 10, 1 rather
         ' than numeric order.
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         DT1.DefaultView.Sort = DT1.Columns(DataGridView1.CurrentCell.ColumnIndex).ColumnName & " DESC"
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -309,6 +315,7 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     Sub ARTAN_SIRALAMA()
         Dim DT1 As DataTable = DataGridView1.DataSource
         ' Text ordering applies: ascending gives 1, 10, 2, 3, …
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         DT1.DefaultView.Sort = DT1.Columns(DataGridView1.CurrentCell.ColumnIndex).ColumnName & " ASC"
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -323,8 +330,9 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' rewritten afterwards because the rows below move up.
     ''' </summary>
     Sub SATIR_SİL()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
-        DT1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+        DT1.Rows.Remove(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -347,6 +355,7 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' empty strings.
     ''' </summary>
     Sub SATIR_ÖNE_EKLE()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
         ' The current index is used as the table position, so the new row takes that place and the
@@ -365,6 +374,7 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' Inserts an empty row below the current one.
     ''' </summary>
     Sub SATIR_ALTA_EKLE()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
         ' The upper bound is Rows.Count, not Rows.Count - 1, so on the last row the new row is
@@ -384,12 +394,14 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
     ''' Writes every grid row as one tab-joined line, in grid order, overwriting the file.
     ''' </summary>
     Sub DOSYA_KAYDET_DGV()
-        ' Errors are skipped silently. If the writer cannot be opened, the remaining lines fail
-        ' too and nothing is written, with no message.
+        ' Errors are skipped. If the writer cannot be opened, the remaining lines fail too and
+        ' nothing is written; the error is shown in a message at the end.
         On Error Resume Next
+        ' Keeps the file as it is while its last read has failed.
+        If DOSYA_OKUNAMADI Then Exit Sub
         SaveFileDialog1.Filter = "TXT|*.TXT|*.*|*.*"
-        ' The dialog is never shown, so this relative name is used as the path as is. It resolves
-        ' against the process's current directory; InitialDirectory has no effect on it.
+        ' The dialog is never shown, so this name is combined with the startup folder when the
+        ' file is written; InitialDirectory has no effect on it.
         SaveFileDialog1.FileName = "MÜŞTERİ.TXT"
         SaveFileDialog1.InitialDirectory = Application.StartupPath
 
@@ -410,11 +422,12 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
 
         ' Encoding.Default is the system ANSI code page on .NET Framework. Reading must use the
         ' same encoding, or the Turkish letters come back garbled.
-        Dim writer As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
+        Dim writer As New System.IO.StreamWriter(IO.Path.Combine(Application.StartupPath, SaveFileDialog1.FileName), False, System.Text.Encoding.Default)
         ' SB already ends each line with a newline, so WriteLine adds one blank line at the end.
         ' The loader skips blank lines.
         writer.WriteLine(SB.ToString)
         writer.Close()
+        If Err.Number <> 0 Then MessageBox.Show(Err.Description)
     End Sub
 
     Private Sub KAYDETToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KAYDETToolStripMenuItem.Click
@@ -433,10 +446,12 @@ Public Class FATURA_MÜŞTERİ_TANITIM_KARTI
         On Error Resume Next
         OpenFileDialog1.InitialDirectory = Application.StartupPath
         OpenFileDialog1.Filter = "TXT|*.TXT|*.*|*.*"
-        ' The dialog is never shown, so this relative name is read as is, against the current
-        ' directory, while Load checks for the file under Application.StartupPath.
+        ' The dialog is never shown, so this name is read from Application.StartupPath, where
+        ' Load checks for the file.
         OpenFileDialog1.FileName = "MÜŞTERİ.TXT"
-        Dim DOSYA1 As ArrayList = New ArrayList(IO.File.ReadAllLines(OpenFileDialog1.FileName, System.Text.Encoding.Default))
+        Dim DOSYA1 As ArrayList = New ArrayList(IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, OpenFileDialog1.FileName), System.Text.Encoding.Default))
+        DOSYA_OKUNAMADI = DOSYA1 Is Nothing
+        If DOSYA_OKUNAMADI Then Exit Sub
         Dim Dt1 As New DataTable
 
         ' The column names and order must match DT1_MÜŞTERİ and the field order written by the

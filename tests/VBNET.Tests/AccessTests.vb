@@ -305,7 +305,9 @@ Public Class AccessTests
 
     <Fact>
     Public Sub FATURA_customer_card_keeps_its_list_in_MÜŞTERİ_TXT_on_each_key_release()
-        IO.File.Delete("MÜŞTERİ.TXT")
+        ' The card keeps its file beside the program (Application.StartupPath), not in the working folder.
+        Dim TXT = IO.Path.Combine(Application.StartupPath, "MÜŞTERİ.TXT")
+        IO.File.Delete(TXT)
         OpenFromMenu("FATURA_MENU")
         ' MÜŞTERİ SEÇİMİ shows the card; a key released in its grid reaches the card's KeyUp through KeyPreview.
         Act.Modal(Sub() UI.Forms.FATURA_MENU.Button1.PerformClick(),
@@ -316,7 +318,7 @@ Public Class AccessTests
                       Card.Close()
                   End Sub)
         UI.Run(Sub() UI.Forms.FATURA_MENU.Close())
-        Dim Lines = IO.File.ReadAllLines("MÜŞTERİ.TXT").Where(Function(x) x <> "").ToArray()
+        Dim Lines = IO.File.ReadAllLines(TXT).Where(Function(x) x <> "").ToArray()
         Assert.Equal(10, Lines.Length)
         Assert.Equal(10, Lines(0).Split(ChrW(9)).Length)
         Assert.Equal("YENİ İSİM", Lines(0).Split(ChrW(9))(1))
