@@ -1,4 +1,5 @@
 Public Class FATURA_STOK_TANITIM_KARTI
+    Private DOSYA_OKUNAMADI As Boolean
     ''' <summary>
     ''' Saves on close. Hide does not raise this event, so hiding after picking a product does not
     ''' save.
@@ -113,8 +114,8 @@ Public Class FATURA_STOK_TANITIM_KARTI
 
         For Each R As DataGridViewRow In FATURA_MENU.DataGridView1.Rows
             ' Column 6 of the invoice grid gets quantity times price for every row, not only the
-            ' new one, e.g. 3 × 12.5 = 37.5.
-            R.Cells(6).Value = R.Cells(4).Value * R.Cells(5).Value
+            ' new one, e.g. 3 × 12.5 = 37.5. An empty quantity or price counts as 0.
+            R.Cells(6).Value = If(IsDBNull(R.Cells(4).Value), 0, R.Cells(4).Value) * If(IsDBNull(R.Cells(5).Value), 0, R.Cells(5).Value)
         Next
 
         ' Hide, not Close, so FormClosed does not run and nothing is saved here. The grid keeps
@@ -179,12 +180,13 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' <summary>
     ''' Moves the current row to the top by copying its cell values, in grid column order, into a
     ''' new DataRow. This relies on the grid columns being the table's columns in the same order.
-    ''' The grid index is used as the table index, which matches only while DefaultView has no sort.
-    ''' Needs a current row; with an empty grid CurrentRow is Nothing.
+    ''' The table index is taken from the row behind the grid row, so it also holds under a sort.
+    ''' With an empty grid CurrentRow is Nothing and nothing is moved.
     ''' </summary>
     Sub SATIR_BAŞA_TAŞI()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -208,13 +210,13 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' equals R1 and nothing changes.
     ''' </summary>
     Sub SATIR_YUKARI_TAŞI()
-        Dim TEMP As String = ""
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
         For C = 0 To DataGridView1.Columns.Count - 1
-            ' Each value passes through a String, so numbers become text and are converted back by
-            ' the bound column type on assignment.
+            ' Each value is held as an Object, so numbers and nulls are swapped as they are.
             TEMP = DataGridView1(C, R0).Value
             DataGridView1(C, R0).Value = DataGridView1(C, R1).Value
             DataGridView1(C, R1).Value = TEMP
@@ -225,7 +227,8 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' Same swap with the row below. On the last row R2 equals R1 and nothing changes.
     ''' </summary>
     Sub SATIR_AŞAĞI_TAŞI()
-        Dim TEMP As String = ""
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
+        Dim TEMP As Object = Nothing
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
@@ -237,8 +240,9 @@ Public Class FATURA_STOK_TANITIM_KARTI
         DataGridView1.CurrentCell = DataGridView1(0, R2)
     End Sub
     Sub SATIR_SONA_TAŞI()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
-        Dim R1 As Integer = DataGridView1.CurrentRow.Index
+        Dim R1 As Integer = DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         Dim A1 As New ArrayList
         For Each C As DataGridViewCell In DataGridView1.Rows(DataGridView1.CurrentRow.Index).Cells
             A1.Add(C.Value)
@@ -263,7 +267,7 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' clipboard data is not kept after the application exits.
     ''' </summary>
     Sub KOPYALA()
-        Clipboard.SetDataObject(DataGridView1.GetClipboardContent.GetText, False)
+        If DataGridView1.GetClipboardContent IsNot Nothing Then Clipboard.SetDataObject(DataGridView1.GetClipboardContent.GetText, False)
     End Sub
     ''' <summary>
     ''' Sorts the view by the current cell's column, while the table rows keep their order. The
@@ -272,6 +276,7 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' </summary>
     Sub AZALAN_SIRALA()
         Dim DT1 As DataTable = DataGridView1.DataSource
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         DT1.DefaultView.Sort = DT1.Columns(DataGridView1.CurrentCell.ColumnIndex).ColumnName & " DESC"
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -284,6 +289,7 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' </summary>
     Sub ARTAN_SIRALAMA()
         Dim DT1 As DataTable = DataGridView1.DataSource
+        If DataGridView1.CurrentCell Is Nothing Then Exit Sub
         DT1.DefaultView.Sort = DT1.Columns(DataGridView1.CurrentCell.ColumnIndex).ColumnName & " ASC"
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -292,9 +298,10 @@ Public Class FATURA_STOK_TANITIM_KARTI
         DataGridView1.RowHeadersWidth = 90
     End Sub
     Sub SATIR_SİL()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
-        ' Removes by grid index, which is the table index only while the view has no sort.
-        DT1.Rows.RemoveAt(DataGridView1.CurrentRow.Index)
+        ' Removes the table row behind the current grid row, which also holds under a sort.
+        DT1.Rows.Remove(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -311,6 +318,7 @@ Public Class FATURA_STOK_TANITIM_KARTI
         DT1.Rows.Clear()
     End Sub
     Sub SATIR_ÖNE_EKLE()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
         ' Inserts a row with every column null at the current position, pushing the current row
@@ -324,6 +332,7 @@ Public Class FATURA_STOK_TANITIM_KARTI
         DataGridView1.RowHeadersWidth = 90
     End Sub
     Sub SATIR_ALTA_EKLE()
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
         ' Min caps the index at Rows.Count, so inserting below the last row appends. With 10 rows
@@ -343,6 +352,8 @@ Public Class FATURA_STOK_TANITIM_KARTI
     ''' in the calling handler, including FormClosed and KeyUp.
     ''' </summary>
     Sub DOSYA_KAYDET_DGV()
+        ' Keeps the file as it is while its last read has failed.
+        If DOSYA_OKUNAMADI Then Exit Sub
         SaveFileDialog1.Filter = "TXT|*.TXT|*.*|*.*"
         SaveFileDialog1.FileName = "STOK.TXT"
         SaveFileDialog1.InitialDirectory = Application.StartupPath
@@ -356,11 +367,11 @@ Public Class FATURA_STOK_TANITIM_KARTI
             SB.AppendLine(Join(A1.ToArray, vbTab))
         Next
 
-        ' The save dialog is never shown. Only its FileName is used, so the file written is the
-        ' relative name STOK.TXT, resolved against the process's current directory, and
-        ' InitialDirectory plays no part. False overwrites instead of appending. Encoding.Default
-        ' is the system ANSI code page, the same encoding the load uses.
-        Dim writer As New IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
+        ' The save dialog is never shown. Only its FileName is used, combined with the startup
+        ' folder where Load looks for the file, and InitialDirectory plays no part. False
+        ' overwrites instead of appending. Encoding.Default is the system ANSI code page, the same
+        ' encoding the load uses.
+        Dim writer As New IO.StreamWriter(IO.Path.Combine(Application.StartupPath, SaveFileDialog1.FileName), False, System.Text.Encoding.Default)
         ' WriteLine after AppendLine leaves an extra empty line at the end, and the load skips
         ' blank lines.
         writer.WriteLine(SB.ToString)
@@ -379,9 +390,11 @@ Public Class FATURA_STOK_TANITIM_KARTI
         OpenFileDialog1.InitialDirectory = Application.StartupPath
         OpenFileDialog1.Filter = "TXT|*.TXT|*.*|*.*"
         OpenFileDialog1.FileName = "STOK.TXT"
-        ' The open dialog is never shown either. The read uses the bare name STOK.TXT, resolved
-        ' against the current directory.
-        Dim DOSYA1 As ArrayList = New ArrayList(IO.File.ReadAllLines(OpenFileDialog1.FileName, System.Text.Encoding.Default))
+        ' The open dialog is never shown either. STOK.TXT is read from the startup folder, where
+        ' Load checks for it.
+        Dim DOSYA1 As ArrayList = New ArrayList(IO.File.ReadAllLines(IO.Path.Combine(Application.StartupPath, OpenFileDialog1.FileName), System.Text.Encoding.Default))
+        DOSYA_OKUNAMADI = DOSYA1 Is Nothing
+        If DOSYA_OKUNAMADI Then Exit Sub
         Dim Dt1 As New DataTable
         Dt1.Columns.Add("MAL KODU", GetType(Integer))
         Dt1.Columns.Add("MAL ADI", GetType(String))
@@ -392,12 +405,12 @@ Public Class FATURA_STOK_TANITIM_KARTI
 
         For Each R As String In DOSYA1
             ' Fields are taken in file order: code, name, unit, VAT, quantity, price. The table
-            ' converts each string to its column type. A line with more than six fields, or a
-            ' field that does not convert (for example an empty code), makes Rows.Add throw, and
+            ' converts each string to its column type, and empty fields are stored as null. A line
+            ' with more than six fields, or a field that does not convert, makes Rows.Add throw, and
             ' On Error Resume Next then skips that line only. Missing trailing fields are left
             ' null. Lines that are blank after trimming are ignored, which also absorbs the extra
             ' newline the save writes at the end.
-            If Trim(R) <> "" Then Dt1.Rows.Add(Split(R, vbTab))
+            If Trim(R) <> "" Then Dt1.Rows.Add(BOŞLARI_NULL_YAP(Split(R, vbTab)))
         Next
 
         DataGridView1.RowTemplate.MinimumHeight = 32
@@ -420,6 +433,13 @@ Public Class FATURA_STOK_TANITIM_KARTI
             DataGridView1.Columns(C).DefaultCellStyle.Format = "N2"
         Next
     End Sub
+    Private Function BOŞLARI_NULL_YAP(ALANLAR As String()) As Object()
+        Dim SONUÇ(ALANLAR.Length - 1) As Object
+        For I = 0 To ALANLAR.Length - 1
+            If ALANLAR(I) = "" Then SONUÇ(I) = DBNull.Value Else SONUÇ(I) = ALANLAR(I)
+        Next
+        Return SONUÇ
+    End Function
 
     ''' <summary>
     ''' Shows this class's code as fixed RTF text. The listing is a static copy, so a change to the
