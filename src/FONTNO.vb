@@ -59,9 +59,9 @@ Public Class FONTNO
     Private Sub fontlar_MouseWheel(sender As Object, e As MouseEventArgs) Handles Me.MouseWheel
         On Error Resume Next
         If Control.ModifierKeys = Keys.Control Then
-            ' Static, so hs is read once, from the Arial 20 default style, and keeps its value
-            ' even after LİSTELE resets the column to 50.
-            Static hs = DataGridView1.DefaultCellStyle.Font.Size
+            ' hs is read each time from the KARAKTER column's current font, so it follows
+            ' LİSTELE resetting the column to 50.
+            Dim hs = DataGridView1.Columns(1).DefaultCellStyle.Font.Size
             If e.Delta < 0 Then
                 hs -= 5
                 ' Smallest size is 5. Growth has no upper limit.
@@ -159,7 +159,7 @@ Public Class FONTNO
         rtf.AppendLine("    \cf1 Private\cf2  \cf1 Sub\cf2  fontlar_MouseWheel(sender \cf1 As\cf2  \cf1 Object\cf2 , e \cf1 As\cf2  MouseEventArgs) \cf1 Handles\cf2  \cf1 Me\cf2 .MouseWheel\par")
         rtf.AppendLine("        \cf1 On\cf2  \cf1 Error\cf2  \cf1 Resume\cf2  \cf1 Next\cf2 \par")
         rtf.AppendLine("        \cf1 If\cf2  Control.ModifierKeys = Keys.Control \cf1 Then\cf2 \par")
-        rtf.AppendLine("            \cf1 Static\cf2  hs = DataGridView1.DefaultCellStyle.Font.Size\par")
+        rtf.AppendLine("            \cf1 Dim\cf2  hs = DataGridView1.Columns(1).DefaultCellStyle.Font.Size\par")
         rtf.AppendLine("            \cf1 If\cf2  e.Delta < 0 \cf1 Then\cf2 \par")
         rtf.AppendLine("                hs -= 5\par")
         rtf.AppendLine("                hs = Math.Max(hs, 5)\par")
