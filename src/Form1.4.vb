@@ -152,7 +152,13 @@ Partial Public Class KODLAR
         e.Add({""})
         ' This removes the label left by the previous call, so repeated calls do not stack
         ' labels.
+        e.Add({"Dim ESKI As Label = TryCast(Me.Controls(""CIZIM""), Label)"})
         e.Add({"Me.Controls.RemoveByKey(""CIZIM"")"})
+        e.Add({"If ESKI IsNot Nothing Then"})
+        e.Add({"Dim ESKI_RESIM As Image = ESKI.Image"})
+        e.Add({"ESKI.Dispose()"})
+        e.Add({"If ESKI_RESIM IsNot Nothing Then ESKI_RESIM.Dispose()"})
+        e.Add({"End If"})
         e.Add({"Me.Controls.Add(LB1)"})
         ' The label must be added first, so that Dock Fill has sized it before Width and
         ' Height are read.
@@ -162,6 +168,9 @@ Partial Public Class KODLAR
         ' (-3600, -3700).
         e.Add({"CIZ2.TranslateTransform(RESIM2.Width \ 2 - RESIM1.Width \ 2, RESIM2.Height \ 2 - RESIM1.Height \ 2)"})
         e.Add({"CIZ2.DrawImage(RESIM1, 0, 0, RESIM1.Width, RESIM1.Height)"})
+        e.Add({"CIZ2.Dispose()"})
+        e.Add({"CIZ.Dispose()"})
+        e.Add({"RESIM1.Dispose()"})
         e.Add({""})
         e.Add({"'Static GOSTER As Boolean = False : GOSTER = GOSTER Xor True"})
         e.Add({"LB1.Visible = True"})
@@ -232,8 +241,9 @@ Partial Public Class KODLAR
         e.Add({"Dim RESIM As Image = Image.FromFile(OpenFileDialog1.FileName)"})
         ' Inserting goes through the clipboard, so whatever the clipboard held before is
         ' replaced.
-        e.Add({"Clipboard.SetDataObject(RESIM)"})
+        e.Add({"Clipboard.SetDataObject(RESIM, True)"})
         e.Add({"RichTextBox1.Paste()"})
+        e.Add({"RESIM.Dispose()"})
         e.Add({"End Sub"})
         Return e
     End Function
