@@ -135,7 +135,7 @@ Public Class KELİME_AYIKLAMA_PROGRAMI
     ''' holds at most one file unless it was emptied with SİL2.
     ''' </summary>
     Function DOSYA_OKU() As ArrayList
-        On Error Resume Next
+        On Error GoTo OKUMA_HATASI
         Dim A1, A2 As ArrayList
         A1 = New ArrayList
         For Each DOSYA As String In ListBox2.Items
@@ -167,6 +167,9 @@ Public Class KELİME_AYIKLAMA_PROGRAMI
             Next
         Next DOSYA
         Return A1
+OKUMA_HATASI:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Return Nothing
     End Function
 
     ''' <summary>
@@ -176,7 +179,7 @@ Public Class KELİME_AYIKLAMA_PROGRAMI
     ''' list too; Button3_Click skips empty text tokens on its own.
     ''' </summary>
     Function KELİMELER_OKU() As ArrayList
-        On Error Resume Next
+        On Error GoTo OKUMA_HATASI
         Dim A1, A2, S1 As New ArrayList
         A1 = New ArrayList
         For Each DOSYA As String In ListBox1.Items
@@ -200,6 +203,9 @@ Public Class KELİME_AYIKLAMA_PROGRAMI
             Next
         Next DOSYA
         Return A1
+OKUMA_HATASI:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        Return Nothing
     End Function
 
 
@@ -208,7 +214,9 @@ Public Class KELİME_AYIKLAMA_PROGRAMI
         On Error Resume Next
         Dim DOSYA, KELİMELER, SONUÇ, A1 As New ArrayList
         DOSYA = DOSYA_OKU()
+        If DOSYA Is Nothing Then Exit Sub
         KELİMELER = KELİMELER_OKU()
+        If KELİMELER Is Nothing Then Exit Sub
 
         For Each O As ArrayList In DOSYA
             A1 = New ArrayList
@@ -258,15 +266,21 @@ Public Class KELİME_AYIKLAMA_PROGRAMI
         ' False means an existing file is overwritten, not appended to. Encoding.Default matches
         ' the encoding used when reading, so characters of the system code page are written back
         ' as they were read.
+        On Error GoTo KAYIT_HATASI
         Dim writer As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         writer.Write(SB.ToString) 'satIRLARI yazıp bitir
         ' The writer is closed before Explorer is asked to open the file, so the file is complete
         ' when it opens.
         writer.Close()
+        On Error Resume Next
         ' The path is quoted so names with spaces, like the suggested "SONUÇ (...)", reach
         ' Explorer as one argument.
         Shell("EXPLORER """ & SaveFileDialog1.FileName & """", AppWinStyle.MaximizedFocus)
 
+        Exit Sub
+KAYIT_HATASI:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
+        ListBox3.Items.Clear()
     End Sub
 
     Private Sub ListBox2_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ListBox2.SelectedIndexChanged
