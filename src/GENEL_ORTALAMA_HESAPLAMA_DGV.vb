@@ -302,6 +302,9 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
             ' KAYDET writes at the end.
             If Trim(R) <> "" Then DataGridView1.Rows.Add(Split(R, vbTab))
         Next
+        For I = 0 To DataGridView1.Rows.Count - 1
+            DataGridView1.Rows(I).HeaderCell.Value = (I + 1).ToString
+        Next
         DataGridView1.AllowUserToAddRows = False
     End Sub
 
@@ -541,6 +544,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
         ' shadow the class fields of the same names, so the per-page mode never moves this cursor
         ' or this page number.
         Dim R As DataGridViewRow
+        Using HUCRE_FONT As New Font("ARIAL", 10, FontStyle.Regular), CIZGI As New Pen(Brushes.Black, 0.2)
         For K = SATIR To DataGridView1.Rows.Count - 1
             R = DataGridView1.Rows(K)
             ' Y1 grows by 10 mm per row, so the first data row of a page is at 40 mm and the tenth
@@ -548,10 +552,10 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
             X1 = 0 : Y1 += SATYUK
             For Each C As DataGridViewCell In R.Cells
                 e.Graphics.DrawString(C.Value, _
-                   New Font("ARIAL", 10, FontStyle.Regular), Brushes.Black, _
+                   HUCRE_FONT, Brushes.Black, _
                    New Point(P1.X + X1, P1.Y + Y1), YAZI_SOL)
 
-                e.Graphics.DrawRectangle(New Pen(Brushes.Black, 0.2), P1.X + X1, P1.Y + Y1 - 3, CInt(C.Size.Width * 0.15), SATYUK)
+                e.Graphics.DrawRectangle(CIZGI, P1.X + X1, P1.Y + Y1 - 3, CInt(C.Size.Width * 0.15), SATYUK)
                 X1 += C.Size.Width * 0.15
             Next C
             ' After the last row, Mod wraps SATIR back to 0, so the next print job starts from the
@@ -571,6 +575,8 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
                 e.HasMorePages = False
             End If
         Next K
+        End Using
+        SAYFANO = 1
 
     End Sub
 
@@ -658,15 +664,16 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
         Dim R As DataGridViewRow
         ' SATIR is the class field the caller sets before each Print call, so every job starts at
         ' its own first row. With 33 rows the jobs start at rows 0, 10, 20 and 30.
+        Using HUCRE_FONT As New Font("ARIAL", 10, FontStyle.Regular), CIZGI As New Pen(Brushes.Black, 0.2)
         For K = SATIR To DataGridView1.Rows.Count - 1
             R = DataGridView1.Rows(K)
             X1 = 0 : Y1 += SATYUK
             For Each C As DataGridViewCell In R.Cells
                 e.Graphics.DrawString(C.Value, _
-                   New Font("ARIAL", 10, FontStyle.Regular), Brushes.Black, _
+                   HUCRE_FONT, Brushes.Black, _
                    New Point(P1.X + X1, P1.Y + Y1), YAZI_SOL)
 
-                e.Graphics.DrawRectangle(New Pen(Brushes.Black, 0.2), P1.X + X1, P1.Y + Y1 - 3, CInt(C.Size.Width * 0.15), SATYUK)
+                e.Graphics.DrawRectangle(CIZGI, P1.X + X1, P1.Y + Y1 - 3, CInt(C.Size.Width * 0.15), SATYUK)
                 X1 += C.Size.Width * 0.15
             Next C
             SATIR = (SATIR + 1) Mod DataGridView1.Rows.Count
@@ -680,6 +687,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
                 Exit Sub
             End If
         Next K
+        End Using
     End Sub
 
     ''' <summary>
