@@ -99,11 +99,12 @@ Public Class GOREVYAZ
         ' statement.
         On Error Resume Next
         ' The default task list is loaded when the grid is empty, so n is never zero in the Mod
-        ' below. The student list is then always rebuilt as placeholder names from NumericUpDown2,
-        ' which replaces any names already loaded.
+        ' below. The student list is built as placeholder names from NumericUpDown2 only when
+        ' the grid is empty, so names already loaded are kept.
         If DataGridView2.Rows.Count = 0 Then _
                  GÖREVLERToolStripMenuItem_Click(GÖREVLERToolStripMenuItem, EventArgs.Empty)
-        ÖĞRENCİLERToolStripMenuItem_Click(sender, EventArgs.Empty)
+        If DataGridView1.Rows.Count = 0 Then _
+                 ÖĞRENCİLERToolStripMenuItem_Click(sender, EventArgs.Empty)
 
         ' The week columns must exist before the fill loop, because the loop runs over columns 2
         ' and up.
