@@ -43,10 +43,12 @@ Public Class GRAFİK_CHART_POLAR
         Dim RESIM As New System.Drawing.Bitmap(Chart1.Width, Chart1.Height)
         Dim CIZ As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(RESIM)
         Chart1.Printing.PrintPaint(CIZ, New System.Drawing.Rectangle(System.Drawing.Point.Empty, Chart1.Size))
+        CIZ.Dispose()
         ' The clipboard is cleared first so the chart image is its only content after this. Any
         ' clipboard failure here surfaces from the form's Load.
         Clipboard.Clear()
         Clipboard.SetImage(RESIM)
+        ' RESIM is not disposed: under Mono the clipboard keeps this bitmap itself, not a copy.
     End Sub
 
     Public Function KONU01()
@@ -88,6 +90,7 @@ Public Class GRAFİK_CHART_POLAR
             "   \cf1 Dim\cf3  RESIM \cf1 As\cf3  \cf1 New\cf3  System.Drawing.\cf4 Bitmap\cf3 (Chart1.Width, Chart1.Height)\par" &
             "   \cf1 Dim\cf3  CIZ \cf1 As\cf3  System.Drawing.\cf4 Graphics\cf3  = System.Drawing.\cf4 Graphics\cf3 .FromImage(RESIM)\par" &
             "   Chart1.Printing.PrintPaint(CIZ, \cf1 New\cf3  System.Drawing.\cf4 Rectangle\cf3 (System.Drawing.\cf4 Point\cf3 .Empty, Chart1.Size))\par" &
+            "   CIZ.Dispose()\par" &
             "   \cf4 Clipboard\cf3 .Clear()\par" &
             "   \cf4 Clipboard\cf3 .SetImage(RESIM)\par" &
             "  \cf1 End\cf3  \cf1 Sub\cf3\par" &
