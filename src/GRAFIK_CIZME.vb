@@ -39,10 +39,11 @@ Public Class GRAFIK_CIZME
 
   Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
     REM YAZDIRMA
+    PrintDialog1.Document = PrintDocument1
     If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
     PrintDocument1.DefaultPageSettings.Landscape = False
-    ' PrintDialog1 is not linked to PrintDocument1, so the chosen printer has to be copied over.
-    ' Only the name is carried across, not the other choices made in the dialog.
+    ' PrintDialog1.Document is PrintDocument1, so copies and other settings chosen in the
+    ' dialog are applied to it directly.
     PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
     ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
     If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
@@ -144,8 +145,9 @@ Public Class GRAFIK_CIZME
     ' Anything drawn outside this bitmap's size is cut off.
     Dim RESIM As New Bitmap(PB.Width, PB.Height)
 
-    Dim CIZ As Graphics = Graphics.FromImage(RESIM)
-    ÇİZİM(CIZ)
+    Using CIZ As Graphics = Graphics.FromImage(RESIM)
+      ÇİZİM(CIZ)
+    End Using
 
     ' Normal shows the bitmap 1:1 from the top-left, so drawing units stay equal to screen pixels.
     ' The picture is drawn only once, at load.
