@@ -68,7 +68,9 @@ Public Class GRAFİK_CHART
         Dim RESIM As New System.Drawing.Bitmap(Chart1.Width, Chart1.Height)
         Dim CIZ As System.Drawing.Graphics = System.Drawing.Graphics.FromImage(RESIM)
         Chart1.Printing.PrintPaint(CIZ, New System.Drawing.Rectangle(System.Drawing.Point.Empty, Chart1.Size))
+        CIZ.Dispose()
         Clipboard.SetImage(RESIM)
+        ' RESIM is not disposed: under Mono the clipboard keeps this bitmap itself, not a copy.
     End Sub
 
     ''' <summary>
