@@ -178,13 +178,17 @@ Partial Public Class HTML
             If satır <> RichTextBox2.Lines.Count - 1 Then SB.AppendLine(Trim(RichTextBox2.Lines.GetValue(satır))) _
        Else SB.Append(Trim(RichTextBox2.Lines.GetValue(satır)))
         Next
+        RichTextBox2.Text = SB.ToString
+        RENKLE2()
     End Sub
 
     Public Sub ÖN_İZLEME()
-        ' If no file with the current name exists, the user is asked to save first. The write
-        ' below uses whatever FileName then holds, and SAVE_AS sets it to index.html before
-        ' showing the dialog.
-        If Not System.IO.File.Exists(SaveFileDialog1.FileName) Then SAVE_AS()
+        ' If no file with the current name exists, the user is asked to save first. When that
+        ' save dialog is cancelled, nothing is written or opened.
+        If Not System.IO.File.Exists(SaveFileDialog1.FileName) Then
+            SAVE_AS()
+            If System.IO.File.Exists(SaveFileDialog1.FileName) = False OrElse Not System.IO.Path.IsPathRooted(SaveFileDialog1.FileName) Then Exit Sub
+        End If
         Dim SB As New System.Text.StringBuilder
         SB.Append(RichTextBox2.Text)
         ' Overwrites the file in the system ANSI code page. This matches the windows-1254 meta tag
@@ -192,7 +196,7 @@ Partial Public Class HTML
         Dim SW As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         SW.Write(SB.ToString)
         SW.Close()
-        System.Diagnostics.Process.Start(SaveFileDialog1.FileName, Me.MaximizeBox)
+        System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
     End Sub
 
     ''' <summary>
@@ -200,13 +204,16 @@ Partial Public Class HTML
     ''' the file last chosen by the other.
     ''' </summary>
     Public Sub ÖN_İZLEME1()
-        If Not System.IO.File.Exists(SaveFileDialog1.FileName) Then SAVE_AS1()
+        If Not System.IO.File.Exists(SaveFileDialog1.FileName) Then
+            SAVE_AS1()
+            If System.IO.File.Exists(SaveFileDialog1.FileName) = False OrElse Not System.IO.Path.IsPathRooted(SaveFileDialog1.FileName) Then Exit Sub
+        End If
         Dim SB As New System.Text.StringBuilder
         SB.Append(RichTextBox1.Text)
         Dim SW As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         SW.Write(SB.ToString)
         SW.Close()
-        System.Diagnostics.Process.Start(SaveFileDialog1.FileName, Me.MaximizeBox)
+        System.Diagnostics.Process.Start(SaveFileDialog1.FileName)
     End Sub
 
     Private Sub OPEN()
@@ -314,7 +321,8 @@ Partial Public Class HTML
         ' Draws on a throwaway bitmap of this form's size only to get a Graphics for measuring
         ' text in the list's font. The widths come back as Single and are rounded to whole pixels
         ' when stored in MAXW.
-        Dim GR = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))
+        Dim BMP As New Bitmap(Me.Width, Me.Height)
+        Dim GR = Graphics.FromImage(BMP)
         Dim MAXW As Integer = 0
         For X As Integer = 0 To A1.Count - 1
             MAXW = Math.Max(MAXW, GR.MeasureString(A1(X), LB1.Font).Width)
@@ -324,6 +332,7 @@ Partial Public Class HTML
         ' The height is one text line per entry, capped at the first screen's height minus 50. For
         ' example, 12 entries at 19 px each give 228 px.
         F1.Height = Math.Min(A1.Count * GR.MeasureString("A", LB1.Font).Height, EKRAN.Height - 50)
+        GR.Dispose() : BMP.Dispose()
         ' Places the pop-up at the pointer, with its vertical middle level with the pointer.
         Dim P1 As New Point(MousePosition.X, MousePosition.Y - F1.Height \ 2)
         F1.StartPosition = FormStartPosition.Manual : F1.Location = P1
@@ -462,7 +471,7 @@ Partial Public Class HTML
         ' Any character outside the allowed set is removed at every position where it appears, not
         ' just at i.
         SB.AppendLine(" if(""0123456789"".indexOf(ben.value.charAt(i))==-1)")
-        SB.AppendLine(" ben.value=ben.value.split(ben.value.charAt(i)).join(""""); ")
+        SB.AppendLine(" { ben.value=ben.value.split(ben.value.charAt(i)).join(""""); i--; } ")
         SB.AppendLine(" }")
         SB.AppendLine("}")
         RichTextBox1.Text = SB.ToString
@@ -475,7 +484,7 @@ Partial Public Class HTML
         SB.AppendLine("{")
         SB.AppendLine(" for(i=0;i<ben.value.length;i++){")
         SB.AppendLine(" if(""0123456789 "".indexOf(ben.value.charAt(i))==-1)")
-        SB.AppendLine(" ben.value=ben.value.split(ben.value.charAt(i)).join(""""); ")
+        SB.AppendLine(" { ben.value=ben.value.split(ben.value.charAt(i)).join(""""); i--; } ")
         SB.AppendLine(" }")
         SB.AppendLine(" ben.value=ben.value.split("" "").join("" ""); ")
         SB.AppendLine("}")
@@ -489,7 +498,7 @@ Partial Public Class HTML
         SB.AppendLine("{")
         SB.AppendLine(" for(i=0;i<ben.value.length;i++){")
         SB.AppendLine(" if(""0123456789.,"".indexOf(ben.value.charAt(i))==-1)")
-        SB.AppendLine(" ben.value=ben.value.split(ben.value.charAt(i)).join(""""); ")
+        SB.AppendLine(" { ben.value=ben.value.split(ben.value.charAt(i)).join(""""); i--; } ")
         SB.AppendLine(" }")
         ' Doubled dots are collapsed before commas become dots, so "3,5" gives "3.5" but "1,,2"
         ' ends as "1..2".
@@ -523,8 +532,8 @@ Partial Public Class HTML
         SB.AppendLine("function ucase(ben)")
         SB.AppendLine("// <input type=text name=text1 maxlength=50 size=50 onblur=""ucase(this);"">")
         SB.AppendLine("{")
-        SB.AppendLine("ben.value=ben.value.split(i).join(İ);")
-        SB.AppendLine("ben.value=ben.value.split(ı).join(I);")
+        SB.AppendLine("ben.value=ben.value.split(""i"").join(""İ"");")
+        SB.AppendLine("ben.value=ben.value.split(""ı"").join(""I"");")
         SB.AppendLine("ben.value=ben.value.toUpperCase();")
         SB.AppendLine("}")
         RichTextBox1.Text = SB.ToString
