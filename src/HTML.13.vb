@@ -390,7 +390,7 @@ Partial Public Class HTML
         ' must use an encoding that keeps them, or the submitted values will not match these
         ' strings.
         sb.AppendLine("<option value=" & Chr(34) & "ÇARŞAMBA" & Chr(34) & ">ÇARŞAMBA</option>")
-        sb.AppendLine("<option value=" & Chr(34) & "PEŞEMBE" & Chr(34) & ">PEŞEMBE</option>")
+        sb.AppendLine("<option value=" & Chr(34) & "PERŞEMBE" & Chr(34) & ">PERŞEMBE</option>")
         sb.AppendLine("<option value=" & Chr(34) & "CUMA" & Chr(34) & ">CUMA</option>")
         sb.AppendLine("<option value=" & Chr(34) & "CUMARTESİ" & Chr(34) & ">CUMARTESİ</option>")
         sb.AppendLine("<option value=" & Chr(34) & "PAZAR" & Chr(34) & ">PAZAR</option>")
