@@ -309,16 +309,16 @@ Partial Public Class HTML
         str.AppendLine("<select name=""Select1""style=""width: 400px"">")
 
         str.AppendLine("<option value=""SEÇİNİZ"">SEÇİNİZ</option>")
-        str.AppendLine("<option value="""">1</option>")
-        str.AppendLine("<option value="""">2</option>")
-        str.AppendLine("<option value="""">3</option>")
-        str.AppendLine("<option value="""">4</option>")
-        str.AppendLine("<option value="""">5</option>")
-        str.AppendLine("<option value="""">6</option>")
-        str.AppendLine("<option value="""">7</option>")
-        str.AppendLine("<option value="""">8</option>")
-        str.AppendLine("<option value="""">9</option>")
-        str.AppendLine("<option value="""">10</option>")
+        str.AppendLine("<option value=""1"">1</option>")
+        str.AppendLine("<option value=""2"">2</option>")
+        str.AppendLine("<option value=""3"">3</option>")
+        str.AppendLine("<option value=""4"">4</option>")
+        str.AppendLine("<option value=""5"">5</option>")
+        str.AppendLine("<option value=""6"">6</option>")
+        str.AppendLine("<option value=""7"">7</option>")
+        str.AppendLine("<option value=""8"">8</option>")
+        str.AppendLine("<option value=""9"">9</option>")
+        str.AppendLine("<option value=""10"">10</option>")
 
 
         str.AppendLine("</select>")
@@ -336,8 +336,8 @@ Partial Public Class HTML
         str.AppendLine("<select name=""Select1""style=""width: 400px"">")
 
         str.AppendLine("<option value=""SEÇİNİZ"">SEÇİNİZ</option>")
-        str.AppendLine("<option value="""">YAPTI</option>")
-        str.AppendLine("<option value="""">YAPMADI</option>")
+        str.AppendLine("<option value=""YAPTI"">YAPTI</option>")
+        str.AppendLine("<option value=""YAPMADI"">YAPMADI</option>")
 
 
         str.AppendLine("</select>")
