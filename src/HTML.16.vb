@@ -46,27 +46,27 @@ Partial Public Class HTML
         HTML_OLUSTURMA.AppendLine("ek.T3.value=(kredixnot_toplam/kredi_toplam).toFixed(2);")
         HTML_OLUSTURMA.AppendLine("")
         '----------------------------------
-        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T4.value) && isFinite(ek.E1.value)) ")
+        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T4.value) && isFinite(ek.E1.value.replace("","","".""))) ")
         HTML_OLUSTURMA.AppendLine("{")
         ' The first course assigns eskinot and the next two add to it with +=. This block has to
         ' stay first. isFinite converts the field text before testing, so "12" passes and "12a"
         ' does not.
-        HTML_OLUSTURMA.AppendLine("eskinot=parseFloat(ek.T4.value)*parseFloat(ek.E1.value)")
+        HTML_OLUSTURMA.AppendLine("eskinot=parseFloat(ek.T4.value)*parseFloat(ek.E1.value.replace("","","".""))")
         HTML_OLUSTURMA.AppendLine("}")
         '----------------------------------
         HTML_OLUSTURMA.AppendLine("")
         HTML_OLUSTURMA.AppendLine("")
         '----------------------------------
-        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T5.value) && isFinite(ek.E2.value)) ")
+        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T5.value) && isFinite(ek.E2.value.replace("","","".""))) ")
         HTML_OLUSTURMA.AppendLine("{")
-        HTML_OLUSTURMA.AppendLine("eskinot+=parseFloat(ek.T5.value)*parseFloat(ek.E2.value)")
+        HTML_OLUSTURMA.AppendLine("eskinot+=parseFloat(ek.T5.value)*parseFloat(ek.E2.value.replace("","",""."")) ")
         HTML_OLUSTURMA.AppendLine("}")
         '----------------------------------
         HTML_OLUSTURMA.AppendLine("")
         '----------------------------------
-        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T6.value) && isFinite(ek.E3.value)) ")
+        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T6.value) && isFinite(ek.E3.value.replace("","","".""))) ")
         HTML_OLUSTURMA.AppendLine("{")
-        HTML_OLUSTURMA.AppendLine("eskinot+=parseFloat(ek.T6.value)*parseFloat(ek.E3.value);")
+        HTML_OLUSTURMA.AppendLine("eskinot+=parseFloat(ek.T6.value)*parseFloat(ek.E3.value.replace("","",""."")); ")
         HTML_OLUSTURMA.AppendLine("}")
         '----------------------------------
         HTML_OLUSTURMA.AppendLine("kredixnot_kalan=kredixnot_toplam-eskinot;")
@@ -74,28 +74,28 @@ Partial Public Class HTML
         HTML_OLUSTURMA.AppendLine("")
         '----------------------------------
 
-        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T4.value) && isFinite(ek.T1.value))")
+        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T4.value) && isFinite(ek.Y1.value.replace("","","".""))) ")
         HTML_OLUSTURMA.AppendLine("{")
-        HTML_OLUSTURMA.AppendLine("yeninot=parseFloat(ek.T4.value)*parseFloat(ek.Y1.value)")
+        HTML_OLUSTURMA.AppendLine("yeninot=parseFloat(ek.T4.value)*parseFloat(ek.Y1.value.replace("","",""."")) ")
         HTML_OLUSTURMA.AppendLine("}")
         '----------------------------------
         HTML_OLUSTURMA.AppendLine("")
         '----------------------------------
-        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T5.value) && isFinite(ek.Y2.value))")
+        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T5.value) && isFinite(ek.Y2.value.replace("","","".""))) ")
         HTML_OLUSTURMA.AppendLine("{")
-        HTML_OLUSTURMA.AppendLine("yeninot+=parseFloat(ek.T5.value)*parseFloat(ek.Y2.value)")
+        HTML_OLUSTURMA.AppendLine("yeninot+=parseFloat(ek.T5.value)*parseFloat(ek.Y2.value.replace("","",""."")) ")
         HTML_OLUSTURMA.AppendLine("}")
         '----------------------------------
         HTML_OLUSTURMA.AppendLine("")
         '----------------------------------
-        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T6.value) && isFinite(ek.Y3.value))")
+        HTML_OLUSTURMA.AppendLine("if (isFinite(ek.T6.value) && isFinite(ek.Y3.value.replace("","","".""))) ")
         HTML_OLUSTURMA.AppendLine("{")
-        HTML_OLUSTURMA.AppendLine("yeninot+=parseFloat(ek.T6.value)*parseFloat(ek.Y3.value);")
+        HTML_OLUSTURMA.AppendLine("yeninot+=parseFloat(ek.T6.value)*parseFloat(ek.Y3.value.replace("","",""."")); ")
+        HTML_OLUSTURMA.AppendLine("}")
         ' With the defaults of 73 credits, 120 points, three credits in course 1, old grade FF and
         ' new grade AA, yeninot is 12. kredixnot_kalan becomes 120 - 0 + 12 = 132, and T7 shows
         ' (132 / 73).toFixed(2) = "1.81".
         HTML_OLUSTURMA.AppendLine("kredixnot_kalan=kredixnot_kalan+yeninot;")
-        HTML_OLUSTURMA.AppendLine("}")
         '----------------------------------
         HTML_OLUSTURMA.AppendLine("ek.T7.value=(kredixnot_kalan/kredi_toplam).toFixed(2);")
         '----------------------------------
@@ -325,8 +325,8 @@ Partial Public Class HTML
         ' of them matches.
         HTML_OLUSTURMA.AppendLine(" 		if (delta>0)")
         HTML_OLUSTURMA.AppendLine(" 		{")
-        HTML_OLUSTURMA.AppendLine("					ucgen.T5.value=(-1*b-delta)/(2*a);")
-        HTML_OLUSTURMA.AppendLine("					ucgen.T6.value=(-1*b+delta)/(2*a);")
+        HTML_OLUSTURMA.AppendLine("					ucgen.T5.value=(-1*b-Math.sqrt(delta))/(2*a);")
+        HTML_OLUSTURMA.AppendLine("					ucgen.T6.value=(-1*b+Math.sqrt(delta))/(2*a);")
         HTML_OLUSTURMA.AppendLine("					ucgen.T7.value=""IKI ADET KOK VARDIR"";")
         HTML_OLUSTURMA.AppendLine("					}")
         HTML_OLUSTURMA.AppendLine("")
