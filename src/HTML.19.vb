@@ -101,7 +101,7 @@ Partial Public Class HTML
         sb.AppendLine("Zonguldak	Alaplı	Çaycuma	Devrek	Ereğli / Zonguldak	Gökçebey	Zonguldak Merkez")
         ' This row and the ones below continue the same sequence. They are not a separate block;
         ' the method emits them with no blank line or header between rows.
-        sb.AppendLine("Aksaray	Ağaçören	Aksaray Merkez	Eskil	Gülağaç	Güzelyurt	Ortaköy	Sarıyahşi")
+        sb.AppendLine("Aksaray	Ağaçören	Aksaray Merkez	Eskil	Gülağaç	Güzelyurt	Ortaköy / Aksaray	Sarıyahşi")
         sb.AppendLine("Bayburt	Aydıntepe	Bayburt Merkez	Demirözü")
         sb.AppendLine("Karaman	Ayrancı	Başyayla	Ermenek	Karaman Merkez	Kazımkarabekir	Sarıveliler")
         sb.AppendLine("Kırıkkale	Bahşili	Balışeyh	Çelebi	Delice	Karakeçili	Keskin	Kırıkkale Merkez	Sulakyurt	Yahşihan")

@@ -941,7 +941,7 @@ Partial Public Class HTML
         metin.AppendLine("Aksaray" & vbTab & "Eskil")
         metin.AppendLine("Aksaray" & vbTab & "Gülağaç")
         metin.AppendLine("Aksaray" & vbTab & "Güzelyurt")
-        metin.AppendLine("Aksaray" & vbTab & "Ortaköy")
+        metin.AppendLine("Aksaray" & vbTab & "Ortaköy / Aksaray")
         metin.AppendLine("Aksaray" & vbTab & "Sarıyahşi")
         metin.AppendLine("Bayburt" & vbTab & "Aydıntepe")
         metin.AppendLine("Bayburt" & vbTab & "Bayburt Merkez")
