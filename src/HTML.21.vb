@@ -9,8 +9,8 @@ Partial Public Class HTML
         Dim bilgi As New ArrayList
         Dim sb As New StringBuilder
         For Each sat In RichTextBox3.Lines
-            ' Each double quote in the pasted text is written twice in the output.
-            Dim text As String = Replace(sat, Chr(34), Chr(34) & Chr(34))
+            ' Each backslash and double quote in the pasted text is escaped with a backslash for the script.
+            Dim text As String = Replace(Replace(sat, "\", "\\"), Chr(34), "\" & Chr(34))
             bilgi = New ArrayList
             ' A line without a tab gives a single-element list. Rows with fewer than two cells are
             ' dropped.
@@ -139,7 +139,7 @@ Partial Public Class HTML
         Dim bilgi As New ArrayList
         Dim sb As New StringBuilder
         For Each sat In RichTextBox3.Lines
-            Dim text As String = Replace(sat, Chr(34), Chr(34) & Chr(34))
+            Dim text As String = Replace(Replace(sat, "\", "\\"), Chr(34), "\" & Chr(34))
             bilgi = New ArrayList
             bilgi.AddRange(Split(text, Chr(9)))
             If bilgi.Count >= 2 Then
@@ -279,7 +279,7 @@ Partial Public Class HTML
         Dim satırlar As New ArrayList
         Dim sb As New StringBuilder
         For Each satır In RichTextBox3.Lines
-            Dim text As String = Replace(satır, Chr(34), Chr(34) & Chr(34))
+            Dim text As String = Replace(satır, Chr(34), "&quot;")
             satırlar.Add(New ArrayList(Split(text, Chr(9))))
         Next
         sb.AppendLine("<select style=background-color:Ivory;color:blue;margin-left:100; ID=""CB01"" size=""1"">")
@@ -320,7 +320,7 @@ Partial Public Class HTML
         Dim satırlar As New ArrayList
         Dim sb As New StringBuilder
         For Each satır In RichTextBox3.Lines
-            Dim text As String = Replace(satır, Chr(34), Chr(34) & Chr(34))
+            Dim text As String = Replace(satır, Chr(34), "&quot;")
             satırlar.Add(New ArrayList(Split(text, Chr(9))))
         Next
         sb.AppendLine("<select style=background-color:Ivory;color:blue;margin-left:100; ID=""CB01"" size=""1"">")
@@ -354,7 +354,7 @@ Partial Public Class HTML
         Dim satırlar As New ArrayList
         Dim sb As New StringBuilder
         For Each satır In RichTextBox3.Lines
-            Dim text As String = Replace(satır, Chr(34), Chr(34) & Chr(34))
+            Dim text As String = Replace(satır, Chr(34), "&quot;")
             satırlar.Add(New ArrayList(Split(text, Chr(9))))
         Next
         sb.AppendLine("<select name=""CB01"" size=""1"">")
@@ -377,7 +377,7 @@ Partial Public Class HTML
         Dim satırlar As New ArrayList
         Dim sb As New StringBuilder
         For Each satır In RichTextBox3.Lines
-            Dim text As String = Replace(satır, Chr(34), Chr(34) & Chr(34))
+            Dim text As String = Replace(satır, Chr(34), "&quot;")
             satırlar.Add(New ArrayList(Split(text, Chr(9))))
         Next
         sb.AppendLine("<select name=""CB01"" size=""1"">")
@@ -436,6 +436,7 @@ Partial Public Class HTML
         ' the preview shows the current output.
         If System.IO.File.Exists(SaveFileDialog1.FileName) = False Then
             SAVE_AS4()
+            If System.IO.File.Exists(SaveFileDialog1.FileName) = False OrElse Not System.IO.Path.IsPathRooted(SaveFileDialog1.FileName) Then Exit Sub
         End If
         Dim yazılıcak As New System.Text.StringBuilder
         yazılıcak.Append(RichTextBox4.Text)
@@ -443,7 +444,7 @@ Partial Public Class HTML
         Dim su As New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
         su.Write(yazılıcak.ToString)
         su.Close()
-        Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+        Process.Start(SaveFileDialog1.FileName)
     End Sub
     Private Sub SAVE_AS4()
         SaveFileDialog1.Filter = "html|*.html|*.*|*.*"
