@@ -1195,7 +1195,7 @@ Partial Public Class HTML
 
         sb.AppendLine("<frameset rows=""20%,*"" border=""0"" frameborder=""0"" framespacing=""0"">")
         sb.AppendLine(" <frame name="""" src=""""/>")
-        sb.AppendLine(" <frameset cols=""20%,20%"" border=""0"" frameborder=""0"" framespacing=""0"">")
+        sb.AppendLine(" <frameset cols=""20%,*"" border=""0"" frameborder=""0"" framespacing=""0"">")
         sb.AppendLine(" <frame name="""" src=""""/>")
         sb.AppendLine(" <frame name="""" src=""""/>")
         sb.AppendLine(" </frameset>")
