@@ -337,7 +337,7 @@ Partial Public Class HTML
             sb.AppendLine("</html>")
             ' Like index.html, this file is overwritten on every save. Its text is the full
             ' résumé, not the short placeholder shown by oz.
-            DOSYA = New System.IO.StreamWriter(fi & "\oz.html", False, System.Text.Encoding.Default)
+            DOSYA = New System.IO.StreamWriter(fi & "\oz.html", False, System.Text.Encoding.UTF8)
             DOSYA.Write(sb.ToString)
             DOSYA.Close()
             sb = New System.Text.StringBuilder
@@ -479,7 +479,7 @@ Partial Public Class HTML
             DOSYA.Close()
             ' This call comes after the last file is closed, so the folder opens only once all
             ' five pages are complete on disk.
-            Call Process.Start(fi, MaximizeBox)
+            Call Process.Start(fi)
         End If
     End Sub
     Sub FRAMESET_internal_frame()
