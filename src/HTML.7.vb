@@ -100,7 +100,7 @@ Partial Public Class HTML
         sb.AppendLine("PEMBE")
         sb.AppendLine("</label>")
         sb.AppendLine("<label><br><input type=""radio"" id=""CEVAP01"" name=""fav_language"" value=""5"">")
-        sb.AppendLine("PEMBE")
+        sb.AppendLine("SARI")
         sb.AppendLine("</label>")
         sb.AppendLine("")
         RichTextBox1.Text = sb.ToString
