@@ -27,8 +27,8 @@ Partial Public Class HTML
         ' I.
         str.AppendLine("function ucase(tbox)")
         str.AppendLine("{")
-        str.AppendLine("tbox.value=tbox.value.replace(""ı"",""I"");")
-        str.AppendLine("tbox.value=tbox.value.replace(""i"",""İ"");")
+        str.AppendLine("tbox.value=tbox.value.replace(/ı/g,""I"");")
+        str.AppendLine("tbox.value=tbox.value.replace(/i/g,""İ"");")
         str.AppendLine("tbox.value=tbox.value.toUpperCase();")
         str.AppendLine("}")
         ' Lower-cases an email field as it is typed and drops Turkish letters, slash, asterisk,
@@ -39,7 +39,7 @@ Partial Public Class HTML
         ' This keeps later characters at the same index while the for loop moves on. Once position
         ' i holds "|", it is no longer in the set, so the while loop ends.
         str.AppendLine(" for(i=0;i<ben.value.length;i++) {")
-        str.AppendLine(" while((""ĞğÜüŞşİıÖö/* #\\"").indexOf(ben.value.charAt(i))!=-1){")
+        str.AppendLine(" while((""ĞğÜüŞşİıÖöÇç/* #\\"").indexOf(ben.value.charAt(i))!=-1){")
         str.AppendLine(" ben.value=ben.value.replace(ben.value.charAt(i),""|"");")
         str.AppendLine(" }")
         str.AppendLine("}")
@@ -120,7 +120,7 @@ Partial Public Class HTML
         str.AppendLine("if (basvuru.t5.value=="""") {basvuru.t5.focus();return false;}")
         str.AppendLine("if (basvuru.t6.value=="""") {basvuru.t6.focus();return false;}")
         str.AppendLine("if (basvuru.t7.value=="""") {basvuru.t7.focus();return false;}")
-        str.AppendLine("if (basvuru.t8.value=="""") {basvuru.t8.focus();return false;}")
+        str.AppendLine("if (basvuru.t8.value==""""||basvuru.t8.selectedIndex==0) {basvuru.t8.focus();return false;}")
         str.AppendLine("if (basvuru.t9.value=="""") {basvuru.t9.focus();return false;}")
         str.AppendLine("if (basvuru.t10.value=="""") {basvuru.t10.focus();return false;}")
         str.AppendLine("if (basvuru.t11.value=="""") {basvuru.t11.focus();return false;}")
@@ -156,7 +156,7 @@ Partial Public Class HTML
         str.AppendLine("if (basvuru.t41.value=="""") {basvuru.t41.focus();return false;}")
         str.AppendLine("if (basvuru.t42.value=="""") {basvuru.t42.focus();return false;}")
         str.AppendLine("if (basvuru.t43.value=="""") {basvuru.t43.focus();return false;}")
-        str.AppendLine("if (basvuru.t44.value=="""") {basvuru.t44.focus();return false;}")
+        str.AppendLine("if (basvuru.t44.value==""""||basvuru.t44.selectedIndex==0) {basvuru.t44.focus();return false;}")
         str.AppendLine("if (basvuru.t45.value=="""") {basvuru.t45.focus();return false;}")
         str.AppendLine("if (basvuru.t46.value=="""") {basvuru.t46.focus();return false;}")
         str.AppendLine("if (basvuru.t47.value=="""") {basvuru.t47.focus();return false;}")
@@ -231,8 +231,8 @@ Partial Public Class HTML
         str.AppendLine("<tr> <td width=""298"" align=""right"">ANA ADI</td><td>")
         str.AppendLine(" <input type=text name=t11 maxlength=50 size=50 onchange=""ucase(this)"" ></td></tr>")
         str.AppendLine("<tr> <td width=""298"" align=""right"">TCKIMLIK NO</td><td>")
-        ' This input carries two maxlength attributes.
-        str.AppendLine(" <input type=text name=t12 maxlength=50 size=50 maxlength=11 onkeyup=rakamla(this) ></td></tr>")
+        ' This input carries a single maxlength of 11.
+        str.AppendLine(" <input type=text name=t12 size=50 maxlength=11 onkeyup=rakamla(this) ></td></tr>")
         str.AppendLine("<tr> <td width=""298"" align=""right"">ASKERLIK DURUMU</td><td> ")
         str.AppendLine(" <select size=""1"" name=t13>")
         str.AppendLine(" <option selected>SEÇİNİZ</option>")
