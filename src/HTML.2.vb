@@ -206,7 +206,7 @@ Partial Public Class HTML
         ARR.AddRange(Split(SPP.ToString, vbLf))
         Dim SR As System.IO.StreamWriter
         For I = 0 To ARR.Count - 1 Step 1
-            ARR(I) = "echo " & Chr(34) & ARR(I) & Chr(34) & ";"
+            ARR(I) = "echo " & Chr(34) & Replace(Replace(ARR(I), "\", "\\"), "$", "\$") & Chr(34) & ";"
         Next
         SPP = New System.Text.StringBuilder
         SPP.AppendLine("<?php")
@@ -214,9 +214,9 @@ Partial Public Class HTML
             SPP.AppendLine(SEL)
         Next
         SPP.AppendLine("?>")
-        ' Encoding.UTF8 writes a byte order mark. The ASP and TXT saves use the system ANSI code
+        ' UTF8Encoding(False) writes no byte order mark. The ASP and TXT saves use the system ANSI code
         ' page instead.
-        SR = New System.IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+        SR = New System.IO.StreamWriter(SaveFileDialog1.FileName, False, New System.Text.UTF8Encoding(False))
         SR.Write(SPP.ToString)
         SR.Close()
         System.Diagnostics.Process.Start(SaveFileDialog1.FileName)

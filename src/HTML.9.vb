@@ -97,7 +97,7 @@ Partial Public Class HTML
 
     Sub Standart_Meta_Tag_refresh()
         Dim sb As New System.Text.StringBuilder
-        sb.Append("<meta http-equiv=" + Chr(34) + "refresh" + Chr(34) + " content=" + Chr(34) + "5; URL=" + Chr(34) + Chr(34) + ">")
+        sb.Append("<meta http-equiv=" + Chr(34) + "refresh" + Chr(34) + " content=" + Chr(34) + "5; URL=" + Chr(34) + ">")
         Me.RichTextBox1.Text = sb.ToString
     End Sub
 
@@ -140,7 +140,7 @@ Partial Public Class HTML
 
     Sub STRUCTURE_date_timetxt()
         Dim sb As New System.Text.StringBuilder
-        sb.Append("<time datatime=" + Chr(34) + Chr(34) + "></time>")
+        sb.Append("<time datetime=" + Chr(34) + Chr(34) + "></time>")
         Me.RichTextBox1.Text = sb.ToString
     End Sub
 
@@ -405,9 +405,8 @@ Partial Public Class HTML
 
     Sub KAYDET_DİZİNDEKİ_HTML_DOSYALARINI_PHP_FORMATINDA()
 
-        ' From here on any runtime error is skipped silently. A file that fails to read or write
-        ' produces no message, and the loop continues with the next statement.
-        On Error Resume Next
+        ' From here on any runtime error stops the conversion and is shown in a message.
+        On Error GoTo hata
 
         ' With name validation and the existence check off, the user can accept the placeholder
         ' file name. Only the folder part of FileName is used.
@@ -416,7 +415,7 @@ Partial Public Class HTML
         OpenFileDialog1.CheckPathExists = True
         OpenFileDialog1.FileName = "HTML DOSYALARININ OLDUĞU DİZİN..."
         OpenFileDialog1.Title = " HTML DOSYALARININ OLDUĞU DİZİN..."
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' The trailing backslash lets a file name be appended directly when the output path is
         ' built.
         Dim html_dizin_yolu As String = IO.Path.GetDirectoryName(OpenFileDialog1.FileName) + "\"
@@ -427,7 +426,7 @@ Partial Public Class HTML
         OpenFileDialog1.CheckPathExists = True
         OpenFileDialog1.FileName = " DİZİN SEÇİNİZ..."
         OpenFileDialog1.Title = " DİZİN SEÇİNİZ..."
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Dim php_dizin_yolu As String = IO.Path.GetDirectoryName(OpenFileDialog1.FileName) + "\"
 
 
@@ -468,7 +467,7 @@ Partial Public Class HTML
             ' ESKİ KODUNU EKLE
             For index As Integer = 0 To dosya_kümesi_php.Count - 1
                 ' Each source line becomes one echo statement. An empty line becomes echo "";.
-                dosya_kümesi_php(index) = "echo " + Chr(34) + dosya_kümesi_php(index) + Chr(34) + ";"
+                dosya_kümesi_php(index) = "echo " + Chr(34) + Replace(Replace(dosya_kümesi_php(index), "\", "\\"), "$", "\$") + Chr(34) + ";"
             Next
 
             sets = New StringBuilder
@@ -491,9 +490,11 @@ Partial Public Class HTML
         Next
 
         ' This opens the output folder through the shell.
-        Process.Start(php_dizin_yolu, MaximizeBox)
+        Process.Start(php_dizin_yolu)
 
-
+        Exit Sub
+hata:
+        MsgBox(Err.Description)
     End Sub
 
     ''' <summary>
@@ -502,14 +503,14 @@ Partial Public Class HTML
     ''' </summary>
     Sub KAYDET_DİZİNDEKİ_HTML_DOSYALARINI_ASP_FORMATINDA()
 
-        On Error Resume Next
+        On Error GoTo hata
 
         OpenFileDialog1.ValidateNames = False
         OpenFileDialog1.CheckFileExists = False
         OpenFileDialog1.CheckPathExists = True
         OpenFileDialog1.FileName = "HTML DOSYALARININ OLDUĞU DİZİN..."
         OpenFileDialog1.Title = " HTML DOSYALARININ OLDUĞU DİZİN..."
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Dim html_dizin_yolu As String = IO.Path.GetDirectoryName(OpenFileDialog1.FileName) + "\"
 
 
@@ -518,7 +519,7 @@ Partial Public Class HTML
         OpenFileDialog1.CheckPathExists = True
         OpenFileDialog1.FileName = " DİZİN SEÇİNİZ..."
         OpenFileDialog1.Title = " DİZİN SEÇİNİZ..."
-        OpenFileDialog1.ShowDialog()
+        If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         Dim asp_dizin_yolu As String = IO.Path.GetDirectoryName(OpenFileDialog1.FileName) + "\"
 
 
@@ -571,9 +572,11 @@ Partial Public Class HTML
         Next
 
 
-        Process.Start(asp_dizin_yolu, MaximizeBox)
+        Process.Start(asp_dizin_yolu)
 
-
+        Exit Sub
+hata:
+        MsgBox(Err.Description)
     End Sub
 
     ''' <summary>
@@ -624,7 +627,7 @@ Partial Public Class HTML
             webStreamWriter.Close()
 
             ' This opens the saved file with whatever program the shell associates with .asp.
-            Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+            Process.Start(SaveFileDialog1.FileName)
 
         End If
 
@@ -651,7 +654,7 @@ Partial Public Class HTML
 
             ' ESKİ KODUNU EKLE
             For a = 0 To web_cizgi_beyaz.Count - 1
-                web_cizgi_beyaz(a) = "echo " + Chr(34) + (web_cizgi_beyaz(a)) + Chr(34) + ";"
+                web_cizgi_beyaz(a) = "echo " + Chr(34) + Replace(Replace(web_cizgi_beyaz(a), "\", "\\"), "$", "\$") + Chr(34) + ";"
             Next
 
 
@@ -666,11 +669,11 @@ Partial Public Class HTML
             sb.AppendLine("?>")
             ' SONUCU GÖRELİM.
 
-            webStreamWriter = New IO.StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.UTF8)
+            webStreamWriter = New IO.StreamWriter(SaveFileDialog1.FileName, False, New System.Text.UTF8Encoding(False))
             webStreamWriter.Write(sb.ToString)
             webStreamWriter.Close()
 
-            Process.Start(SaveFileDialog1.FileName, MaximizeBox)
+            Process.Start(SaveFileDialog1.FileName)
 
         End If
 
