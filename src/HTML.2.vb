@@ -119,7 +119,7 @@ Partial Public Class HTML
             End While
             ' Quotes are paired in order: the first with the second, the third with the fourth,
             ' and so on.
-            For F = 0 To L.Count - 1 Step 2
+            For F = 0 To L.Count - 2 Step 2
                 tempBR.SelectionStart = L(F)
                 ' Example: quotes at 3 and 9 give a selection of length 9 - 3 + 1 = 7, so both
                 ' quote marks are included.
@@ -128,6 +128,7 @@ Partial Public Class HTML
             Next
         Next
         RTB.Rtf = tempBR.Rtf
+        tempBR.Dispose()
         ' Zoom is saved before and restored after the Rtf replacement. Setting it to 1 first makes
         ' the following assignment of X take effect even when X already equals the stored value.
         RTB.ZoomFactor = 1

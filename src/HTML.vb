@@ -337,11 +337,11 @@ Partial Public Class HTML
                         Cond = .Find(Comment1, Cond, .Text.Length, RichTextBoxFinds.None)
                         .SelectionLength = Comment1.Length
                         If Cond >= 0 Then
-                            ' n is the distance from the marker to the next carriage return. When
+                            ' n is the distance from the marker to the next line feed. When
                             ' there is none, n is not positive and only the marker is coloured.
-                            ' For example, a marker at 10 with CR at 14 gives n = 4 and a length
+                            ' For example, a marker at 10 with LF at 14 gives n = 4 and a length
                             ' of 5.
-                            n = .Find(Chr(&HD), Cond, .Text.Length, RichTextBoxFinds.None) - Cond
+                            n = .Find(Chr(&HA), Cond, .Text.Length, RichTextBoxFinds.None) - Cond
                             If n > 0 Then
                                 .SelectionStart = Cond
                                 .SelectionLength = Math.Min(Comment1.Length, 1) + n
@@ -353,9 +353,10 @@ Partial Public Class HTML
                     End While
                 Next
                 Dim CH As New ArrayList, TG As New ArrayList
-                ' TG is shared by all three quote markers, so positions accumulate across them.
+                ' TG is cleared for each quote marker, so positions are paired within one marker.
                 CH.AddRange(New String() {"""", "'", "' "})
                 For Each palavraa As String In CH
+                    TG.Clear()
                     Cond = .Find(palavraa, 0, .Text.Length, RichTextBoxFinds.None)
                     Do While (Cond <> -1 And Cond <> .Text.Length)
                         Cond = .Find(palavraa, Cond, .Text.Length, RichTextBoxFinds.None)
@@ -365,7 +366,7 @@ Partial Public Class HTML
                     Loop
                     ' Positions are paired in order, (0,1), (2,3) and so on, and each span
                     ' includes both quotes. For example, quotes at 5 and 11 give a length of 7.
-                    For i As Integer = 0 To TG.Count - 1 Step 2
+                    For i As Integer = 0 To TG.Count - 2 Step 2
                         .SelectionStart = TG(i)
                         .SelectionLength = TG(i + 1) - TG(i) + 1
                         .SelectionColor = Color.Magenta
@@ -374,6 +375,7 @@ Partial Public Class HTML
             End With
             'Istenilen sekilde:
             .Rtf = copyRTB.Rtf
+            copyRTB.Dispose()
             ' Going through 1.0 first makes the saved zoom a real change, so it is applied again.
             .ZoomFactor = 1.0F
             .ZoomFactor = rca
