@@ -479,6 +479,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
     ''' This prints the whole table as one job on the printer chosen in the dialog.
     ''' </summary>
     Private Sub YAZDIRToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles YAZDIRToolStripMenuItem.Click
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' Autosave is switched off before a normal print, because the per-page mode leaves it at
         ' "1".
@@ -582,6 +583,7 @@ Public Class GENEL_ORTALAMA_HESAPLAMA_DGV
 
     Private Sub YAZDIRSAYFALARAYRIDOSYALARDAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles YAZDIRSAYFALARAYRIDOSYALARDAToolStripMenuItem.Click
         'SAYFALARI AYRI DOSYALARA YAZDIRMA
+        PrintDialog1.Document = PrintDocument2
         If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         PrintDocument2.DefaultPageSettings.Landscape = False
         PrintDocument2.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName

@@ -17,10 +17,11 @@ Public Class KAGIDA_BASMA_UYGULAMASI
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' Cancelling the dialog prints nothing.
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         PrintDocument1.DefaultPageSettings.Landscape = False
-        ' Only the printer name is copied. PrintDialog1.Document is never set, so copies and page
-        ' range chosen in the dialog are not applied.
+        ' PrintDialog1.Document is PrintDocument1, so copies and other settings chosen in the
+        ' dialog are applied to it directly.
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
         ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
         If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
@@ -47,6 +48,7 @@ Public Class KAGIDA_BASMA_UYGULAMASI
 
         Dim FONT1 As Font = New Font("Arial", 12)
         Dim FONT2 As Font = New Font("Arial", 14, FontStyle.Bold Or FontStyle.Italic)
+        Dim FONT3 As Font = New Font("ARIAL", 16, FontStyle.Bold Or FontStyle.Italic)
         Dim PEN1 As Pen = New Pen(Brushes.Black, 0.1)
 
         ' Set before MeasureString and all drawing, so heights and every coordinate below (X1, Y1,
@@ -58,7 +60,7 @@ Public Class KAGIDA_BASMA_UYGULAMASI
         Dim YAZI_YUKSEKLIĞI2 As Integer = e.Graphics.MeasureString("H", FONT2).Height
 
         e.Graphics.DrawString("ÇARPIM TABLOSU", _
-                              New Font("ARIAL", 16, FontStyle.Bold Or FontStyle.Italic), Brushes.Black, 100, 30, YAZI_ORTA)
+                              FONT3, Brushes.Black, 100, 30, YAZI_ORTA)
         Dim Y1 As Integer = 50
         ' Column edges in mm: four 20 mm columns, column i spanning X1(i) to X1(i+1).
         Dim X1() As Integer = {60, 80, 100, 120, 140}
@@ -101,6 +103,14 @@ Public Class KAGIDA_BASMA_UYGULAMASI
 
             Y1 += YAZI_YUKSEKLIĞI
         Next
+
+        FONT1.Dispose()
+        FONT2.Dispose()
+        FONT3.Dispose()
+        PEN1.Dispose()
+        YAZI_SOL.Dispose()
+        YAZI_SAG.Dispose()
+        YAZI_ORTA.Dispose()
     End Sub
 
     ''' <summary>

@@ -51,6 +51,7 @@ Public Class OPT22_TRIG
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         'REM ***YAZDIRMA***
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' The page is fixed to portrait for the layout ÇİZİM draws.
         PrintDocument1.DefaultPageSettings.Landscape = False

@@ -59,8 +59,9 @@ Public Class Opt13_bayrak
         Shell("explorer """ & SaveFileDialog1.FileName & """", AppWinStyle.MaximizedFocus)
     End Sub
     Private Sub BAYRAK_YAZDIR()
-        ' Cancel prints nothing. PrintDialog1 has no Document, so the chosen printer is copied
-        ' over by name before Print.
+        ' Cancel prints nothing. PrintDialog1.Document is PrintDocument1, so copies and other
+        ' settings chosen in the dialog are applied to it directly.
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         PrintDocument1.DefaultPageSettings.Landscape = False
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName

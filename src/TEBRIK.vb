@@ -73,12 +73,13 @@ Public Class TEBRIK
 
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         'REM *** TÜMÜNÜ YAZDIR (TEK BELGE) ***
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' All drawing coordinates assume a landscape page; they are set again on each click
         ' because the PrintDialog does not carry them.
         PrintDocument1.DefaultPageSettings.Landscape = True
-        ' The PrintDocument keeps its own PrinterSettings, so the printer chosen in the dialog
-        ' must be copied across.
+        ' PrintDialog1.Document is PrintDocument1, so copies and other settings chosen in the
+        ' dialog are applied to it directly.
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
         ' This runs after the printer is chosen and before Print, so the folder exists and the
         ' autosave values are in place when the job starts.
@@ -91,6 +92,7 @@ Public Class TEBRIK
     End Sub
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         'REM *** TÜMÜNÜ YAZDIR  (AD  SOYAD) ***
+        PrintDialog1.Document = PrintDocument2
         If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         PrintDocument2.DefaultPageSettings.Landscape = True
         PrintDocument2.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
@@ -113,6 +115,7 @@ Public Class TEBRIK
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         'REM *** YAZDIR (SEÇİLEN SATIR)  ***
+        PrintDialog1.Document = PrintDocument2
         If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         PrintDocument2.DefaultPageSettings.Landscape = True
         PrintDocument2.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
@@ -576,6 +579,7 @@ Public Class TEBRIK
     ''' </summary>
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
         'REM *** YAZDIRMA ÖNİZLEME ***
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         PrintDocument1.DefaultPageSettings.Landscape = True
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName

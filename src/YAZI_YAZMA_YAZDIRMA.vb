@@ -131,10 +131,11 @@ Public Class YAZI_YAZMA_YAZDIRMA
 
     Private Sub Button2_Click(sender As System.Object, e As System.EventArgs) Handles Button2.Click
         'REM ***YAZDIRMA***
+        PrintDialog1.Document = PrintDocument1
         If PrintDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         PrintDocument1.DefaultPageSettings.Landscape = False
-        ' Only the printer name is taken from the dialog. Other choices made there are not applied
-        ' to PrintDocument1.
+        ' PrintDialog1.Document is PrintDocument1, so copies and other settings chosen in the
+        ' dialog are applied to it directly.
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
         ' A preview under Mono leaves its preview controller on the document, which would print nowhere.
         If PrintDocument1.PrintController.IsPreview Then PrintDocument1.PrintController = New Printing.StandardPrintController
