@@ -283,7 +283,7 @@ Partial Public Class KODLAR
         A1.Add(New String() {"HTML.Append(""<tr>"")"})
         A1.Add(New String() {"For Each C As DataGridViewCell In R.Cells"})
         A1.Add(New String() {"HTML.Append(""<td>"")"})
-        A1.Add(New String() {"HTML.Append(C.Value)"})
+        A1.Add(New String() {"HTML.Append(System.Net.WebUtility.HtmlEncode(Convert.ToString(C.Value)))"})
         A1.Add(New String() {"HTML.Append(""</td>"")"})
         A1.Add(New String() {"Next C"})
         A1.Add(New String() {"HTML.AppendLine(""</tr>"")"})

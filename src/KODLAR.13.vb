@@ -31,7 +31,7 @@ Partial Public Class KODLAR
         Tanımlamalar.Add({"HTML.Append(""<tr>"")"})
         Tanımlamalar.Add({"For Each C As DataGridViewCell In R.Cells"})
         Tanımlamalar.Add({"HTML.Append(""<td>"")"})
-        Tanımlamalar.Add({"HTML.Append(C.Value)"})
+        Tanımlamalar.Add({"HTML.Append(System.Net.WebUtility.HtmlEncode(Convert.ToString(C.Value)))"})
         Tanımlamalar.Add({"HTML.Append(""</td>"")"})
         Tanımlamalar.Add({"Next C"})
         Tanımlamalar.Add({"HTML.AppendLine(""</tr>"")"})
@@ -73,19 +73,20 @@ Partial Public Class KODLAR
         Tanımlamalar.Add({"SB4.Replace(""aaaaaaaaaa"", SB1.ToString.Length.ToString().PadLeft(10, ""0""c))"})
         ' SB4 already has the StartHTML value in place, but it is the same width as the
         ' placeholder, so this length is the final total length.
-        Tanımlamalar.Add({"SB4.Replace(""bbbbbbbbbb"", SB4.ToString.Length.ToString().PadLeft(10, ""0""c))"})
+        Tanımlamalar.Add({"SB4.Replace(""bbbbbbbbbb"", System.Text.Encoding.UTF8.GetByteCount(SB4.ToString).ToString().PadLeft(10, ""0""c))"})
         ' The opening marker string is 33 characters long, so StartFragment is 105 + 33 = 138 for
         ' this header.
         Tanımlamalar.Add({"SB4.Replace(""cccccccccc"", (SB1.ToString & SB2.ToString).Length.ToString().PadLeft(10, ""0""c))"})
         ' EndFragment is the offset just past the table HTML, before the closing marker. All
-        ' offsets are character counts of the .NET string.
-        Tanımlamalar.Add({"SB4.Replace(""dddddddddd"", (SB1.ToString & SB2.ToString & HTML.ToString).Length.ToString().PadLeft(10, ""0""c))"})
+        ' offsets are UTF-8 byte counts of the .NET string.
+        Tanımlamalar.Add({"SB4.Replace(""dddddddddd"", System.Text.Encoding.UTF8.GetByteCount(SB1.ToString & SB2.ToString & HTML.ToString).ToString().PadLeft(10, ""0""c))"})
         Tanımlamalar.Add({"Try"})
         ' Passing True keeps the data on the clipboard after the application exits.
         Tanımlamalar.Add({"Clipboard.SetDataObject(New DataObject(DataFormats.Html, SB4.ToString), True)"})
-        ' Any clipboard exception is swallowed, so the caller gets no signal when the copy does
+        ' Any clipboard exception is shown to the user in a message box when the copy does
         ' not happen.
         Tanımlamalar.Add({"Catch ex As Exception"})
+        Tanımlamalar.Add({"MessageBox.Show(ex.Message)"})
         Tanımlamalar.Add({"End Try"})
         Tanımlamalar.Add({""})
         Tanımlamalar.Add({"End Sub"})
@@ -143,7 +144,7 @@ Partial Public Class KODLAR
         Tanımlamalar.Add({"For Each C As DataGridViewCell In R.Cells"})
         Tanımlamalar.Add({"SB.Append(""<td>"")"})
         ' DBNull cells are written as empty cells.
-        Tanımlamalar.Add({"If Not IsDBNull(C.Value) Then SB.Append(C.Value) Else SB.Append("""")"})
+        Tanımlamalar.Add({"If Not IsDBNull(C.Value) Then SB.Append(System.Net.WebUtility.HtmlEncode(Convert.ToString(C.Value))) Else SB.Append("""")"})
         Tanımlamalar.Add({"SB.AppendLine(""</td>"")"})
         Tanımlamalar.Add({"Next C"})
         Tanımlamalar.Add({"SB.AppendLine(""</tr>"")"})
@@ -173,7 +174,7 @@ Partial Public Class KODLAR
         Tanımlamalar.Add({"SB.AppendLine(""</td>"")"})
         Tanımlamalar.Add({"For Each C As DataGridViewCell In R.Cells"})
         Tanımlamalar.Add({"SB.Append(""<td>"")"})
-        Tanımlamalar.Add({"If Not IsDBNull(C.Value) Then SB.Append(C.Value) Else SB.Append("""")"})
+        Tanımlamalar.Add({"If Not IsDBNull(C.Value) Then SB.Append(System.Net.WebUtility.HtmlEncode(Convert.ToString(C.Value))) Else SB.Append("""")"})
         Tanımlamalar.Add({"SB.AppendLine(""</td>"")"})
         Tanımlamalar.Add({"Next C"})
         Tanımlamalar.Add({"SB.AppendLine(""</tr>"")"})
@@ -233,16 +234,18 @@ Partial Public Class KODLAR
         Tanımlamalar.Add({"'sb.Append(Clipboard.GetText(TextDataFormat.Html))"})
         Tanımlamalar.Add({"'wb.DocumentText = sb.ToString"})
         Tanımlamalar.Add({""})
-        ' The sleep and DoEvents give the browser time to finish loading before the commands below
-        ' run. A slower load can leave the selection empty.
-        Tanımlamalar.Add({"Threading.Thread.Sleep(300)"})
+        ' The DoEvents loop waits until the browser has finished loading before the commands below
+        ' run.
+        Tanımlamalar.Add({"Do While wb.ReadyState <> WebBrowserReadyState.Complete"})
         Tanımlamalar.Add({"Application.DoEvents()"})
+        Tanımlamalar.Add({"Loop"})
         ' SelectAll and Copy replace whatever the user had on the clipboard.
         Tanımlamalar.Add({"wb.Document.ExecCommand(""SelectAll"", False, Nothing)"})
         Tanımlamalar.Add({"wb.Document.ExecCommand(""Copy"", False, Nothing)"})
         Tanımlamalar.Add({"RichTextBox1.Clear()"})
         ' Paste lets the RichTextBox convert the copied content into its own format.
         Tanımlamalar.Add({"RichTextBox1.Paste()"})
+        Tanımlamalar.Add({"wb.Dispose()"})
         Tanımlamalar.Add({"End Sub"})
 
         Return Tanımlamalar
@@ -267,13 +270,14 @@ Partial Public Class KODLAR
         ' The header constant uses vbCrLf, so it is also 105 characters long, and StartHTML
         ' becomes 0000000105.
         Tanımlamalar.Add({"sData = sData.Replace(""aaaaaaaaaa"", m_sDescription.Length.ToString().PadLeft(10, ""0""c))"})
-        ' The StartHTML value was already substituted at the same width, so this length equals the
-        ' final string length.
-        Tanımlamalar.Add({"sData = sData.Replace(""bbbbbbbbbb"", sData.Length.ToString().PadLeft(10, ""0""c))"})
+        ' The StartHTML value was already substituted at the same width, so this byte count equals the
+        ' final UTF-8 byte length.
+        Tanımlamalar.Add({"sData = sData.Replace(""bbbbbbbbbb"", System.Text.Encoding.UTF8.GetByteCount(sData).ToString().PadLeft(10, ""0""c))"})
         Tanımlamalar.Add({"sData = sData.Replace(""cccccccccc"", (m_sDescription & sContextStart).Length.ToString().PadLeft(10, ""0""c))"})
-        Tanımlamalar.Add({"sData = sData.Replace(""dddddddddd"", (m_sDescription & sContextStart & HTML).Length.ToString().PadLeft(10, ""0""c))"})
+        Tanımlamalar.Add({"sData = sData.Replace(""dddddddddd"", System.Text.Encoding.UTF8.GetByteCount(m_sDescription & sContextStart & HTML).ToString().PadLeft(10, ""0""c))"})
         Tanımlamalar.Add({"Clipboard.SetDataObject(New DataObject(DataFormats.Html, sData), True)"})
         Tanımlamalar.Add({"Catch ex As Exception"})
+        Tanımlamalar.Add({"MessageBox.Show(ex.Message)"})
         Tanımlamalar.Add({"End Try"})
         Tanımlamalar.Add({"End Sub"})
 
@@ -299,11 +303,12 @@ Partial Public Class KODLAR
         Tanımlamalar.Add({"Dim sData As String = m_sDescription & sContextStart & sHtmlFragment & sContextEnd"})
         Tanımlamalar.Add({""})
         Tanımlamalar.Add({"sData = sData.Replace(""aaaaaaaaaa"", m_sDescription.Length.ToString().PadLeft(10, ""0""c))"})
-        Tanımlamalar.Add({"sData = sData.Replace(""bbbbbbbbbb"", sData.Length.ToString().PadLeft(10, ""0""c))"})
+        Tanımlamalar.Add({"sData = sData.Replace(""bbbbbbbbbb"", System.Text.Encoding.UTF8.GetByteCount(sData).ToString().PadLeft(10, ""0""c))"})
         Tanımlamalar.Add({"sData = sData.Replace(""cccccccccc"", (m_sDescription & sContextStart).Length.ToString().PadLeft(10, ""0""c))"})
-        Tanımlamalar.Add({"sData = sData.Replace(""dddddddddd"", (m_sDescription & sContextStart & sHtmlFragment).Length.ToString().PadLeft(10, ""0""c))"})
+        Tanımlamalar.Add({"sData = sData.Replace(""dddddddddd"", System.Text.Encoding.UTF8.GetByteCount(m_sDescription & sContextStart & sHtmlFragment).ToString().PadLeft(10, ""0""c))"})
         Tanımlamalar.Add({"Clipboard.SetDataObject(New DataObject(DataFormats.Html, sData), True)"})
         Tanımlamalar.Add({"Catch ex As Exception"})
+        Tanımlamalar.Add({"MessageBox.Show(ex.Message)"})
         Tanımlamalar.Add({"End Try"})
         Tanımlamalar.Add({"End Sub"})
 

@@ -254,7 +254,7 @@ Partial Public Class KODLAR
         e.Add({"Print(1, ""<tr>"")"})
         e.Add({"For C = 0 To DataGridView1.ColumnCount - 1"})
         e.Add({"Print(1, ""<td>"")"})
-        e.Add({"Print(1, DataGridView1(C, R).Value)"})
+        e.Add({"Print(1, System.Net.WebUtility.HtmlEncode(Convert.ToString(DataGridView1(C, R).Value)))"})
         e.Add({"Print(1, ""<BR><BR>"")"})
         e.Add({"Print(1, ""</td>"")"})
         e.Add({"Next C"})

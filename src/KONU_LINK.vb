@@ -2070,13 +2070,14 @@ LNK_KNSL_D_VE_LNK_SATIRLARI:
             Dim stringBuilder As String = "Version:0.9" & vbNewLine & "StartHTML:aaaaaaaaaa" & vbNewLine & "EndHTML:bbbbbbbbbb" & vbNewLine & "StartFragment:cccccccccc" & vbNewLine & "EndFragment:dddddddddd" & vbNewLine & "<HTML><BODY><!--StartFragment -->" & HTML & "<!--EndFragment --></BODY></HTML>"
 
             stringBuilder = stringBuilder.Replace("aaaaaaaaaa", ("Version:0.9" & vbNewLine & "StartHTML:aaaaaaaaaa" & vbNewLine & "EndHTML:bbbbbbbbbb" & vbNewLine & "StartFragment:cccccccccc" & vbNewLine & "EndFragment:dddddddddd" & vbNewLine).Length.ToString().PadLeft(10, "0"c))
-            stringBuilder = stringBuilder.Replace("bbbbbbbbbb", stringBuilder.Length.ToString().PadLeft(10, "0"c))
+            stringBuilder = stringBuilder.Replace("bbbbbbbbbb", System.Text.Encoding.UTF8.GetByteCount(stringBuilder).ToString().PadLeft(10, "0"c))
             stringBuilder = stringBuilder.Replace("cccccccccc", ("Version:0.9" & vbNewLine & "StartHTML:aaaaaaaaaa" & vbNewLine & "EndHTML:bbbbbbbbbb" & vbNewLine & "StartFragment:cccccccccc" & vbNewLine & "EndFragment:dddddddddd" & vbNewLine & "<HTML><BODY><!--StartFragment -->").Length.ToString().PadLeft(10, "0"c))
-            stringBuilder = stringBuilder.Replace("dddddddddd", ("Version:0.9" & vbNewLine & "StartHTML:aaaaaaaaaa" & vbNewLine & "EndHTML:bbbbbbbbbb" & vbNewLine & "StartFragment:cccccccccc" & vbNewLine & "EndFragment:dddddddddd" & vbNewLine & "<HTML><BODY><!--StartFragment -->" & HTML).Length.ToString().PadLeft(10, "0"c))
+            stringBuilder = stringBuilder.Replace("dddddddddd", System.Text.Encoding.UTF8.GetByteCount("Version:0.9" & vbNewLine & "StartHTML:aaaaaaaaaa" & vbNewLine & "EndHTML:bbbbbbbbbb" & vbNewLine & "StartFragment:cccccccccc" & vbNewLine & "EndFragment:dddddddddd" & vbNewLine & "<HTML><BODY><!--StartFragment -->" & HTML).ToString().PadLeft(10, "0"c))
 
 
             Clipboard.SetDataObject(New DataObject(DataFormats.Html, stringBuilder), True)
         Catch ex As Exception
+            MessageBox.Show(ex.Message)
         End Try
 
     End Sub
