@@ -29,7 +29,8 @@ Partial Public Class KODLAR
         A1.Add({"Next"})
         A1.Add({"ListBox1.DataSource = A1.ToArray"})
         A1.Add({"REM GENİŞLİĞİ AYARLAMA"})
-        A1.Add({"Dim CIZ As Graphics = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))"})
+        A1.Add({"Dim BMP As New Bitmap(Me.Width, Me.Height)"})
+        A1.Add({"Dim CIZ As Graphics = Graphics.FromImage(BMP)"})
         A1.Add({"Dim ME_GENİŞLİK As Integer = 0"})
         A1.Add({"For L = 0 To A1.Count - 1"})
         A1.Add({"ME_GENİŞLİK = Math.Max(ME_GENİŞLİK, CIZ.MeasureString(A1(L), Me.Font).Width)"})
@@ -47,6 +48,8 @@ Partial Public Class KODLAR
         ' The next check then cuts it to screen height minus 200. Example: 5 items at 15 pixels
         ' each gives 75 + 60 = 135.
         A1.Add({"Me.Height = Math.Min((A1.Count) * CIZ.MeasureString(""A"", Me.Font).Height, S1.Height) + 60"})
+        A1.Add({"CIZ.Dispose()"})
+        A1.Add({"BMP.Dispose()"})
         A1.Add({""})
         A1.Add({"If Me.Height > S1.Height Then Me.Height = S1.Height - 200"})
         ' A menu that would run past the right edge is moved left so it ends 50 pixels inside.
