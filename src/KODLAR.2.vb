@@ -183,7 +183,7 @@ Partial Public Class KODLAR
     Function DIZIN_YOKSA()
         Dim C1 As Collection : C1 = New Microsoft.VisualBasic.Collection()
         C1.Add({"DIZIN_YOKSA"})
-        C1.Add({"If System.IO.Directory.Exists(""DIZIN"") = False Then Exit Sub"})
+        C1.Add({"If System.IO.Directory.Exists(DIZIN) = False Then Exit Sub"})
         Return C1
     End Function
 
