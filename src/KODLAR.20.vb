@@ -198,8 +198,8 @@ Partial Public Class KODLAR
         TXT.Add({"Return YÜKSEKLİK * Math.PI * ÇAP ^ 2 / 4"})
         TXT.Add({"End Function"})
         TXT.Add({"Public Function YÜZEYALAN() As Double"})
-        ' With ÇAP = 2 and YÜKSEKLİK = 3 this gives 6π + π = 7π ≈ 21.99.
-        TXT.Add({"Return YÜKSEKLİK * 2 * Math.PI * ÇAP / 2 + Math.PI * ÇAP ^ 2 / 4"})
+        ' With ÇAP = 2 and YÜKSEKLİK = 3 this gives 6π + 2π = 8π ≈ 25.13.
+        TXT.Add({"Return YÜKSEKLİK * 2 * Math.PI * ÇAP / 2 + 2 * Math.PI * ÇAP ^ 2 / 4"})
         TXT.Add({"End Function"})
         TXT.Add({"End Class"})
         TXT.Add({""})
@@ -255,7 +255,7 @@ Partial Public Class KODLAR
         TXT.Add({"Return YÜKSEKLİK * Math.PI * ÇAP ^ 2 / 4"})
         TXT.Add({"End Function"})
         TXT.Add({"Public Function YÜZEYALAN() As Double"})
-        TXT.Add({"Return YÜKSEKLİK * 2 * Math.PI * ÇAP / 2 + Math.PI * ÇAP ^ 2 / 4"})
+        TXT.Add({"Return YÜKSEKLİK * 2 * Math.PI * ÇAP / 2 + 2 * Math.PI * ÇAP ^ 2 / 4"})
         TXT.Add({"End Function"})
         TXT.Add({"End Class"})
         TXT.Add({"REM >>> SİLİNDİR NESNESİ TANIMLAMA"})
