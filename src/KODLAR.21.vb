@@ -93,7 +93,7 @@ Partial Public Class KODLAR
         ARRAY.Add({"End If"})
         ARRAY.Add({"If A2(r).ToString.Length > 1 Then"})
         ARRAY.Add({"A2(r) = Mid(A2(r), 2, A2(r).ToString.Length)"})
-        ARRAY.Add({"A2(r) = Mid(A2(r), 2, 64)"})
+        ARRAY.Add({"A2(r) = Mid(A2(r), 1, 64)"})
         ARRAY.Add({"End If"})
         ARRAY.Add({"End If"})
         ARRAY.Add({"Next s"})

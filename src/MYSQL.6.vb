@@ -84,15 +84,15 @@ Partial Public Class MYSQL
         For i As Integer = 0 To ArrAL2.Count - 1
             ' After Trim and the character filter, no name can start with a space or a hyphen, so
             ' in practice this catches names that start with a digit or an underscore.
-            If UYGUNLUKLAR.Contains(Mid(ArrAL2(i), 1, 1)) = True Then
+            Do While UYGUNLUKLAR.Contains(Mid(ArrAL2(i), 1, 1)) = True
                 If ArrAL2(i).ToString.Length = 1 Then
                     ' The emptied one-character name is skipped when the grid is filled.
                     ArrAL2(i) = ""
                 ElseIf ArrAL2(i).ToString.Length > 1 Then
                     ArrAL2(i) = Mid(ArrAL2(i), 2, ArrAL2(i).ToString.Length)
-                    ArrAL2(i) = Mid(ArrAL2(i), 2, 64)
+                    ArrAL2(i) = Mid(ArrAL2(i), 1, 64)
                 End If
-            End If
+            Loop
         Next
         ' Pasting replaces the whole list rather than appending to it.
         DG1_ALANLAR.Rows.Clear()

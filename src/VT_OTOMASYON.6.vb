@@ -72,10 +72,10 @@ Partial Public Class VT_OTOMASYON
                             listeye1.Item(no1) = ""
                         End If
                         If listeye1.Item(no1).ToString.Length > 1 Then
-                            ' Together these two Mids drop the first two characters and keep at
-                            ' most 64 after them; e.g. "12NAME" becomes "NAME".
+                            ' The leading character is dropped and at most 64 are kept; the loop
+                            ' repeats this, so e.g. "12NAME" becomes "NAME".
                             listeye1.Item(no1) = Mid(listeye1.Item(no1), 2, listeye1.Item(no1).ToString.Length)
-                            listeye1.Item(no1) = Mid(listeye1.Item(no1), 2, 64)
+                            listeye1.Item(no1) = Mid(listeye1.Item(no1), 1, 64)
                         End If
                     End If
                 Next
@@ -198,15 +198,15 @@ Partial Public Class VT_OTOMASYON
 
         Dim temizle1() As Char = " 0123456789_-".ToArray
         For no1 As Integer = 0 To listeye1.Count - 1
-            If temizle1.Contains(Mid(listeye1.Item(no1), 1, 1)) Then
+            Do While temizle1.Contains(Mid(listeye1.Item(no1), 1, 1))
                 If listeye1.Item(no1).ToString.Length = 1 Then
                     listeye1.Item(no1) = ""
                 End If
                 If listeye1.Item(no1).ToString.Length > 1 Then
                     listeye1.Item(no1) = Mid(listeye1.Item(no1), 2, listeye1.Item(no1).ToString.Length)
-                    listeye1.Item(no1) = Mid(listeye1.Item(no1), 2, 64)
+                    listeye1.Item(no1) = Mid(listeye1.Item(no1), 1, 64)
                 End If
-            End If
+            Loop
         Next
         DG1_ALANLAR.Rows.Clear()
 
