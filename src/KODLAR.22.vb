@@ -71,7 +71,7 @@ Partial Public Class KODLAR
         ' The column count is taken from the first sheet's values; with no files the row loop
         ' never runs.
         KODLAR.Add({"For C = 1 To ANKETSONUCLARI(1).Count"})
-        KODLAR.Add({"YSAYFA.Cells(R, C) = ANKETSONUCLARI(R)(C)"})
+        KODLAR.Add({"YSAYFA.Cells(R + 1, C) = ANKETSONUCLARI(R)(C)"})
         KODLAR.Add({"Next C"})
         KODLAR.Add({"Next R"})
         KODLAR.Add({""})
