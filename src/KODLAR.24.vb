@@ -123,7 +123,7 @@ Partial Public Class KODLAR
         A1.Add({"If New ArrayList({0}).Contains(DataGridView1.CurrentCell.ColumnIndex) Then"})
         ' Each rule writes only into an empty cell, so existing text is never overwritten. Clear
         ' it first to replace it.
-        A1.Add({"If DGV(1, DGV.CurrentRow.Index).Value = """" Then"})
+        A1.Add({"If DGV(0, DGV.CurrentRow.Index).Value = """" Then"})
         A1.Add({"If D1.Count >= 1 Then DGV(0, DGV.CurrentRow.Index).Value = D1(0)"})
         A1.Add({"End If"})
         A1.Add({"End If"})
