@@ -307,7 +307,7 @@ Partial Public Class KODLAR
         ' Each forbidden character is removed, not replaced, so "a:b?.txt" becomes "ab.txt".
         SAYFA.Add(New String() {"DOSYA_YENİ_AD = Replace(DOSYA_YENİ_AD, Mid(YASAK, L, 1), """")"})
         SAYFA.Add(New String() {"Next"})
-        SAYFA.Add(New String() {"DOSYA_ADI_DÜZELT = DOSYA_YENİ_AD"})
+        SAYFA.Add(New String() {"DOSYA_ADI_DÜZELT_YASAKLI = DOSYA_YENİ_AD"})
         SAYFA.Add(New String() {"End Function"})
         Return SAYFA
     End Function
