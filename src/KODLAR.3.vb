@@ -322,11 +322,11 @@ Partial Public Class KODLAR
         ' Setting this raises SelectedIndexChanged. It needs at least one row, because index 0 on
         ' an empty list throws. The Add calls above guarantee at least one row.
         ListBox1.SelectedIndex = 0
-        ' TopIndex is the first visible row, which is 0 right after selecting row 0, so this works
-        ' out to the form height minus 50. For example, a 600-pixel form gives a 550-pixel list.
+        ' The list stretches to 50 pixels short of the form's outer bottom edge. For example,
+        ' Height 600 and Top 40 give a 510-pixel list.
         ' Form.Height is the outer height including the title bar, so part of the 50 is taken up
         ' by the frame.
-        ListBox1.Height = Me.Height - ListBox1.TopIndex - 50
+        ListBox1.Height = Me.Height - ListBox1.Top - 50
         ' The viewer stretches to 50 pixels short of the form's outer right edge. For example,
         ' Width 1000 and Left 200 give 1000 - 200 - 50 = 750.
         RichTextBox1.Width = Me.Width - RichTextBox1.Left - 50
