@@ -38,7 +38,7 @@ Partial Public Class KODLAR
         CL.Add(New String() {"F1.Icon = System.Drawing.SystemIcons.Warning"})
         CL.Add(New String() {"F1.FormBorderStyle = Windows.Forms.FormBorderStyle.Fixed3D"})
         CL.Add(New String() {"F1.FormBorderStyle = Windows.Forms.FormBorderStyle.Sizable"})
-        CL.Add(New String() {"F1.StartPosition = FormStartPosition.CenterScreen"})
+        CL.Add(New String() {"F1.StartPosition = FormStartPosition.Manual"})
         CL.Add(New String() {"F1.Location = P1"})
         CL.Add(New String() {"'AddHandler F1.Resize, AddressOf INPUTBOX1_F1_Resize"})
         CL.Add(New String() {""})
