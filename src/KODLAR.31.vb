@@ -215,7 +215,7 @@ Partial Public Class KODLAR
         Q.Add({".MatchAllWordForms = False"})
         Q.Add({"End With"})
         Q.Add({"Selection.Find.Execute"})
-        Q.Add({""})
+        Q.Add({"If Selection.Find.Found = False Then Exit For"})
         Q.Add({"Selection.Words(1).Bold = True"})
         Q.Add({"Selection.Words(2).Bold = True"})
         Q.Add({"Selection.Words(3).Bold = True"})
