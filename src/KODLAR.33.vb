@@ -104,7 +104,7 @@ Partial Public Class KODLAR
         e.Add({"OpenFileDialog1.Filter = ""TXT|*.TXT|*.*|*.*"""})
         e.Add({"OpenFileDialog1.FileName = ""PROGRAM.TXT"""})
         e.Add({"If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub"})
-        e.Add({"Dim DOSYA1 As ArrayList = New ArrayList(IO.File.ReadAllLines(OpenFileDialog1.FileName)"})
+        e.Add({"Dim DOSYA1 As ArrayList = New ArrayList(IO.File.ReadAllLines(OpenFileDialog1.FileName))"})
         e.Add({"End Sub"})
         Return e
     End Function
@@ -205,7 +205,7 @@ Partial Public Class KODLAR
         e.Add({"Label1.Text = DataGridView1.Rows.Count & "" adet"""})
         e.Add({"End Sub"})
         e.Add({""})
-        e.Add({"Sub CN_KAYIT_GÜNCELLE(Optional SQL As String = ""DELETE * FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'KAAN%'"")"})
+        e.Add({"Sub CN_KAYIT_GÜNCELLE(Optional SQL As String = ""DELETE FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'KAAN%'"")"})
         e.Add({"On Error Resume Next"})
         e.Add({"REM Dim CN As New SqlConnection(""Server="" & TextBox1.Text & ""; Database = master;User=KAAN;Pwd=<PASSWORD>"")"})
         e.Add({"Dim CN As New SqlConnection(""Server="" & TextBox1.Text & ""; Database = master; Integrated Security = true"")"})

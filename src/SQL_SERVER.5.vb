@@ -499,7 +499,7 @@ Partial Public Class SQL_SERVER
   sb.AppendLine("  Label2.Text = DataGridView1.Rows.Count & \cf4 "" adet""\cf0\par")
   sb.AppendLine(" \cf2 End Sub\cf0\par")
   sb.AppendLine("\par")
-  sb.AppendLine(" \cf2 Sub\cf0  CNN_KAYIT_G\f2\'dcNCELLE\cf3 (\cf0 Optional SQL As String = \cf4 ""DELETE * FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'VALRITIA%'""\cf1 )\par")
+  sb.AppendLine(" \cf2 Sub\cf0  CNN_KAYIT_G\f2\'dcNCELLE\cf3 (\cf0 Optional SQL As String = \cf4 ""DELETE FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'VALRITIA%'""\cf1 )\par")
   sb.AppendLine("\cf0   Try\par")
   sb.AppendLine("   \cf2 Dim\cf0  CNN As \cf2 New\cf0  SqlConnection\cf3 (\cf0 VT\cf3 )\cf0\par")
   sb.AppendLine("   \cf2 Dim\cf0  CM As \cf2 New\cf0  SqlCommand\cf3 (\cf0 SQL, CNN\cf3 )\cf0\par")
