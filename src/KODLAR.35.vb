@@ -163,7 +163,7 @@ Partial Public Class KODLAR
         S.Add(New String() {"For Each C As DataGridViewCell In R.Cells"})
         ' Print adds no line break itself; only the last cell's write ends the row with vbCrLf.
         S.Add(New String() {"If C.ColumnIndex = 0 Then Print(1, C.Value)"})
-        S.Add(New String() {"If C.ColumnIndex < R.Cells.Count - 1 Then Print(1, vbTab & C.Value)"})
+        S.Add(New String() {"If C.ColumnIndex > 0 AndAlso C.ColumnIndex < R.Cells.Count - 1 Then Print(1, vbTab & C.Value)"})
         S.Add(New String() {"If C.ColumnIndex = R.Cells.Count - 1 Then Print(1, vbTab & C.Value & vbCrLf)"})
         S.Add(New String() {"Next"})
         S.Add(New String() {"Next"})
