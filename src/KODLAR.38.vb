@@ -175,8 +175,8 @@ Partial Public Class KODLAR
         ' and "ABC" after the split on tab. Swapping the two replaces would turn every field
         ' separator into a tab.
         MyCodes.Add({"S1 = Split(Replace(line.Replace("","", Chr(9)), ""."", "",""), Chr(9))"})
-        ' Lines with fewer than five fields after the split are dropped before any row is built.
-        MyCodes.Add({"If S1.Length >= 5 Then D1.Add(S1)"})
+        ' Lines with fewer than six fields after the split are dropped before any row is built.
+        MyCodes.Add({"If S1.Length >= 6 Then D1.Add(S1)"})
         MyCodes.Add({"Next"})
         MyCodes.Add({""})
 
