@@ -235,6 +235,7 @@ Partial Class KODLAR
         ' is returned.
         V.Add({"For D = 0 To UBound(DOSYALAR)"})
         V.Add({"D1.Add(New Collection)"})
+        V.Add({"Err.Clear()"})
         V.Add({"FileOpen(1, DOSYALAR(D), OpenMode.Input)"})
         V.Add({"Do While Not EOF(1)"})
         ' D1(D1.Count) is the collection added for the current file, because Collection indexes
