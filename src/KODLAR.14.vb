@@ -179,7 +179,7 @@ Partial Public Class KODLAR
         K0.Add(New String() {"ListBox1.Dock = DockStyle.Fill"})
         K0.Add(New String() {"REM GENİŞLİĞİ AYARLAMA"})
         ' The bitmap only supplies a Graphics object for MeasureString. Nothing is drawn on it.
-        K0.Add(New String() {"Dim CIZ As Graphics = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))"})
+        K0.Add(New String() {"Using BMP As New Bitmap(Me.Width, Me.Height), CIZ As Graphics = Graphics.FromImage(BMP)"})
         K0.Add(New String() {"Dim LB_GENİŞLİK As Integer = 0"})
         K0.Add(New String() {"For L = 0 To A1.Count - 1"})
         K0.Add(New String() {"LB_GENİŞLİK = Math.Max(LB_GENİŞLİK, CIZ.MeasureString(A1(L), ListBox1.Font).Width)"})
@@ -191,6 +191,7 @@ Partial Public Class KODLAR
         ' The height is item count times one line height plus 50, but never taller than the
         ' calling form. With 2 items and a line height of 19, that gives 2*19+50 = 88.
         K0.Add(New String() {"F1.Height = Math.Min(A1.Count * CIZ.MeasureString(""A"", ListBox1.Font).Height + 50, Me.Height)"})
+        K0.Add(New String() {"End Using"})
         K0.Add(New String() {""})
         K0.Add(New String() {"Dim S1 As Size = Screen.AllScreens(0).WorkingArea.Size"})
         ' The popup opens at the cursor and is centred on it vertically.

@@ -60,13 +60,14 @@ Partial Public Class KODLAR
         ' ListBox1.Items.Count and would see zero items otherwise.
         A.Add(New String() {"ListBox1.DataSource = A1.ToArray"})
         A.Add(New String() {"REM GENİŞLİĞİ AYARLAMA"})
-        A.Add(New String() {"Dim CIZ As Graphics = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))"})
+        A.Add(New String() {"Using BMP As New Bitmap(Me.Width, Me.Height), CIZ As Graphics = Graphics.FromImage(BMP)"})
         A.Add(New String() {"Dim LB_GENİŞLİK As Integer = 0"})
         A.Add(New String() {"For L = 0 To A1.Count - 1"})
         A.Add(New String() {"LB_GENİŞLİK = Math.Max(LB_GENİŞLİK, CIZ.MeasureString(A1(L), ListBox1.Font).Width)"})
         A.Add(New String() {"Next"})
         ' The list gets the widest measured item plus 10 pixels of padding.
         A.Add(New String() {"ListBox1.Width = LB_GENİŞLİK + 10"})
+        A.Add(New String() {"End Using"})
         ' Empty strings come out as blank lines in the generated snippet.
         A.Add(New String() {""})
         A.Add(New String() {"REM YÜKSEKLİĞİ VE YERLEŞTİRMEYİ AYARLAMA"})

@@ -171,7 +171,7 @@ Partial Public Class KODLAR
         S.Add({"OpenFileDialog1.CheckPathExists = True"})
         S.Add({"OpenFileDialog1.FileName = "" DİZİN SEÇİNİZ..."""})
         S.Add({"OpenFileDialog1.Title = "" DİZİN SEÇİNİZ..."""})
-        S.Add({"OpenFileDialog1.ShowDialog()"})
+        S.Add({"If OpenFileDialog1.ShowDialog() <> DialogResult.OK Then Return New Collection"})
         S.Add({"Dim DIZIN = Path.GetDirectoryName(OpenFileDialog1.FileName)"})
         S.Add({""})
         S.Add({"Dim DOSYALAR As New Collection"})
@@ -208,10 +208,11 @@ Partial Public Class KODLAR
         S.Add({"REM CIZ_DRAWSTRING(CIZ, ""ORTALI"",0, 0, 90, Brushes.Red, New Font(""ARIAL"", 24), StringAlignment.Center)"})
 
         S.Add({"If RENK Is Nothing Then RENK = Brushes.Black"})
-        S.Add({"If FONT1 Is Nothing Then FONT1 = New Font(""ARIAL"", 16, FontStyle.Regular)"})
+        S.Add({"Static VARSAYILANFONT As New Font(""ARIAL"", 16, FontStyle.Regular)"})
+        S.Add({"If FONT1 Is Nothing Then FONT1 = VARSAYILANFONT"})
 
         S.Add({""})
-        S.Add({"Dim MJ As New StringFormat"})
+        S.Add({"Using MJ As New StringFormat"})
         S.Add({"MJ.LineAlignment = SATIR"})
         S.Add({"MJ.Alignment = M1"})
         S.Add({""})
@@ -223,6 +224,7 @@ Partial Public Class KODLAR
         S.Add({"CIZ.RotateTransform(-ACI)"})
         S.Add({""})
         S.Add({"CIZ.DrawString(METIN, FONT1, RENK, 0, 0, MJ)"})
+        S.Add({"End Using"})
 
         S.Add({""})
         ' Undoing in reverse order restores the transform for later drawing.
@@ -284,9 +286,12 @@ Partial Public Class KODLAR
         S.Add({"Dim CIZ As Graphics = Graphics.FromImage(RESIM)"})
         S.Add({"CIZ.Clear(Color.White)"})
 
-        S.Add({"CIZ.DrawEllipse(New Pen(Brushes.Red, 4), 2, 2, 198, 98)"})
-        S.Add({"CIZ.DrawLine(New Pen(Brushes.Blue, 4), 0, 0, 200, 100)"})
-        S.Add({"CIZ.DrawRectangle(New Pen(Brushes.Blue, 4), 1, 1, 200, 100)"})
+        S.Add({"Using KIRMIZIKALEM As New Pen(Brushes.Red, 4), MAVIKALEM As New Pen(Brushes.Blue, 4)"})
+        S.Add({"CIZ.DrawEllipse(KIRMIZIKALEM, 2, 2, 198, 98)"})
+        S.Add({"CIZ.DrawLine(MAVIKALEM, 0, 0, 200, 100)"})
+        S.Add({"CIZ.DrawRectangle(MAVIKALEM, 1, 1, 200, 100)"})
+        S.Add({"End Using"})
+        S.Add({"CIZ.Dispose()"})
 
         ' The picture goes in through the clipboard, replacing what it held, and Paste places it
         ' at the caret.
