@@ -93,7 +93,7 @@ Partial Public Class KODLAR
         A.Add({"DGV1_DOSYA_KAYDET_DEFAULT"})
         A.Add({"Sub DGV1_DOSYA_KAYDET_DEFAULT"})
         A.Add({"Dim DGV As DataGridView = DataGridView1"}) 'Arraylist tanımlıyoruz
-        A.Add({"SaveFileDialog1.FileName = Application.StartupPath & ""DOSYA"""}) 'Dosya ismini belirle
+        A.Add({"SaveFileDialog1.FileName = Application.StartupPath & ""\DOSYA"""}) 'Dosya ismini belirle
         A.Add({"SaveFileDialog1.InitialDirectory = IO.Path.GetDirectoryName(SaveFileDialog1.FileName)"}) 'Dosya Dizini nin aynısı
         A.Add({"SaveFileDialog1.Filter = ""*.*|*.*|TXT|*.TXT"""}) 'sadece uzantısı txt olanları göster
         A.Add({"If SaveFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub"})
