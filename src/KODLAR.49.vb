@@ -51,6 +51,8 @@ Partial Public Class KODLAR
     End Function
     Public Sub RTB1_SEÇİLENİ_KOPYALA()
 
+        If RichTextBox1.SelectedText = "" Then Exit Sub
+
         Clipboard.Clear()
 
         Dim tmp As String
