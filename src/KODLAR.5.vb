@@ -48,6 +48,7 @@ Partial Public Class KODLAR
         SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {"CB" & vbTab & "2,3"})
         SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {"CC" & vbTab & "2"})
         SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {"DC" & vbTab & "1,5"})
+        SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {"DD" & vbTab & "1"})
         SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {"FF" & vbTab & "0"})
         SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {"YT" & vbTab & "0"})
         SQL_İLE_GENEL_ORTALAMA_HESAPLAMA_SQL_SERVER_MANAGMENT_2014_STUDİO.Add(New String() {""})
@@ -313,6 +314,8 @@ Partial Public Class KODLAR
         ' Both return paths give the same shape: item 0 is the recipient string, and item 1 is a
         ' Boolean telling whether Send completed.
         POSTA_GONDER.Add(New String() {"Return New ArrayList({EPOSTA_TO, False})"})
+        POSTA_GONDER.Add(New String() {"Finally"})
+        POSTA_GONDER.Add(New String() {"If dosya IsNot Nothing Then dosya.Dispose()"})
         POSTA_GONDER.Add(New String() {"End Try"})
         POSTA_GONDER.Add(New String() {"Return New ArrayList({EPOSTA_TO, True})"})
         POSTA_GONDER.Add(New String() {"End Function"})
