@@ -161,7 +161,7 @@ Partial Public Class KODLAR
         satirlar.Add(New String() {"DATAGRIDVIEW SATIR SEÇME VE İLK SATIR YAPMA"})
         satirlar.Add(New String() {"REM ***SATIR SEÇME VE İLK SATIR YAPMA***"})
         satirlar.Add(New String() {""})
-        satirlar.Add(New String() {"Dim RL As Single = DataGridView1.CurrentCell.RowIndex"})
+        satirlar.Add(New String() {"Dim RS As Integer = DataGridView1.CurrentCell.RowIndex"})
         satirlar.Add(New String() {"DataGridView1.AutoResizeColumns() : DataGridView1.AutoResizeRows()"})
         satirlar.Add(New String() {"DataGridView1.Rows(RS).Selected = True"})
         satirlar.Add(New String() {"DataGridView1.FirstDisplayedScrollingRowIndex = RS"})
