@@ -257,7 +257,7 @@ Partial Public Class KODLAR
         NOTES.Add({""})
         NOTES.Add({"Sub REGISTRY_GETVALUE()"})
         ' "DOSYA1.TXT" is the fallback the dialog receives when the stored value is absent.
-        NOTES.Add({"OpenFileDialog1.FileName = My.Computer.Registry.GetValue(""HKEY_CURRENT_USER\SOFTWARE\"" & Application.ProductName, Me.Name & ""\"" & ""SaveFileDialog1.FileName"", ""DOSYA1.TXT"")"})
+        NOTES.Add({"OpenFileDialog1.FileName = My.Computer.Registry.GetValue(""HKEY_CURRENT_USER\SOFTWARE\"" & Application.ProductName, Me.Name & ""\"" & ""OpenFileDialog1.FileName"", ""DOSYA1.TXT"")"})
         NOTES.Add({"SaveFileDialog1.FileName = My.Computer.Registry.GetValue(""HKEY_CURRENT_USER\SOFTWARE\"" & Application.ProductName, Me.Name & ""\"" & ""SaveFileDialog1.FileName"", ""DOSYA1.TXT"")"})
         NOTES.Add({"End Sub"})
         Return NOTES
