@@ -177,6 +177,7 @@ Partial Public Class KODYAZ
         Dim baslangic As Integer = InputBox("İLK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "1")
         Dim bitis As Integer = InputBox("SON SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100")
         Dim artis As Integer = InputBox("ARTIM", "SAYI DİZİLERİ OLUŞTURMA", "1")
+        If artis = 0 Then Exit Sub
 
         Dim ss As New Text.StringBuilder
 
@@ -211,12 +212,6 @@ Partial Public Class KODYAZ
             End If
         Next
 
-        For i As Integer = tum.Count - 1 To 0 Step -1
-            ' Doubled quotes are cut to one before the fields are paired, so the pairing below
-            ' never meets a doubled quote.
-            tum(i) = Replace(tum(i), """""", """")
-        Next
-
         For i As Integer = 0 To tum.Count - 1
             bas = 1
             sutun_ayikla = New ArrayList
@@ -227,12 +222,18 @@ Partial Public Class KODYAZ
                 ' InStr is 1-based and returns 0 when no quote is found. The two positions bound
                 ' one field, quotes included.
                 tirnak2 = InStr(tirnak1 + 1, tum(i), """")
+                ' A doubled quote inside a field belongs to the field and does not close it.
+                Do While tirnak1 > 0 AndAlso tirnak2 > 0 AndAlso Mid(tum(i), tirnak2 + 1, 1) = """"
+                    tirnak2 = InStr(tirnak2 + 2, tum(i), """")
+                Loop
                 ' Stops at the first position without a complete quote pair, so a trailing
                 ' unmatched quote is ignored.
                 If (tirnak1 = 0 Or tirnak2 = 0) Then Exit For
                 veri = Mid(tum(i), tirnak1, tirnak2 - tirnak1 + 1)
 
-                veri = Replace(veri, """", "")
+                ' Only the enclosing quotes are removed; doubled quotes inside stay doubled for
+                ' the quoted output.
+                veri = Mid(veri, 2, Len(veri) - 2)
                 ' Searching resumes after the closing quote, so separators between fields, such as
                 ' commas, spaces or tabs, never become part of a field.
                 bas = tirnak2 + 1
@@ -281,10 +282,6 @@ Partial Public Class KODYAZ
             End If
         Next
 
-        For i As Integer = tum.Count - 1 To 0 Step -1
-            tum(i) = Replace(tum(i), """""", """")
-        Next
-
         For i As Integer = 0 To tum.Count - 1
             bas = 1
             sutun_ayikla = New ArrayList
@@ -292,10 +289,13 @@ Partial Public Class KODYAZ
                 veri = ""
                 tirnak1 = InStr(bas, tum(i), """")
                 tirnak2 = InStr(tirnak1 + 1, tum(i), """")
+                Do While tirnak1 > 0 AndAlso tirnak2 > 0 AndAlso Mid(tum(i), tirnak2 + 1, 1) = """"
+                    tirnak2 = InStr(tirnak2 + 2, tum(i), """")
+                Loop
                 If (tirnak1 = 0 Or tirnak2 = 0) Then Exit For
                 veri = Mid(tum(i), tirnak1, tirnak2 - tirnak1 + 1)
 
-                veri = Replace(veri, """", "")
+                veri = Replace(Mid(veri, 2, Len(veri) - 2), """""", """")
                 bas = tirnak2 + 1
                 If Trim(veri) <> "" Then
                     sutun_ayikla.Add(veri)
@@ -407,7 +407,7 @@ Partial Public Class KODYAZ
         s.AppendLine("PAZARTESİ")
         s.AppendLine("SALI")
         s.AppendLine("ÇARŞAMBA")
-        s.AppendLine("PEŞEMBE")
+        s.AppendLine("PERŞEMBE")
         s.AppendLine("CUMA")
         s.AppendLine("CUMARTESİ")
         s.Append("PAZAR")
@@ -431,7 +431,7 @@ Partial Public Class KODYAZ
         s.AppendLine("PAZARTESİ" + vbTab + "1")
         s.AppendLine("SALI" + vbTab + "2")
         s.AppendLine("ÇARŞAMBA" + vbTab + "3")
-        s.AppendLine("PEŞEMBE" + vbTab + "4")
+        s.AppendLine("PERŞEMBE" + vbTab + "4")
         s.AppendLine("CUMA" + vbTab + "5")
         s.AppendLine("CUMARTESİ" + vbTab + "6")
         s.Append("PAZAR" + vbTab + "7")
