@@ -374,8 +374,6 @@ Partial Public Class KODYAZ
         SB1.AppendLine("-62	-45")
         SB1.AppendLine("-200	0")
         SB1.AppendLine("-62	45")
-        SB1.AppendLine("-200	0")
-        SB1.AppendLine("-62	45")
         SB1.AppendLine("-62	190")
         ' Repeats the first point so that the drawn path ends where it began and the outline
         ' closes.
