@@ -175,11 +175,11 @@ Partial Public Class KODYAZ
         kaynak.AppendLine("(SETQ ACI2(CDR(ASSOC 51 ENT)) )")
         kaynak.AppendLine("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )")
         kaynak.AppendLine("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )")
-        ' The step is 4π/BOLUM. For example, BOLUM = 8 gives a step of π/2, so a full circle gets
-        ' vertices at 0, π/2, π and 3π/2 before closing at P2.
-        kaynak.AppendLine("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )")
+        ' The step is 2π/BOLUM. For example, BOLUM = 8 gives a step of π/4, so a full circle gets
+        ' vertices at 0, π/4, π/2 and so on up to 7π/4 before closing at P2.
+        kaynak.AppendLine("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )")
         kaynak.AppendLine("(SETQ ACI ACI1)")
-        kaynak.AppendLine("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")")
+        kaynak.AppendLine("(COMMAND ""PLINE"" P1 ""W"" EN EN)")
         ' For an arc that crosses angle 0, the end angle is moved forward by 2π so the loop still
         ' runs upward. For example, start 5.5 and end 1.0 becomes end 7.28.
         kaynak.AppendLine("(IF (> ACI1 ACI2)(SETQ ACI2(+ ACI2 (* 2 PI))) )")
@@ -206,9 +206,9 @@ Partial Public Class KODYAZ
         kaynak.AppendLine("(SETQ ACI2 (* 2 PI))")
         kaynak.AppendLine("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )")
         kaynak.AppendLine("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )")
-        kaynak.AppendLine("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )")
+        kaynak.AppendLine("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )")
         kaynak.AppendLine("(SETQ ACI ACI1)")
-        kaynak.AppendLine("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")")
+        kaynak.AppendLine("(COMMAND ""PLINE"" P1 ""W"" EN EN)")
         kaynak.AppendLine("(IF (> ACI1 ACI2)(SETQ ACI2(+ ACI2 (* 2 PI))) )")
         kaynak.AppendLine("")
         kaynak.AppendLine("(WHILE (< ACI ACI2)(PROGN")
