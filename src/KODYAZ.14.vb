@@ -43,7 +43,7 @@ Partial Public Class KODYAZ
         sb1.appendline("(PRINC (STRCAT ""\n"" ""\t"" ""\t08"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
         sb1.appendline(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         sb1.appendline("(setq SIRA 0)(SETQ KONT1 NILL)")
-        sb1.appendline("(REPEAT (SSLENGTH L1)(PROGN")
+        sb1.appendline("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         sb1.appendline("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         sb1.appendline("")
         sb1.appendline("(IF (= AD ""LWPOLYLINE"")(PROGN")
@@ -62,10 +62,10 @@ Partial Public Class KODYAZ
         sb1.appendline("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         sb1.appendline("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         sb1.appendline(");FOREACH")
-        ' A group 70 value of 1 marks a closed polyline. Repeating the first vertex adds the
+        ' Bit 1 of the group 70 value marks a closed polyline. Repeating the first vertex adds the
         ' closing segment. An open polyline with n vertices yields n-1 segments and a closed one
         ' yields n.
-        sb1.appendline("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        sb1.appendline("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         sb1.appendline(";;;;N1")
         sb1.appendline("")
         sb1.appendline(";;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2")
@@ -77,7 +77,7 @@ Partial Public Class KODYAZ
         sb1.appendline("")
 
         sb1.appendline("(if (/= BUL 0)(PROGN")
-        sb1.appendline("(setq dist (distance p1 p2)")
+        sb1.appendline("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         ' A bulge is the tangent of a quarter of the arc angle. h is the arc's height above the
         ' chord, which is half the chord times the bulge.
         sb1.appendline("h (* dist 0.5 (abs bul))")
@@ -193,8 +193,8 @@ Partial Public Class KODYAZ
         sb1.appendline("(PRINC (STRCAT ""\nG00 Z3"" )F2)")
         sb1.appendline("(PRINC (STRCAT ""\n"" ""\t00"" ""\t"" ""\t"" ""\t"" ""\t3"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
         sb1.appendline(";;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC")
-        sb1.appendline("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        sb1.appendline("));REPEAT L1")
+        sb1.appendline("));IF")
+        sb1.appendline("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         sb1.appendline(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         sb1.appendline(")")
         sb1.appendline("")

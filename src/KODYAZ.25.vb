@@ -13,7 +13,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(setq F1(open (STRCAT DOSYA1) ""w""))")
         PROGRAM.AppendLine("(setq DOSYA2 (strcat (getvar ""dwgprefix"") (vl-filename-base (getvar ""dwgname"")) "".NC""))")
         PROGRAM.AppendLine("(setq F2(open (STRCAT DOSYA2) ""w""))")
-        ' ssget prompts the user, and at least one object must be selected for SSLENGTH below.
+        ' ssget prompts the user; an empty selection leaves L1 nil and the loop below is skipped.
         PROGRAM.AppendLine("(setq L1 (ssget) )")
         ' VB does not process backslash escapes, so "\n" reaches the LISP source as two characters
         ' and AutoLISP's reader turns it into a newline. A doubled quote in the VB literal emits a
@@ -40,7 +40,7 @@ Partial Public Class KODYAZ
         '''''''''''''''''''''''''''''''''''''
         PROGRAM.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         PROGRAM.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        PROGRAM.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        PROGRAM.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         PROGRAM.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         PROGRAM.AppendLine("")
         PROGRAM.AppendLine("(IF (= AD """ & "LWPOLYLINE" & """)(PROGN")
@@ -59,10 +59,9 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         PROGRAM.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         PROGRAM.AppendLine(");FOREACH")
-        ' Only a group 70 value of exactly 1 counts as closed, and then the first vertex is
-        ' appended again so the closing segment is produced. A value such as 129 leaves the
-        ' outline open.
-        PROGRAM.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        ' Bit 1 of the group 70 value marks a closed polyline (129 too), and then the first vertex
+        ' is appended again so the closing segment is produced.
+        PROGRAM.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         PROGRAM.AppendLine(";;;;N1")
         PROGRAM.AppendLine("")
         PROGRAM.AppendLine(";;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2")
@@ -75,7 +74,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(SETQ BUL(CADDR P1))")
         PROGRAM.AppendLine("")
         PROGRAM.AppendLine("(if (/= BUL 0)(PROGN")
-        PROGRAM.AppendLine("(setq dist (distance p1 p2)")
+        PROGRAM.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         PROGRAM.AppendLine("h (* dist 0.5 (abs bul))")
         ' The radius comes from bulge = tan(quarter of the included angle). With dist 10 and bulge
         ' 1: atan 1 = π/4 and sin(π/2) = 1, so r = 5 and h = 5. Then a = atan(0) = 0, and the
@@ -209,8 +208,8 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(PRINC (STRCAT """ & "\n" & """ """ & "\t00" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t5" & """ """ & "\t1" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t" & """ ) F1)")
 
         PROGRAM.AppendLine(";;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC")
-        PROGRAM.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        PROGRAM.AppendLine("));REPEAT L1")
+        PROGRAM.AppendLine("));IF")
+        PROGRAM.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         PROGRAM.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         PROGRAM.AppendLine(")")
         PROGRAM.AppendLine("")
@@ -273,7 +272,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(PRINC (STRCAT """ & "\n" & """ """ & "\t" & """ """ & "\t08" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t"" ) F1)")
         PROGRAM.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         PROGRAM.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        PROGRAM.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        PROGRAM.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         PROGRAM.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         PROGRAM.AppendLine("")
         PROGRAM.AppendLine("(IF (= AD """ & "LWPOLYLINE" & """)(PROGN")
@@ -289,7 +288,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         PROGRAM.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         PROGRAM.AppendLine(");FOREACH")
-        PROGRAM.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        PROGRAM.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         PROGRAM.AppendLine(";;;;N1")
         PROGRAM.AppendLine("")
         PROGRAM.AppendLine(";;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2")
@@ -300,7 +299,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(SETQ BUL(CADDR P1))")
         PROGRAM.AppendLine("")
         PROGRAM.AppendLine("(if (/= BUL 0)(PROGN")
-        PROGRAM.AppendLine("(setq dist (distance p1 p2)")
+        PROGRAM.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         PROGRAM.AppendLine("h (* dist 0.5 (abs bul))")
         PROGRAM.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         PROGRAM.AppendLine("b (angle p1 p2)")
@@ -422,8 +421,8 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(PRINC (STRCAT """ & "\n" & """ """ & "\t00" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t5" & """ """ & "\t1" & """ """ & "\t" & """ """ & "\t" & """ """ & "\t" & """ ) F1)")
 
         PROGRAM.AppendLine(";;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC")
-        PROGRAM.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        PROGRAM.AppendLine("));REPEAT L1")
+        PROGRAM.AppendLine("));IF")
+        PROGRAM.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         PROGRAM.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         PROGRAM.AppendLine(")")
         PROGRAM.AppendLine("")

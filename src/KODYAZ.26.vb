@@ -42,7 +42,7 @@ Partial Public Class KODYAZ
         str.AppendLine("")
         str.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         str.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        str.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        str.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         str.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         str.AppendLine("")
         ' Entities of any other type in the selection are skipped.
@@ -63,9 +63,9 @@ Partial Public Class KODYAZ
         str.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         str.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         str.AppendLine(");FOREACH")
-        ' Only a flag value of exactly 1 counts as closed. The first vertex is then appended so
+        ' Bit 1 of the flag value marks a closed polyline. The first vertex is then appended so
         ' the closing segment back to the start is emitted.
-        str.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        str.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         str.AppendLine(";;;;N1")
         str.AppendLine("")
         str.AppendLine(";;;;N2")
@@ -84,7 +84,7 @@ Partial Public Class KODYAZ
         ' Bulge is the tangent of a quarter of the arc's included angle, so r =
         ' (chord/2)/sin(2·atan|bulge|), and h is the arc's height above the chord. For bulge 1 and
         ' chord 10: h = 5, r = 5, a = atan(0) = 0, so the centre lands on the chord midpoint.
-        str.AppendLine("(setq dist (distance p1 p2)")
+        str.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         str.AppendLine("h (* dist 0.5 (abs bul))")
         str.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         str.AppendLine("b (angle p1 p2)")
@@ -202,8 +202,8 @@ Partial Public Class KODYAZ
         str.AppendLine("(PRINC (STRCAT ""\nGOfX 60"" )F1)")
         str.AppendLine("(PRINC (STRCAT ""\nGOfZ 3"" )F1)")
         str.AppendLine(";;;;NC")
-        str.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        str.AppendLine("));REPEAT L1")
+        str.AppendLine("));IF")
+        str.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         str.AppendLine(")")
         str.AppendLine("")
         str.AppendLine("")
@@ -260,7 +260,7 @@ Partial Public Class KODYAZ
         str.AppendLine("")
         str.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         str.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        str.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        str.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         str.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         str.AppendLine("")
         str.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
@@ -277,7 +277,7 @@ Partial Public Class KODYAZ
         str.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         str.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         str.AppendLine(");FOREACH")
-        str.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        str.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         str.AppendLine(";;;;N1")
         str.AppendLine("")
         str.AppendLine(";;;;N2")
@@ -288,7 +288,7 @@ Partial Public Class KODYAZ
         str.AppendLine("(SETQ BUL(CADDR P1))")
         str.AppendLine("")
         str.AppendLine("(if (/= BUL 0)(PROGN")
-        str.AppendLine("(setq dist (distance p1 p2)")
+        str.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         str.AppendLine("h (* dist 0.5 (abs bul))")
         str.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         str.AppendLine("b (angle p1 p2)")
@@ -391,8 +391,8 @@ Partial Public Class KODYAZ
         str.AppendLine("(PRINC (STRCAT ""\nGOfX 60"" )F1)")
         str.AppendLine("(PRINC (STRCAT ""\nGOfZ 3"" )F1)")
         str.AppendLine(";;;;NC")
-        str.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        str.AppendLine("));REPEAT L1")
+        str.AppendLine("));IF")
+        str.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         str.AppendLine(")")
         str.AppendLine("")
         str.AppendLine("")

@@ -37,7 +37,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(PRINC (STRCAT ""\nM08"")F1)")
         SB.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         SB.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        SB.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        SB.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         SB.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         SB.AppendLine("")
         SB.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
@@ -57,9 +57,9 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         SB.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         SB.AppendLine(");FOREACH")
-        ' Only a group 70 value of exactly 1 counts as closed. The first vertex is repeated at the
+        ' Bit 1 of the group 70 value marks a closed polyline. The first vertex is repeated at the
         ' end so the closing segment is emitted too.
-        SB.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        SB.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         SB.AppendLine(";;;;N1")
         SB.AppendLine("")
         SB.AppendLine(";;;;N2")
@@ -74,7 +74,7 @@ Partial Public Class KODYAZ
         ' circle): h = 5, r = 5 / sin 90° = 5, a = atan(0/5) = 0, so C lands on the chord
         ' midpoint.
         SB.AppendLine("(if (/= BUL 0)(PROGN")
-        SB.AppendLine("(setq dist (distance p1 p2)")
+        SB.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         SB.AppendLine("h (* dist 0.5 (abs bul))")
         SB.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         SB.AppendLine("b (angle p1 p2)")
@@ -186,8 +186,8 @@ Partial Public Class KODYAZ
         SB.AppendLine("(PRINC (STRCAT ""\nG00 X60"" ))")
         SB.AppendLine("(PRINC (STRCAT ""\nG00 Z3"" )F1)")
         SB.AppendLine(";;;;NC")
-        SB.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        SB.AppendLine("));REPEAT L1")
+        SB.AppendLine("));IF")
+        SB.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         SB.AppendLine(")")
         SB.AppendLine("")
         SB.AppendLine("(PRINC (STRCAT ""\n\nM09"" ))")

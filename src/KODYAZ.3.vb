@@ -28,11 +28,11 @@ Partial Public Class KODYAZ
         ' The doubled backslash leaves one backslash for LISP, giving the path D:\E1.TXT. Mode "w"
         ' replaces any earlier contents of the file.
         SB.Append("(setq F1(open ""D:\\E1.TXT"" ""w""))" & vbNewLine)
-        ' With an empty selection ssget returns nil and SSLENGTH fails, ending the command with an
-        ' error. The same holds for every command here that calls SSLENGTH on its selection.
+        ' With an empty selection ssget returns nil; E1 then skips its loop and still closes F1.
+        ' The other commands here that call SSLENGTH on such a selection end with an error.
         SB.Append("(setq da (ssget))" & vbNewLine)
         SB.Append("(SETQ SIRA 0)" & vbNewLine)
-        SB.Append("(REPEAT (SSLENGTH DA)" & vbNewLine)
+        SB.Append("(REPEAT (IF DA (SSLENGTH DA) 0)" & vbNewLine)
         SB.Append("(setq E1(ENTGET(SSNAME da SIRA)))" & vbNewLine)
         SB.Append("(foreach o E1" & vbNewLine)
         SB.Append("(print o)" & vbNewLine)
@@ -40,6 +40,7 @@ Partial Public Class KODYAZ
         SB.Append(");foreach" & vbNewLine)
         SB.Append("(PRINC ""\n"")(PRINC ""\n"" F1)(SETQ SIRA(+ SIRA 1))" & vbNewLine)
         SB.Append(");repeat" & vbNewLine)
+        SB.Append("(IF F1 (CLOSE F1))" & vbNewLine)
         SB.Append("(textscr)" & vbNewLine)
         SB.Append("(PRINC ""\nD:\\E1.TXT"")" & vbNewLine)
         SB.Append("(princ)" & vbNewLine)
@@ -467,10 +468,9 @@ Partial Public Class KODYAZ
         SB.Append("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )" & vbNewLine)
         SB.Append("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )" & vbNewLine)
         SB.Append(");FOREACH" & vbNewLine)
-        ' Group 70 equal to 1 marks a closed polyline. Repeating the first vertex at the end sends
-        ' the closing segment through the same loop. Only the exact value 1 counts, so a closed
-        ' flag combined with other bits is handled as open.
-        SB.Append("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
+        ' Bit 1 of group 70 marks a closed polyline, also when combined with other bits. Repeating
+        ' the first vertex at the end sends the closing segment through the same loop.
+        SB.Append("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
         SB.Append(";;;;N1" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append(";;;;N2" & vbNewLine)
@@ -485,7 +485,7 @@ Partial Public Class KODYAZ
         SB.Append("(SETQ BUL(CADDR P1))" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append("(if (/= BUL 0)(PROGN" & vbNewLine)
-        SB.Append("(setq dist (distance p1 p2)" & vbNewLine)
+        SB.Append("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))" & vbNewLine)
         SB.Append("h (* dist 0.5 (abs bul))" & vbNewLine)
         ' A bulge is the tangent of a quarter of the segment's included angle, so the half angle
         ' is 2·atan|bul| and r = (dist/2)/sin(2·atan|bul|). With vertex records (0 0 1) and (10 0
@@ -674,7 +674,7 @@ Partial Public Class KODYAZ
         SB.Append("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )" & vbNewLine)
         SB.Append("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )" & vbNewLine)
         SB.Append(");FOREACH" & vbNewLine)
-        SB.Append("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
+        SB.Append("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
         SB.Append(";;;;N1" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append(";;;;N2" & vbNewLine)
@@ -685,7 +685,7 @@ Partial Public Class KODYAZ
         SB.Append("(SETQ BUL(CADDR P1))" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append("(if (/= BUL 0)(PROGN" & vbNewLine)
-        SB.Append("(setq dist (distance p1 p2)" & vbNewLine)
+        SB.Append("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))" & vbNewLine)
         SB.Append("h (* dist 0.5 (abs bul))" & vbNewLine)
         SB.Append("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))" & vbNewLine)
         SB.Append("b (angle p1 p2)" & vbNewLine)
@@ -769,8 +769,8 @@ Partial Public Class KODYAZ
         SB.Append("(PRINC (STRCAT ""\nCIZ.FillPolygon(Brushes.Brown, POL3.ToArray)\n"" ))" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append(";;;;NC" & vbNewLine)
-        SB.Append("(SETQ SIRA(+ SIRA 1)));REPEAT" & vbNewLine)
-        SB.Append("));REPEAT L1" & vbNewLine)
+        SB.Append("));IF" & vbNewLine)
+        SB.Append("(SETQ SIRA(+ SIRA 1)));REPEAT L1" & vbNewLine)
         SB.Append(")" & vbNewLine)
         SB.Append("(PRINC (STRCAT ""\nPictureBox1.Image = RESIM"" ))" & vbNewLine)
         SB.Append("" & vbNewLine)
@@ -955,7 +955,7 @@ Partial Public Class KODYAZ
         SB.Append("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )" & vbNewLine)
         SB.Append("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )" & vbNewLine)
         SB.Append(");FOREACH" & vbNewLine)
-        SB.Append("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
+        SB.Append("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
         SB.Append(";;;;N1" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append(";;;;N2" & vbNewLine)
@@ -966,7 +966,7 @@ Partial Public Class KODYAZ
         SB.Append("(SETQ BUL(CADDR P1))" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append("(if (/= BUL 0)(PROGN" & vbNewLine)
-        SB.Append("(setq dist (distance p1 p2)" & vbNewLine)
+        SB.Append("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))" & vbNewLine)
         SB.Append("h (* dist 0.5 (abs bul))" & vbNewLine)
         SB.Append("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))" & vbNewLine)
         SB.Append("b (angle p1 p2)" & vbNewLine)
@@ -1188,7 +1188,7 @@ Partial Public Class KODYAZ
         SB.Append("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )" & vbNewLine)
         SB.Append("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )" & vbNewLine)
         SB.Append(");FOREACH" & vbNewLine)
-        SB.Append("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
+        SB.Append("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )" & vbNewLine)
         SB.Append(";;;;N1" & vbNewLine)
         SB.Append(";;;;N2" & vbNewLine)
         SB.Append("(SETQ N2 (LIST))(SETQ SAT1(LIST))(SETQ R1 1)" & vbNewLine)
@@ -1197,7 +1197,7 @@ Partial Public Class KODYAZ
         SB.Append("(SETQ P2(NTH (- R1 0) N1))" & vbNewLine)
         SB.Append("(SETQ BUL(CADDR P1))" & vbNewLine)
         SB.Append("(if (/= BUL 0)(PROGN" & vbNewLine)
-        SB.Append("(setq dist (distance p1 p2)" & vbNewLine)
+        SB.Append("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))" & vbNewLine)
         SB.Append("h (* dist 0.5 (abs bul))" & vbNewLine)
         SB.Append("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))" & vbNewLine)
         SB.Append("b (angle p1 p2)" & vbNewLine)

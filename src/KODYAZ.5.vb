@@ -205,7 +205,7 @@ Partial Public Class KODYAZ
         TX.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         TX.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
         TX.AppendLine("")
-        ' Only a flag value of exactly 1 counts as closed.
+        ' Bit 1 of the flag value marks a closed polyline.
         TX.AppendLine("(SETQ KAPALI(cdr(assoc 70 (ENTGET(SSNAME SECIM SIRA)))))")
         TX.AppendLine("(setq PLINE1(ENTGET(SSNAME SECIM SIRA )) )")
         TX.AppendLine(";;;;;;N1")
@@ -221,7 +221,7 @@ Partial Public Class KODYAZ
         TX.AppendLine(");FOREACH")
         ' For a closed polyline the first vertex is repeated, so the loop below also emits the
         ' closing segment.
-        TX.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        TX.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         TX.AppendLine(";;;;N1")
         TX.AppendLine("")
         TX.AppendLine(";;;;N2")
@@ -235,7 +235,7 @@ Partial Public Class KODYAZ
         ' Bulge is tan(θ/4). For bulge 1 on a chord of 2: r = 1 / sin 90° = 1, h = 1 and a = atan
         ' 0 = 0, so the center C is the chord midpoint.
         TX.AppendLine("(if (/= BUL 0)(PROGN")
-        TX.AppendLine("(setq dist (distance p1 p2)")
+        TX.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         TX.AppendLine("h (* dist 0.5 (abs bul))")
         TX.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         TX.AppendLine("b (angle p1 p2)")

@@ -218,7 +218,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine("")
         STR1.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
         STR1.AppendLine("")
-        ' Only a flag value of exactly 1 counts as closed.
+        ' Bit 1 of the flag value marks a closed polyline.
         STR1.AppendLine("(SETQ KAPALI(cdr(assoc 70 (ENTGET(SSNAME SECIM SIRA)))))")
         STR1.AppendLine("(setq PLINE1(ENTGET(SSNAME SECIM SIRA )) )")
         STR1.AppendLine(";;;;;;N1")
@@ -233,7 +233,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         STR1.AppendLine(");FOREACH")
         ' Repeating the first vertex makes the closing segment appear as an ordinary segment.
-        STR1.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        STR1.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         STR1.AppendLine(";;;;N1")
         STR1.AppendLine("")
         STR1.AppendLine(";;;;N2")
@@ -249,7 +249,7 @@ Partial Public Class KODYAZ
         ' it, and h is the sagitta. A bulge of 1 on a chord of 10 gives r 5, a 0 and the centre at
         ' the chord midpoint.
         STR1.AppendLine("(if (/= BUL 0)(PROGN")
-        STR1.AppendLine("(setq dist (distance p1 p2)")
+        STR1.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         STR1.AppendLine("h (* dist 0.5 (abs bul))")
         STR1.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         STR1.AppendLine("b (angle p1 p2)")

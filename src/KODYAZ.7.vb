@@ -42,9 +42,9 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         SB.AppendLine(");FOREACH")
 
-        ' Only a flag of exactly 1 counts as closed; the first vertex is repeated at the end so
+        ' Bit 1 of the flag marks a closed polyline; the first vertex is repeated at the end so
         ' the closing segment is produced too.
-        SB.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        SB.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
 
         SB.AppendLine(";;;;N1")
 
@@ -61,7 +61,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(SETQ BUL(CADDR P1))")
         SB.AppendLine("")
         SB.AppendLine("(if (/= BUL 0)(PROGN")
-        SB.AppendLine("(setq dist (distance p1 p2)")
+        SB.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         ' h is the arc height over the chord midpoint, half the chord times the absolute bulge;
         ' for dist 10 and bulge 1 it is 5.
         SB.AppendLine("h (* dist 0.5 (abs bul))")
@@ -181,9 +181,9 @@ Partial Public Class KODYAZ
         SB.AppendLine("")
         SB.AppendLine(";;;;NC")
 
-        SB.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
+        SB.AppendLine("));IF")
 
-        SB.AppendLine("));REPEAT L1")
+        SB.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         SB.AppendLine(")")
 
         '''''''''''''''''''''''''POLY LINE'''''''''''''''''''''''''''''''
@@ -451,7 +451,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         SB.AppendLine(");FOREACH")
 
-        SB.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        SB.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
 
         SB.AppendLine(";;;;N1")
 
@@ -466,7 +466,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(SETQ BUL(CADDR P1))")
         SB.AppendLine("")
         SB.AppendLine("(if (/= BUL 0)(PROGN")
-        SB.AppendLine("(setq dist (distance p1 p2)")
+        SB.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         SB.AppendLine("h (* dist 0.5 (abs bul))")
         SB.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         SB.AppendLine("b (angle p1 p2)")

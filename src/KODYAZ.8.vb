@@ -128,9 +128,9 @@ Partial Public Class KODYAZ
         S1.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         S1.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         S1.AppendLine(");FOREACH")
-        ' Only a flag value of exactly 1 counts as closed. In that case the first vertex is
+        ' Bit 1 of the flag value marks a closed polyline. In that case the first vertex is
         ' appended again, so the last point repeats the start.
-        S1.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        S1.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         S1.AppendLine(";;;;N1")
         S1.AppendLine(";;;;N2")
         S1.AppendLine("(SETQ N2 (LIST))(SETQ SAT1(LIST))(SETQ R1 1)")
@@ -139,7 +139,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("(SETQ P2(NTH (- R1 0) N1))")
         S1.AppendLine("(SETQ BUL(CADDR P1))")
         S1.AppendLine("(if (/= BUL 0)(PROGN")
-        S1.AppendLine("(setq dist (distance p1 p2)")
+        S1.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         S1.AppendLine("h (* dist 0.5 (abs bul))")
         S1.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         S1.AppendLine("b (angle p1 p2)")
@@ -330,7 +330,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("")
         S1.AppendLine("(setq da (ssget))")
         S1.AppendLine("(SETQ SIRA 0)")
-        S1.AppendLine("(REPEAT (SSLENGTH DA)")
+        S1.AppendLine("(REPEAT (IF DA (SSLENGTH DA) 0)")
         S1.AppendLine("(setq E1(ENTGET(SSNAME da SIRA)))")
         S1.AppendLine("(foreach o E1")
         S1.AppendLine("(print o)")
@@ -338,6 +338,7 @@ Partial Public Class KODYAZ
         S1.AppendLine(");foreach")
         S1.AppendLine("(PRINC ""\n"")(PRINC ""\n"" F1)(SETQ SIRA(+ SIRA 1))")
         S1.AppendLine(");repeat")
+        S1.AppendLine("(IF F1 (CLOSE F1))")
         S1.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         S1.AppendLine("(TEXTSCR)")
         ' startapp hands the file path to Explorer, which opens it with the associated program.
@@ -362,7 +363,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("(PRINC ""(DEFUN C:DWG()""F1)")
         S1.AppendLine(";;;;;;;;;;;;;;;;;;;")
         S1.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        S1.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        S1.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         S1.AppendLine("(SETQ AD (ENTGET(SSNAME L1 SIRA))) ")
         S1.AppendLine(";;;;;;;;;;(SETQ AD (ENTGET(SSNAME (ssget) 0))) ")
         S1.AppendLine("(PRINC ""\n(entmake(list\n"")")

@@ -25,10 +25,10 @@ Partial Public Class KODYAZ
         SB.AppendLine("(SETQ P1(APPEND P1(LIST (STRCAT ""Dim DWG as new Collection"") )))")
         SB.AppendLine("(SETQ P1(APPEND P1(LIST (STRCAT ""Dim P1 as Collection"") )))")
         SB.AppendLine("")
-        ' ssget prompts the user. The loop that follows relies on a non-empty selection.
+        ' ssget prompts the user; an empty selection leaves L1 nil and the loop below is skipped.
         SB.AppendLine("(setq L1(ssget))")
         SB.AppendLine("(SETQ I -1)")
-        SB.AppendLine("(REPEAT (SSLENGTH L1)(PROGN(setq i(1+ i))")
+        SB.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN(setq i(1+ i))")
         SB.AppendLine("(SETQ E1(ENTGET(SSNAME L1 I))) (SETQ AD(cdr(assoc 0 E1)))")
         ' Only ACI colours 1–6 get names. BYLAYER, where group 62 is absent, and every other
         ' colour stay "Black".
@@ -102,11 +102,11 @@ Partial Public Class KODYAZ
         SB.AppendLine("(STRCAT ""P1.Add("" (RTOS X1 2 0)"",""(RTOS Y1 2 0) "")""))))")
         SB.AppendLine("))")
         SB.AppendLine(");FOREACH")
-        ' The closing segment is written only when group 70 equals exactly 1. In that case the
+        ' The closing segment is written only when bit 1 of group 70 is set. In that case the
         ' first vertex is repeated so the point list returns to its start.
         SB.AppendLine("(SETQ X1(CAR(cdr(assoc 10 E1))))")
         SB.AppendLine("(SETQ Y1 (* -1(CADR(cdr(assoc 10 E1)))))")
-        SB.AppendLine("(IF (= KAPALI 1) (SETQ P1(APPEND P1")
+        SB.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ P1(APPEND P1")
         SB.AppendLine("(LIST(STRCAT ""P1.Add("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) "")"")))))")
         SB.AppendLine("(SETQ P1(APPEND P1(LIST (STRCAT ""DWG.ADD(P1)"") )))")
         SB.AppendLine("));;;;;;;;PLINE")
@@ -224,7 +224,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("")
         SB.AppendLine("(SETQ X1(CAR(cdr(assoc 10 E1))))")
         SB.AppendLine("(SETQ Y1 (CADR(cdr(assoc 10 E1))) )")
-        SB.AppendLine("(IF (= KAPALI 1) (SETQ P1(APPEND P1(LIST(STRCAT (RTOS X1 2 0) (CHR 9) (RTOS Y1 2 0) )))))")
+        SB.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ P1(APPEND P1(LIST(STRCAT (RTOS X1 2 0) (CHR 9) (RTOS Y1 2 0) )))))")
         SB.AppendLine("")
         SB.AppendLine("));;;;;;;;PLINE")
         ' This empty line is appended for every selected entity, not only polylines, so blocks of

@@ -294,7 +294,7 @@ Partial Public Class MILLCAM
         SB.AppendLine("(PRINC ""\nM03 S1000 T1"" F2)")
         SB.AppendLine("")
         SB.AppendLine("(setq SIRA 0)")
-        SB.AppendLine("(REPEAT (SSLENGTH DA)")
+        SB.AppendLine("(REPEAT (IF DA (SSLENGTH DA) 0)")
         SB.AppendLine("(setq L1 (ENTGET(SSNAME da SIRA)))")
         ' Only circles are written, each as its centre point.
         SB.AppendLine("(if (=(cdr (assoc 0 L1)) ""CIRCLE"")(progn")
@@ -311,8 +311,8 @@ Partial Public Class MILLCAM
         SB.AppendLine("(PRINC (STRCAT ""\nG00"" "" X""X1 "" Y""Y1 "" Z2"")F2)")
         SB.AppendLine("(PRINC (STRCAT ""\nG81"" "" Z-3"" "" F60"")F2)")
         SB.AppendLine("")
-        SB.AppendLine("(SETQ SIRA(+ SIRA 1))")
         SB.AppendLine("));CIRCLE")
+        SB.AppendLine("(SETQ SIRA(+ SIRA 1))")
         SB.AppendLine("")
         SB.AppendLine(");REPEAT")
         SB.AppendLine("")

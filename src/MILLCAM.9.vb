@@ -173,7 +173,7 @@ Partial Public Class MILLCAM
         Neco.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
 
         Neco.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
-        Neco.AppendLine("(REPEAT (SSLENGTH L1)(PROGN")
+        Neco.AppendLine("(REPEAT (IF L1 (SSLENGTH L1) 0)(PROGN")
         Neco.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME L1 SIRA))) ))")
         Neco.AppendLine("")
         Neco.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
@@ -192,9 +192,9 @@ Partial Public Class MILLCAM
         Neco.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         Neco.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         Neco.AppendLine(");FOREACH")
-        ' Only a flag of exactly 1 counts as closed. The first vertex is then repeated at the end
+        ' Bit 1 of the flag marks a closed polyline. The first vertex is then repeated at the end
         ' so the closing segment is cut too.
-        Neco.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        Neco.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         Neco.AppendLine(";;;;N1")
 
         Neco.AppendLine("")
@@ -207,7 +207,7 @@ Partial Public Class MILLCAM
         Neco.AppendLine("(SETQ BUL(CADDR P1))")
         Neco.AppendLine("")
         Neco.AppendLine("(if (/= BUL 0)(PROGN")
-        Neco.AppendLine("(setq dist (distance p1 p2)")
+        Neco.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         Neco.AppendLine("h (* dist 0.5 (abs bul))")
         ' Radius from chord and bulge, where bulge is the tangent of a quarter of the included
         ' angle. With dist 10 and bul 1: h = 5, atan 1 = pi/4, sin(pi/2) = 1, so r = 5. Then a =
@@ -344,9 +344,9 @@ Partial Public Class MILLCAM
         Neco.AppendLine("(PRINC (STRCAT ""\n"" ""\t00"" ""\t"" ""\t"" ""\t"" ""\t3"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
 
         Neco.AppendLine(";;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC")
-        Neco.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
+        Neco.AppendLine("));IF")
 
-        Neco.AppendLine("));REPEAT L1")
+        Neco.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         Neco.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
 
         Neco.AppendLine(")")

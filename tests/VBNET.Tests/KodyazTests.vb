@@ -404,7 +404,7 @@ Public Class KodyazTests
         UI.Run(Sub()
                    Dim L As VBNET.RENKLE_LSP = Open("RENKLE_LSP")
                    Dim V As VBNET.RENKLE_VB = Open("RENKLE_VB")
-                   For Each T In {Tuple.Create(CType(L, Form), L.RichTextBox1, L.ContextMenuStrip1, "(defun c:E1()", 21), Tuple.Create(CType(V, Form), V.RichTextBox1, V.ContextMenuStrip1, "Sub RES", 33)}
+                   For Each T In {Tuple.Create(CType(L, Form), L.RichTextBox1, L.ContextMenuStrip1, "(defun c:E1()", 22), Tuple.Create(CType(V, Form), V.RichTextBox1, V.ContextMenuStrip1, "Sub RES", 33)}
                        Dim Sample As String = T.Item2.Text
                        Assert.StartsWith(T.Item4, Sample)
                        Assert.Equal(T.Item5, Sample.TrimEnd(vbLf).Split(vbLf).Length)
