@@ -22,6 +22,7 @@ Partial Public Class KODYAZ
         _PROSES.AppendLine("")
         _PROSES.AppendLine("")
         _PROSES.AppendLine("(setq L1 (ssget) )")
+        _PROSES.AppendLine("(IF (NOT L1) (PROGN (CLOSE F1)(CLOSE F2)(EXIT)))")
         ' Lines without a file argument only echo to the command line. Every move is written three
         ' times, to the screen, F2 and F1, so a change to one must be made to all three.
         _PROSES.AppendLine("(PRINC (STRCAT ""\nG90"" ))")
@@ -65,7 +66,7 @@ Partial Public Class KODYAZ
         _PROSES.AppendLine(");FOREACH")
         ' A closed polyline repeats its first vertex at the end so the closing segment is cut too.
         ' A closed rectangle gives 5 records and so 4 segments.
-        _PROSES.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        _PROSES.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         _PROSES.AppendLine(";;;;N1")
         _PROSES.AppendLine("")
         _PROSES.AppendLine(";;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2;;;;N2")
@@ -82,7 +83,7 @@ Partial Public Class KODYAZ
         ' the radius, and a turns the chord direction toward the center on the side set by the
         ' bulge sign. Example: chord 10, bulge 1 (half circle) gives h = 5, r = 5 / sin 90° = 5
         ' and a = 0, so the center is the chord midpoint.
-        _PROSES.AppendLine("(setq dist (distance p1 p2)")
+        _PROSES.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         _PROSES.AppendLine("h (* dist 0.5 (abs bul))")
         _PROSES.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         _PROSES.AppendLine("b (angle p1 p2)")
@@ -138,7 +139,7 @@ Partial Public Class KODYAZ
         ' In G91 this plunge is relative: Z-5 from Z2 ends at Z-3.
         _PROSES.AppendLine("(PRINC (STRCAT ""\nG01 Z-5 F60""))")
         _PROSES.AppendLine("(PRINC (STRCAT ""\nG01 Z-5 F60"")F2)")
-        _PROSES.AppendLine("(PRINC (STRCAT ""\n"" ""\t01"" ""\t"" ""\t"" ""\t"" ""\t-3"" ""\t"" ""\t"" ""\t60"" ""\t"") F1)")
+        _PROSES.AppendLine("(PRINC (STRCAT ""\n"" ""\t01"" ""\t"" ""\t"" ""\t"" ""\t-5"" ""\t"" ""\t"" ""\t60"" ""\t"") F1)")
         _PROSES.AppendLine("")
         _PROSES.AppendLine("")
         _PROSES.AppendLine("(IF (= (CAR O)0) (PROGN")
@@ -216,8 +217,8 @@ Partial Public Class KODYAZ
         _PROSES.AppendLine("")
         _PROSES.AppendLine("")
         _PROSES.AppendLine(";;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC;;;;NC")
-        _PROSES.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT")
-        _PROSES.AppendLine("));REPEAT L1")
+        _PROSES.AppendLine("));IF LWPOLYLINE")
+        _PROSES.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
         _PROSES.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;L1;;;;;;;")
         _PROSES.AppendLine(")")
         _PROSES.AppendLine("")
