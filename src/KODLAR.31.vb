@@ -36,8 +36,8 @@ Partial Public Class KODLAR
         ' The first letter of MC sets the vertical alignment and the second sets the horizontal
         ' one. A missing or unknown letter leaves the StringFormat default.
         Q.Add({"If Mid(MC, 1, 1) = ""M"" Then FORMAT.LineAlignment = StringAlignment.Center"})
-        Q.Add({"If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Far"})
-        Q.Add({"If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Near"})
+        Q.Add({"If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Near"})
+        Q.Add({"If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Far"})
         Q.Add({"If Mid(MC, 2, 1) = ""C"" Then FORMAT.Alignment = StringAlignment.Center"})
         Q.Add({"If Mid(MC, 2, 1) = ""L"" Then FORMAT.Alignment = StringAlignment.Near"})
         Q.Add({"If Mid(MC, 2, 1) = ""R"" Then FORMAT.Alignment = StringAlignment.Far"})
@@ -50,14 +50,16 @@ Partial Public Class KODLAR
         Q.Add({"Dim GR = CIZ.Save"})
         Q.Add({"CIZ.ResetTransform()"})
         ' Y1 counts upward from the bottom edge, so a 200 px high PictureBox with Y1 = 50 puts the
-        ' anchor at y = 150. PB's height is read here, so a PictureBox has to be passed.
-        Q.Add({"CIZ.TranslateTransform(X1, PB.Height - Y1)"})
+        ' anchor at y = 150. Without PB the bottom is row 0.
+        Q.Add({"CIZ.TranslateTransform(X1, If(PB Is Nothing, 0, PB.Height) - Y1)"})
         ' GDI+ turns clockwise for positive angles because y grows downward. Negating ACI makes a
         ' positive angle turn the text counter-clockwise.
         Q.Add({"CIZ.RotateTransform(-ACI)"})
         ' The text is drawn at 0,0, so it lands on the translated anchor and FORMAT aligns it
         ' around that point.
-        Q.Add({"CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, FORMAT)"})
+        Q.Add({"Using FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)"})
+        Q.Add({"CIZ.DrawString(METIN, FNT, RENK, 0, 0, FORMAT)"})
+        Q.Add({"End Using"})
         Q.Add({"CIZ.Restore(GR)"})
         Q.Add({"End Sub"})
         Return Q

@@ -211,7 +211,7 @@ Partial Public Class KODYAZ
             DWG_TO_VB.DropDownItems.Add("LSP_B5(FUNCTION RESİM)")
             AddHandler DWG_TO_VB.DropDownItems(DWG_TO_VB.DropDownItems.Count - 1).Click, AddressOf LSP_B5
 
-            DWG_TO_VB.DropDownItems.Add("LSP_B6(POLY&ARC SUPPORT)NOT COMPLETED")
+            DWG_TO_VB.DropDownItems.Add("LSP_B6(POLY&&ARC SUPPORT)NOT COMPLETED")
             AddHandler DWG_TO_VB.DropDownItems(DWG_TO_VB.DropDownItems.Count - 1).Click, AddressOf LSP_B6
 
             DWG_TO_VB.DropDownItems.Add("LSP_B7(EXPLODE CIRCLE)")
@@ -274,10 +274,11 @@ Partial Public Class KODYAZ
         CD.AppendLine("Dim FORMAT As New StringFormat")
         ' MC is read as two letters: the first sets vertical alignment, the second horizontal. An
         ' unknown letter, or an MC shorter than two characters, leaves the StringFormat default of
-        ' Near; Mid returns an empty string past the end. For example, "BL" gives Near for both.
+        ' Near; Mid returns an empty string past the end. For example, "BL" gives Far vertically and
+        ' Near horizontally.
         CD.AppendLine("If Mid(MC, 1, 1) = ""M"" Then FORMAT.LineAlignment = StringAlignment.Center")
-        CD.AppendLine("If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Far")
-        CD.AppendLine("If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Near")
+        CD.AppendLine("If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Near")
+        CD.AppendLine("If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Far")
         CD.AppendLine("If Mid(MC, 2, 1) = ""C"" Then FORMAT.Alignment = StringAlignment.Center")
         CD.AppendLine("If Mid(MC, 2, 1) = ""L"" Then FORMAT.Alignment = StringAlignment.Near")
         CD.AppendLine("If Mid(MC, 2, 1) = ""R"" Then FORMAT.Alignment = StringAlignment.Far")
@@ -312,15 +313,16 @@ Partial Public Class KODYAZ
         CD.AppendLine("Y1 = -Y11")
         CD.AppendLine("End If")
         ' Y is measured up from the bottom of PB, with DX and DY as extra offsets. PB.Height 300,
-        ' Y1 50 and DY 10 put the anchor at pixel row 240. PB is read here, so callers must pass
-        ' one even though it is Optional.
-        CD.AppendLine("CIZ.TranslateTransform((X1 + DX), (PB.Height - DY - Y1) + 0)")
+        ' Y1 50 and DY 10 put the anchor at pixel row 240. Without PB the bottom is row 0.
+        CD.AppendLine("CIZ.TranslateTransform((X1 + DX), (If(PB Is Nothing, 0, PB.Height) - DY - Y1) + 0)")
         ' Screen Y runs downward, so the angle is negated to turn text counterclockwise. ACI 90
         ' with ACI2 0 gives -90, so the text reads bottom to top.
         CD.AppendLine("CIZ.RotateTransform(-ACI + ACI2)")
         ' Drawing at (0, 0) after the transforms puts the anchor at the translated origin, so
         ' FORMAT aligns the text around that point.
-        CD.AppendLine("CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, FORMAT)")
+        CD.AppendLine("Using FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)")
+        CD.AppendLine("CIZ.DrawString(METIN, FNT, RENK, 0, 0, FORMAT)")
+        CD.AppendLine("End Using")
         CD.AppendLine("CIZ.Restore(GR)")
 
         CD.AppendLine("End Sub")
