@@ -31,9 +31,11 @@ Partial Public Class KODYAZ
         SB.AppendLine("(setq DIZIN(getvar ""dwgprefix""))")
         SB.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VB.TXT""))")
         SB.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        SB.AppendLine("(CLOSE F1)")
         ' C1 is global to the session; clearing it here keeps lines from an earlier run out of
         ' this file.
         SB.AppendLine("(SETQ C1(LIST))")
+        SB.AppendLine("(SETQ RENKSON NIL)")
         SB.AppendLine("(SETQ PEN ""PEN1"")")
         ' An empty selection leaves SECIM nil, and SSLENGTH then stops the command before anything
         ' is written.
@@ -133,10 +135,10 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         SB.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SB.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        ' A colour line is written only when RENK differs from the last value written. Otherwise
-        ' the pen keeps whatever colour it already has in the generated code.
-        SB.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SB.AppendLine("(SETQ RENKSON RENK)")
+        ' A colour line is written only when the pen or RENK differs from the last pair written.
+        ' Otherwise the pen keeps whatever colour it already has in the generated code.
+        SB.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SB.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
 
         SB.AppendLine("")
         SB.AppendLine("(CC1(strcat ""CIZ.DrawArc("" PEN "",""")
@@ -150,15 +152,17 @@ Partial Public Class KODYAZ
         SB.AppendLine(";;;;;;;;;;;<SOLID>;;;;;;;;;;;;;;;")
         SB.AppendLine("(IF (= AD ""SOLID"")(PROGN")
         SB.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
-        ' Only corners 10, 11 and 12 are read, so each solid is filled as a triangle.
+        ' Corners 10, 11, 13 and 12, in that order, become the points of the filled polygon.
         SB.AppendLine("(SETQ P1 (cdr (assoc 10 E1)))")
         SB.AppendLine("(SETQ P2 (cdr (assoc 11 E1)))")
         SB.AppendLine("(SETQ P3 (cdr (assoc 12 E1)))")
+        SB.AppendLine("(SETQ P4 (cdr (assoc 13 E1)))")
         SB.AppendLine("")
 
         SB.AppendLine("(CC1(STRCAT ""P1 = New List(Of Point)""))")
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P1)2 0) "","" (RTOS (CADR P1) 2 0) ""))""))")
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P2)2 0) "","" (RTOS (CADR P2) 2 0) ""))""))")
+        SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P4)2 0) "","" (RTOS (CADR P4) 2 0) ""))""))")
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P3)2 0) "","" (RTOS (CADR P3) 2 0) ""))""))")
         SB.AppendLine("")
         SB.AppendLine("(CC1(STRCAT ""CIZ.FillPolygon(Brushes."" RENK "", P1.ToArray)""))")
@@ -173,19 +177,22 @@ Partial Public Class KODYAZ
         SB.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         SB.AppendLine("")
         ' Only horizontal justifications 0, 1 and 2 are mapped. Any other value leaves ALIGMENT as
-        ' the previous text set it.
+        ' the previous text set it, or ML when no text has set it yet.
         SB.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
         SB.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
         SB.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
+        SB.AppendLine("(IF (= ALIGMENT NIL)(SETQ ALIGMENT ""ML""))")
         SB.AppendLine("")
-        ' The alignment point in group 11 is used as the position, and the angle in group 50 is
-        ' converted to degrees.
-        SB.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
-        SB.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
+        ' The alignment point in group 11 is used as the position, or the insertion point in group
+        ' 10 for left-justified text, and the angle in group 50 is converted to degrees.
+        SB.AppendLine("(setq NOKTA (if (and (= (cdr(assoc 72 E1)) 0)(member (cdr(assoc 73 E1)) '(0 nil))) 10 11))")
+        SB.AppendLine("(setq x1(car(cdr (assoc NOKTA E1))))")
+        SB.AppendLine("(setq y1(cadr(cdr (assoc NOKTA E1))))")
         SB.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         SB.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         SB.AppendLine("")
         SB.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        SB.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         SB.AppendLine("(setq X1S(rtos x1 2 0))")
         SB.AppendLine("(setq Y1S(rtos y1 2 0))")
         SB.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -224,17 +231,17 @@ Partial Public Class KODYAZ
         SB.AppendLine("(SETQ P16 (cdr (assoc 16 E1)))")
         SB.AppendLine("(SETQ A42 (cdr (assoc 42 E1)))")
         SB.AppendLine("")
-        ' inters is called without its fifth argument, so it only finds a crossing inside both
-        ' segments. Pushing each end of both legs 444 units outward lets the vertex be found when
-        ' it lies past the drawn ends by up to that much. Legs that are parallel, or that still
-        ' miss, leave P0 nil, and the ANGLE calls below then stop the command.
+        ' inters is called with nil as its fifth argument, so both legs count as unbounded lines
+        ' and the vertex is found however far past the drawn ends it lies. Each end of both legs
+        ' is also pushed 444 units outward. Parallel legs leave P0 nil, and the ANGLE calls below
+        ' then stop the command.
         SB.AppendLine("(SETQ P10 (POLAR P10 (ANGLE P15 P10)444))")
         SB.AppendLine("(SETQ P15 (POLAR P15 (ANGLE P10 P15)444))")
         SB.AppendLine("(SETQ P13 (POLAR P13 (ANGLE P14 P13)444))")
         SB.AppendLine("(SETQ P14 (POLAR P14 (ANGLE P13 P14)444))")
         SB.AppendLine("	;;;;;;;;,AÇILAR;;;;;;;;;;;;;")
         SB.AppendLine("")
-        SB.AppendLine("(SETQ P0(inters P10 P15 P13 P14))")
+        SB.AppendLine("(SETQ P0(inters P10 P15 P13 P14 nil))")
         ' For each leg, the direction from P0 that lies nearer the arc point P16 is kept.
         ' Differences are folded to at most 180 degrees: with P16 at 350 and a leg at 10, the raw
         ' 340 becomes 20.
@@ -394,7 +401,7 @@ Partial Public Class KODYAZ
         ' When the text lies on the centre side of P15 (within 90 degrees of the direction to
         ' P10), the leader runs from P15 toward the centre; otherwise it runs away from it. Either
         ' way it ends DIMASZ past the text point's distance from P15.
-        SB.AppendLine("(IF(<=(ABS (-(ANGLE P15 P10)(ANGLE P15 P11)))(/ PI 2))")
+        SB.AppendLine("(IF(>=(COS (-(ANGLE P15 P10)(ANGLE P15 P11)))0)")
         SB.AppendLine("(SETQ P17(POLAR P15(ANGLE P15 P10)(+ DIMASZ(DISTANCE P15 P11))))")
         SB.AppendLine("(SETQ P17(POLAR P15(ANGLE P10 P15)(+ DIMASZ(DISTANCE P15 P11))))")
         SB.AppendLine(")")
@@ -722,9 +729,9 @@ Partial Public Class KODYAZ
         SB.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         SB.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         SB.AppendLine("")
-        SB.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
-        SB.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
-        SB.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
+        SB.AppendLine("(IF (MEMBER (cdr(assoc 71 E1)) '(1 4 7))(SETQ ALIGMENT ""ML""))")
+        SB.AppendLine("(IF (MEMBER (cdr(assoc 71 E1)) '(2 5 8))(SETQ ALIGMENT ""MC""))")
+        SB.AppendLine("(IF (MEMBER (cdr(assoc 71 E1)) '(3 6 9))(SETQ ALIGMENT ""MR""))")
         SB.AppendLine("")
         SB.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         SB.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
@@ -732,6 +739,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         SB.AppendLine("")
         SB.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        SB.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         SB.AppendLine("(setq X1S(rtos x1 2 0))")
         SB.AppendLine("(setq Y1S(rtos y1 2 0))")
         SB.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -766,8 +774,8 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         SB.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SB.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        SB.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SB.AppendLine("(SETQ RENKSON RENK)")
+        SB.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SB.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         SB.AppendLine("")
         SB.AppendLine("(CC1(strcat ""CIZ.DrawEllipse("" PEN "",""")
         SB.AppendLine("		(RTOS(CAR P10E)2 0) "","" (RTOS(CADR P10E)2 0) "",""")
@@ -786,8 +794,8 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         SB.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SB.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        SB.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SB.AppendLine("(SETQ RENKSON RENK)")
+        SB.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SB.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         SB.AppendLine("(CC1(strcat ""CIZ.DrawLine("" PEN "",""")
         SB.AppendLine("		(RTOS(CAR P10)2 0) "","" (RTOS(CADR P10)2 0) "",""")
         SB.AppendLine("		(RTOS(CAR P11)2 0) "","" (RTOS(CADR P11)2 0) "")""")
@@ -811,9 +819,9 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         SB.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         SB.AppendLine(");FOREACH")
-        ' A closed flag of 1 repeats the first record at the end, so the last segment returns to
-        ' the start.
-        SB.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        ' A set closed bit (1) in the flag repeats the first record at the end, so the last
+        ' segment returns to the start.
+        SB.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         SB.AppendLine(";;;;N1")
         SB.AppendLine("")
         SB.AppendLine(";;;;N2")
@@ -829,7 +837,7 @@ Partial Public Class KODYAZ
         ' The bulge is the tangent of a quarter of the included angle. With bulge 1 from (0,0) to
         ' (10,0): dist is 10, h is 5, r is 5/sin 90° = 5, b is 0 and a is 0, so the centre c is
         ' (5,0).
-        SB.AppendLine("(setq dist (distance p1 p2)")
+        SB.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         SB.AppendLine("h (* dist 0.5 (abs bul))")
         SB.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         SB.AppendLine("b (angle p1 p2)")
@@ -877,7 +885,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         SB.AppendLine("")
         SB.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
-        SB.AppendLine("(IF (= (CAR O)0) (PROGN")
+        SB.AppendLine("(IF (NUMBERP (CAR O)) (PROGN")
         SB.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         SB.AppendLine(";(setq y1(* Y1 -1))")
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
@@ -887,7 +895,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("))")
         SB.AppendLine("")
         ' From the second record on, each segment adds only its end point, whatever its bulge. The
-        ' first record adds its start point and, if straight, its end point.
+        ' first record adds its start point and its end point.
         SB.AppendLine("(IF (> NN 0)(PROGN")
         SB.AppendLine("(IF (= (CAR O)0) (PROGN")
         SB.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
@@ -911,8 +919,8 @@ Partial Public Class KODYAZ
         SB.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SB.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
         SB.AppendLine("")
-        SB.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SB.AppendLine("(SETQ RENKSON RENK)")
+        SB.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SB.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         SB.AppendLine("")
         SB.AppendLine("(CC1(STRCAT ""CIZ.DrawLines("" PEN "", P1.ToArray)"" ))")
         SB.AppendLine("));LWPOLYLINE")
@@ -921,6 +929,8 @@ Partial Public Class KODYAZ
         SB.AppendLine(")")
         SB.AppendLine("")
         SB.AppendLine(";;;;;;;;;;;<END>;;;;;;;;;;;;;;;;;;;;;;;;")
+        SB.AppendLine("(CC1(STRCAT ""CIZ.Dispose()"" ))")
+        SB.AppendLine("(CC1(STRCAT ""PEN0.Dispose() : PEN1.Dispose() : PEN2.Dispose() : PEN3.Dispose() : PEN4.Dispose()"" ))")
         SB.AppendLine("(CC1(STRCAT ""PB.Image = RESIM"" ))")
         SB.AppendLine("(CC1(STRCAT ""RETURN RESIM"" ))")
         SB.AppendLine("(CC1(STRCAT ""END FUNCTION"" ))")

@@ -16,6 +16,7 @@ Partial Public Class KODYAZ
         ' appended. Mode "w" overwrites any existing file.
         TX.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VB.TXT""))")
         TX.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        TX.AppendLine("(CLOSE F1)")
         TX.AppendLine("(SETQ C1(LIST))")
         TX.AppendLine("")
         ' The selection has no filter; entity types not named in the tests below produce no

@@ -26,6 +26,7 @@ Partial Public Class KODYAZ
         ' The output file sits beside the drawing: PLAN.dwg gives PLAN_VB.TXT.
         STR1.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VB.TXT""))")
         STR1.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        STR1.AppendLine("(CLOSE F1)")
         STR1.AppendLine("(SETQ C1(LIST))")
         STR1.AppendLine("")
         ' No filter is applied, so any object can be picked; unhandled types add nothing. An empty
