@@ -27,8 +27,10 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(setq DIZIN(getvar ""dwgprefix""))") ' < ÇALIŞMA KLASÖRÜ>;;
         CMDLST.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VB_CIZ.TXT""))")
         CMDLST.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        CMDLST.AppendLine("(CLOSE F1)")
         '///////////////////////////////////////////////////////////
         CMDLST.AppendLine("(SETQ C1(LIST))")
+        CMDLST.AppendLine("(SETQ RENKSON NIL)")
         CMDLST.AppendLine("(SETQ PEN ""PEN1"")")
         ' With no selection SSGET returns nil, and SSLENGTH on nil stops the command with an
         ' error.
@@ -128,10 +130,10 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         CMDLST.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         CMDLST.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        ' A colour assignment such as "PEN1.COLOR=COLOR.Red" is written only when RENK differs
-        ' from the last colour written. RENKSON carries this across entities.
-        CMDLST.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        CMDLST.AppendLine("(SETQ RENKSON RENK)")
+        ' A colour assignment such as "PEN1.COLOR=COLOR.Red" is written only when PEN and RENK
+        ' differ from the last pen and colour written. RENKSON carries this across entities.
+        CMDLST.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        CMDLST.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         CMDLST.AppendLine("")
         ' DrawArc takes the top-left corner of the bounding square, its width and height, then the
         ' start angle and sweep in degrees. All values are rounded to whole units.
@@ -146,14 +148,16 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine(";;;;;;;;;;;<SOLID>;;;;;;;;;;;;;;;")
         CMDLST.AppendLine("(IF (= AD ""SOLID"")(PROGN")
         CMDLST.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
-        ' Corner groups 10, 11 and 12 become the points of the filled polygon.
+        ' Corner groups 10, 11, 13 and 12, in that order, become the points of the filled polygon.
         CMDLST.AppendLine("(SETQ P1 (cdr (assoc 10 E1)))")
         CMDLST.AppendLine("(SETQ P2 (cdr (assoc 11 E1)))")
         CMDLST.AppendLine("(SETQ P3 (cdr (assoc 12 E1)))")
+        CMDLST.AppendLine("(SETQ P4 (cdr (assoc 13 E1)))")
         CMDLST.AppendLine("")
         CMDLST.AppendLine("(CC1(STRCAT ""P1 = New List(Of Point)""))")
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P1)2 0) "","" (RTOS (CADR P1) 2 0) ""))""))")
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P2)2 0) "","" (RTOS (CADR P2) 2 0) ""))""))")
+        CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P4)2 0) "","" (RTOS (CADR P4) 2 0) ""))""))")
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P3)2 0) "","" (RTOS (CADR P3) 2 0) ""))""))")
         CMDLST.AppendLine("")
         CMDLST.AppendLine("(CC1(STRCAT ""CIZ.FillPolygon(Brushes."" RENK "", P1.ToArray)""))")
@@ -168,20 +172,23 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         CMDLST.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         CMDLST.AppendLine("")
-        ' Group 72 values 0, 1 and 2 map to "ML", "MC" and "MR". Any other value keeps ALIGMENT
-        ' from an earlier entity.
+        ' Group 72 values 0, 1 and 2 map to "ML", "MC" and "MR". Any other value uses "ML".
+        CMDLST.AppendLine("(SETQ ALIGMENT ""ML"")")
         CMDLST.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
         CMDLST.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
         CMDLST.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
         CMDLST.AppendLine("")
-        ' The position comes from the group 11 alignment point.
+        ' The position comes from the group 11 alignment point, or from the group 10 insertion
+        ' point when groups 72 and 73 are both 0.
         CMDLST.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
         CMDLST.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
+        CMDLST.AppendLine("(IF (AND (= (cdr(assoc 72 E1)) 0)(= (cdr(assoc 73 E1)) 0))(setq x1(car(cdr (assoc 10 E1))) y1(cadr(cdr (assoc 10 E1)))))")
         CMDLST.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         ' Group 50 is in radians. Example: pi/2 becomes 90.
         CMDLST.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         CMDLST.AppendLine("")
         CMDLST.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        CMDLST.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         CMDLST.AppendLine("(setq X1S(rtos x1 2 0))")
         CMDLST.AppendLine("(setq Y1S(rtos y1 2 0))")
         CMDLST.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -190,8 +197,8 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(CC1(STRCAT")
         CMDLST.AppendLine("")
         ' The empty argument before ANGLE compiles only if that parameter of TEXT_ROTATED_BL is
-        ' Optional. The text goes between CHR 34 quotes, so a quote inside it ends the Visual
-        ' Basic literal.
+        ' Optional. The text goes between CHR 34 quotes, and each quote inside it is doubled
+        ' above so the Visual Basic literal stays whole.
         CMDLST.AppendLine("""TEXT_ROTATED_BL(CIZ, PB"" "",""")
         CMDLST.AppendLine("(CHR 34) YAZI (CHR 34) "",""")
         CMDLST.AppendLine("ACIS "","" X1S "","" Y1S "",""")
@@ -221,17 +228,16 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(SETQ P16 (cdr (assoc 16 E1)))")
         CMDLST.AppendLine("(SETQ A42 (cdr (assoc 42 E1)))")
         CMDLST.AppendLine("")
-        ' Each definition line is pushed 444 units outward at both ends. INTERS called without its
-        ' fourth argument only finds crossings inside the segments, and the lengthening lets it
-        ' find an apex that lies beyond them. If the apex is farther away than that, P0 is nil and
-        ' the ANGLE calls that follow fail.
+        ' Each definition line is pushed 444 units outward at both ends. INTERS is called with a
+        ' nil fifth argument, so it treats both as infinite lines and finds the apex however far
+        ' beyond the segments it lies.
         CMDLST.AppendLine("(SETQ P10 (POLAR P10 (ANGLE P15 P10)444))")
         CMDLST.AppendLine("(SETQ P15 (POLAR P15 (ANGLE P10 P15)444))")
         CMDLST.AppendLine("(SETQ P13 (POLAR P13 (ANGLE P14 P13)444))")
         CMDLST.AppendLine("(SETQ P14 (POLAR P14 (ANGLE P13 P14)444))")
         CMDLST.AppendLine("	;;;;;;;;,AÇILAR;;;;;;;;;;;;;")
         CMDLST.AppendLine("")
-        CMDLST.AppendLine("(SETQ P0(inters P10 P15 P13 P14))")
+        CMDLST.AppendLine("(SETQ P0(inters P10 P15 P13 P14 nil))")
         ' This chooses which of the two ray directions along the first line points toward the arc
         ' point P16. Each difference is folded into 0 to 180 degrees before the comparison.
         ' Example: P16 at 10 degrees with rays at 350 and 170 gives 340, folded to 20, against
@@ -390,7 +396,7 @@ Partial Public Class KODYAZ
         ' P17 is the outer end of the leader. If the text lies within 90 degrees of the centre as
         ' seen from P15, the leader runs inward; otherwise it runs outward. In both cases it
         ' reaches DIMASZ past the text distance.
-        CMDLST.AppendLine("(IF(<=(ABS (-(ANGLE P15 P10)(ANGLE P15 P11)))(/ PI 2))")
+        CMDLST.AppendLine("(IF(>=(COS (-(ANGLE P15 P10)(ANGLE P15 P11)))0)")
         CMDLST.AppendLine("(SETQ P17(POLAR P15(ANGLE P15 P10)(+ DIMASZ(DISTANCE P15 P11))))")
         CMDLST.AppendLine("(SETQ P17(POLAR P15(ANGLE P10 P15)(+ DIMASZ(DISTANCE P15 P11))))")
         CMDLST.AppendLine(")")
@@ -709,9 +715,9 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         CMDLST.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         CMDLST.AppendLine("")
-        CMDLST.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
-        CMDLST.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
-        CMDLST.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
+        CMDLST.AppendLine("(IF (MEMBER (cdr(assoc 71 E1)) '(1 4 7))(SETQ ALIGMENT ""ML""))")
+        CMDLST.AppendLine("(IF (MEMBER (cdr(assoc 71 E1)) '(2 5 8))(SETQ ALIGMENT ""MC""))")
+        CMDLST.AppendLine("(IF (MEMBER (cdr(assoc 71 E1)) '(3 6 9))(SETQ ALIGMENT ""MR""))")
         CMDLST.AppendLine("")
         CMDLST.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         CMDLST.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
@@ -720,6 +726,7 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("")
         ' Group 1 is copied as it stands, with any formatting codes inside it.
         CMDLST.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        CMDLST.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         CMDLST.AppendLine("(setq X1S(rtos x1 2 0))")
         CMDLST.AppendLine("(setq Y1S(rtos y1 2 0))")
         CMDLST.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -757,8 +764,8 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         CMDLST.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         CMDLST.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        CMDLST.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        CMDLST.AppendLine("(SETQ RENKSON RENK)")
+        CMDLST.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        CMDLST.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         CMDLST.AppendLine("")
         ' The bounding square starts at the centre minus the radius. Example: centre (100,50) and
         ' radius 20 give DrawEllipse(pen,80,30,40,40).
@@ -781,8 +788,8 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         CMDLST.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         CMDLST.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        CMDLST.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        CMDLST.AppendLine("(SETQ RENKSON RENK)")
+        CMDLST.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        CMDLST.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         CMDLST.AppendLine("(CC1(strcat ""CIZ.DrawLine("" PEN "",""")
         CMDLST.AppendLine("		(RTOS(CAR P10)2 0) "","" (RTOS(CADR P10)2 0) "",""")
         CMDLST.AppendLine("		(RTOS(CAR P11)2 0) "","" (RTOS(CADR P11)2 0) "")""")
@@ -810,9 +817,9 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         CMDLST.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         CMDLST.AppendLine(");FOREACH")
-        ' Only a flag of exactly 1 repeats the first vertex to close the outline. A value such as
-        ' 129 leaves it open.
-        CMDLST.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        ' A flag with bit 1 set repeats the first vertex to close the outline, so a value such as
+        ' 129 closes it too.
+        CMDLST.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         CMDLST.AppendLine(";;;;N1")
         CMDLST.AppendLine("")
         CMDLST.AppendLine(";;;;N2")
@@ -829,7 +836,7 @@ Partial Public Class KODYAZ
         ' side the centre lies on. Example: chord 10 with bulge 1 gives h 5 and r 5, and a = atan
         ' 0 puts the centre at the chord midpoint.
         CMDLST.AppendLine("(if (/= BUL 0)(PROGN")
-        CMDLST.AppendLine("(setq dist (distance p1 p2)")
+        CMDLST.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         CMDLST.AppendLine("h (* dist 0.5 (abs bul))")
         CMDLST.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         CMDLST.AppendLine("b (angle p1 p2)")
@@ -880,7 +887,7 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         CMDLST.AppendLine("")
         CMDLST.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
-        CMDLST.AppendLine("(IF (= (CAR O)0) (PROGN")
+        CMDLST.AppendLine("(IF (NTH 3 O) (PROGN")
         CMDLST.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         CMDLST.AppendLine(";(setq y1(* Y1 -1))")
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
@@ -912,8 +919,8 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         CMDLST.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
         CMDLST.AppendLine("")
-        CMDLST.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        CMDLST.AppendLine("(SETQ RENKSON RENK)")
+        CMDLST.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        CMDLST.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         CMDLST.AppendLine("")
         CMDLST.AppendLine("(CC1(STRCAT ""CIZ.DrawLines("" PEN "", P1.ToArray)"" ))")
         CMDLST.AppendLine("));LWPOLYLINE")
