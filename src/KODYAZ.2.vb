@@ -129,8 +129,7 @@ Partial Public Class KODYAZ
         '========================BAŞ
         KOD.Add(New String() {"(IF (= AD ""LWPOLYLINE"")(PROGN"})
         KOD.Add(New String() {"(PRINC ""\nP1 =new Collection"")"})
-        ' Group 70 is compared with exactly 1 below; only then is the first vertex repeated at the
-        ' end.
+        ' Bit 1 of group 70 is tested below; only then is the first vertex repeated at the end.
         KOD.Add(New String() {"(SETQ KAPALI(cdr(assoc 70 (ENTGET(SSNAME L1 SIRA)))))"})
         KOD.Add(New String() {"(setq PLINE1(ENTGET(SSNAME L1 SIRA )) )"})
         KOD.Add(New String() {";;;;;;N1"})
@@ -144,7 +143,7 @@ Partial Public Class KODYAZ
         KOD.Add(New String() {"(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )"})
         KOD.Add(New String() {"(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )"})
         KOD.Add(New String() {");FOREACH"})
-        KOD.Add(New String() {"(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )"})
+        KOD.Add(New String() {"(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )"})
         '=================N1
         KOD.Add(New String() {";;;;N1"})
 
@@ -159,7 +158,7 @@ Partial Public Class KODYAZ
         KOD.Add(New String() {"(if (/= BUL 0)(PROGN"})
         ' p1/p2 are the same symbols as P1/P2. A bulge is tan(angle/4), so bulge 1 over dist 10
         ' gives r = 5 / sin(PI/2) = 5, a half circle.
-        KOD.Add(New String() {"(setq dist (distance p1 p2)"})
+        KOD.Add(New String() {"(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))"})
         KOD.Add(New String() {"h (* dist 0.5 (abs bul))"})
         KOD.Add(New String() {"r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))"})
         KOD.Add(New String() {"b (angle p1 p2)"})
@@ -211,19 +210,22 @@ Partial Public Class KODYAZ
         KOD.Add(New String() {"(setq fontsize (cdr(assoc 40 E1) ))"})
         KOD.Add(New String() {"(setq fontsizes(rtos fontsize 2 0))"})
         ' Only the horizontal justifications 0, 1 and 2 set MM. Any other value leaves MM as it
-        ' was from an earlier text.
-        KOD.Add(New String() {"(IF (=(cdr(assoc 72 E1) )0)(SETQ MM ""StringAlignment.Far""))"})
+        ' was from an earlier text, or Near for the first text.
+        KOD.Add(New String() {"(IF (NOT MM)(SETQ MM ""StringAlignment.Near""))"})
+        KOD.Add(New String() {"(IF (=(cdr(assoc 72 E1) )0)(SETQ MM ""StringAlignment.Near""))"})
         KOD.Add(New String() {"(IF (=(cdr(assoc 72 E1) )1)(SETQ MM ""StringAlignment.Center""))"})
-        KOD.Add(New String() {"(IF (=(cdr(assoc 72 E1) )2)(SETQ MM ""StringAlignment.Near""))"})
+        KOD.Add(New String() {"(IF (=(cdr(assoc 72 E1) )2)(SETQ MM ""StringAlignment.Far""))"})
         KOD.Add(New String() {""})
         KOD.Add(New String() {""})
-        KOD.Add(New String() {"(setq x1(car(cdr (assoc 11 E1))))"})
-        KOD.Add(New String() {"(setq y1(cadr(cdr (assoc 11 E1))))"})
+        KOD.Add(New String() {"(setq PT(if (and (member (cdr(assoc 72 E1)) '(nil 0)) (member (cdr(assoc 73 E1)) '(nil 0))) (assoc 10 E1) (assoc 11 E1)))"})
+        KOD.Add(New String() {"(setq x1(car(cdr PT)))"})
+        KOD.Add(New String() {"(setq y1(cadr(cdr PT)))"})
         KOD.Add(New String() {"(setq ACI(cdr (assoc 50 E1)))"})
         ' Radians to degrees, e.g. PI/2 gives 90.
         KOD.Add(New String() {"(setq ACI(* (/ 180 PI)ACI) )"})
         KOD.Add(New String() {"(setq ACIS(rtos ACI 2 0))"})
         KOD.Add(New String() {"(setq YAZI(cdr (assoc 1 E1)))"})
+        KOD.Add(New String() {"(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))"})
         KOD.Add(New String() {"(setq X1S(rtos x1 2 0))"})
         KOD.Add(New String() {"(setq Y1S(rtos y1 2 0))"})
 
@@ -268,7 +270,7 @@ Partial Public Class KODYAZ
             Clipboard.SetText(Clipboard.GetText & KOD.Item(a)(0) & vbCrLf)
         Next
 
-        '(cdr (assoc 72 E1) ),0-1-2 StringAlignment.Far, StringAlignment.Center,StringAlignment.Near
+        '(cdr (assoc 72 E1) ),0-1-2 StringAlignment.Near, StringAlignment.Center,StringAlignment.Far
     End Sub
 
 End Class
