@@ -31,8 +31,9 @@ Partial Public Class KODYAZ
         ' PART_VBC.TXT beside it. Opening with "w" replaces an older file.
         B.AppendLine("(setq DIZIN(getvar ""dwgprefix""))")
         B.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VBC.TXT""))")
-        B.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        B.AppendLine("(setq F1 nil)")
         B.AppendLine("(SETQ C1(LIST))")
+        B.AppendLine("(SETQ RENKSON nil)")
         B.AppendLine("(SETQ PEN ""PEN1"")")
         ' ssget without arguments prompts for objects.
         B.AppendLine("(setq SECIM (ssget) )")
@@ -133,11 +134,11 @@ Partial Public Class KODYAZ
         B.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         B.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         B.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        ' RENKSON is the last color written, and a color assignment is emitted only when RENK
-        ' differs from it. It starts nil, so the first entity reaching here always emits one. VB
+        ' RENKSON is the last pen and color written, and a color assignment is emitted only when
+        ' PEN and RENK differ from it. It starts nil, so the first entity reaching here always emits one. VB
         ' is case-insensitive, so ".COLOR=COLOR." compiles as Color.
-        B.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        B.AppendLine("(SETQ RENKSON RENK)")
+        B.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        B.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         B.AppendLine("")
         ' GDI+ measures the sweep clockwise in device space; with the flipped Y it comes out
         ' counter-clockwise, the way the arc runs in the drawing.
@@ -155,15 +156,17 @@ Partial Public Class KODYAZ
         B.AppendLine(";;;;;;;;;;;<SOLID>;;;;;;;;;;;;;;;")
         B.AppendLine("(IF (= AD ""SOLID"")(PROGN")
         B.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
-        ' The fill is the triangle through corners 10, 11 and 12, with a brush of the entity's
-        ' color.
+        ' The fill is the quadrilateral through corners 10, 11, 13 and 12, in that order, with a
+        ' brush of the entity's color.
         B.AppendLine("(SETQ P1 (cdr (assoc 10 E1)))")
         B.AppendLine("(SETQ P2 (cdr (assoc 11 E1)))")
         B.AppendLine("(SETQ P3 (cdr (assoc 12 E1)))")
+        B.AppendLine("(SETQ P4 (cdr (assoc 13 E1)))")
         B.AppendLine("")
         B.AppendLine("(CC1(STRCAT ""P1 = New List(Of Point)""))")
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P1)2 0) "","" (RTOS (CADR P1) 2 0) ""))""))")
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P2)2 0) "","" (RTOS (CADR P2) 2 0) ""))""))")
+        B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P4)2 0) "","" (RTOS (CADR P4) 2 0) ""))""))")
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P3)2 0) "","" (RTOS (CADR P3) 2 0) ""))""))")
         B.AppendLine("")
         B.AppendLine("(CC1(STRCAT ""CIZ.FillPolygon(Brushes."" RENK "", P1.ToArray)""))")
@@ -177,20 +180,23 @@ Partial Public Class KODYAZ
         B.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         B.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         B.AppendLine("")
-        ' Group 72 values 0, 1 and 2 map to ML, MC and MR. Any other value leaves ALIGMENT as the
-        ' previous text set it, because it is a global.
+        ' Group 72 values 0, 1 and 2 map to ML, MC and MR. Any other value gives ML.
+        B.AppendLine("(SETQ ALIGMENT ""ML"")")
         B.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
         B.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
         B.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
         B.AppendLine("")
-        B.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
-        B.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
+        B.AppendLine("(setq PT(if (and (member (cdr(assoc 72 E1)) '(0 nil))(member (cdr(assoc 73 E1)) '(0 nil)))(assoc 10 E1)(assoc 11 E1)))")
+        B.AppendLine("(setq x1(car(cdr PT)))")
+        B.AppendLine("(setq y1(cadr(cdr PT)))")
         B.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         ' Group 50 is the rotation in radians; ACI is in degrees, rounded to a whole number when
         ' written.
         B.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         B.AppendLine("")
         B.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        B.AppendLine("(setq YAZIQ """" N 1)")
+        B.AppendLine("(REPEAT (STRLEN YAZI)(setq CH (SUBSTR YAZI N 1) YAZIQ (STRCAT YAZIQ CH (IF (= CH (CHR 34)) CH """")) N (1+ N)))")
         B.AppendLine("(setq X1S(rtos x1 2 0))")
         B.AppendLine("(setq Y1S(rtos y1 2 0))")
         B.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -201,7 +207,7 @@ Partial Public Class KODYAZ
         ' text, angle, x, y, alignment code, font, size, brush, one empty argument, ANGLE, DX and
         ' DY. (CHR 34) puts the double quotes of the VB string literals around the text values.
         B.AppendLine("""TEXT_ROTATED_MC(CIZ, PB"" "",""")
-        B.AppendLine("(CHR 34) YAZI (CHR 34) "",""")
+        B.AppendLine("(CHR 34) YAZIQ (CHR 34) "",""")
         B.AppendLine("ACIS "","" X1S "","" Y1S "",""")
         B.AppendLine("(CHR 34) ALIGMENT (CHR 34) "","" (CHR 34) ""ARIAL"" (CHR 34) "",""")
         B.AppendLine("fontsizes "","" ""Brushes."" RENK "", , ANGLE, DX, DY)""")
@@ -229,16 +235,15 @@ Partial Public Class KODYAZ
         B.AppendLine("(SETQ P16 (cdr (assoc 16 E1)))")
         B.AppendLine("(SETQ A42 (cdr (assoc 42 E1)))")
         B.AppendLine("")
-        ' Each defining line is lengthened by 444 units at both ends because inters by default
-        ' intersects only within the segments. Without this, lines that meet only when extended
-        ' would give nil.
+        ' Each defining line is lengthened by 444 units at both ends, and inters is given nil as
+        ' its fifth argument, so lines that meet only when extended still give their crossing.
         B.AppendLine("(SETQ P10 (POLAR P10 (ANGLE P15 P10)444))")
         B.AppendLine("(SETQ P15 (POLAR P15 (ANGLE P10 P15)444))")
         B.AppendLine("(SETQ P13 (POLAR P13 (ANGLE P14 P13)444))")
         B.AppendLine("(SETQ P14 (POLAR P14 (ANGLE P13 P14)444))")
         B.AppendLine(vbTab & ";;;;;;;;,AÇILAR;;;;;;;;;;;;;")
         B.AppendLine("")
-        B.AppendLine("(SETQ P0(inters P10 P15 P13 P14))")
+        B.AppendLine("(SETQ P0(inters P10 P15 P13 P14 nil))")
         ' For each line, the ray from P0 closer in direction to the arc point P16 is chosen.
         ' Differences above 180 are folded back, so 10° against 350° gives 340, folded to 20.
         B.AppendLine("(SETQ ACI16(*(/ 180 PI)(ANGLE P0 P16)))")
@@ -395,9 +400,9 @@ Partial Public Class KODYAZ
         B.AppendLine("")
         B.AppendLine(vbTab & ";;;;;DIŞ NOKTA;;;")
         ' P17 is the far end of the leader, DIMASZ past the text distance from P15. It goes toward
-        ' the centre when the raw angles from P15 to P10 and to P11 differ by at most π/2, and
+        ' the centre when the angles from P15 to P10 and to P11 differ by at most π/2, and
         ' away from it otherwise.
-        B.AppendLine("(IF(<=(ABS (-(ANGLE P15 P10)(ANGLE P15 P11)))(/ PI 2))")
+        B.AppendLine("(IF(>=(COS (-(ANGLE P15 P10)(ANGLE P15 P11)))0)")
         B.AppendLine("(SETQ P17(POLAR P15(ANGLE P15 P10)(+ DIMASZ(DISTANCE P15 P11))))")
         B.AppendLine("(SETQ P17(POLAR P15(ANGLE P10 P15)(+ DIMASZ(DISTANCE P15 P11))))")
         B.AppendLine(")")
@@ -715,17 +720,18 @@ Partial Public Class KODYAZ
         B.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         B.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         B.AppendLine("")
-        B.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
-        B.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
-        B.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
+        B.AppendLine("(IF (member (cdr(assoc 71 E1)) '(1 4 7))(SETQ ALIGMENT ""ML""))")
+        B.AppendLine("(IF (member (cdr(assoc 71 E1)) '(2 5 8))(SETQ ALIGMENT ""MC""))")
+        B.AppendLine("(IF (member (cdr(assoc 71 E1)) '(3 6 9))(SETQ ALIGMENT ""MR""))")
         B.AppendLine("")
-        ' The MTEXT position is read from group 10, where TEXT uses group 11.
+        ' The MTEXT position is read from group 10, where TEXT uses group 11 unless left justified.
         B.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         B.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
         B.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         B.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         B.AppendLine("")
         B.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        B.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         B.AppendLine("(setq X1S(rtos x1 2 0))")
         B.AppendLine("(setq Y1S(rtos y1 2 0))")
         B.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -765,8 +771,8 @@ Partial Public Class KODYAZ
         B.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         B.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         B.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        B.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        B.AppendLine("(SETQ RENKSON RENK)")
+        B.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        B.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         B.AppendLine("")
         B.AppendLine("(CC1(strcat ""CIZ.DrawEllipse("" PEN "",""")
         B.AppendLine(vbTab & vbTab & "(RTOS(CAR P10E)2 0) "","" (RTOS(CADR P10E)2 0) "",""")
@@ -786,8 +792,8 @@ Partial Public Class KODYAZ
         B.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         B.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         B.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        B.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        B.AppendLine("(SETQ RENKSON RENK)")
+        B.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        B.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         B.AppendLine("(CC1(strcat ""CIZ.DrawLine("" PEN "",""")
         B.AppendLine(vbTab & vbTab & "(RTOS(CAR P10)2 0) "","" (RTOS(CADR P10)2 0) "",""")
         B.AppendLine(vbTab & vbTab & "(RTOS(CAR P11)2 0) "","" (RTOS(CADR P11)2 0) "")""")
@@ -798,7 +804,7 @@ Partial Public Class KODYAZ
         B.AppendLine(";;;;;;;;;;;;<LWPOLYLINE>;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         B.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
         B.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
-        ' Group 70 closes the outline only when it equals exactly 1, and the first vertex is then
+        ' Group 70 closes the outline when its bit 1 is set, and the first vertex is then
         ' appended at the end.
         B.AppendLine("(SETQ KAPALI(cdr(assoc 70 E1 )))")
         B.AppendLine("")
@@ -813,7 +819,7 @@ Partial Public Class KODYAZ
         B.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         B.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         B.AppendLine(");FOREACH")
-        B.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        B.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         B.AppendLine(";;;;N1")
         B.AppendLine("")
         B.AppendLine(";;;;N2")
@@ -830,7 +836,7 @@ Partial Public Class KODYAZ
         ' 5 and h = 5. Then a = atan(0/5) = 0 puts the centre c on the chord's midpoint. A
         ' positive bulge turns the centre to the left of P1→P2. AutoLISP symbols are
         ' case-insensitive, so p1 and P1 are the same variable.
-        B.AppendLine("(setq dist (distance p1 p2)")
+        B.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         B.AppendLine("h (* dist 0.5 (abs bul))")
         B.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         B.AppendLine("b (angle p1 p2)")
@@ -880,7 +886,7 @@ Partial Public Class KODYAZ
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         B.AppendLine("")
         B.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
-        B.AppendLine("(IF (= (CAR O)0) (PROGN")
+        B.AppendLine("(IF T (PROGN")
         B.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         B.AppendLine(";(setq y1(* Y1 -1))")
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
@@ -912,8 +918,8 @@ Partial Public Class KODYAZ
         B.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         B.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
         B.AppendLine("")
-        B.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        B.AppendLine("(SETQ RENKSON RENK)")
+        B.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        B.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         B.AppendLine("")
         ' DrawLines joins the points in order without closing the figure; a closed outline is
         ' closed by the repeated first vertex.
