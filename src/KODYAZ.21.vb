@@ -28,14 +28,16 @@ Partial Public Class KODYAZ
         ' The output file goes next to the drawing, named after it with "_VBC_CIZ.TXT" appended.
         SBM.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VBC_CIZ.TXT""))")
         SBM.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        SBM.AppendLine("(CLOSE F1)")
         ' C1 is global, so it is emptied here. Otherwise a second run in the same session would
         ' write the previous output again.
         SBM.AppendLine("(SETQ C1(LIST))")
+        SBM.AppendLine("(SETQ RENKSON NIL)")
         SBM.AppendLine("(SETQ PEN ""PEN1"")")
         ' When nothing is selected, SECIM is nil and SSLENGTH below stops the command with an
         ' error before any line reaches the file.
         SBM.AppendLine("(setq SECIM (ssget) )")
-        SBM.AppendLine("(setq RESIM1 (strcat(vl-filename-base (getvar ""dwgname"")) ""_CIZ""))")
+        SBM.AppendLine("(setq RESIM1 (strcat(vl-string-translate "" -"" ""__"" (vl-filename-base (getvar ""dwgname""))) ""_CIZ""))")
         ' The generated function is named after the drawing with "_CIZ" appended.
         SBM.AppendLine("(CC1(STRCAT ""Function "" RESIM1 ""( _""))")
         SBM.AppendLine("(CC1(STRCAT ""CIZ As Graphics, _""))")
@@ -128,11 +130,11 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         SBM.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SBM.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        ' A color statement is emitted only when RENK differs from the last one written. RENKSON
+        ' A color statement is emitted only when PEN or RENK differs from the last pair written. RENKSON
         ' is unset before the first entity, so the first drawn entity always gets one. VB ignores
         ' case, so "PEN1.COLOR=COLOR.Red" compiles.
-        SBM.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SBM.AppendLine("(SETQ RENKSON RENK)")
+        SBM.AppendLine("(IF (/= RENKSON (strcat PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SBM.AppendLine("(SETQ RENKSON (strcat PEN RENK))")
         SBM.AppendLine("")
         ' rtos mode 2 with 0 decimals rounds each value to a whole number for the integer
         ' overloads; 12.6 becomes "13".
@@ -147,16 +149,18 @@ Partial Public Class KODYAZ
         SBM.AppendLine(";;;;;;;;;;;<SOLID>;;;;;;;;;;;;;;;")
         SBM.AppendLine("(IF (= AD ""SOLID"")(PROGN")
         SBM.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
-        ' The fill uses the corners in groups 10, 11 and 12, so it is drawn as a triangle.
+        ' The fill uses the corners in groups 10, 11, 13 and 12, in that order.
         SBM.AppendLine("(SETQ P1 (cdr (assoc 10 E1)))")
         SBM.AppendLine("(SETQ P2 (cdr (assoc 11 E1)))")
         SBM.AppendLine("(SETQ P3 (cdr (assoc 12 E1)))")
+        SBM.AppendLine("(SETQ P4 (cdr (assoc 13 E1)))")
         SBM.AppendLine("")
         ' The generated function declares P1 once. Each shape replaces it with a new list so the
         ' previous shape's points are not drawn again.
         SBM.AppendLine("(CC1(STRCAT ""P1 = New List(Of Point)""))")
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P1)2 0) "","" (RTOS (CADR P1) 2 0) ""))""))")
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P2)2 0) "","" (RTOS (CADR P2) 2 0) ""))""))")
+        SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P4)2 0) "","" (RTOS (CADR P4) 2 0) ""))""))")
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS(CAR P3)2 0) "","" (RTOS (CADR P3) 2 0) ""))""))")
         SBM.AppendLine("")
         ' RENK is spliced in as a Brushes property name. Every value it can take (Black, Blue,
@@ -174,18 +178,23 @@ Partial Public Class KODYAZ
         ' The height is rounded to a whole number, so a height under 0.5 is written as 0.
         SBM.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         SBM.AppendLine("")
-        ' Only justification values 0, 1 and 2 set ALIGMENT. With any other value the text keeps
-        ' the alignment of the previous text, because the variable is global.
+        ' Justification values 1 and 4 set ALIGMENT to MC, and 2 sets MR. Every other value
+        ' leaves it at ML.
+        SBM.AppendLine("(SETQ ALIGMENT ""ML"")")
         SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
         SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
         SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
+        SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )4)(SETQ ALIGMENT ""MC""))")
         SBM.AppendLine("")
-        SBM.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
-        SBM.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
+        ' Left-justified text (groups 72 and 73 both 0) is placed at group 10; other text at group 11.
+        SBM.AppendLine("(SETQ NOKTA (IF (AND (=(cdr(assoc 72 E1))0)(MEMBER (cdr(assoc 73 E1)) '(0 NIL))) 10 11))")
+        SBM.AppendLine("(setq x1(car(cdr (assoc NOKTA E1))))")
+        SBM.AppendLine("(setq y1(cadr(cdr (assoc NOKTA E1))))")
         SBM.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         SBM.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         SBM.AppendLine("")
         SBM.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        SBM.AppendLine("(setq KON 0)(while (setq KON (vl-string-search (CHR 34) YAZI KON))(setq YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI KON) KON (+ KON 2)))")
         SBM.AppendLine("(setq X1S(rtos x1 2 0))")
         SBM.AppendLine("(setq Y1S(rtos y1 2 0))")
         SBM.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -222,16 +231,16 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(SETQ P16 (cdr (assoc 16 E1)))")
         SBM.AppendLine("(SETQ A42 (cdr (assoc 42 E1)))")
         SBM.AppendLine("")
-        ' inters with no fifth argument only finds a crossing that lies on both segments, so each
-        ' defining line is stretched 444 units at both ends. Lines whose ends stay more than 444
-        ' from the vertex give no P0, and the ANGLE calls below then fail.
+        ' inters is given nil as its fifth argument, so both defining lines are treated as
+        ' unbounded and P0 is found wherever they cross. Each line is also stretched 444 units at
+        ' both ends.
         SBM.AppendLine("(SETQ P10 (POLAR P10 (ANGLE P15 P10)444))")
         SBM.AppendLine("(SETQ P15 (POLAR P15 (ANGLE P10 P15)444))")
         SBM.AppendLine("(SETQ P13 (POLAR P13 (ANGLE P14 P13)444))")
         SBM.AppendLine("(SETQ P14 (POLAR P14 (ANGLE P13 P14)444))")
         SBM.AppendLine("	;;;;;;;;,AÇILAR;;;;;;;;;;;;;")
         SBM.AppendLine("")
-        SBM.AppendLine("(SETQ P0(inters P10 P15 P13 P14))")
+        SBM.AppendLine("(SETQ P0(inters P10 P15 P13 P14 nil))")
         SBM.AppendLine("(SETQ ACI16(*(/ 180 PI)(ANGLE P0 P16)))")
         SBM.AppendLine("(SETQ ACI1510(*(/ 180 PI)(ANGLE P15 P10)))")
         ' Picks the direction along the first line that lies nearest to the arc point P16. The 360
@@ -387,7 +396,9 @@ Partial Public Class KODYAZ
         SBM.AppendLine("	;;;;;DIŞ NOKTA;;;")
         ' When the text lies within 90 degrees of the centre side of P15, the leader runs inward
         ' past the text by one arrow length; otherwise it runs outward.
-        SBM.AppendLine("(IF(<=(ABS (-(ANGLE P15 P10)(ANGLE P15 P11)))(/ PI 2))")
+        SBM.AppendLine("(SETQ FARKR(ABS (-(ANGLE P15 P10)(ANGLE P15 P11))))")
+        SBM.AppendLine("(IF (> FARKR PI)(SETQ FARKR(- (* 2 PI) FARKR)))")
+        SBM.AppendLine("(IF(<= FARKR (/ PI 2))")
         SBM.AppendLine("(SETQ P17(POLAR P15(ANGLE P15 P10)(+ DIMASZ(DISTANCE P15 P11))))")
         SBM.AppendLine("(SETQ P17(POLAR P15(ANGLE P10 P15)(+ DIMASZ(DISTANCE P15 P11))))")
         SBM.AppendLine(")")
@@ -702,9 +713,9 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         SBM.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         SBM.AppendLine("")
-        SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""ML""))")
-        SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""MC""))")
-        SBM.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""MR""))")
+        SBM.AppendLine("(IF (=(rem (1- (cdr(assoc 71 E1))) 3)0)(SETQ ALIGMENT ""ML""))")
+        SBM.AppendLine("(IF (=(rem (1- (cdr(assoc 71 E1))) 3)1)(SETQ ALIGMENT ""MC""))")
+        SBM.AppendLine("(IF (=(rem (1- (cdr(assoc 71 E1))) 3)2)(SETQ ALIGMENT ""MR""))")
         SBM.AppendLine("")
         SBM.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         SBM.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
@@ -712,6 +723,7 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         SBM.AppendLine("")
         SBM.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        SBM.AppendLine("(setq KON 0)(while (setq KON (vl-string-search (CHR 34) YAZI KON))(setq YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI KON) KON (+ KON 2)))")
         SBM.AppendLine("(setq X1S(rtos x1 2 0))")
         SBM.AppendLine("(setq Y1S(rtos y1 2 0))")
         SBM.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -749,8 +761,8 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         SBM.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SBM.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        SBM.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SBM.AppendLine("(SETQ RENKSON RENK)")
+        SBM.AppendLine("(IF (/= RENKSON (strcat PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SBM.AppendLine("(SETQ RENKSON (strcat PEN RENK))")
         SBM.AppendLine("")
         SBM.AppendLine("(CC1(strcat ""CIZ.DrawEllipse("" PEN "",""")
         SBM.AppendLine("		(RTOS(CAR P10E)2 0) "","" (RTOS(CADR P10E)2 0) "",""")
@@ -769,8 +781,8 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(IF (= LAYER ""İNCE"")(SETQ PEN ""PEN2""))")
         SBM.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SBM.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
-        SBM.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SBM.AppendLine("(SETQ RENKSON RENK)")
+        SBM.AppendLine("(IF (/= RENKSON (strcat PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SBM.AppendLine("(SETQ RENKSON (strcat PEN RENK))")
         SBM.AppendLine("(CC1(strcat ""CIZ.DrawLine("" PEN "",""")
         SBM.AppendLine("		(RTOS(CAR P10)2 0) "","" (RTOS(CADR P10)2 0) "",""")
         SBM.AppendLine("		(RTOS(CAR P11)2 0) "","" (RTOS(CADR P11)2 0) "")""")
@@ -781,7 +793,7 @@ Partial Public Class KODYAZ
         SBM.AppendLine(";;;;;;;;;;;;<LWPOLYLINE>;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         SBM.AppendLine("(IF (= AD ""LWPOLYLINE"")(PROGN")
         SBM.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
-        ' Only when group 70 equals exactly 1 is the first vertex repeated at the end to close the
+        ' Only when bit 1 of group 70 is set is the first vertex repeated at the end to close the
         ' outline.
         SBM.AppendLine("(SETQ KAPALI(cdr(assoc 70 E1 )))")
         SBM.AppendLine("")
@@ -796,7 +808,7 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         SBM.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         SBM.AppendLine(");FOREACH")
-        SBM.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        SBM.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         SBM.AppendLine(";;;;N1")
         SBM.AppendLine("")
         SBM.AppendLine(";;;;N2")
@@ -811,7 +823,7 @@ Partial Public Class KODYAZ
         ' AutoLISP symbols ignore case, so p1 here is P1. The bulge is the tangent of a quarter of
         ' the included angle. Example: bulge 1 over a chord of 10 gives h = 5 and r = 5 / sin 90 =
         ' 5. Then a = atan(0/5) = 0, so the centre is the chord midpoint, a semicircle.
-        SBM.AppendLine("(setq dist (distance p1 p2)")
+        SBM.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         SBM.AppendLine("h (* dist 0.5 (abs bul))")
         SBM.AppendLine("r (/ (* 0.5 dist)(sin (* 2 (atan (abs bul)))))")
         SBM.AppendLine("b (angle p1 p2)")
@@ -864,6 +876,10 @@ Partial Public Class KODYAZ
         SBM.AppendLine(";(setq y1(* Y1 -1))")
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         SBM.AppendLine("))")
+        SBM.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        SBM.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
+        SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
+        SBM.AppendLine("))")
         SBM.AppendLine(";;;;;;CIZGILER;;;;;;;;")
         SBM.AppendLine("")
         SBM.AppendLine("))")
@@ -891,8 +907,8 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         SBM.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
         SBM.AppendLine("")
-        SBM.AppendLine("(IF (/= RENKSON RENK)(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
-        SBM.AppendLine("(SETQ RENKSON RENK)")
+        SBM.AppendLine("(IF (/= RENKSON (strcat PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
+        SBM.AppendLine("(SETQ RENKSON (strcat PEN RENK))")
         SBM.AppendLine("")
         SBM.AppendLine("(CC1(STRCAT ""CIZ.DrawLines("" PEN "", P1.ToArray)"" ))")
         SBM.AppendLine("));LWPOLYLINE")
