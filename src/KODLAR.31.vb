@@ -60,6 +60,7 @@ Partial Public Class KODLAR
         Q.Add({"Using FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)"})
         Q.Add({"CIZ.DrawString(METIN, FNT, RENK, 0, 0, FORMAT)"})
         Q.Add({"End Using"})
+        Q.Add({"FORMAT.Dispose()"})
         Q.Add({"CIZ.Restore(GR)"})
         Q.Add({"End Sub"})
         Return Q
@@ -87,8 +88,8 @@ Partial Public Class KODLAR
         Q.Add({"REM ***WRITTEN BY VALRITIA VELLEDEX***25/8/2022***"})
         Q.Add({"Dim FORMAT As New StringFormat"})
         Q.Add({"If Mid(MC, 1, 1) = ""M"" Then FORMAT.LineAlignment = StringAlignment.Center"})
-        Q.Add({"If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Far"})
-        Q.Add({"If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Near"})
+        Q.Add({"If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Near"})
+        Q.Add({"If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Far"})
         Q.Add({"If Mid(MC, 2, 1) = ""C"" Then FORMAT.Alignment = StringAlignment.Center"})
         Q.Add({"If Mid(MC, 2, 1) = ""L"" Then FORMAT.Alignment = StringAlignment.Near"})
         Q.Add({"If Mid(MC, 2, 1) = ""R"" Then FORMAT.Alignment = StringAlignment.Far"})
@@ -100,9 +101,12 @@ Partial Public Class KODLAR
         Q.Add({"CIZ.ResetTransform()"})
         ' The anchor is the image centre moved by X1 and Y1, with Y1 counted upward. For a 300 x
         ' 200 box with X1 = 10 and Y1 = 20 the anchor is (160, 80), using integer division.
-        Q.Add({"CIZ.TranslateTransform(X1 + PB.Width \ 2, PB.Height \ 2 - Y1)"})
+        Q.Add({"CIZ.TranslateTransform(X1 + If(PB Is Nothing, 0, PB.Width \ 2), If(PB Is Nothing, 0, PB.Height \ 2) - Y1)"})
         Q.Add({"CIZ.RotateTransform(-ACI)"})
-        Q.Add({"CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, FORMAT)"})
+        Q.Add({"Using FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)"})
+        Q.Add({"CIZ.DrawString(METIN, FNT, RENK, 0, 0, FORMAT)"})
+        Q.Add({"End Using"})
+        Q.Add({"FORMAT.Dispose()"})
         Q.Add({"CIZ.Restore(GR)"})
         Q.Add({"End Sub"})
         Return Q

@@ -323,6 +323,7 @@ Partial Public Class KODYAZ
         CD.AppendLine("Using FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)")
         CD.AppendLine("CIZ.DrawString(METIN, FNT, RENK, 0, 0, FORMAT)")
         CD.AppendLine("End Using")
+        CD.AppendLine("FORMAT.Dispose()")
         CD.AppendLine("CIZ.Restore(GR)")
 
         CD.AppendLine("End Sub")

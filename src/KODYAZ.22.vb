@@ -31,8 +31,8 @@ Partial Public Class KODYAZ
         ' The first letter of MC sets vertical alignment, the second horizontal; unmatched letters
         ' keep StringFormat's Near default.
         ST.AppendLine("If Mid(MC, 1, 1) = ""M"" Then FORMAT.LineAlignment = StringAlignment.Center")
-        ST.AppendLine("If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Far")
-        ST.AppendLine("If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Near")
+        ST.AppendLine("If Mid(MC, 1, 1) = ""T"" Then FORMAT.LineAlignment = StringAlignment.Near")
+        ST.AppendLine("If Mid(MC, 1, 1) = ""B"" Then FORMAT.LineAlignment = StringAlignment.Far")
         ST.AppendLine("If Mid(MC, 2, 1) = ""C"" Then FORMAT.Alignment = StringAlignment.Center")
         ST.AppendLine("If Mid(MC, 2, 1) = ""L"" Then FORMAT.Alignment = StringAlignment.Near")
         ST.AppendLine("If Mid(MC, 2, 1) = ""R"" Then FORMAT.Alignment = StringAlignment.Far")
@@ -60,11 +60,14 @@ Partial Public Class KODYAZ
         ST.AppendLine("End If")
         ' The origin is the centre of PB; Y1 and DY are subtracted because screen Y grows
         ' downward.
-        ST.AppendLine("CIZ.TranslateTransform((PB.Width \ 2 + X1 + DX), (PB.Height \ 2 - DY - Y1) + 0)")
+        ST.AppendLine("CIZ.TranslateTransform((If(PB Is Nothing, 0, PB.Width \ 2) + X1 + DX), (If(PB Is Nothing, 0, PB.Height \ 2) - DY - Y1) + 0)")
         ' RotateTransform turns clockwise on screen, so ACI is negated to turn the text
         ' counterclockwise; ACI2 is added back to match the rotated offset.
         ST.AppendLine("CIZ.RotateTransform(-ACI + ACI2)")
-        ST.AppendLine("CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, FORMAT)")
+        ST.AppendLine("Using FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)")
+        ST.AppendLine("CIZ.DrawString(METIN, FNT, RENK, 0, 0, FORMAT)")
+        ST.AppendLine("End Using")
+        ST.AppendLine("FORMAT.Dispose()")
         ST.AppendLine("CIZ.Restore(GR)")
         ST.AppendLine("End Sub")
         Clipboard.SetText(ST.ToString)
