@@ -31,7 +31,7 @@ Partial Public Class KODYAZ
         ' The output goes beside the drawing. PLAN.dwg gives PLAN_VB.TXT, and mode "w" overwrites
         ' an earlier file.
         S1.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VB.TXT""))")
-        S1.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))")
+        S1.AppendLine("(setq F1(open (STRCAT DIZIN DOSYA) ""w""))(IF F1 (CLOSE F1))")
         S1.AppendLine("(SETQ C1(LIST))")
         S1.AppendLine("")
         ' Without a filter the user picks any objects. Types that no branch handles add nothing.
@@ -71,7 +71,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("(if (= (cdr (assoc 62 E1))5)(SETQ RENK ""Blue""))")
         S1.AppendLine("(if (= (cdr (assoc 62 E1))6)(SETQ RENK ""Magenta""))")
         S1.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;")
-        S1.AppendLine("(IF (= AD ""DIMENSION"")(PROGN")
+        S1.AppendLine("(IF (AND (= AD ""DIMENSION"")(< (LOGAND (cdr (assoc 70 E1)) 7) 2))(PROGN")
         S1.AppendLine("(setq E1(ENTGET(SSNAME SECIM SIRA )) )")
         ' These are fixed scale factors applied to the drawing's dimension settings. For example,
         ' a DIMASZ of 2.5 gives arrows 10 units long.
@@ -224,9 +224,9 @@ Partial Public Class KODYAZ
         S1.AppendLine("(IF (=(CAR O)42) (SETQ N1(APPEND N1 (LIST SAT1) )) )")
         S1.AppendLine("(IF (=(CAR O)42) (SETQ SAT1 (LIST)) )")
         S1.AppendLine(");FOREACH")
-        ' Only a flag of exactly 1 counts as closed. The first vertex is appended again so the
+        ' A flag with bit 1 set counts as closed. The first vertex is appended again so the
         ' loop below also makes the closing segment.
-        S1.AppendLine("(IF (= KAPALI 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
+        S1.AppendLine("(IF (= (LOGAND KAPALI 1) 1) (SETQ N1 (APPEND N1 (LIST(CAR N1))) ) )")
         S1.AppendLine(";;;;N1")
         S1.AppendLine("")
         S1.AppendLine(";;;;N2")
@@ -239,7 +239,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("(SETQ BUL(CADDR P1))")
         S1.AppendLine("")
         S1.AppendLine("(if (/= BUL 0)(PROGN")
-        S1.AppendLine("(setq dist (distance p1 p2)")
+        S1.AppendLine("(setq dist (distance (list (car p1)(cadr p1)) (list (car p2)(cadr p2)))")
         S1.AppendLine("h (* dist 0.5 (abs bul))")
         ' The bulge is the tangent of a quarter of the included angle. For a chord of 10 and a
         ' bulge of 1 (a half circle), h is 5 and r is 5/sin(90°), which is 5. The angle a is then
@@ -291,7 +291,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("")
         S1.AppendLine("")
         S1.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
-        S1.AppendLine("(IF (= (CAR O)0) (PROGN")
+        S1.AppendLine("(IF T (PROGN")
         S1.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         S1.AppendLine(";(setq y1(* Y1 -1))")
         S1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nP1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ) )))")
@@ -343,19 +343,20 @@ Partial Public Class KODYAZ
         S1.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         S1.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         S1.AppendLine("")
-        ' Group 72 values 0/1/2 map to the alignment words that TEXT_ROTATED receives.
+        ' Group 72 values 0–5 map to the alignment words that TEXT_ROTATED receives.
         S1.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""SOL""))")
-        S1.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""ORTA""))")
-        S1.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""SAG""))")
+        S1.AppendLine("(IF (member (cdr(assoc 72 E1)) '(1 4))(SETQ ALIGMENT ""ORTA""))")
+        S1.AppendLine("(IF (member (cdr(assoc 72 E1)) '(2 3 5))(SETQ ALIGMENT ""SAG""))")
         S1.AppendLine("")
-        ' TEXT uses its alignment point (group 11), while MTEXT below uses its insertion point
-        ' (group 10).
-        S1.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
-        S1.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
+        ' TEXT uses its alignment point (group 11), or its first point (group 10) when it is
+        ' left-justified on the baseline, while MTEXT below uses its insertion point (group 10).
+        S1.AppendLine("(setq TP(cdr (assoc (if (and (=(cdr(assoc 72 E1))0)(member (cdr(assoc 73 E1)) '(nil 0))) 10 11) E1)))(setq x1(car TP))")
+        S1.AppendLine("(setq y1(cadr TP))")
         S1.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         S1.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         S1.AppendLine("")
         S1.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        S1.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         S1.AppendLine("(setq X1S(rtos x1 2 0))")
         S1.AppendLine("(setq Y1S(rtos y1 2 0))")
         S1.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -381,9 +382,9 @@ Partial Public Class KODYAZ
         S1.AppendLine("(setq fontsize (cdr(assoc 40 E1) ))")
         S1.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         S1.AppendLine("")
-        S1.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ ALIGMENT ""SOL""))")
-        S1.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ ALIGMENT ""ORTA""))")
-        S1.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ ALIGMENT ""SAG""))")
+        S1.AppendLine("(IF (member (cdr(assoc 71 E1)) '(1 4 7))(SETQ ALIGMENT ""SOL""))")
+        S1.AppendLine("(IF (member (cdr(assoc 71 E1)) '(2 5 8))(SETQ ALIGMENT ""ORTA""))")
+        S1.AppendLine("(IF (member (cdr(assoc 71 E1)) '(3 6 9))(SETQ ALIGMENT ""SAG""))")
         S1.AppendLine("")
         S1.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         S1.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
@@ -391,6 +392,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         S1.AppendLine("")
         S1.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        S1.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         S1.AppendLine("(setq X1S(rtos x1 2 0))")
         S1.AppendLine("(setq Y1S(rtos y1 2 0))")
         S1.AppendLine("(setq ACIS(rtos ACI 2 0))")
