@@ -44,7 +44,7 @@ Partial Public Class KODYAZ
         s.AppendLine(" )")
         s.AppendLine(" )")
         s.AppendLine(")")
-        s.AppendLine("txt2mtxt")
+        s.AppendLine("-txt2mtxt")
 
         Clipboard.SetText(s.ToString)
 
@@ -354,7 +354,7 @@ Partial Public Class KODYAZ
     End Sub
     Sub TEXT_XNYN()
         Dim s As New Text.StringBuilder
-        s.AppendLine("(defun c:TEXT_XY()")
+        s.AppendLine("(defun c:TEXT_XNYN()")
         s.AppendLine("(WHILE(= 1 1)(PROGN ")
         s.AppendLine("(COMMAND ""COLOR"" ""BYLAYER"")")
         s.AppendLine("(SETQ P1(GETPOINT""\nP1 (HEDEF NOKTA): ""))")
@@ -366,12 +366,13 @@ Partial Public Class KODYAZ
         s.AppendLine("(PRINC)")
         s.AppendLine("))")
         s.AppendLine(")")
-        s.AppendLine("TEXT_XY")
+        s.AppendLine("TEXT_XNYN")
         Clipboard.SetText(s.ToString)
     End Sub
     Sub TEXT_PXY()
         Dim s As New Text.StringBuilder
         s.AppendLine("(defun c:TEXT_PXY()")
+        s.AppendLine("(IF (= NO NILL)(SETQ NO 1))")
 
         s.AppendLine("(WHILE(= 1 1)(PROGN ")
         s.AppendLine("(COMMAND ""COLOR"" ""BYLAYER"")")
