@@ -294,6 +294,16 @@ Public Class AccessTests
                    F.DataGridView1.CurrentCell = F.DataGridView1.Rows(2).Cells(1)
                    Act.Menu(F.DataGridView1, F.ContextMenuStrip1, "SATIR SİL")
                    Assert.Equal({"1", "2"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.HeaderCell.Value)).ToArray())
+                   ' A cleared quantity leaves its line out of the totals.
+                   F.DataGridView1.Rows(0).Cells(4).Value = DBNull.Value
+                   GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.DataGridView1, {New KeyEventArgs(Keys.Enter)})
+                   Assert.Equal(30.0, CDbl(Totals(F)("TOPLAM")), 6)
+                   ' AZALAN SIRALA on MALIN ADI, then SATIR SİL removes the line shown first.
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(1)
+                   Act.Menu(F.DataGridView1, F.ContextMenuStrip1, "AZALAN SIRALA")
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(1)
+                   Act.Menu(F.DataGridView1, F.ContextMenuStrip1, "SATIR SİL")
+                   Assert.Equal({"STOK02"}, Column(F.DataGridView1, "MALIN ADI"))
                    F.Close()
                End Sub)
     End Sub
@@ -301,6 +311,7 @@ Public Class AccessTests
     <Fact>
     Public Sub FATURA_MENU_reads_an_amount_in_Turkish_words()
         UI.Run(Sub() Assert.Equal("üçyüzkırkdört TL yetmişbeş kuruş", UI.Forms.FATURA_MENU.YTLOKU(344.75)))
+        UI.Run(Sub() Assert.Equal("üç TL ", UI.Forms.FATURA_MENU.YTLOKU(2.999)))
     End Sub
 
     <Fact>
@@ -322,6 +333,54 @@ Public Class AccessTests
         Assert.Equal(10, Lines.Length)
         Assert.Equal(10, Lines(0).Split(ChrW(9)).Length)
         Assert.Equal("YENİ İSİM", Lines(0).Split(ChrW(9))(1))
+    End Sub
+
+    <Fact>
+    Public Sub FATURA_customer_card_moves_a_blank_row_and_deletes_the_row_shown_after_a_sort()
+        OpenFromMenu("FATURA_MENU")
+        Act.Modal(Sub() UI.Forms.FATURA_MENU.Button1.PerformClick(),
+                  Sub(Card)
+                      Dim K = CType(Card, VBNET.FATURA_MÜŞTERİ_TANITIM_KARTI)
+                      Dim G = K.DataGridView1
+                      G.CurrentCell = G.Rows(0).Cells(2)
+                      Act.Menu(G, K.ContextMenuStrip1, "SATIR_ÖNE_EKLE")
+                      G.CurrentCell = G.Rows(1).Cells(2)
+                      Act.Menu(G, K.ContextMenuStrip1, "SATIR_YUKARI_TAŞI")
+                      Assert.True(IsDBNull(G.Rows(1).Cells(2).Value))
+                      G.CurrentCell = G.Rows(0).Cells(2)
+                      Act.Menu(G, K.ContextMenuStrip1, "AZALAN SIRALA")
+                      G.CurrentCell = G.Rows(0).Cells(2)
+                      Dim First = CStr(G.CurrentRow.Cells(2).Value)
+                      Act.Menu(G, K.ContextMenuStrip1, "SATIR SİL")
+                      Dim Names = G.Rows.Cast(Of DataGridViewRow)().Select(Function(r) G(2, r.Index).Value.ToString()).ToArray()
+                      Assert.DoesNotContain(First, Names)
+                      Assert.Equal(10, Names.Length)
+                      Card.Close()
+                  End Sub)
+        UI.Run(Sub()
+                   UI.Forms.FATURA_MÜŞTERİ_TANITIM_KARTI = Nothing
+                   UI.Forms.FATURA_MENU.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FATURA_stock_card_reads_back_a_blank_row_it_saved()
+        OpenFromMenu("FATURA_MENU")
+        Act.Modal(Sub() UI.Forms.FATURA_MENU.Button2.PerformClick(),
+                  Sub(Card)
+                      Dim K = CType(Card, VBNET.FATURA_STOK_TANITIM_KARTI)
+                      Dim G = K.DataGridView1
+                      Dim N = G.Rows.Count
+                      G.CurrentCell = G.Rows(0).Cells(1)
+                      Act.Menu(G, K.ContextMenuStrip1, "SATIR_ÖNE_EKLE")
+                      K.KAYDETToolStripMenuItem.PerformClick()
+                      K.AÇToolStripMenuItem.PerformClick()
+                      Assert.Equal(N + 1, G.Rows.Count)
+                      G.CurrentCell = G.Rows(0).Cells(1)
+                      Act.Menu(G, K.ContextMenuStrip1, "SATIR SİL")
+                      Card.Close()
+                  End Sub)
+        UI.Run(Sub() UI.Forms.FATURA_MENU.Close())
     End Sub
 
     <Fact>
@@ -359,6 +418,25 @@ Public Class AccessTests
                    F.Button2.PerformClick()
                    F.Button3.PerformClick()
                    Assert.Empty(Column(F.DataGridView1, "ID"))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ADODB_CNN_reports_an_ID_added_twice_and_keeps_the_first_record()
+        IO.File.Delete("VT.accdb")
+        OpenFromMenu("ADODB_CNN")
+        Dim F As VBNET.ADODB_CNN = Nothing
+        UI.Run(Sub() F = UI.Forms.ADODB_CNN)
+        WithFile("VT.accdb", Function() UI.Answer(Sub() F.Button5.PerformClick(), ""))
+        Dim Add = Function(Name As String) UI.Answer(Sub()
+                                                         F.TextBox1.Text = "8" : F.TextBox2.Text = Name
+                                                         F.Button1.PerformClick()
+                                                     End Sub)
+        Assert.Empty(Add("AYŞE"))
+        Assert.Single(Add("FATMA"))
+        UI.Run(Sub()
+                   Assert.Equal({"AYŞE"}, Column(F.DataGridView1, "AD"))
                    F.Close()
                End Sub)
     End Sub
