@@ -125,6 +125,26 @@ Public Class AveragesTests
                End Sub)
     End Sub
 
+    ' A row moved up after random scores keeps its numbers, so the column still sorts (a moved value that became text threw).
+    <Fact>
+    Public Sub Basari_DGV_row_moved_up_after_random_scores_still_sorts()
+        UI.Run(Sub()
+                   Dim F = CType(Open("BAŞARI_DGV"), BAŞARI_DGV)
+                   Try
+                       Dim G = F.DataGridView1
+                       F.Button1.PerformClick()
+                       G.CurrentCell = G(1, 2)
+                       ContextMenu(G, "SATIR_YUKARI_TAŞI")
+                       G.CurrentCell = G(1, 0)
+                       ContextMenu(G, "AZALAN SIRALA")
+                       Dim V = Rows(G).Select(Function(x) CDbl(x.Split("|"c)(1))).ToList()
+                       Assert.Equal(V.OrderByDescending(Function(x) x), V)
+                   Finally
+                       F.Close()
+                   End Try
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Basari_DT_row_commands_act_on_the_current_row_of_the_sorted_view()
         UI.Run(Sub()
@@ -146,6 +166,28 @@ Public Class AveragesTests
                    ContextMenu(G, "SEÇİLİ SATIRLARI SİL")
                    Assert.Equal({"AHMET YILDIZ", "MEHMET KAYA"}, Names())
                    F.Close()
+               End Sub)
+    End Sub
+
+    ' A new (empty) row moved up or down swaps with its neighbour (its empty cells made the String swap throw).
+    <Fact>
+    Public Sub Basari_DT_new_empty_row_moves_up_and_down()
+        UI.Run(Sub()
+                   Dim F = CType(Open("BAŞARI_DT"), BAŞARI_DT)
+                   Try
+                       Dim G = F.DataGridView1
+                       G.CurrentCell = G(0, 1)
+                       ContextMenu(G, "SATIR_ÖNE_EKLE")
+                       G.CurrentCell = G(0, 2)
+                       ContextMenu(G, "SATIR_YUKARI_TAŞI")
+                       Assert.Equal({"MEHMET KAYA", "AYŞE GÜNDÜZ", "", "VELİ GÜNEY"}, Rows(G).Take(4).Select(Function(x) x.Split("|"c)(0)))
+                       G.CurrentCell = G(0, 1)
+                       ContextMenu(G, "SATIR_AŞAĞI_TAŞI")
+                       Assert.Equal({"MEHMET KAYA", "", "AYŞE GÜNDÜZ", "VELİ GÜNEY"}, Rows(G).Take(4).Select(Function(x) x.Split("|"c)(0)))
+                       Assert.Equal("AYŞE GÜNDÜZ|50|25|70|25|65|50|0", Rows(G)(2))
+                   Finally
+                       F.Close()
+                   End Try
                End Sub)
     End Sub
 
@@ -181,6 +223,46 @@ Public Class AveragesTests
                End Sub)
     End Sub
 
+    ' In the grid variant too: a salary of 0 is counted, and a row with a text age is skipped (CDbl threw on it).
+    <Fact>
+    Public Sub SumCountAverageMinMax_DGV_counts_a_zero_salary_and_skips_a_row_with_a_text_age()
+        UI.Run(Sub()
+                   Dim F = CType(Open("DGV1_SUM_COUNT_AVERAGE_MIN_MAX"), DGV1_SUM_COUNT_AVERAGE_MIN_MAX)
+                   Try
+                       F.DataGridView1.Rows.Add("STAJYER", "BİLECİK", "212 00 00", "30", "0", "1.01.2024")
+                       F.DataGridView1.Rows.Add("YENİ", "ZONGULDAK", "212 00 01", "otuz", "1000", "1.01.2024")
+                       F.Button1.PerformClick()
+                       Assert.Equal("ZONGULDAK|5|28,8|1115|10077|27621|5524,2", Rows(F.DataGridView2)(0))
+                       Assert.Matches("^BİLECİK\|6\|26,1\d*\|0\|7467\|29112\|4852$", Rows(F.DataGridView2)(1))
+                   Finally
+                       F.Close()
+                   End Try
+               End Sub)
+    End Sub
+
+    ' A salary of 0 is counted; a row without age or salary is skipped, for all cities and for one city.
+    <Fact>
+    Public Sub SumCountAverageMinMax_DT_counts_a_zero_salary_and_skips_a_row_without_numbers()
+        UI.Run(Sub()
+                   Dim T = CType(Open("DT1_SUM_COUNT_AVERAGE_MIN_MAX"), DT1_SUM_COUNT_AVERAGE_MIN_MAX)
+                   Try
+                       Dim DT As DataTable = T.DataGridView1.DataSource
+                       DT.Rows.Add("STAJYER", "BİLECİK", "212 00 00", "30", "0", "1.01.2024")
+                       DT.Rows.Add("YENİ", "ZONGULDAK")
+                       T.Button1.PerformClick()
+                       Dim City = Function(Name As String) Rows(T.DataGridView2).First(Function(x) x.StartsWith(Name & "|"))
+                       Assert.StartsWith("BİLECİK|6|27|0|8588|30908|", City("BİLECİK"))
+                       Assert.Equal("ZONGULDAK|5|29,4|3558|9152|28899|5779,8", City("ZONGULDAK"))
+                       T.ComboBox1.SelectedIndex = 1
+                       Assert.Equal({"ZONGULDAK|5|29,4|3558|9152|28899|5779,8"}, Rows(T.DataGridView2))
+                       T.ComboBox1.SelectedIndex = 0
+                       Assert.StartsWith("BİLECİK|6|", Rows(T.DataGridView2).Single())
+                   Finally
+                       T.Close()
+                   End Try
+               End Sub)
+    End Sub
+
     ' The four LINQ variants (ArrayList, Collection, grid rows, bound DataTable) rank the same two students.
     <Theory>
     <InlineData("ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA")>
@@ -201,6 +283,46 @@ Public Class AveragesTests
                        Assert.Equal({3.0391, 1.9333}, Averages)
                    End If
                    F.Close()
+               End Sub)
+    End Sub
+
+    ' The credit 5.2 counts as 5.2 where the decimal mark is a point too (as text "5,2" it was read as 52 there).
+    <Theory>
+    <InlineData("ARRAYLIST_GENEL_ORTALAMA_HESAPLAMA")>
+    <InlineData("COLLECTION_GENEL_ORTALAMA_HESAPLAMA1")>
+    <InlineData("DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA")>
+    <InlineData("DT1_GENEL_ORTALAMA_HESAPLAMA")>
+    Public Sub Linq_fractional_credit_under_a_point_decimal_culture(Name As String)
+        UI.Run(Sub()
+                   Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+                   Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   Dim F As Form = Nothing
+                   Try
+                       F = Open(Name)
+                       CType(UI.AllControls(F).First(Function(c) c.Name = "Button1"), Button).PerformClick()
+                       Dim G = CType(UI.AllControls(F).First(Function(c) c.Name = "DataGridView2"), DataGridView)
+                       Dim Averages = G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).
+                           Select(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).OfType(Of Double)().Select(Function(v) Math.Round(v, 4)).Last()).ToArray()
+                       Assert.Equal({3.0391, 1.9333}, Averages)
+                   Finally
+                       If F IsNot Nothing Then F.Close()
+                       Threading.Thread.CurrentThread.CurrentCulture = Culture
+                   End Try
+               End Sub)
+    End Sub
+
+    ' A credit typed as text counts as no credit instead of stopping the calculation.
+    <Fact>
+    Public Sub Dgv1GenelOrtalama_credit_typed_as_text_counts_as_no_credit()
+        UI.Run(Sub()
+                   Dim F = CType(Open("DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA"), DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA)
+                   Try
+                       F.DataGridView1(3, 4).Value = "iki"
+                       F.Button1.PerformClick()
+                       Assert.Equal({"MEHMET KAYA|2,7722", "AHMET YILMAZ|1,9333"}, Rows(F.DataGridView2).Select(Function(x) x.Split("|"c)(0) & "|" & x.Split("|"c)(3)))
+                   Finally
+                       F.Close()
+                   End Try
                End Sub)
     End Sub
 
@@ -381,5 +503,23 @@ Public Class AveragesTests
                    Assert.StartsWith("http", F.ListView1.Items(1).SubItems(1).Text)
                    F.Close()
                End Sub)
+    End Sub
+
+    ' KOPYALA with an empty list and SEÇİLENLERİ_KOPYALA with no row selected copy nothing, without an error.
+    <Fact>
+    Public Sub Arasinav_copy_with_nothing_to_copy_does_nothing()
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = CType(Open("ARASINAV"), ARASINAV)
+                                  Try
+                                      F.ListBox1.SelectedIndex = 0
+                                      F.ListView1.SelectedItems.Clear()
+                                      Act.Menu(F.ListView1, F.ContextMenuStrip1, "SEÇİLENLERİ_KOPYALA")
+                                      F.ListView1.Items.Clear()
+                                      Act.Menu(F.ListView1, F.ContextMenuStrip1, "KOPYALA")
+                                  Finally
+                                      F.Close()
+                                  End Try
+                              End Sub)
+        Assert.Empty(Texts)
     End Sub
 End Class
