@@ -111,6 +111,60 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
+    Public Sub HTML_colouring_greens_a_line_comment_to_its_end()
+        UI.Run(Sub()
+                   Open("HTML")
+                   Dim F = UI.Forms.HTML
+                   F.TabControl1.SelectedTab = F.TabPage3
+                   F.RichTextBox4.Text = "<p>x</p> // yorum" & vbLf & "<b>y</b>"
+                   Menu(F.RichTextBox4, F.ContextMenuStrip1, "RENKLE")
+                   F.RichTextBox4.Select(F.RichTextBox4.Text.IndexOf("yorum"), 5)
+                   Assert.Equal(Color.Green.ToArgb(), F.RichTextBox4.SelectionColor.ToArgb())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub HTML_previews_write_nothing_when_the_save_is_cancelled()
+        Dim D = TempDir()
+        Dim Cwd = Environment.CurrentDirectory
+        Dim Cancel As Action(Of Form) = Sub(W) If W.CancelButton IsNot Nothing Then W.CancelButton.PerformClick() Else W.Close()
+        Environment.CurrentDirectory = D
+        Try
+            Modal(Sub()
+                      Open("HTML")
+                      Dim F = UI.Forms.HTML
+                      Menu(F.RichTextBox1, F.ContextMenuStrip1, "ÖN_İZLEME")
+                      F.TabControl1.SelectedTab = F.TabPage2
+                      F.RichTextBox2.Text = "<p>düzenleyici</p>"
+                      PopUp(F.RichTextBox2, "ÖN_İZLEME")
+                      F.TabControl1.SelectedTab = F.TabPage3
+                      F.RichTextBox4.Text = "<p>çıktı</p>"
+                      Menu(F.RichTextBox4, F.ContextMenuStrip1, "ÖN_İZLEME")
+                      F.Close()
+                  End Sub, Cancel, Cancel, Cancel)
+        Finally
+            Environment.CurrentDirectory = Cwd
+        End Try
+        Assert.Empty(Directory.GetFiles(D))
+    End Sub
+
+    <Fact>
+    Public Sub HTML_editor_PHP_save_keeps_dollar_signs_and_backslashes_and_starts_with_the_tag()
+        Dim Php = Path.Combine(TempDir(), "editor.php")
+        Modal(Sub()
+                  Open("HTML")
+                  Dim F = UI.Forms.HTML
+                  F.TabControl1.SelectedTab = F.TabPage2
+                  F.RichTextBox2.Text = "<p>$ad \ yol\</p>"
+                  PopUp(F.RichTextBox2, "KAYDET_PHP")
+                  F.Close()
+              End Sub, FileName(Php))
+        Assert.Contains("echo ""<p>\$ad \\ yol\\</p>"";", File.ReadAllText(Php))
+        Assert.Equal("<?php", System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(Php), 0, 5))
+    End Sub
+
+    <Fact>
     Public Sub HTML_saves_the_snippet_and_the_output_box_as_text_and_opens_them()
         Dim D = TempDir()
         Modal(Sub()
@@ -364,5 +418,31 @@ Public Class HtmlLessonsTests
               End Sub, FileName(Path.Combine(D, "durak.txt")), FileName(Path.Combine(D, "metin.txt")), FileName(Path.Combine(D, "SONUÇ (metin.txt)")))
         Assert.Equal({"Ali Veli okula gitti.", "Kitap defter, masada.", "Son satır : İstanbul İzmir."}, File.ReadAllLines(Path.Combine(D, "SONUÇ (metin.txt)")))
         UI.Run(Sub() UI.Forms.KELİME_AYIKLAMA_PROGRAMI.Close())
+    End Sub
+
+    <Fact>
+    Public Sub KELIME_AYIKLAMA_reports_a_file_it_cannot_read_and_saves_nothing()
+        Dim D = TempDir()
+        File.WriteAllLines(Path.Combine(D, "durak.txt"), {"ve"})
+        File.WriteAllLines(Path.Combine(D, "metin.txt"), {"Ali ve Veli"})
+        ' A listed text file, then a listed stop-word file, that is gone when the run starts.
+        For Each Gone In {"metin", "durak"}
+            Dim Shown As String = Nothing
+            Modal(Sub()
+                      Open("KELİME_AYIKLAMA_PROGRAMI")
+                      Dim F = UI.Forms.KELİME_AYIKLAMA_PROGRAMI
+                      F.ListBox1.Items.Add(Path.Combine(D, If(Gone = "durak", "yok.txt", "durak.txt")))
+                      F.ListBox2.Items.Add(Path.Combine(D, If(Gone = "metin", "yok.txt", "metin.txt")))
+                      F.ListBox2.SelectedIndex = 0
+                      F.Button3.PerformClick()
+                      Assert.Equal(0, F.ListBox3.Items.Count)
+                      F.Close()
+                  End Sub, Sub(W)
+                               Shown = If(W.GetType().Name = "MessageBoxForm", UI.Text(W), "not a message: " & W.Text)
+                               W.Close()
+                           End Sub)
+            Assert.Contains("yok.txt", Shown)
+        Next
+        Assert.Equal(2, Directory.GetFiles(D).Length)
     End Sub
 End Class
