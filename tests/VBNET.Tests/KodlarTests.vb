@@ -85,6 +85,19 @@ Public Class KodlarTests
     End Sub
 
     <Fact>
+    Public Sub Copy_with_nothing_selected_keeps_the_clipboard()
+        UI.Run(Sub()
+                   Dim F = OpenKodlar()
+                   F.ListBox1.SelectedIndex = 256
+                   Dim T As String = Clipboard.GetText()
+                   F.RichTextBox1.Select(0, 0)
+                   MenuClick(F, "SEÇİLENİ_KOPYALA")
+                   Assert.Equal(T, Clipboard.GetText())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Save_writes_the_topic_as_utf8_without_bom_under_a_rem_title_line()
         Dim F As VBNET.KODLAR = Nothing
         UI.Run(Sub()

@@ -95,6 +95,10 @@ Public Class MySqlTests
                       F.DG1_ALANLAR.CurrentCell = F.DG1_ALANLAR(0, 1)
                       F.Button5.PerformClick()
                       Assert.Equal({"AD", "TC NO"}, Fields().Take(2))
+                      ' A pasted name loses its leading digits or underscore, and no letter after them.
+                      Clipboard.SetText("1AD" & vbCrLf & "_SOYAD" & vbCrLf & "12TEL")
+                      DG1Command(F, "CM_DG1_ALANLAR_YAPISTIR")
+                      Assert.Equal({"AD", "SOYAD", "TEL"}, Fields())
                       F.Close()
                   End Sub)
     End Sub
@@ -165,6 +169,9 @@ Public Class MySqlTests
         Assert.Equal("MESAJLAR VERİ TABANI BAŞARIYLA OLUŞTURULDU...", Texts.Last())
         Assert.Contains("PRIMARY KEY (`ID`)", CStr(Sql("SHOW CREATE TABLE MESAJLAR", "weldaria_db").Rows(0)(1)))
         UI.Run(Sub()
+                   Clipboard.SetText("1AD" & vbCrLf & "_SOYAD" & vbCrLf & "12TEL")
+                   MenuItem(F.DG1_ALANLAR, MouseButtons.Right, "YAPIŞTIR")
+                   Assert.Equal({"AD", "SOYAD", "TEL"}, F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
                    F.Close()
                    UI.Forms.KODGÖSTER_KOPYALANIR.Close()
                End Sub)
