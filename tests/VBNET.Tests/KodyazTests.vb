@@ -170,6 +170,19 @@ Public Class KodyazTests
     End Sub
 
     <Fact>
+    Public Sub Source_commands_split_quoted_rows_with_empty_and_doubled_quote_fields_and_spell_the_days()
+        UI.Run(Sub()
+                   Dim F As VBNET.KODYAZ = Open("KODYAZ")
+                   Clipboard.SetText("""A"","""",""B""" & vbCrLf & """5"""" DİSK"",""C""")
+                   Komut(F, "TIRNAKSIZ_SEKMELİ_YAPIŞTIR")
+                   Assert.Equal({"A" & vbTab & "B", "5"" DİSK" & vbTab & "C"}, F.RTB01_KAYNAK.Lines.Take(2).ToArray())
+                   Komut(F, "GÜNLER")
+                   Assert.Equal("PERŞEMBE", F.RTB01_KAYNAK.Lines(4))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Find_replace_replaces_and_cancel_changes_nothing_first_or_later()
         Dim F As VBNET.KODYAZ = Nothing
         UI.Run(Sub()
