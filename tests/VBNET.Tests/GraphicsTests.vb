@@ -140,6 +140,43 @@ Public Class GraphicsTests
     End Sub
 
     <Fact>
+    Public Sub ATIS_stops_the_flight_when_the_speed_is_empty()
+        Open("ATIS")
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.ATIS
+                                  F.TextBox1.Text = "" : F.TextBox2.Text = "45"
+                                  F.Button1.PerformClick()
+                                  Try
+                                      Dim SW = Stopwatch.StartNew()
+                                      While SW.ElapsedMilliseconds < 500
+                                          Application.DoEvents() : Threading.Thread.Sleep(10)
+                                      End While
+                                      Assert.False(F.Timer1.Enabled)
+                                  Finally
+                                      F.Close()
+                                  End Try
+                              End Sub)
+        Assert.Empty(Texts)
+    End Sub
+
+    <Fact>
+    Public Sub BARCODE_codes_a_lower_case_i_and_draws_whole_bars_at_both_edges()
+        Open("BARCODE")
+        UI.Run(Sub()
+                   Dim F = UI.Forms.BARCODE
+                   Assert.Equal(F.KOD39_02("VBNET-I"), F.KOD39_02("vbnet-i"))
+                   F.TextBox1.Text = "AB-12"
+                   Dim B = DirectCast(F.PictureBox1.Image, Bitmap)
+                   ' The start and stop characters begin and end with a bar: 4 px wide at each edge.
+                   For X = 0 To 3
+                       Assert.Equal(Color.Black.ToArgb(), B.GetPixel(X, 100).ToArgb())
+                       Assert.Equal(Color.Black.ToArgb(), B.GetPixel(B.Width - 1 - X, 100).ToArgb())
+                   Next
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub BARCODE_codes_a_text_in_code_39()
         Open("BARCODE")
         UI.Run(Sub()

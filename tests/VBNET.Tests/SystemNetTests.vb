@@ -364,6 +364,25 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub GOREVYAZ_gives_the_tasks_to_the_names_it_opened()
+        Dim Names = Path.Combine(TempDir(), "ISIM.TXT")
+        File.WriteAllText(Names, "1" & vbTab & "Ali Veli" & vbCrLf & "2" & vbTab & "Can Kaya" & vbCrLf)
+        Modal(Sub()
+                  Open("GOREVYAZ")
+                  UI.Forms.GOREVYAZ.AÇToolStripMenuItem.PerformClick()
+              End Sub, FileName(Names))
+        UI.Run(Sub()
+                   Dim F = UI.Forms.GOREVYAZ
+                   F.NumericUpDown1.Value = 3
+                   F.GÖREVLERİ_HAZIRLA.PerformClick()
+                   Assert.Equal({"Ali Veli", "Can Kaya"}, Cells(F.DataGridView1, 1))
+                   Assert.Equal(5, F.DataGridView1.ColumnCount)
+                   Assert.DoesNotContain("", Cells(F.DataGridView1, 4))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub GOREVYAZ_opens_the_names_it_saved_and_then_the_tasks()
         Dim D = TempDir()
         Dim Names = Path.Combine(D, "ISIM.TXT"), Tasks = Path.Combine(D, "GOREV.TXT")
