@@ -623,6 +623,7 @@ Public Class ExerciseTests
                    Dim G = UI.Forms.DEGISGEN_TIPI.DataGridView1
                    Assert.Equal(10, Column(G, 0).Length)
                    Assert.Equal({"Bayt", "TAMSAYI", "1", "Dim HARF As Byte"}, Enumerable.Range(0, 4).Select(Function(c) CStr(G(c, 0).Value)).ToArray())
+                   Assert.Equal({"1", "2", "4", "2", "8", "4", "8", "8", "2", ""}, Column(G, 2))
                    UI.RowsFitFont(G)
                    UI.Forms.DEGISGEN_TIPI.Close()
                    Open("DIZILER")
@@ -636,6 +637,34 @@ Public Class ExerciseTests
                    Assert.Equal({"7", "15", "31", "63", "127", "255"}, Items(UI.Forms.DIZILER.ListBox2))
                    Assert.Equal({"7", "19", "55", "163", "487"}, Column(UI.Forms.DIZILER.DataGridView1, 0))
                    UI.RowsFitFont(UI.Forms.DIZILER.DataGridView1)
+                   UI.Forms.DIZILER.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Exercises_given_a_non_number_show_no_result_and_keep_running()
+        UI.Run(Sub() Open("DENKLEM2_INPUTBOX"))
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.DENKLEM2_INPUTBOX.Button1), "x"))
+        UI.Run(Sub()
+                   UI.Forms.DENKLEM2_INPUTBOX.Close()
+                   Open("DIKUCGEN_INPUTBOX")
+               End Sub)
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.DIKUCGEN_INPUTBOX.Button1), "x"))
+        UI.Run(Sub()
+                   UI.Forms.DIKUCGEN_INPUTBOX.Close()
+                   Open("DENKLEM2_TABLO")
+                   Dim G = UI.Forms.DENKLEM2_TABLO.DataGridView1
+                   G.Rows.Add(1, -3, 2) : G.Rows.Add("x", 1, 1)
+                   G.CurrentCell = G(0, 1)
+                   Assert.Equal({"1", ""}, Column(G, 3))
+                   UI.Forms.DENKLEM2_TABLO.Close()
+                   Open("DIZILER")
+               End Sub)
+        UI.Answer(Sub() Click(UI.Forms.DIZILER.Button2), "7", "")
+        UI.Answer(Sub() Click(UI.Forms.DIZILER.Button3), "x", "4")
+        UI.Run(Sub()
+                   Assert.Empty(Items(UI.Forms.DIZILER.ListBox2))
+                   Assert.Empty(Column(UI.Forms.DIZILER.DataGridView1, 0))
                    UI.Forms.DIZILER.Close()
                End Sub)
     End Sub
@@ -736,6 +765,29 @@ Public Class ExerciseTests
                    Assert.Equal("CHR(240) & CHR(252) & CHR(254) & CHR(246) & CHR(231) & CHR(253) & CHR(208) & CHR(220) & CHR(222) & CHR(221) & CHR(214) & CHR(199)", F.TextBox2.Text)
                    Assert.StartsWith("ÄŸÃ¼", F.TextBox4.Text)
                    Assert.Equal("ğü", F.utf8_encode(F.utf8_decode("ğü")))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub ASC_CHR_lists_each_letter_once_copies_no_empty_selection_and_loads_bytes_afresh()
+        Dim Bin = Path.Combine(Act.TempDir(), "AB.BIN")
+        File.WriteAllBytes(Bin, {65, 66})
+        Dim F As ASC_CHR = Nothing
+        UI.Run(Sub()
+                   Open("ASC_CHR")
+                   F = UI.Forms.ASC_CHR
+                   ' Header, BOM line, one line per letter (12), Return, End Function.
+                   Assert.Equal(16, F.TextBox7.Lines.Length)
+                   F.TextBox1.SelectionLength = 0
+                   Act.Press(F.TextBox1, MouseButtons.Right, True)
+                   F.ContextMenuStrip1.Close()
+                   ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "TB1_SEÇİMİ_KOPYALA")
+                   F.OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(Bin)
+               End Sub)
+        Act.Modal(Sub() Act.Menu(F.Button3, F.ContextMenuStrip1, "DOSYA_AÇ_BYTES_CHR"), Act.FileName(Bin))
+        UI.Run(Sub()
+                   Assert.Equal("65 66", F.TextBox3.Text)
                    F.Close()
                End Sub)
     End Sub

@@ -142,6 +142,26 @@ Public Class FormulaCardsTests
     End Sub
 
     <Fact>
+    Public Sub Subtitles_skip_a_cue_whose_time_line_cannot_be_read()
+        Dim Srt = Path.Combine(Act.TempDir(), "BOZUK.srt")
+        File.WriteAllLines(Srt, {"1", "00:00:01,000 --> 00:00:03,000", "One", "", "2", "00:00:05,000-->00:00:09,000", "Two", "", "3", "00:00:10,000 --> 00:00:11,000", "Three", ""})
+        Dim F As ALTYAZI = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("ALTYAZI"), ALTYAZI)
+                   F.OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(Srt)
+                   ArduinoCamTests.RightClick(F.DataGridView1)
+               End Sub)
+        Act.Modal(Sub() ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_AÇ"), Act.FileName(Srt))
+        UI.Run(Sub()
+                   Dim Row = Function(R As Integer) Enumerable.Range(0, 5).Select(Function(C) CStr(F.DataGridView1.Item(C, R).Value)).ToArray()
+                   Assert.Equal(2, F.DataGridView1.RowCount)
+                   Assert.Equal({"00", "00", "01", "2", "One"}, Row(0))
+                   Assert.Equal({"00", "00", "10", "1", "Three"}, Row(1))
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Word_cards_load_the_built_in_list_at_open()
         UI.Run(Sub()
                    Dim F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
@@ -165,6 +185,26 @@ Public Class FormulaCardsTests
                    F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
                    AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
                End Sub)
+        ArduinoCamTests.Dialogs(Sub() F.Button4.PerformClick(), "")
+        Assert.Equal(2, Pages)
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
+    Public Sub Word_cards_print_nothing_for_no_rows_or_a_bad_range_and_then_print_from_sheet_one()
+        Dim F As ENGLISH_KART = Nothing
+        Dim Pages As Integer = 0
+        UI.Run(Sub()
+                   F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
+                   F.DataGridView1.ClearSelection()
+                   AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
+               End Sub)
+        ArduinoCamTests.Dialogs(Sub() F.Button6.PerformClick(), "")
+        Assert.Equal(0, Pages)
+        UI.Run(Sub() F.TextBox2.Text = "x")
+        ArduinoCamTests.Dialogs(Sub() F.Button4.PerformClick(), "")
+        Assert.Equal(0, Pages)
+        UI.Run(Sub() F.TextBox2.Text = "17")
         ArduinoCamTests.Dialogs(Sub() F.Button4.PerformClick(), "")
         Assert.Equal(2, Pages)
         UI.Run(Sub() F.Close())
