@@ -165,6 +165,20 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
+    Public Sub HTML_snippet_PHP_save_keeps_dollar_signs_and_backslashes_and_starts_with_the_tag()
+        Dim Php = Path.Combine(TempDir(), "snippet.php")
+        Modal(Sub()
+                  Open("HTML")
+                  Dim F = UI.Forms.HTML
+                  F.RichTextBox1.Text = "<p>$ad \ yol\</p>"
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "KAYDET_PHP")
+                  F.Close()
+              End Sub, FileName(Php))
+        Assert.Contains("echo ""<p>\$ad \\ yol\\</p>"";", File.ReadAllText(Php))
+        Assert.Equal("<?php", System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(Php), 0, 5))
+    End Sub
+
+    <Fact>
     Public Sub HTML_saves_the_snippet_and_the_output_box_as_text_and_opens_them()
         Dim D = TempDir()
         Modal(Sub()
@@ -362,6 +376,25 @@ Public Class HtmlLessonsTests
         Assert.Contains("<p0>TEMEL İMALAT İŞLEMLERİ DERSİ</p0>", Page)
         Assert.Equal(2 + 35, Page.Split({"<a href="}, StringSplitOptions.None).Length - 1)
         UI.Run(Sub() UI.Forms.KONU_LINK.Close())
+    End Sub
+
+    <Fact>
+    Public Sub KONU_LINK_deletes_the_selected_row_after_a_sort()
+        UI.Run(Sub()
+                   Open("KONU_LINK")
+                   Dim F = UI.Forms.KONU_LINK
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(0)
+                   PopUp(F.DataGridView1, "AZALAN SIRALA")
+                   F.DataGridView1.ClearSelection()
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows(0).Cells(0)
+                   F.DataGridView1.CurrentCell.Selected = True
+                   Dim Chosen = Rows(F.DataGridView1)(0)
+                   PopUp(F.DataGridView1, "SİL_SEÇİLEN_SATIRLAR")
+                   Dim R = Rows(F.DataGridView1)
+                   Assert.Equal(35, R.Length)
+                   Assert.DoesNotContain(Chosen, R)
+                   F.Close()
+               End Sub)
     End Sub
 
     <Fact>
