@@ -658,6 +658,12 @@ Public Class ExerciseTests
                    G.CurrentCell = G(0, 1)
                    Assert.Equal({"1", ""}, Column(G, 3))
                    UI.Forms.DENKLEM2_TABLO.Close()
+                   Open("DIKUCGEN_TABLO")
+                   G = UI.Forms.DIKUCGEN_TABLO.DataGridView1
+                   G.Rows.Add(3, 4) : G.Rows.Add("x", 1)
+                   G.CurrentCell = G(0, 1)
+                   Assert.Equal({"5", ""}, Column(G, 2))
+                   UI.Forms.DIKUCGEN_TABLO.Close()
                    Open("DIZILER")
                End Sub)
         UI.Answer(Sub() Click(UI.Forms.DIZILER.Button2), "7", "")
