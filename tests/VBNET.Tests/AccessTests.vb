@@ -407,7 +407,7 @@ Public Class AccessTests
     End Sub
 
     <Fact>
-    Public Sub ADODB_CNN_update_and_delete_of_an_ID_that_is_not_there_change_nothing()
+    Public Sub ADODB_CNN_update_and_delete_of_a_missing_ID_change_nothing_and_an_ID_added_twice_is_reported()
         IO.File.Delete("VT.accdb")
         OpenFromMenu("ADODB_CNN")
         Dim F As VBNET.ADODB_CNN = Nothing
@@ -418,17 +418,7 @@ Public Class AccessTests
                    F.Button2.PerformClick()
                    F.Button3.PerformClick()
                    Assert.Empty(Column(F.DataGridView1, "ID"))
-                   F.Close()
                End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub ADODB_CNN_reports_an_ID_added_twice_and_keeps_the_first_record()
-        IO.File.Delete("VT.accdb")
-        OpenFromMenu("ADODB_CNN")
-        Dim F As VBNET.ADODB_CNN = Nothing
-        UI.Run(Sub() F = UI.Forms.ADODB_CNN)
-        WithFile("VT.accdb", Function() UI.Answer(Sub() F.Button5.PerformClick(), ""))
         Dim Add = Function(Name As String) UI.Answer(Sub()
                                                          F.TextBox1.Text = "8" : F.TextBox2.Text = Name
                                                          F.Button1.PerformClick()

@@ -150,32 +150,26 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
-    Public Sub HTML_editor_PHP_save_keeps_dollar_signs_and_backslashes_and_starts_with_the_tag()
-        Dim Php = Path.Combine(TempDir(), "editor.php")
-        Modal(Sub()
-                  Open("HTML")
-                  Dim F = UI.Forms.HTML
-                  F.TabControl1.SelectedTab = F.TabPage2
-                  F.RichTextBox2.Text = "<p>$ad \ yol\</p>"
-                  PopUp(F.RichTextBox2, "KAYDET_PHP")
-                  F.Close()
-              End Sub, FileName(Php))
-        Assert.Contains("echo ""<p>\$ad \\ yol\\</p>"";", File.ReadAllText(Php))
-        Assert.Equal("<?php", System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(Php), 0, 5))
-    End Sub
-
-    <Fact>
-    Public Sub HTML_snippet_PHP_save_keeps_dollar_signs_and_backslashes_and_starts_with_the_tag()
-        Dim Php = Path.Combine(TempDir(), "snippet.php")
-        Modal(Sub()
-                  Open("HTML")
-                  Dim F = UI.Forms.HTML
-                  F.RichTextBox1.Text = "<p>$ad \ yol\</p>"
-                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "KAYDET_PHP")
-                  F.Close()
-              End Sub, FileName(Php))
-        Assert.Contains("echo ""<p>\$ad \\ yol\\</p>"";", File.ReadAllText(Php))
-        Assert.Equal("<?php", System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(Php), 0, 5))
+    Public Sub HTML_PHP_saves_keep_dollar_signs_and_backslashes_and_start_with_the_tag()
+        ' The editor's KAYDET_PHP (a pop-up of RichTextBox2) and the snippet's (the menu of RichTextBox1).
+        For Each Editor In {True, False}
+            Dim Php = Path.Combine(TempDir(), "save.php")
+            Modal(Sub()
+                      Open("HTML")
+                      Dim F = UI.Forms.HTML
+                      If Editor Then
+                          F.TabControl1.SelectedTab = F.TabPage2
+                          F.RichTextBox2.Text = "<p>$ad \ yol\</p>"
+                          PopUp(F.RichTextBox2, "KAYDET_PHP")
+                      Else
+                          F.RichTextBox1.Text = "<p>$ad \ yol\</p>"
+                          Menu(F.RichTextBox1, F.ContextMenuStrip1, "KAYDET_PHP")
+                      End If
+                      F.Close()
+                  End Sub, FileName(Php))
+            Assert.Contains("echo ""<p>\$ad \\ yol\\</p>"";", File.ReadAllText(Php))
+            Assert.Equal("<?php", System.Text.Encoding.ASCII.GetString(File.ReadAllBytes(Php), 0, 5))
+        Next
     End Sub
 
     <Fact>
