@@ -128,7 +128,7 @@ Partial Public Class KODLAR
         RK.Add(New String() {"DGV.DefaultCellStyle.Font = New Font(DGV.DefaultCellStyle.Font.Name, _"})
         RK.Add(New String() {"DGV.DefaultCellStyle.Font.Size + 1)"})
         RK.Add(New String() {"End If"}) : RK.Add(New String() {"Else"}) : RK.Add(New String() {"DGV.DefaultCellStyle.WrapMode = DataGridViewTriState.True"})
-        RK.Add(New String() {"DGV.RowTemplate.MinimumHeight = Math.Abs(DGV.RowTemplate.MinimumHeight - 1)"})
+        RK.Add(New String() {"DGV.RowTemplate.MinimumHeight = Math.Max(DGV.RowTemplate.MinimumHeight - 1, 2)"})
         RK.Add(New String() {"DGV.DefaultCellStyle.Font = New Font(DGV.DefaultCellStyle.Font.Name, _"})
         ' Shrinking stops at 1 point, so a size of 1 stays 1.
         RK.Add(New String() {"Math.Max(DGV.DefaultCellStyle.Font.Size - 1, 1))"})

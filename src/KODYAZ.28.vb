@@ -184,8 +184,8 @@ Partial Public Class KODYAZ
         KAYNAK_KODU.AppendLine("End If")
         KAYNAK_KODU.AppendLine("Else")
         KAYNAK_KODU.AppendLine("DGV.DefaultCellStyle.WrapMode = DataGridViewTriState.True")
-        ' Math.Abs turns 0 - 1 into 1 instead of a negative height.
-        KAYNAK_KODU.AppendLine("DGV.RowTemplate.MinimumHeight = Math.Abs(DGV.RowTemplate.MinimumHeight - 1)")
+        ' Math.Max keeps the height at 2 or above, the lowest the grid accepts.
+        KAYNAK_KODU.AppendLine("DGV.RowTemplate.MinimumHeight = Math.Max(DGV.RowTemplate.MinimumHeight - 1, 2)")
         KAYNAK_KODU.AppendLine("DGV.DefaultCellStyle.Font = New Font(DGV.DefaultCellStyle.Font.Name, _")
         ' Math.Max keeps the size at 1 or above, since a Font cannot have a size of zero.
         KAYNAK_KODU.AppendLine("Math.Max(DGV.DefaultCellStyle.Font.Size - 1, 1))")
