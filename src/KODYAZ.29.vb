@@ -144,7 +144,7 @@ Partial Public Class KODYAZ
     Private Sub DGV1_03_DOSYA_SEÇEREK_KAYDETME()
         Dim KOD = New ArrayList
         KOD.Add("SUB DataGridView1_SAVE")
-        KOD.Add("On Error Resume Next")
+        KOD.Add("On Error GoTo HATA")
 
         KOD.Add("SaveFileDialog1.InitialDirectory = Application.StartupPath")
         KOD.Add("SaveFileDialog1.Filter = ""txt|*.txt|*.*|*.*""")
@@ -164,11 +164,16 @@ Partial Public Class KODYAZ
 
         KOD.Add("Dim SATIR As ArrayList")
         KOD.Add("For Each R As DataGridViewRow In DataGridView1.Rows")
+        KOD.Add("If R.IsNewRow Then Continue For")
         KOD.Add("SATIR = New ArrayList : For Each S As DataGridViewCell In R.Cells : SATIR.Add(S.Value) : Next")
         KOD.Add("writer.WriteLine(Join(SATIR.ToArray, Chr(9)))")
         KOD.Add("Next")
         KOD.Add("writer.Close()")
         KOD.Add("")
+        KOD.Add("Exit Sub")
+        KOD.Add("HATA:")
+        KOD.Add("If writer IsNot Nothing Then writer.Close()")
+        KOD.Add("MsgBox(Err.Description)")
 
         KOD.Add("END SUB")
         RTB02_KOD.Text = Join(KOD.ToArray, vbNewLine) & vbNewLine
@@ -262,6 +267,7 @@ Partial Public Class KODYAZ
             For C = 0 To Line1.Count - 1
                 Line1(C) = Trim(Line1(C))
             Next
+            If Row1.Count >= 2 AndAlso Line1.Count < 2 Then Continue For
             Row1.Add(Line1)
         Next
 

@@ -231,6 +231,7 @@ Partial Public Class KODYAZ
         SB.Add("")
         SB.Add("Dim SATIR As New ArrayList")
         SB.Add("For Each R As DataGridViewRow In DataGridView1.Rows")
+        SB.Add("If R.IsNewRow Then Continue For")
         SB.Add("SATIR = New ArrayList : For Each S As DataGridViewCell In R.Cells : SATIR.Add(S.Value) : Next")
         SB.Add("writer.WriteLine(Join(SATIR.ToArray, Chr(9)))")
         SB.Add("Next")
