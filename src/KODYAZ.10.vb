@@ -457,8 +457,9 @@ Partial Public Class KODYAZ
             Dim S = Replace(L, Chr(34), Chr(34) & Chr(34))
             D1.Add(New ArrayList(Split(S, vbTab)))
         Next
-        ' No error handler here: cancelling or typing a non-number raises a conversion error.
-        Dim STN As Integer = InputBox("SİLİNECEK SÜTUN", "BİLGİ GİRİŞİ", 0)
+        ' Cancelling or typing a non-number ends the routine and leaves the text unchanged.
+        Dim STN As Integer
+        If Not Integer.TryParse(InputBox("SİLİNECEK SÜTUN", "BİLGİ GİRİŞİ", 0), STN) Then Exit Sub
         For a11 = 0 To D1.Count - 1
             D2 = D1(a11)
             ' Rows shorter than the chosen column keep all their cells, which shifts columns

@@ -100,14 +100,14 @@ Partial Public Class KODYAZ
         RTB01_KAYNAK.Text = sor.ToString.Trim
     End Sub
     ''' <summary>
-    ''' Writes ADET random decimals between EN_KÜÇÜK and EN_BÜYÜK. The InputBox string is converted
-    ''' to Integer on assignment, so each answer must be numeric text; an empty or non-numeric
-    ''' answer raises a conversion error.
+    ''' Writes ADET random decimals between EN_KÜÇÜK and EN_BÜYÜK. Each answer must be numeric text;
+    ''' an empty (Cancel) or non-numeric answer ends the routine.
     ''' </summary>
     Public Sub RASGELE_ONDALIKLI_SAYILAR()
-        Dim EN_KÜÇÜK As Integer = InputBox("EN KÜÇÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "0")
-        Dim EN_BÜYÜK As Integer = InputBox("EN BÜYÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100")
-        Dim ADET As Integer = InputBox("ADET", "SAYI DİZİLERİ OLUŞTURMA", "10")
+        Dim EN_KÜÇÜK, EN_BÜYÜK, ADET As Integer
+        If Not Integer.TryParse(InputBox("EN KÜÇÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "0"), EN_KÜÇÜK) Then Exit Sub
+        If Not Integer.TryParse(InputBox("EN BÜYÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100"), EN_BÜYÜK) Then Exit Sub
+        If Not Integer.TryParse(InputBox("ADET", "SAYI DİZİLERİ OLUŞTURMA", "10"), ADET) Then Exit Sub
 
         Dim metin As New StringBuilder
 
@@ -132,9 +132,10 @@ Partial Public Class KODYAZ
     ''' inclusive, so repeats are possible.
     ''' </summary>
     Public Sub RASGELE_TAM_SAYILAR()
-        Dim EN_KÜÇÜK As Integer = InputBox("EN KÜÇÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "0")
-        Dim EN_BÜYÜK As Integer = InputBox("EN BÜYÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100")
-        Dim ADET As Integer = InputBox("ADET", "SAYI DİZİLERİ OLUŞTURMA", "10")
+        Dim EN_KÜÇÜK, EN_BÜYÜK, ADET As Integer
+        If Not Integer.TryParse(InputBox("EN KÜÇÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "0"), EN_KÜÇÜK) Then Exit Sub
+        If Not Integer.TryParse(InputBox("EN BÜYÜK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100"), EN_BÜYÜK) Then Exit Sub
+        If Not Integer.TryParse(InputBox("ADET", "SAYI DİZİLERİ OLUŞTURMA", "10"), ADET) Then Exit Sub
 
         Dim s As New StringBuilder
 
@@ -174,9 +175,10 @@ Partial Public Class KODYAZ
     ''' written. artis must not be zero.
     ''' </summary>
     Sub TAM_SAYILAR()
-        Dim baslangic As Integer = InputBox("İLK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "1")
-        Dim bitis As Integer = InputBox("SON SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100")
-        Dim artis As Integer = InputBox("ARTIM", "SAYI DİZİLERİ OLUŞTURMA", "1")
+        Dim baslangic, bitis, artis As Integer
+        If Not Integer.TryParse(InputBox("İLK SAYI", "SAYI DİZİLERİ OLUŞTURMA", "1"), baslangic) Then Exit Sub
+        If Not Integer.TryParse(InputBox("SON SAYI", "SAYI DİZİLERİ OLUŞTURMA", "100"), bitis) Then Exit Sub
+        If Not Integer.TryParse(InputBox("ARTIM", "SAYI DİZİLERİ OLUŞTURMA", "1"), artis) Then Exit Sub
         If artis = 0 Then Exit Sub
 
         Dim ss As New Text.StringBuilder

@@ -212,9 +212,9 @@ Partial Public Class KODYAZ
         'DT_05 dosyaya kaydeder
         Dim SB As New ArrayList
         SB.Add("SUB DataTable_SAVE")
-        ' In the generated routine, any failure from here on is skipped silently, including a
-        ' failed open of the writer.
-        SB.Add("On Error Resume Next")
+        ' In the generated routine, any failure from here on is shown in a message box, including
+        ' a failed open of the writer.
+        SB.Add("Try")
         SB.Add("SaveFileDialog1.InitialDirectory = Application.StartupPath")
         SB.Add("SaveFileDialog1.Filter = ""txt|*.txt|*.*|*.*""")
         SB.Add("SaveFileDialog1.FileName = ""dosya.txt""")
@@ -236,6 +236,9 @@ Partial Public Class KODYAZ
         SB.Add("writer.WriteLine(Join(SATIR.ToArray, Chr(9)))")
         SB.Add("Next")
         SB.Add("writer.Close()")
+        SB.Add("Catch ex As Exception")
+        SB.Add("MsgBox(ex.Message)")
+        SB.Add("End Try")
         SB.Add("")
         SB.Add("END SUB")
         RTB02_KOD.Text = Join(SB.ToArray, vbCrLf) & vbCrLf
@@ -299,7 +302,6 @@ Partial Public Class KODYAZ
                 S = Replace(S, "  ", " ")
             Next
             S = Replace(S, """", """""")
-            S = Replace(S, "&", "&&")
             ' The lines are appended with no separator between them.
             SB.Add("Tb1.AppendText (""" & S & """)")
         Next
@@ -319,7 +321,6 @@ Partial Public Class KODYAZ
                 S = Replace(S, "  ", " ")
             Next
             S = Replace(S, """", """""")
-            S = Replace(S, "&", "&&")
             SB.Add("TextBox1.AppendText (""" & S & """ )")
         Next
         SB.Add("End Sub")
@@ -341,7 +342,7 @@ Partial Public Class KODYAZ
             SB.Add(" A1.Add (""" & S & """)")
         Next
         SB.Add("Clipboard.SetText(Join(A1.ToArray, vbCrLf) & vbCrLf)")
-        SB.Add("TextBox1.Text=Join(A1.ToArray, vbCrLf) & vbCrLf)")
+        SB.Add("TextBox1.Text=Join(A1.ToArray, vbCrLf) & vbCrLf")
         SB.Add("RETURN A1")
         SB.Add("END FUNCTION")
         RTB02_KOD.Text = Join(SB.ToArray, vbCrLf) & vbCrLf
@@ -387,18 +388,20 @@ Partial Public Class KODYAZ
         Dim S, KEY_HU As String
         Dim SA As New ArrayList
         ' InputBox returns text that is converted to Integer here, so a non-numeric entry or
-        ' Cancel (an empty string) throws before any output is built. The default 0 picks the
-        ' first column.
-        Dim KEY As Integer = InputBox("KEY ANAHTARI SÜTÜNU?", "KEY SÜTUNU SEÇİMİ", 0)
+        ' Cancel (an empty string) ends the routine before any output is built. The default 0
+        ' picks the first column.
+        Dim KEY As Integer
+        If Not Integer.TryParse(InputBox("KEY ANAHTARI SÜTÜNU?", "KEY SÜTUNU SEÇİMİ", 0), KEY) Then Exit Sub
         For I = 0 To RTB01_KAYNAK.Lines.Length - 1
             S = Trim(RTB01_KAYNAK.Lines(I))
             ' Unlike the other generators, runs of spaces are not collapsed here, so cell text
             ' keeps its spacing.
             S = Replace(S, """", """""")
             SA = New ArrayList(Split(S, vbTab))
-            ' KEY must be below the column count of every line, blank lines included, or SA(KEY)
-            ' throws. The key is taken after quote doubling, so it is already a valid literal
+            ' Lines with no cell at KEY, blank lines included, are skipped, since SA(KEY) would
+            ' throw. The key is taken after quote doubling, so it is already a valid literal
             ' body.
+            If KEY >= SA.Count Then Continue For
             KEY_HU = Trim(SA(KEY))
             ' Example with KEY = 0 and the line A1<tab>x: C1.Add (New ArrayList({"A1","x"}),"A1").
             ' A Collection rejects a repeated key, so duplicate values in the key column make the
@@ -416,11 +419,13 @@ Partial Public Class KODYAZ
         SB.Add("Dim C1 As New COLLECTION")
         Dim S, KEY_HU As String
         Dim SA As New ArrayList
-        Dim KEY As Integer = InputBox("KEY ANAHTARI SÜTÜNU?", "KEY SÜTUNU SEÇİMİ", 0)
+        Dim KEY As Integer
+        If Not Integer.TryParse(InputBox("KEY ANAHTARI SÜTÜNU?", "KEY SÜTUNU SEÇİMİ", 0), KEY) Then Exit Sub
         For I = 0 To RTB01_KAYNAK.Lines.Length - 1
             S = Trim(RTB01_KAYNAK.Lines(I))
             S = Replace(S, """", """""")
             SA = New ArrayList(Split(S, vbTab))
+            If KEY >= SA.Count Then Continue For
             KEY_HU = Trim(SA(KEY))
             ' This is the same as C1_04_C1_KEY_STRING, but each item is a String array instead of
             ' an ArrayList.
