@@ -319,7 +319,8 @@ Partial Public Class KODYAZ
         ' Find max string width so we can size the ListBox
         ' To make sure everything fits.
 
-        Dim gr As Graphics = Graphics.FromImage(New Bitmap(Width, Height))
+        Dim BMP1 As New Bitmap(Width, Height)
+        Dim gr As Graphics = Graphics.FromImage(BMP1)
         Dim wid As Integer = 0
         For i As Integer = 0 To A1.Count - 1
             wid = CInt(Math.Max(wid,
@@ -335,6 +336,8 @@ Partial Public Class KODYAZ
         ' form's height. With 21 items at 22 pixels the result is 512.
         F1_LB01_FILE.Height = Math.Min(A1.Count *
             gr.MeasureString("A", LSTBX1_LB01_FILE.Font).Height + 50, Height)
+        gr.Dispose()
+        BMP1.Dispose()
 
         Dim F1_SCREEN_WorkingArea As Size = Screen.AllScreens(0).WorkingArea.Size
         ' The popup opens at the cursor's X, vertically centred on the cursor.
