@@ -146,7 +146,7 @@ Partial Public Class KODYAZ
         ' The loop walks backwards so that RemoveAt does not shift items that have not been
         ' checked yet.
         For L = L1.Count - 1 To 0 Step -1
-            If Trim(L1(L)) = "" Then L1.RemoveAt(L)
+            If Trim(L1(L)) = "" OrElse L1.IndexOf(L1(L)) < L Then L1.RemoveAt(L)
         Next
 
         Dim ANA_KOD As New System.Text.StringBuilder
@@ -154,7 +154,7 @@ Partial Public Class KODYAZ
         ANA_KOD.AppendLine("Sub ListBox1_ITEMS()")
         ANA_KOD.AppendLine("Dim A1 As New ArrayList")
         For L = 0 To L1.Count - 1
-            ANA_KOD.AppendLine($"A1.Add(""{Trim(L1(L))}"")")
+            ANA_KOD.AppendLine("A1.Add(""" & Replace(Trim(L1(L)), """", """""") & """)")
         Next
         ANA_KOD.AppendLine("ListBox1.DataSource = A1.ToArray")
         ANA_KOD.AppendLine("If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0")
@@ -168,7 +168,7 @@ Partial Public Class KODYAZ
 
         ANA_KOD.AppendLine("Sub KOMUT_ÇALIŞTIR()")
         For L = 0 To L1.Count - 1
-            ANA_KOD.AppendLine("If ListBox1.Text = " & """" & L1(L) & """" & " Then " & DOSYA_ADI_DUZELT_TÜRKÇE(L1(L)))
+            ANA_KOD.AppendLine("If ListBox1.Text = " & """" & Replace(Trim(L1(L)), """", """""") & """" & " Then " & DOSYA_ADI_DUZELT_TÜRKÇE(L1(L)))
         Next
         ANA_KOD.AppendLine("End Sub")
         ANA_KOD.AppendLine()
@@ -249,7 +249,7 @@ Partial Public Class KODYAZ
 
         TASARIM.AppendLine("Dim A1 As New ArrayList")
         For Each it In K1
-            TASARIM.AppendLine("A1.Add(" & """" & it & """" & ")")
+            TASARIM.AppendLine("A1.Add(" & """" & Replace(it, """", """""") & """" & ")")
         Next
 
         TASARIM.AppendLine("Return A1")
@@ -265,7 +265,7 @@ Partial Public Class KODYAZ
             ' Lines that differ but clean to the same name produce two Subs with the same name in
             ' the output.
             D_ADI = DOSYA_ADI_DUZELT_TÜRKÇE(K1(L))
-            TASARIM.AppendLine("If KOMUT = """ & K1(L) & """" & " Then " & D_ADI & "()")
+            TASARIM.AppendLine("If KOMUT = """ & Replace(K1(L), """", """""") & """" & " Then " & D_ADI & "()")
         Next
         TASARIM.AppendLine("End Sub")
 
@@ -333,9 +333,9 @@ Partial Public Class KODYAZ
         TASARIM.AppendLine("KOMUTÇALIŞTIR_" & ISİM & "(sender)")
         TASARIM.AppendLine("End Sub")
         TASARIM.AppendLine("Sub LSTBX1_" & ISİM & "_KeyDown(sender As ListBox, e As KeyEventArgs)")
-        TASARIM.AppendLine("If sender.SelectedIndex = -1 Then Exit Sub")
         ' Escape only closes the popup. Enter closes it and runs the selected command.
         TASARIM.AppendLine("If e.KeyCode = Windows.Forms.Keys.Escape Then F1_" & ISİM & ".Dispose()")
+        TASARIM.AppendLine("If sender.SelectedIndex = -1 Then Exit Sub")
         TASARIM.AppendLine("If e.KeyCode = Windows.Forms.Keys.Enter Then")
         TASARIM.AppendLine("F1_" & ISİM & ".Dispose()")
         TASARIM.AppendLine("KOMUTÇALIŞTIR_" & ISİM & "(sender)")
@@ -358,7 +358,7 @@ Partial Public Class KODYAZ
         AT.AppendLine("Dim A1 As New ArrayList")
 
         For S = 0 To RTB01_KAYNAK.Lines.Length - 1
-            AT.AppendLine("A1.Add(""" & Trim(RTB01_KAYNAK.Lines(S)) & """)")
+            AT.AppendLine("A1.Add(""" & Replace(Trim(RTB01_KAYNAK.Lines(S)), """", """""") & """)")
         Next
         AT.AppendLine("ListBox1.DataSource = A1.ToArray")
         AT.AppendLine("If ListBox1.Items.Count > 0 Then ListBox1.SelectedIndex = 0")
@@ -391,8 +391,8 @@ Partial Public Class KODYAZ
         For S = 0 To RTB01_KAYNAK.Lines.Length - 1
             Dim YAZI = Trim(RTB01_KAYNAK.Lines(S))
             YAZI = Replace(YAZI, """", """""")
-            ' Each tab in the line is replaced by a closing quote, a comma and an opening quote.
-            YAZI = Replace(YAZI, vbTab, """,""")
+            ' Each tab in the line is replaced by a closing quote, & vbTab & and an opening quote.
+            YAZI = Replace(YAZI, vbTab, """ & vbTab & """)
             AT.Add("ListBox1.Items.Add (""" & YAZI & """" & ")")
         Next
         AT.Add("ListBox1.SelectedIndex = 0")

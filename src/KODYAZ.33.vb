@@ -28,10 +28,10 @@ Partial Public Class KODYAZ
     Sub Cb1_05_KOMUT_ÇALIŞTIR()
         Dim A As New ArrayList
         A.AddRange(RTB01_KAYNAK.Lines)
-        ' Blank lines are removed from the end backwards so that RemoveAt does not shift the
-        ' indices still to be visited.
+        ' Blank and repeated lines are removed from the end backwards so that RemoveAt does not
+        ' shift the indices still to be visited.
         For dx = A.Count - 1 To 0 Step -1
-            If Trim(A(dx)) = "" Then A.RemoveAt(dx)
+            If Trim(A(dx)) = "" OrElse A.IndexOf(A(dx)) < dx Then A.RemoveAt(dx)
         Next
         Dim SB As New System.Text.StringBuilder
         SB.AppendLine("Sub ComboBox1_ITEMS()")
