@@ -324,7 +324,7 @@ Partial Public Class KODYAZ
         ' row (four for a two-field line), because Rows.Add throws when given more values than
         ' columns.
         For Each Column As String In Row1(0)
-            KOD.AppendLine("Dtbl.Columns.Add(""" & Column & """, GetType(String))")
+            KOD.AppendLine("Dtbl.Columns.Add(""" & Replace(Column, """", """""") & """, GetType(String))")
         Next
 
         ' This loop changes the lists in Row1 in place, so it must stay after the DIM and

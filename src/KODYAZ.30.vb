@@ -64,11 +64,11 @@ Partial Public Class KODYAZ
         Next
         SB.Add("" & vbCrLf)
         SB.Add("Dim Dt1 As New DataTable")
-        ' Lines(0) must exist and is split raw on tabs. Its cells are not trimmed or
-        ' quote-escaped, unlike the data rows.
+        ' Lines(0) must exist and is split raw on tabs. Its cells are not trimmed, unlike the
+        ' data rows.
         SUTUN_SAYISI = Split(RTB01_KAYNAK.Lines(0), vbTab)
         For I = 0 To SUTUN_SAYISI.Length - 1
-            SB.Add("Dt1.Columns.Add(""" & SUTUN_SAYISI(I) & """, GetType(String))")
+            SB.Add("Dt1.Columns.Add(""" & Replace(SUTUN_SAYISI(I), """", """""") & """, GetType(String))")
         Next
         SB.Add("")
         SB.Add("Dt1.Rows.Clear()")

@@ -37,7 +37,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("Sub ComboBox1_ITEMS()")
         SB.AppendLine("Dim A1 As New ArrayList")
         For dx = 0 To A.Count - 1
-            SB.AppendLine("A1.Add(""" & Trim(A(dx)) & """)")
+            SB.AppendLine("A1.Add(""" & Replace(Trim(A(dx)), """", """""") & """)")
         Next
         SB.AppendLine("ComboBox1.DropDownStyle = ComboBoxStyle.DropDownList")
         SB.AppendLine("ComboBox1.DataSource = A1.ToArray")
@@ -52,7 +52,7 @@ Partial Public Class KODYAZ
         For dx = 0 To A.Count - 1
             ' The dispatch line and the generated Sub below both take their name from
             ' DOSYA_ADI_DUZELT_TÜRKÇE on the same line, so each If calls a Sub that exists.
-            SB.AppendLine("If ComboBox1.Text = """ & A(dx) & """ Then " & DOSYA_ADI_DUZELT_TÜRKÇE(A(dx)))
+            SB.AppendLine("If ComboBox1.Text = """ & Replace(Trim(A(dx)), """", """""") & """ Then " & DOSYA_ADI_DUZELT_TÜRKÇE(A(dx)))
         Next dx
         SB.AppendLine("End Sub")
         SB.AppendLine()
@@ -72,7 +72,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("Sub ComboBox1_ITEMS()")
         SB.AppendLine("Dim A1 As New ArrayList")
         For dx = 0 To RTB01_KAYNAK.Lines.Length - 1
-            SB.AppendLine("A1.Add(""" & Trim(RTB01_KAYNAK.Lines(dx)) & """)")
+            SB.AppendLine("A1.Add(""" & Replace(Trim(RTB01_KAYNAK.Lines(dx)), """", """""") & """)")
         Next
         SB.AppendLine("ComboBox1.DropDownStyle = ComboBoxStyle.DropDownList")
         SB.AppendLine("ComboBox1.DataSource = A1.ToArray")
@@ -86,7 +86,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("Sub ComboBox1_ITEMS()")
         SB.AppendLine("Dim A1 As New ArrayList")
         For dx = 0 To RTB01_KAYNAK.Lines.Length - 1
-            SB.AppendLine("A1.Add(""" & Trim(RTB01_KAYNAK.Lines(dx)) & """)")
+            SB.AppendLine("A1.Add(""" & Replace(Trim(RTB01_KAYNAK.Lines(dx)), """", """""") & """)")
         Next
         SB.AppendLine("ComboBox1.Items.Clear()")
         SB.AppendLine("ComboBox1.Items.AddRange(A1.ToArray)")
@@ -214,7 +214,6 @@ Partial Public Class KODYAZ
                 OZL = Replace(OZL, "  ", " ")
             Next
             OZL = Replace(OZL, """", """""")
-            OZL = Replace(OZL, "&", "&&")
             SB.AppendLine("RTB1.AppendText (""" & OZL & """)")
         Next
         SB.AppendLine("Return RTB1.text")
@@ -392,7 +391,7 @@ Partial Public Class KODYAZ
         For Each A2 As ArrayList In A1.ToArray
             ' Every row, the header included, is emitted as a literal array, and the generated
             ' loop adds the data rows.
-            SB.AppendLine("A1.Add(New ArrayList({""" & Join(A2.ToArray, """, """) & """}))")
+            SB.AppendLine("A1.Add(New ArrayList({""" & Replace(Replace(Join(A2.ToArray, vbTab), """", """"""), vbTab, """, """) & """}))")
         Next
         SB.AppendLine("")
 
@@ -436,7 +435,7 @@ Partial Public Class KODYAZ
         ' The first tab-separated line supplies the column headers, so the source box needs at
         ' least one line or A1(0) throws.
         For Each ST As String In A1(0)
-            SB.AppendLine(".Columns.Add(""" & ST & """, 200)")
+            SB.AppendLine(".Columns.Add(""" & Replace(ST, """", """""") & """, 200)")
         Next
         SB.AppendLine("End With")
         SB.AppendLine("")
@@ -446,7 +445,7 @@ Partial Public Class KODYAZ
             ' the row object stored first matches index 0. The header row is skipped even when a
             ' data row has the same cells.
             If A1.IndexOf(Ax) <> 0 Then
-                SB.AppendLine("A1.Add(New ArrayList({""" & Join(Ax.ToArray, """, """) & """}))")
+                SB.AppendLine("A1.Add(New ArrayList({""" & Replace(Replace(Join(Ax.ToArray, vbTab), """", """"""), vbTab, """, """) & """}))")
             End If
         Next
         SB.AppendLine("For Each o As ArrayList In A1.ToArray")
@@ -471,14 +470,14 @@ Partial Public Class KODYAZ
         SB.AppendLine(".View = View.Details")
         SB.AppendLine(".FullRowSelect = True")
         For Each ST As String In A1(0)
-            SB.AppendLine(".Columns.Add(""" & ST & """, 200)")
+            SB.AppendLine(".Columns.Add(""" & Replace(ST, """", """""") & """, 200)")
         Next
         SB.AppendLine("End With")
         SB.AppendLine("")
         For Each Ax As ArrayList In A1.ToArray
             If A1.IndexOf(Ax) <> 0 Then
                 ' Here the rows are written as direct Items.Add calls instead of a data array.
-                SB.AppendLine("ListView1.Items.Add(New ListViewItem({""" & Join(Ax.ToArray, """, """) & """}))")
+                SB.AppendLine("ListView1.Items.Add(New ListViewItem({""" & Replace(Replace(Join(Ax.ToArray, vbTab), """", """"""), vbTab, """, """) & """}))")
             End If
         Next
         SB.AppendLine("End Sub")
