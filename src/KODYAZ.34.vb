@@ -47,13 +47,17 @@ Partial Public Class KODYAZ
         Dim AL01 As New ArrayList
         AL01.AddRange(RTB01_KAYNAK.Lines)
         For I = 0 To AL01.Count - 1
-            ' Every source line is passed through DOSYA_ADI_DUZELT_TÜRKÇE before the blank check.
-            AL01(I) = DOSYA_ADI_DUZELT_TÜRKÇE(AL01(I))
+            ' Every source line is trimmed and its quotes doubled before the blank check, so it
+            ' keeps the "-" that the generated ListBox1_DERS_SEÇ splits on.
+            AL01(I) = Replace(Trim(AL01(I)), """", """""")
         Next I
         ' The loop runs backwards so that RemoveAt does not shift lines that are still to be
         ' checked. Blank and whitespace-only lines are dropped.
         For I = AL01.Count - 1 To 0 Step -1
             If Trim(AL01(I)) = "" Then AL01.RemoveAt(I)
+        Next I
+        For I = 0 To AL01.Count - 1
+            AL_CONTROL1_C_MouseDown.AppendLine("A1.Add(" & Chr(34) & AL01(I) & Chr(34) & ")")
         Next I
 
         AL_CONTROL1_C_MouseDown.AppendLine("ListBox1.DataSource = A1.ToArray")
@@ -374,6 +378,7 @@ SONRAKİ1:
 
         ' The result is written back in one assignment, so the visible box is replaced only once.
         RTB_KAYNAK01.Rtf = rtb2.Rtf
+        rtb2.Dispose()
         ' Setting 1.0 first makes the next assignment a change, so the saved zoom is applied again
         ' after Rtf was replaced.
         RTB_KAYNAK01.ZoomFactor = 1.0F
