@@ -349,7 +349,7 @@ Partial Public Class HTML
 
         ' Binding a DataSource selects the first item, so the selection is cleared afterwards.
         ' This leaves SelectedIndex at -1 until the user picks an entry, and the handlers below
-        ' ignore input while it is -1.
+        ' ignore clicks and Enter while it is -1.
         LB1.DataSource = A1.ToArray : LB1.ClearSelected()
         ' The pop-up is shown modeless and given focus, so clicking anywhere else raises
         ' Deactivate and disposes it.
@@ -367,10 +367,9 @@ Partial Public Class HTML
         F1.Dispose() : KOMUTÇALIŞTIR(sender)
     End Sub
     Public Sub LB1_KeyDown(sender As ListBox, e As KeyEventArgs)
-        ' Keys are handled only while an item is selected. With nothing selected, Escape and Enter
-        ' are both ignored.
+        ' Escape closes the pop-up at any time. Enter is handled only while an item is selected.
+        If e.KeyCode = Keys.Escape Then F1.Dispose() : Exit Sub
         If sender.SelectedIndex = -1 Then Exit Sub
-        If e.KeyCode = Keys.Escape Then F1.Dispose()
         If e.KeyCode = Keys.Enter Then F1.Dispose() : KOMUTÇALIŞTIR(sender)
     End Sub
 

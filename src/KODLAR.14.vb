@@ -201,8 +201,8 @@ Partial Public Class KODLAR
 
         ' The popup is moved up if it would pass the bottom of the first screen's working area and
         ' left if it would pass the right edge. A negative top is then reset to 10.
-        K0.Add(New String() {"If F1.Top + F1.Height > S1.Height Then F1.Top = S1.Height - F1.Height"})
         K0.Add(New String() {"If F1.Height > S1.Height - 100 Then F1.Height = S1.Height"})
+        K0.Add(New String() {"If F1.Top + F1.Height > S1.Height Then F1.Top = S1.Height - F1.Height"})
         K0.Add(New String() {"If F1.Left + F1.Width > S1.Width Then F1.Left = S1.Width - F1.Width"})
         K0.Add(New String() {"If F1.Top < 0 Then F1.Top = 10"})
         K0.Add(New String() {""})
@@ -233,8 +233,8 @@ Partial Public Class KODLAR
         K0.Add(New String() {"End Sub"})
 
         K0.Add(New String() {"Sub ListBox1_KeyDown(sender As ListBox, e As KeyEventArgs)"})
+        K0.Add(New String() {"If e.KeyCode = Keys.Escape Then F1.Dispose() : Exit Sub"})
         K0.Add(New String() {"If sender.SelectedIndex = -1 Then Exit Sub"})
-        K0.Add(New String() {"If e.KeyCode = Keys.Escape Then F1.Dispose()"})
         K0.Add(New String() {"If e.KeyCode = Keys.Enter Then"})
         K0.Add(New String() {"F1.Dispose()"})
         K0.Add(New String() {"KOMUTÇALIŞTIR(sender)"})

@@ -347,12 +347,12 @@ Partial Public Class KODYAZ
         F1_LB01_FILE.StartPosition = FormStartPosition.Manual
         F1_LB01_FILE.Location = POINT1
 
-        ' Only the size of the first screen's working area is used, measured from 0,0. The bottom
-        ' is pulled in first. A form taller than the area minus 100 is then set to the full area
-        ' height, and the right edge is clamped. The top check runs last, so it overrides the
+        ' Only the size of the first screen's working area is used, measured from 0,0. A form
+        ' taller than the area minus 100 is first set to the full area height, then the bottom is
+        ' pulled in and the right edge is clamped. The top check runs last, so it overrides the
         ' bottom clamp.
-        If F1_LB01_FILE.Top + F1_LB01_FILE.Height > F1_SCREEN_WorkingArea.Height Then F1_LB01_FILE.Top = F1_SCREEN_WorkingArea.Height - F1_LB01_FILE.Height
         If F1_LB01_FILE.Height > F1_SCREEN_WorkingArea.Height - 100 Then F1_LB01_FILE.Height = F1_SCREEN_WorkingArea.Height
+        If F1_LB01_FILE.Top + F1_LB01_FILE.Height > F1_SCREEN_WorkingArea.Height Then F1_LB01_FILE.Top = F1_SCREEN_WorkingArea.Height - F1_LB01_FILE.Height
         If F1_LB01_FILE.Left + F1_LB01_FILE.Width > F1_SCREEN_WorkingArea.Width Then F1_LB01_FILE.Left = F1_SCREEN_WorkingArea.Width - F1_LB01_FILE.Width
         If F1_LB01_FILE.Top < 0 Then F1_LB01_FILE.Top = 10
 
@@ -384,13 +384,10 @@ Partial Public Class KODYAZ
     Sub LSTBX1_LB01_FILE_KeyDown(ByVal sender As ListBox, ByVal e As System.Windows.Forms.KeyEventArgs)
 
 
-        ' While nothing is selected, neither Escape nor Enter does anything. The popup then closes
-        ' only through Deactivate.
+        ' Escape closes the popup. While nothing is selected, Enter does nothing.
+        If e.KeyCode = Keys.Escape Then F1_LB01_FILE.Dispose() : Exit Sub
         If sender.SelectedIndex = -1 Then Exit Sub
 
-        If e.KeyCode = Keys.Escape Then
-            F1_LB01_FILE.Dispose()
-        End If
         If e.KeyCode = Keys.Enter Then
             F1_LB01_FILE.Dispose()
             KOMUTÇALIŞTIR_LB01_FILE(sender)

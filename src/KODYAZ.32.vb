@@ -287,7 +287,8 @@ Partial Public Class KODYAZ
         TASARIM.AppendLine("REM GENİŞLİĞİ AYARLAMA")
         ' The measuring surface exists only to give MeasureString a Graphics object for the
         ' popup's font.
-        TASARIM.AppendLine("Dim CIZ As Graphics = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))")
+        TASARIM.AppendLine("Dim CIZ_BMP As New Bitmap(Me.Width, Me.Height)")
+        TASARIM.AppendLine("Dim CIZ As Graphics = Graphics.FromImage(CIZ_BMP)")
         TASARIM.AppendLine("Dim LB_GENİŞLİK As Integer = 0")
         TASARIM.AppendLine("For L = 0 To A1.Count - 1")
         TASARIM.AppendLine("LB_GENİŞLİK = Math.Max(LB_GENİŞLİK, CIZ.MeasureString(A1(L), LSTBX1_" & ISİM & ".Font).Width)")
@@ -301,6 +302,7 @@ Partial Public Class KODYAZ
         ' The height is one text row per command plus 50, but never more than the host form's
         ' height.
         TASARIM.AppendLine("F1_" & ISİM & ".Height = Math.Min(A1.Count * CIZ.MeasureString(""A"", LSTBX1_" & ISİM & ".Font).Height + 50, Me.Height)")
+        TASARIM.AppendLine("CIZ.Dispose() : CIZ_BMP.Dispose()")
         TASARIM.AppendLine("")
         TASARIM.AppendLine("Dim S1 As Size = Screen.AllScreens(0).WorkingArea.Size")
         ' The popup opens at the pointer, vertically centred on it.
@@ -308,8 +310,8 @@ Partial Public Class KODYAZ
         TASARIM.AppendLine("F1_" & ISİM & ".StartPosition = FormStartPosition.Manual")
         TASARIM.AppendLine("F1_" & ISİM & ".Location = p1")
         ' The following checks keep the popup inside the working area of the first screen.
-        TASARIM.AppendLine("If F1_" & ISİM & ".Top + F1_" & ISİM & ".Height > S1.Height Then F1_" & ISİM & ".Top = S1.Height - F1_" & ISİM & ".Height")
         TASARIM.AppendLine("If F1_" & ISİM & ".Height > S1.Height - 100 Then F1_" & ISİM & ".Height = S1.Height")
+        TASARIM.AppendLine("If F1_" & ISİM & ".Top + F1_" & ISİM & ".Height > S1.Height Then F1_" & ISİM & ".Top = S1.Height - F1_" & ISİM & ".Height")
         TASARIM.AppendLine("If F1_" & ISİM & ".Left + F1_" & ISİM & ".Width > S1.Width Then F1_" & ISİM & ".Left = S1.Width - F1_" & ISİM & ".Width")
         TASARIM.AppendLine("If F1_" & ISİM & ".Top < 0 Then F1_" & ISİM & ".Top = 10")
         TASARIM.AppendLine("")

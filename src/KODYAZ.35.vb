@@ -49,7 +49,7 @@ Partial Public Class KODYAZ
         BIR00.AddRange(RTB01_KAYNAK.Lines.ToArray)
         LST1.AppendLine("Dim D1(" & "" & BIR00.Count - 1 & ")" & " As String")
         For I1 = 0 To BIR00.Count - 1
-            LST1.AppendLine("D1(" & I1 & ")= " & """" & BIR00.Item(I1) & """")
+            LST1.AppendLine("D1(" & I1 & ")= " & """" & Replace(BIR00.Item(I1), """", """""") & """")
         Next
         RTB02_KOD.Text = LST1.ToString
         Clipboard.SetText(LST1.ToString)
@@ -69,7 +69,7 @@ Partial Public Class KODYAZ
             ' string.
             BIR00.Item(I1) = Split(BIR00.Item(I1), vbTab)
         Next
-        BIR01.AddRange(BIR00.Item(0))
+        If BIR00.Count > 0 Then BIR01.AddRange(BIR00.Item(0))
 
         ' Column bound comes from the first row only. Example: "a<TAB>b" and "c<TAB>d" give "Dim
         ' D1(1,1) As String". Rows with more or fewer cells still emit every cell they have.
@@ -78,7 +78,7 @@ Partial Public Class KODYAZ
             BIR01 = New ArrayList
             BIR01.AddRange(BIR00.Item(I1))
             For I2 = 0 To BIR01.Count - 1
-                LST1.AppendLine("D1(" & I1 & "," & I2 & ")= " & """" & BIR01.Item(I2) & """")
+                LST1.AppendLine("D1(" & I1 & "," & I2 & ")= " & """" & Replace(BIR01.Item(I2), """", """""") & """")
             Next
         Next
         RTB02_KOD.Text = LST1.ToString
@@ -97,7 +97,7 @@ Partial Public Class KODYAZ
             ' Same in-place tab split as in DIZI2, so AddRange can take the first row's cells.
             BIR00.Item(I1) = Split(BIR00.Item(I1), vbTab)
         Next
-        BIR01.AddRange(BIR00.Item(0))
+        If BIR00.Count > 0 Then BIR01.AddRange(BIR00.Item(0))
         LST1.AppendLine("Dim D1(" & "" & BIR00.Count - 1 & "," & BIR01.Count - 1 & ")" & " As Double")
 
         For I1 = 0 To BIR00.Count - 1
@@ -316,7 +316,8 @@ Partial Public Class KODYAZ
         LB1.Dock = DockStyle.Fill
         ' This bitmap-backed Graphics is used only to measure text widths and heights for sizing
         ' the popup.
-        Dim GR1 As Graphics = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))
+        Dim BMP1 As New Bitmap(Me.Width, Me.Height)
+        Dim GR1 As Graphics = Graphics.FromImage(BMP1)
         Dim MW As Integer = 0
         For SAY1 As Integer = 0 To A1.Count - 1
             MW = Math.Max(MW, GR1.MeasureString(A1(SAY1), LB1.Font).Width)
@@ -325,6 +326,8 @@ Partial Public Class KODYAZ
         F1_LB01.Width = MW + 40
         ' Height is one text line per command plus 50, capped at the main form's height.
         F1_LB01.Height = Math.Min(A1.Count * GR1.MeasureString("A", LB1.Font).Height + 50, Me.Height)
+        GR1.Dispose()
+        BMP1.Dispose()
 
         ' Clamping below uses the size of the first screen's working area.
         Dim EKRANCB As Size = Screen.AllScreens(0).WorkingArea.Size
@@ -334,11 +337,11 @@ Partial Public Class KODYAZ
         F1_LB01.StartPosition = FormStartPosition.Manual
         F1_LB01.Location = KONUM1
 
+        If F1_LB01.Height > EKRANCB.Height - 100 Then F1_LB01.Height = EKRANCB.Height
         ' A popup running past the bottom is moved up to end at the working area's edge.
         If F1_LB01.Top + F1_LB01.Height > EKRANCB.Height Then
             F1_LB01.Top = EKRANCB.Height - F1_LB01.Height
         End If
-        If F1_LB01.Height > EKRANCB.Height - 100 Then F1_LB01.Height = EKRANCB.Height
         If F1_LB01.Left + F1_LB01.Width > EKRANCB.Width Then F1_LB01.Left = EKRANCB.Width - F1_LB01.Width
 
 
@@ -375,8 +378,8 @@ Partial Public Class KODYAZ
     End Sub
 
     Sub LSTBX1_LB01_KeyDown(sender As ListBox, e As KeyEventArgs)
-        If sender.SelectedIndex = -1 Then Exit Sub
         If e.KeyCode = Keys.Escape Then F1_LB01.Dispose() : Exit Sub
+        If sender.SelectedIndex = -1 Then Exit Sub
 
         If e.KeyCode = Keys.Enter Then
             F1_LB01.Dispose()

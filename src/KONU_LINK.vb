@@ -2058,8 +2058,8 @@ LNK_KNSL_D_VE_LNK_SATIRLARI:
     End Sub
 
     Sub ListBox1_KeyDown(sender As ListBox, e As KeyEventArgs)
+        If e.KeyCode = Keys.Escape Then F1.Dispose() : Exit Sub
         If sender.SelectedIndex = -1 Then Exit Sub
-        If e.KeyCode = Keys.Escape Then F1.Dispose()
         If e.KeyCode = Keys.Enter Then
             F1.Dispose()
             KOMUTÇALIŞTIR(sender)

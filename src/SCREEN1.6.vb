@@ -381,8 +381,8 @@ Partial Public Class SCREEN1
         F1.StartPosition = FormStartPosition.Manual
         F1.Location = popupPosition
         ' The clamps below use the primary screen's size only.
-        If F1.Top + F1.Height > maxSize.Height Then F1.Top = maxSize.Height - F1.Height
         If F1.Height > maxSize.Height - 100 Then F1.Height = maxSize.Height  '...fit to top & bottom
+        If F1.Top + F1.Height > maxSize.Height Then F1.Top = maxSize.Height - F1.Height
         If F1.Left + F1.Width > maxSize.Width Then F1.Left = maxSize.Width - F1.Width  '...fit to right boundary only
         If F1.Top < 0 Then F1.Top = 10
 

@@ -313,7 +313,8 @@ Partial Public Class VT_OTOMASYON
         LSTBX1_LB_DG1.Dock = DockStyle.Fill
         ' The off-screen bitmap only supplies a Graphics object for measuring text in the list
         ' font.
-        Dim FORM_GRAPHIC As Drawing.Graphics = Drawing.Graphics.FromImage(New Drawing.Bitmap(Me.Width, Me.Height))
+        Dim FORM_BITMAP As New Drawing.Bitmap(Me.Width, Me.Height)
+        Dim FORM_GRAPHIC As Drawing.Graphics = Drawing.Graphics.FromImage(FORM_BITMAP)
         Dim FORM_WIDTH As Integer = 0
         For A = 0 To A1.Count - 1
             FORM_WIDTH = Math.Max(FORM_WIDTH, FORM_GRAPHIC.MeasureString(A1.Item(A), LSTBX1_LB_DG1.Font).Width)
@@ -323,24 +324,25 @@ Partial Public Class VT_OTOMASYON
         ' For example, 5 entries at 22 pixels per line give 5 × 22 + 50 = 160. The height never
         ' exceeds this form's own height.
         F1_LB_DG1.Height = Math.Min(A1.Count * FORM_GRAPHIC.MeasureString("A", LSTBX1_LB_DG1.Font).Height + 50, Me.Height)
+        FORM_GRAPHIC.Dispose()
+        FORM_BITMAP.Dispose()
         Dim WORKING_AREA As Size = Screen.AllScreens(0).WorkingArea.Size
         ' The popup opens at the mouse X position and is centred vertically on the cursor.
         Dim FORM_LOCATION As Point = New Point(Windows.Forms.Control.MousePosition.X, Windows.Forms.Control.MousePosition.Y - F1_LB_DG1.Height \ 2)
         F1_LB_DG1.StartPosition = FormStartPosition.Manual
         F1_LB_DG1.Location = FORM_LOCATION
-        ' Clamping uses the first screen's working area. The bottom edge is pulled in first, then
-        ' a negative top is reset to 10.
-        If F1_LB_DG1.Top + F1_LB_DG1.Height > WORKING_AREA.Height Then F1_LB_DG1.Top = WORKING_AREA.Height - F1_LB_DG1.Height
-        ' A popup taller than the working area less 100 is stretched to the full working-area
-        ' height.
+        ' Clamping uses the first screen's working area. A popup taller than the working area
+        ' less 100 is first stretched to the full working-area height, then the bottom edge is
+        ' pulled in, and last a negative top is reset to 10.
         If F1_LB_DG1.Height > WORKING_AREA.Height - 100 Then F1_LB_DG1.Height = WORKING_AREA.Height
+        If F1_LB_DG1.Top + F1_LB_DG1.Height > WORKING_AREA.Height Then F1_LB_DG1.Top = WORKING_AREA.Height - F1_LB_DG1.Height
         If F1_LB_DG1.Left + F1_LB_DG1.Width > WORKING_AREA.Width Then F1_LB_DG1.Left = WORKING_AREA.Width - F1_LB_DG1.Width
         If F1_LB_DG1.Top < 0 Then F1_LB_DG1.Top = 10
         AddHandler LSTBX1_LB_DG1.MouseUp, AddressOf LSTBX1_LB_DG1_MouseUp
         AddHandler LSTBX1_LB_DG1.KeyDown, AddressOf LSTBX1_LB_DG1_KeyDown
         AddHandler F1_LB_DG1.Deactivate, AddressOf F1_LB_DG1_Deactivate
-        ' ClearSelected leaves nothing selected, so a click or key press before choosing an entry
-        ' is ignored by the SelectedIndex checks below.
+        ' ClearSelected leaves nothing selected, so a click or Enter before choosing an entry is
+        ' ignored by the SelectedIndex checks below.
         LSTBX1_LB_DG1.DataSource = A1.ToArray()
         LSTBX1_LB_DG1.ClearSelected()
         F1_LB_DG1.Show()
@@ -363,10 +365,9 @@ Partial Public Class VT_OTOMASYON
     End Sub
 
     Public Sub LSTBX1_LB_DG1_KeyDown(sender As ListBox, e As KeyEventArgs)
+        ' 27 is Escape and 13 is Enter. Escape closes the popup also while no entry is selected.
+        If e.KeyCode = 27 Then F1_LB_DG1.Dispose() : Exit Sub
         If sender.SelectedIndex = -1 Then Exit Sub
-        ' 27 is Escape and 13 is Enter. Because the SelectedIndex check comes first, Escape does
-        ' nothing while no entry is selected.
-        If e.KeyCode = 27 Then F1_LB_DG1.Dispose()
         If e.KeyCode = 13 Then
             F1_LB_DG1.Dispose()
             KOMUTÇALIŞTIR_LB_DG1(sender)
