@@ -96,6 +96,10 @@ Partial Public Class KODYAZ
         RemoveHandler FRM_BULDEĞİŞTİR_FRM.Resize, AddressOf FRM_BULDEĞİŞTİR_FRM_Resize
         AddHandler FRM_BULDEĞİŞTİR_FRM.Resize, AddressOf FRM_BULDEĞİŞTİR_FRM_Resize
         FRM_BULDEĞİŞTİR_FRM.ShowDialog()
+        Dim frmFont As Font = FRM_BULDEĞİŞTİR_FRM.Font
+        FRM_BULDEĞİŞTİR_FRM.Controls.Remove(FRM_BULDEĞİŞTİR_DGV)
+        FRM_BULDEĞİŞTİR_FRM.Dispose()
+        frmFont.Dispose()
         ' The answer field is a string that is converted to Boolean on return, so it must hold
         ' text such as "True" or "False"; any other text makes the conversion throw.
         Return FRM_BULDEĞİŞTİR_CEVAP
