@@ -350,9 +350,9 @@ Partial Public Class KODYAZ
         SB.Append("(setq X1S(rtos x1 2 0))" & vbNewLine)
         SB.Append("(setq Y1S(rtos y1 2 0))" & vbNewLine)
         ' Texts in B4 still use the GDI+ DrawString form from B1, with the same quote escaping.
-        SB.Append("(princ (STRCAT ""\nPictureBox1.CreateGraphics.DrawString("" ""\"""" YAZI ""\"",New Font(\""ARIAL\"", 10),Brushes.""" & vbNewLine)
+        SB.Append("(princ (STRCAT ""\nPictureBox1.CreateGraphics.DrawString("" ""\"""" YAZI ""\"",New Font(\""ARIAL\"", 10),New SolidBrush(ColorTranslator.FromOle(""" & vbNewLine)
         SB.Append("" & vbNewLine)
-        SB.Append("RENK "","" X1S "","" Y1S "")""))" & vbNewLine)
+        SB.Append("RENK "")),"" X1S "","" Y1S "")""))" & vbNewLine)
         SB.Append("));TEXT" & vbNewLine)
         SB.Append("" & vbNewLine)
         SB.Append(");REPEAT" & vbNewLine)
