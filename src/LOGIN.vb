@@ -45,7 +45,7 @@ Public Class LOGIN
     End Function
     Sub REGISTRY_GETVALUE()
         Dim AAA As Double = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, "TB01.Text", "40")
-        TB01_USER.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, "TB01_USER.Text", "OGRENCI")
+        TB01_USER.Text = If(CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, "TB01_USER.Text", "OGRENCI")), "OGRENCI")
         TB02_SIFRE.Text = SIFRE_COZ(CStr(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, "TB02_SIFRE.Text", "")))
 
 
