@@ -47,7 +47,7 @@ Partial Public Class MILLCAM
         SB.AppendLine("(PRINC (strcat ""\n"" ""G01"" "" X"" (RTOS(CAR P1)2 2) "" Y"" (RTOS(CADR P1)2 2) ""Z-4 F60""))")
         SB.AppendLine("")
         SB.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""00"" ""\t"" ""\t""(RTOS(CAR P1)2 2) ""\t""(RTOS(CADR P1)2 2) ""\t"" ""2"" ""\t"" ""\t"" ""\t"" """" ""\t"") F1)")
-        SB.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""01"" ""\t"" ""\t""(RTOS(CAR P1)2 2) ""\t""(RTOS(CADR P1)2 2) ""\t"" ""-3"" ""\t"" ""\t"" ""\t"" ""60"" ""\t"") F1)")
+        SB.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""01"" ""\t"" ""\t""(RTOS(CAR P1)2 2) ""\t""(RTOS(CADR P1)2 2) ""\t"" ""-4"" ""\t"" ""\t"" ""\t"" ""60"" ""\t"") F1)")
         SB.AppendLine("")
         SB.AppendLine("(PRINC (strcat ""\n"" ""G00"" "" X"" (RTOS(CAR P1)2 2) "" Y"" (RTOS(CADR P1)2 2) ""Z2"")F2)")
         SB.AppendLine("(PRINC (strcat ""\n"" ""G01"" "" X"" (RTOS(CAR P1)2 2) "" Y"" (RTOS(CADR P1)2 2) ""Z-4 F60"")F2)")
@@ -59,6 +59,7 @@ Partial Public Class MILLCAM
         SB.AppendLine("(SETQ P1(GETPOINT""""))")
         SB.AppendLine("(IF (/= P1 NIL)(PROGN ")
         SB.AppendLine("(PRINC (strcat ""\n"" ""G01"" "" X"" (RTOS(CAR P1)2 2) "" Y"" (RTOS(CADR P1)2 2) "" F60""))")
+        SB.AppendLine("(PRINC (strcat ""\n"" ""G01"" "" X"" (RTOS(CAR P1)2 2) "" Y"" (RTOS(CADR P1)2 2) "" F60"")F2)")
         SB.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""01"" ""\t"" ""\t""(RTOS(CAR P1)2 2) ""\t""(RTOS(CADR P1)2 2) ""\t"" """" ""\t"" ""\t"" ""\t"" ""60"" ""\t"") F1)")
         SB.AppendLine("))")
         SB.AppendLine("(princ)")
@@ -210,7 +211,12 @@ Partial Public Class MILLCAM
         AddHandler BTNDXY_ENTER.Click, AddressOf BTNDXY_ENTER_Click
         ' ShowDialog blocks until the form closes, so the answer is read only after a button has
         ' been pressed.
+        CEVAPDXY = ""
         FRMDXY.ShowDialog()
+        FRMDXY.Controls.Remove(DGVDXY)
+        Dim FONTDXY As Font = FRMDXY.Font
+        FRMDXY.Dispose()
+        FONTDXY.Dispose()
         Return CEVAPDXY
 
     End Function
@@ -444,7 +450,12 @@ Partial Public Class MILLCAM
 
         RemoveHandler BTNKMDY_ENTER.Click, AddressOf BTNKMDY_ENTER_Click
         AddHandler BTNKMDY_ENTER.Click, AddressOf BTNKMDY_ENTER_Click
+        CEVAPKMDY = ""
         FRMKMDY.ShowDialog()
+        FRMKMDY.Controls.Remove(DGVKMDY)
+        Dim FONTKMDY As Font = FRMKMDY.Font
+        FRMKMDY.Dispose()
+        FONTKMDY.Dispose()
         Return CEVAPKMDY
 
     End Function
