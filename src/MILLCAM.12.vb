@@ -29,6 +29,7 @@ Partial Public Class MILLCAM
         ' A zero value exits before the grid is cleared.
         If YARIMM1 = 0 Then Exit Sub
         If STEP1 = 0 Then Exit Sub
+        If FINSTEP1 < 1 OrElse XSTEP2 < 1 Then Exit Sub
         ' Example: STEP1 -3 gives 6 passes.
         Dim PASS1 As Double = Math.Abs(STEP1 / 0.5)
         LİSTC.Add(New ArrayList(New String() {"", "90", "", "", "", "", "", "", "", ""}))
