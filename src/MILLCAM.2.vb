@@ -131,9 +131,9 @@ Partial Public Class MILLCAM
                         ' Columns 3 to 8 are stored as hundredths, e.g. 12.5 becomes 1250. Val
                         ' reads only a period as the decimal point, which is why commas are
                         ' replaced first.
-                        If i >= 3 And i <= 8 Then Çevir_Dİzİ.Add(Val(TAM_Dİzİ(i)) * 100)
+                        If i >= 3 And i <= 8 Then Çevir_Dİzİ.Add(CLng(Val(TAM_Dİzİ(i)) * 100))
                         ' Column 9 is rounded to a whole number, e.g. 12.6 is written as 13.
-                        If i = 9 Then Çevir_Dİzİ.Add(Format(Val(TAM_Dİzİ(i)), "##"))
+                        If i = 9 Then Çevir_Dİzİ.Add(Format(Val(TAM_Dİzİ(i)), "0"))
                     End If
                 Next
                 Çevir_Dİzİ.Add(ADET)
@@ -147,8 +147,8 @@ Partial Public Class MILLCAM
             For i As Integer = 1 To TAM_Dİzİ.Count - 1
                 If TAM_Dİzİ(i) <> "" Then
                     If i = 1 Or i = 2 Then Çevir_Dİzİ.Add(TAM_Dİzİ(i))
-                    If i >= 3 And i <= 8 Then Çevir_Dİzİ.Add(Val("0" & TAM_Dİzİ(i)) * 100.ToString)
-                    If i = 9 Then Çevir_Dİzİ.Add(Format(Val(TAM_Dİzİ(i)), "##"))
+                    If i >= 3 And i <= 8 Then Çevir_Dİzİ.Add(CLng(Val(TAM_Dİzİ(i)) * 100))
+                    If i = 9 Then Çevir_Dİzİ.Add(Format(Val(TAM_Dİzİ(i)), "0"))
                 End If
             Next
             Çevir_Dİzİ.Add("0")

@@ -615,8 +615,8 @@ Public Class TURNCAM
                 For II = 1 To CELLS.Count - 1
                     If Trim(CELLS.Item(II)) <> "" Then
                         If II = 1 Or II = 2 Then VALS.Add(CELLS.Item(II))
-                        If II >= 3 And II <= 7 Then VALS.Add(Val(CELLS.Item(II)) * 1000)
-                        If II = 8 Then VALS.Add(Format(Val(CELLS.Item(II)), "##"))
+                        If II >= 3 And II <= 7 Then VALS.Add(CLng(Val(CELLS.Item(II)) * 1000))
+                        If II = 8 Then VALS.Add(Format(Val(CELLS.Item(II)), "0"))
                     End If
                 Next
                 VALS.Add(SAYI)
@@ -627,8 +627,8 @@ Public Class TURNCAM
             For II = 1 To CELLS.Count - 1
                 If CELLS.Item(II) <> "" Then
                     If II = 1 Or II = 2 Then VALS.Add(CELLS.Item(II))
-                    If II >= 3 And II <= 7 Then VALS.Add(Val(CELLS.Item(II)) * 1000)
-                    If II = 8 Then VALS.Add(Format(Val(CELLS.Item(II)), "##"))
+                    If II >= 3 And II <= 7 Then VALS.Add(CLng(Val(CELLS.Item(II)) * 1000))
+                    If II = 8 Then VALS.Add(Format(Val(CELLS.Item(II)), "0"))
                 End If
             Next
             VALS.Add("0")
