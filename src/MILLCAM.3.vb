@@ -12,7 +12,7 @@ Partial Public Class MILLCAM
 
 
         With DataGridView1
-            If .Rows.Count = 0 Then
+            If .Rows.Count < 3 Then
                 Exit Sub
             End If
             Dim ALL_DATA_PROGRAM As New ArrayList

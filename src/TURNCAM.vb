@@ -77,7 +77,7 @@ Public Class TURNCAM
     Public Sub COPY_DYN()
         Application.CurrentCulture = New CultureInfo("EN-US")
         With DataGridView2
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count < 3 Then Exit Sub
             Dim SATIRLAR As New ArrayList
             Dim TEXT As New StringBuilder
 
@@ -241,7 +241,7 @@ Public Class TURNCAM
 
     Public Sub COPY_NC()
         With DataGridView2
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count < 3 Then Exit Sub
             Dim ROWLIST As New ArrayList
             Dim CELLS As New ArrayList
             Dim VALS As New ArrayList
