@@ -136,6 +136,9 @@ Partial Public Class MILLCAM
                 If ALL_DATA_PROGRAM(i)(1) = "91" Then
                     ONE_LINE_PROGRAM.Add("G91")
                 End If
+                If ALL_DATA_PROGRAM(i)(1) = "90" Then
+                    ONE_LINE_PROGRAM.Add("G90")
+                End If
 
                 If ALL_DATA_PROGRAM(i)(2) = "05" Then
                     ONE_LINE_PROGRAM.Add("M05")

@@ -8,7 +8,7 @@ Partial Public Class MILLCAM
     ''' </summary>
     Public Sub SAVE_NC()
         With DataGridView1
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count < 3 Then Exit Sub
             Dim _LIST As New ArrayList
             Dim _BUFF As New ArrayList
             Dim _LINES As New ArrayList
@@ -82,6 +82,9 @@ Partial Public Class MILLCAM
                 End If
                 If _LIST(i)(1) = "91" Then
                     _LINES.Add("G91")
+                End If
+                If _LIST(i)(1) = "90" Then
+                    _LINES.Add("G90")
                 End If
                 If _LIST(i)(2) = "05" Then
                     _LINES.Add("M05")

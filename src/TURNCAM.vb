@@ -152,7 +152,7 @@ Public Class TURNCAM
     Public Sub SAVE_DYN()
         Application.CurrentCulture = New CultureInfo("EN-US")
         With DataGridView2
-
+            If .Rows.Count < 3 Then Exit Sub
             Dim SATIRLAR As New ArrayList
             Dim TEXT As New StringBuilder
 
@@ -308,6 +308,7 @@ Public Class TURNCAM
                 If ROWLIST.Item(I)(1) = "25" Then SATIRLAR.Add("G25 S" & ROWLIST.Item(I)(8))
                 If ROWLIST.Item(I)(1) = "26" Then SATIRLAR.Add("G26")
                 If ROWLIST.Item(I)(1) = "91" Then SATIRLAR.Add("G91")
+                If ROWLIST.Item(I)(1) = "90" Then SATIRLAR.Add("G90")
 
                 If ROWLIST.Item(I)(2) = "05" Then SATIRLAR.Add("M05")
                 If ROWLIST.Item(I)(2) = "08" Then SATIRLAR.Add("M08")
@@ -836,7 +837,7 @@ Public Class TURNCAM
 
     Public Sub SAVE_NC()
         With DataGridView2
-            If .Rows.Count = 0 Then Exit Sub
+            If .Rows.Count < 3 Then Exit Sub
             Dim ROWLIST As New ArrayList
             Dim CELLS As New ArrayList
             Dim VALS As New ArrayList
@@ -903,6 +904,7 @@ Public Class TURNCAM
                 If ROWLIST.Item(I)(1) = "25" Then SATIRLAR.Add("G25 S" & ROWLIST.Item(I)(8))
                 If ROWLIST.Item(I)(1) = "26" Then SATIRLAR.Add("G26")
                 If ROWLIST.Item(I)(1) = "91" Then SATIRLAR.Add("G91")
+                If ROWLIST.Item(I)(1) = "90" Then SATIRLAR.Add("G90")
 
                 If ROWLIST.Item(I)(2) = "05" Then SATIRLAR.Add("M05")
                 If ROWLIST.Item(I)(2) = "08" Then SATIRLAR.Add("M08")
