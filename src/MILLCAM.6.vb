@@ -175,11 +175,11 @@ Partial Public Class MILLCAM
                 ' hole count, and columns 6 and 7 give the offset from the centre to the first
                 ' hole.
                 If New ArrayList(New String() {"86"}).Contains(.Item(1, I).Value) Then
-                    Dim CX2 As Double = Replace(.Item(3, I - 1).Value, ",", ".").Trim
-                    Dim CY2 As Double = Replace(.Item(4, I - 1).Value, ",", ".").Trim
+                    Dim CX2 As Double = Val(Replace(.Item(3, I - 1).Value, ",", ".").Trim)
+                    Dim CY2 As Double = Val(Replace(.Item(4, I - 1).Value, ",", ".").Trim)
                     Dim CX1 As Double = Replace(.Item(3, I).Value, ",", ".").Trim
-                    Dim IX As Double = Val(.Item(6, I).Value)
-                    Dim IY As Double = Val(.Item(7, I).Value)
+                    Dim IX As Double = Val(Replace(.Item(6, I).Value, ",", "."))
+                    Dim IY As Double = Val(Replace(.Item(7, I).Value, ",", "."))
                     ' A zero IX divides to infinity and gives pi/2 with no error. 0/0 gives NaN,
                     ' which the same-place case below turns into 0.
                     Dim RT As Double = Math.Abs(Math.Atan(Math.Abs(IY) / Math.Abs(IX)))
