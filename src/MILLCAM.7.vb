@@ -386,8 +386,8 @@ Partial Public Class MILLCAM
         BTN55_ENTER.Location = New Point(220, 20)
         If Not FRM55.Contains(BTN55_KAPAT) Then FRM55.Controls.Add(BTN55_KAPAT)
         If Not FRM55.Contains(BTN55_ENTER) Then FRM55.Controls.Add(BTN55_ENTER)
-        ' FRM55 is new on every call while DGV55 is kept, so this check is false. Adding the grid
-        ' moves it off the previous dialog onto this one, because a control has only one parent.
+        ' FRM55 is new on every call while DGV55 is kept, so this check is false. The previous
+        ' dialog released the grid before it was disposed, so adding it places it on this one.
         If Not FRM55.Contains(DGV55) Then FRM55.Controls.Add(DGV55)
 
         DGV55.Location = New Point(50, 60)
@@ -401,9 +401,13 @@ Partial Public Class MILLCAM
 
 
         ' ShowDialog blocks until the form closes. Only the ENTER handler writes CEVAP55, and this
-        ' function never resets it. Closing any other way returns whatever an earlier call left,
-        ' which is Nothing on the first call.
+        ' function clears it first. Closing any other way returns Nothing.
+        CEVAP55 = Nothing
         FRM55.ShowDialog()
+        ' The grid is kept for the next call, so it leaves the form before the form and its
+        ' buttons are disposed.
+        FRM55.Controls.Remove(DGV55)
+        FRM55.Dispose()
 
         ' ENTER DÜĞMESİNE BASINCA DÜĞMENİN YAZISI DÖNDÜRÜLÜR
         Return CEVAP55
