@@ -810,9 +810,9 @@ Partial Public Class KODYAZ
         SB.Append("(SETQ ACI2(CDR(ASSOC 51 ENT)) )" & vbNewLine)
         SB.Append("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )" & vbNewLine)
         SB.Append("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )" & vbNewLine)
-        ' The step is 4π/BOLUM, so 8 gives π/2 and a full circle gets points at 0°, 90°, 180° and
-        ' 270° before the closing end point.
-        SB.Append("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )" & vbNewLine)
+        ' The step is 2π/BOLUM, so 8 gives π/4 and a full circle gets points every 45° before the
+        ' closing end point.
+        SB.Append("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )" & vbNewLine)
         SB.Append("(SETQ ACI ACI1)" & vbNewLine)
         SB.Append("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")" & vbNewLine)
         ' An arc crossing 0° has its end angle below its start. Adding 2π lets the loop run upward
@@ -841,7 +841,7 @@ Partial Public Class KODYAZ
         SB.Append("(SETQ ACI2 (* 2 PI))" & vbNewLine)
         SB.Append("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )" & vbNewLine)
         SB.Append("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )" & vbNewLine)
-        SB.Append("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )" & vbNewLine)
+        SB.Append("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )" & vbNewLine)
         SB.Append("(SETQ ACI ACI1)" & vbNewLine)
         SB.Append("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")" & vbNewLine)
         SB.Append("(IF (> ACI1 ACI2)(SETQ ACI2(+ ACI2 (* 2 PI))) )" & vbNewLine)

@@ -221,7 +221,7 @@ Partial Public Class KODYAZ
         ' the end, whatever it was before.
         SB.AppendLine("(SETVAR ""OSMODE"" 0)")
 
-        ' BOLUM must be a non-zero integer; it divides 4π below, and the nil from an empty reply
+        ' BOLUM must be a non-zero integer; it divides 2π below, and the nil from an empty reply
         ' cannot be divided.
         SB.AppendLine("(setq BOLUM(GETINT""\nCEVREDE BOLME SAYISI:""))")
 
@@ -246,9 +246,9 @@ Partial Public Class KODYAZ
         SB.AppendLine("(SETQ ACI2(CDR(ASSOC 51 ENT)) )")
         SB.AppendLine("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )")
         SB.AppendLine("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )")
-        ' The step is 4π/BOLUM, so one full turn gets BOLUM/2 steps: BOLUM 8 gives steps of π/2
-        ' and four points around a circle.
-        SB.AppendLine("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )")
+        ' The step is 2π/BOLUM, so one full turn gets BOLUM steps: BOLUM 8 gives steps of π/4
+        ' and eight points around a circle.
+        SB.AppendLine("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )")
         SB.AppendLine("(SETQ ACI ACI1)")
         SB.AppendLine("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")")
         ' Arc angles run counterclockwise; when the start is past the end, the arc crosses 0, so a
@@ -279,7 +279,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(SETQ ACI2 (* 2 PI))")
         SB.AppendLine("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )")
         SB.AppendLine("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )")
-        SB.AppendLine("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )")
+        SB.AppendLine("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )")
         SB.AppendLine("(SETQ ACI ACI1)")
         SB.AppendLine("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")")
         SB.AppendLine("(IF (> ACI1 ACI2)(SETQ ACI2(+ ACI2 (* 2 PI))) )")

@@ -31,6 +31,7 @@ Partial Public Class MILLCAM
             ' Radius of the circle through the drill centres, so each hole's outer edge meets the
             ' channel edge. For example, 40 channel and 8 drill give 16.
             Dim CEVRE = (YUVARLAK_KANAL_ÇAPI - DELME_ÇAPI) / 2
+            If DELME_ÇAPI = 0 Then Exit Sub
 
             ' Angle between neighbouring hole centres, chosen so each chord equals one drill
             ' diameter and neighbouring holes touch. With 8 drill and radius 16: 2·asin(4/16) ≈
@@ -43,10 +44,11 @@ Partial Public Class MILLCAM
 
 
             Dim dilimacı As New ArrayList
-            ' Assigning a Double to Integer rounds to the nearest value and does not truncate.
-            ' 2π/0.5054 ≈ 12.43 gives 12, but 12.6 would give 13. A NaN angle makes this
+            ' Int truncates, so the holes never go past one full turn. The small addition keeps an
+            ' exact fit, which comes out as 5.999… (24 channel, 8 drill), at 6 holes.
+            ' 2π/0.5054 ≈ 12.43 gives 12, and 12.6 also gives 12. A NaN angle makes this
             ' conversion throw.
-            Dim YOLU_BUL As Integer = (2 * Math.PI) / (acı_alanı)
+            Dim YOLU_BUL As Integer = CInt(Int((2 * Math.PI) / (acı_alanı) + 0.000001))
 
 
             For i = 0 To YOLU_BUL - 1
@@ -75,9 +77,7 @@ Partial Public Class MILLCAM
 
             Dim ÇAP As Double = DELME_ÇAPI
 
-            ' Both zero checks run after the points are built and leave DataGridView1 as it was.
-            If ÇAP = 0 Then Exit Sub
-
+            ' The depth check runs after the points are built and leaves DataGridView1 as it was.
             If DERINLIK = 0 Then Exit Sub
 
             Dim DELK As Double = Math.Abs(DERINLIK / 0.5)
@@ -152,13 +152,14 @@ Partial Public Class MILLCAM
         With DataGridView1
 
             Dim CEVRE As Double = (YUVARLAK_KANAL_ÇAPI - DELME_ÇAPI) / 2
+            If DELME_ÇAPI = 0 Then Exit Sub
 
             Dim acı_alanı = 2 * Math.Asin((DELME_ÇAPI / 2) / (CEVRE))
             Dim acı_başlanğıc = 3 * Math.PI / 2
 
 
             Dim dilimacı As New ArrayList
-            Dim YOLU_BUL As Integer = (2 * Math.PI) / (acı_alanı)
+            Dim YOLU_BUL As Integer = CInt(Int((2 * Math.PI) / (acı_alanı) + 0.000001))
 
 
             For i = 0 To YOLU_BUL - 1
@@ -194,7 +195,7 @@ Partial Public Class MILLCAM
 
                 ' Int truncates, so the holes on an inner ring never go past one full turn. Radius
                 ' 8 with drill 8 gives an angle of π/3 and 6 holes.
-                YOLU_BUL = CInt(Int((2 * Math.PI) / (acı_alanı)))
+                YOLU_BUL = CInt(Int((2 * Math.PI) / (acı_alanı) + 0.000001))
                 dilimacı = New ArrayList
 
 
@@ -223,8 +224,6 @@ Partial Public Class MILLCAM
 
 
             Dim ÇAP As Double = DELME_ÇAPI
-
-            If ÇAP = 0 Then Exit Sub
 
             If DERINLIK = 0 Then Exit Sub
 
@@ -296,7 +295,7 @@ Partial Public Class MILLCAM
 
 
         Dim dilimacı As New ArrayList
-        Dim YOLU_BUL As Integer = (2 * Math.PI) / (acı_alanı)
+        Dim YOLU_BUL As Integer = CInt(Int((2 * Math.PI) / (acı_alanı) + 0.000001))
 
         For i = 0 To YOLU_BUL - 1
             Dim dilim = acı_başlanğıc + acı_alanı * i
@@ -499,9 +498,9 @@ Partial Public Class MILLCAM
         MyStr.AppendLine("(SETQ ACI2(CDR(ASSOC 51 ENT)) )")
         MyStr.AppendLine("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )")
         MyStr.AppendLine("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )")
-        ' The step is 4π/BOLUM, twice 2π/BOLUM, so a full circle gets BOLUM/2 segments. For
-        ' example, BOLUM 36 gives 20° steps and 18 segments.
-        MyStr.AppendLine("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )")
+        ' The step is 2π/BOLUM, so a full circle gets BOLUM segments. For
+        ' example, BOLUM 36 gives 10° steps and 36 segments.
+        MyStr.AppendLine("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )")
         MyStr.AppendLine("(SETQ ACI ACI1)")
         MyStr.AppendLine("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")")
         ' When an arc crosses angle 0, its end angle is moved up by 2π so the WHILE loop still
@@ -529,7 +528,7 @@ Partial Public Class MILLCAM
         MyStr.AppendLine("(SETQ ACI2 (* 2 PI))")
         MyStr.AppendLine("(SETQ P1 (POLAR MERKEZ ACI1 RADYUS) )")
         MyStr.AppendLine("(SETQ P2 (POLAR MERKEZ ACI2 RADYUS) )")
-        MyStr.AppendLine("(SETQ ACIARTIM(/ (* 4 PI)BOLUM) )")
+        MyStr.AppendLine("(SETQ ACIARTIM(/ (* 2 PI)BOLUM) )")
         MyStr.AppendLine("(SETQ ACI ACI1)")
         MyStr.AppendLine("(COMMAND ""PLINE"" P1 ""W"" ""0.5"" ""0.5"")")
         MyStr.AppendLine("(IF (> ACI1 ACI2)(SETQ ACI2(+ ACI2 (* 2 PI))) )")
