@@ -163,7 +163,7 @@ Partial Public Class MYSQL
 
         SR.AppendLine(vbTab + "echo '<input type=" + Chr(34) + "hidden" + Chr(34) + " id=" + Chr(34) + "T1" + Chr(34) + " name=" + Chr(34) + "T1" + Chr(34) + " value=' . $_POST[" + Chr(34) + "T1" + Chr(34) + "] .'>'; ")
 
-        SR.AppendLine(" echo '<input type=" + Chr(34) + "hidden" + Chr(34) + " id=" + Chr(34) + "KAYIT" + Chr(34) + " name=" + Chr(34) + "KAYIT" + Chr(34) + " value=" + Chr(34) + "' . $KAYIT . '" + Chr(34) + ">';")
+        SR.AppendLine(" echo '<input type=" + Chr(34) + "hidden" + Chr(34) + " id=" + Chr(34) + "KAYIT" + Chr(34) + " name=" + Chr(34) + "KAYIT" + Chr(34) + " value=" + Chr(34) + "' . htmlspecialchars((string)$KAYIT, ENT_QUOTES) . '" + Chr(34) + ">';")
         SR.AppendLine(" ")
 
         SR.AppendLine("$conn = new mysqli(" + Chr(34) + "localhost" + Chr(34) + ", $USERNAME, $USERSIFRE, $VERITABANI);")
@@ -184,7 +184,7 @@ Partial Public Class MYSQL
         SR.AppendLine("ECHO $result -> fetch_fields()[$R]->name; ")
         SR.AppendLine("ECHO " + Chr(34) + "</td>" + Chr(34) + ";")
         SR.AppendLine("echo " + Chr(34) + "<td>" + Chr(34) + ";")
-        SR.AppendLine("ECHO '<input size=" & Chr(34) & "100" & Chr(34) & " name=' . $result -> fetch_fields()[$R]->name . ' value=" & Chr(34) & "' . $row[$R].'" & Chr(34) & ">';")
+        SR.AppendLine("ECHO '<input size=" & Chr(34) & "100" & Chr(34) & " name=' . $result -> fetch_fields()[$R]->name . ' value=" & Chr(34) & "' . htmlspecialchars((string)$row[$R], ENT_QUOTES) . '" & Chr(34) & ">';")
         SR.AppendLine("//ECHO $row[")
         SR.AppendLine("echo " + Chr(34) + "</td>" + Chr(34) + ";")
         SR.AppendLine("echo " + Chr(34) + "</tr>" + Chr(34) + ";")
@@ -303,9 +303,9 @@ Partial Public Class MYSQL
 
         SR.AppendLine("foreach ($row as $index=>$eleman) {")
         SR.AppendLine("if ($index == 0)")
-        SR.AppendLine("{echo '<td><input type=" & Chr(34) & "submit" & Chr(34) & " name=" & Chr(34) & "KAYIT" & Chr(34) & " value=" & Chr(34) & "' . $eleman . '" & Chr(34) & "></td>';}")
+        SR.AppendLine("{echo '<td><input type=" & Chr(34) & "submit" & Chr(34) & " name=" & Chr(34) & "KAYIT" & Chr(34) & " value=" & Chr(34) & "' . htmlspecialchars((string)$eleman, ENT_QUOTES) . '" & Chr(34) & "></td>';}")
         SR.AppendLine("else")
-        SR.AppendLine("{echo '<td>' . $eleman . '</td>';}")
+        SR.AppendLine("{echo '<td>' . htmlspecialchars((string)$eleman, ENT_QUOTES) . '</td>';}")
         SR.AppendLine("}")
         SR.AppendLine("echo '</form>';")
         SR.AppendLine("echo '</tr>';")
