@@ -156,7 +156,7 @@ Partial Public Class MYSQL
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' The table name goes to the clipboard before CM_SAVE_MYSQL runs.
-        Clipboard.SetText(TB2_TABLO_ADI.Text)
+        If TB2_TABLO_ADI.Text <> "" Then Clipboard.SetText(TB2_TABLO_ADI.Text)
         CM_SAVE_MYSQL()
     End Sub
 
@@ -258,6 +258,7 @@ Partial Public Class MYSQL
         RT1.ZoomFactor = 2
         Clipboard.SetText(SB.ToString)
         GEL.ShowDialog()
+        GEL.Dispose()
     End Sub
 
     Public Sub BAĞLANTI_FONKSİYONU_HAZIRLA()
@@ -293,6 +294,7 @@ Partial Public Class MYSQL
         RT1.ZoomFactor = 2
         Clipboard.SetText(SB.ToString)
         GEL.ShowDialog()
+        GEL.Dispose()
     End Sub
     Sub CM_DG1_SEÇİLİ_SATIRLARI_SİL()
         Dim LIS As New ArrayList
