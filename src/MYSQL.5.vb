@@ -19,7 +19,7 @@ Partial Public Class MYSQL
         F1.Icon = SystemIcons.Warning
         F1.FormBorderStyle = FormBorderStyle.Fixed3D
         F1.FormBorderStyle = Windows.Forms.FormBorderStyle.FixedToolWindow
-        F1.StartPosition = FormStartPosition.CenterScreen
+        F1.StartPosition = FormStartPosition.Manual
         F1.Location = P1
 
 
@@ -72,7 +72,7 @@ Partial Public Class MYSQL
         RTB2.Location = New Point(20, LB2.Location.Y + LB2.Height)
         RTB2.TabIndex = 0
         RTB2.TabStop = True
-        RTB2.Multiline = True
+        RTB2.Multiline = False
         RTB2.WordWrap = True
         F1.Controls.Add(RTB2)
 
@@ -113,14 +113,17 @@ Partial Public Class MYSQL
         F1.Height = B2_HAYIR.Location.Y + B2_HAYIR.Height + 50
         F1.Refresh()
         F1.ShowDialog()
+        Dim LOGIN1_ŞİFRE As String = RTB2.Text
         ' The user name is written on every close, including cancel, under HKCU\SOFTWARE\<product
         ' name>, value "<form name>\RTB1.Text".
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, Me.Name & "\RTB1.Text", RTB1.Text)
+        F1.Dispose()
+        F1.Font.Dispose()
         ' DialogResult here is this form's own property, set by the button handlers, not F1's.
         If DialogResult = Windows.Forms.DialogResult.Yes Then
             ' Reset so the next LOGIN1 call does not read a leftover result.
             DialogResult = Windows.Forms.DialogResult.None
-            Return RTB2.Text
+            Return LOGIN1_ŞİFRE
         Else
             DialogResult = Windows.Forms.DialogResult.None
             ' A cancelled prompt and an empty password both return "", so callers cannot tell them
@@ -160,8 +163,8 @@ Partial Public Class MYSQL
 
 #Region "MDB COMMANDS" 'MDB işlemleri
     Public Sub SAVE_MDB()
-        ' Any failing step is skipped and the steps after it still run.
-        On Error Resume Next
+        ' A failing step stops the save and its error is shown.
+        On Error GoTo HATA
         SaveFileDialog1.InitialDirectory = Application.StartupPath & "\"
         SaveFileDialog1.Filter = "mdb files (*.mdb)|*.mdb|All files (*.*)|*.*"
         SaveFileDialog1.FileName = TB1_VERI_TABANI_ADI.Text & ".mdb"
@@ -170,6 +173,7 @@ Partial Public Class MYSQL
         If System.IO.File.Exists(SaveFileDialog1.FileName) Then System.IO.File.Delete(SaveFileDialog1.FileName)
         Dim A1 As New ArrayList
         For Each Satir As DataGridViewRow In DG1_ALANLAR.Rows
+            If Satir.IsNewRow OrElse Trim(Convert.ToString(Satir.Cells(0).Value)) = "" Then Continue For
             A1.Add(Satir.Cells(0).Value)
         Next
         With CreateObject("ADOX.Catalog")
@@ -196,6 +200,9 @@ Partial Public Class MYSQL
         CONN1.Close()
         ' Explorer opens the .mdb with the program associated with it.
         Shell("EXPLORER """ & SaveFileDialog1.FileName & """", AppWinStyle.MaximizedFocus) 'Kayıt Dosyasını Göstermek için
+        Exit Sub
+HATA:
+        MsgBox(Err.Description, MsgBoxStyle.Critical, "HATA")
     End Sub
 #End Region
 
@@ -210,6 +217,7 @@ Partial Public Class MYSQL
         DG1_ALANLAR.Rows.Add()
     End Sub
     Sub CM_DG1_SATIR_SİL()
+        If DG1_ALANLAR.CurrentRow Is Nothing OrElse DG1_ALANLAR.CurrentRow.IsNewRow Then Exit Sub
         If MsgBox("SEÇİLEN SATIR SİLİNECEKTİR!", MsgBoxStyle.YesNo, "UYARI") = MsgBoxResult.Yes Then
             DG1_ALANLAR.Rows.Remove(DG1_ALANLAR.CurrentRow)
         End If
