@@ -1,3 +1,4 @@
+Imports System.Data.Common
 Imports System.Data.OleDb
 Imports System.IO
 Imports System.Management
@@ -152,8 +153,8 @@ Partial Public Class MYSQL
             ' No database= part here, because the database does not exist yet; this connection
             ' works at server level.
             S3.Append("host=localhost;")
-            S3.Append("user=" & TB3_KULLANICI_ADI.Text & ";")
-            S3.Append("password=" & TB4_SIFRE.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(S3, "user", TB3_KULLANICI_ADI.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(S3, "password", TB4_SIFRE.Text)
             conn = New MySqlConnection(S3.ToString)
 
 
@@ -186,11 +187,11 @@ Partial Public Class MYSQL
 
             Dim s1 As New System.Text.StringBuilder
             s1.Append("host=localhost;")
-            s1.Append("user=" & TB3_KULLANICI_ADI.Text & ";")
-            s1.Append("password=" & TB4_SIFRE.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(s1, "user", TB3_KULLANICI_ADI.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(s1, "password", TB4_SIFRE.Text)
             ' This connection opens the database from the first step. If that step was declined,
             ' the database must already exist or Open fails inside the Try.
-            s1.Append("database=" & TB1_VERI_TABANI_ADI.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(s1, "database", TB1_VERI_TABANI_ADI.Text)
             conn = New MySqlConnection(s1.ToString)
 
             Try

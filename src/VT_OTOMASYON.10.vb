@@ -1,3 +1,4 @@
+Imports System.Data.Common
 Imports System.Data.SqlClient
 Partial Public Class VT_OTOMASYON
     Inherits System.Windows.Forms.Form
@@ -94,8 +95,8 @@ Partial Public Class VT_OTOMASYON
                   MsgBoxStyle.YesNo Or MsgBoxStyle.Critical, "UYARI") = MsgBoxResult.Yes Then
             Dim VT As New System.Text.StringBuilder
             VT.Append("Server=" & TB1_SERVER.Text & ";")
-            VT.Append("User=" & TB4_USER.Text & ";")
-            VT.Append("Pwd=" & TB5_PWD.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(VT, "User", TB4_USER.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(VT, "Pwd", TB5_PWD.Text)
 
             Dim SQL As String = "CREATE DATABASE [" & SQL_AD(TB2_DATABASE.Text) & "];"
             CNN = New SqlConnection(VT.ToString)
@@ -118,9 +119,9 @@ Partial Public Class VT_OTOMASYON
 
             Dim VT As New System.Text.StringBuilder
             VT.Append("Server=" & TB1_SERVER.Text & ";")
-            VT.Append("Database=" & TB2_DATABASE.Text & ";")
-            VT.Append("User=" & TB4_USER.Text & ";")
-            VT.Append("Pwd=" & TB5_PWD.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(VT, "Database", TB2_DATABASE.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(VT, "User", TB4_USER.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(VT, "Pwd", TB5_PWD.Text)
 
             Dim ST As New ArrayList : For Each R As DataGridViewRow In DG1_ALANLAR.Rows : ST.Add(R.Cells(0).Value) : Next
             Dim SQL As New System.Text.StringBuilder

@@ -1,3 +1,4 @@
+Imports System.Data.Common
 Imports System.Data.SqlClient
 Imports System.Data.OleDb
 Imports ADOX
@@ -143,8 +144,8 @@ Partial Public Class VT_OTOMASYON
             ' There is no Database key here, so CREATE DATABASE runs in the login's default
             ' database.
             CnStr.AppendLine("Server = " & Me.TB1_SERVER.Text & ";")
-            CnStr.AppendLine("User= " & Me.TB4_USER.Text & ";")
-            CnStr.AppendLine("Pwd=" & Me.TB5_PWD.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(CnStr, "User", Me.TB4_USER.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(CnStr, "Pwd", Me.TB5_PWD.Text)
             Dim SQL2 As String
             SQL2 = "CREATE DATABASE " & Me.TB2_DATABASE.Text & ";"
             Try
@@ -174,9 +175,9 @@ Partial Public Class VT_OTOMASYON
             Dim CnStr = New System.Text.StringBuilder
             CnStr.AppendLine("Server = " & Me.TB1_SERVER.Text & ";")
             ' Database is set so the table is created inside the database named in TB2_DATABASE.
-            CnStr.AppendLine("Database= " & Me.TB2_DATABASE.Text & ";")
-            CnStr.AppendLine("User= " & Me.TB4_USER.Text & ";")
-            CnStr.AppendLine("Pwd=" & Me.TB5_PWD.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(CnStr, "Database", Me.TB2_DATABASE.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(CnStr, "User", Me.TB4_USER.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(CnStr, "Pwd", Me.TB5_PWD.Text)
             Clipboard.SetText(CnStr.ToString)
             Dim ALANLAR As New ArrayList
             For Each DG1_Satır As DataGridViewRow In Me.DG1_ALANLAR.Rows

@@ -1,3 +1,4 @@
+Imports System.Data.Common
 Imports MySql.Data.MySqlClient
 Partial Public Class VT_OTOMASYON
     Inherits System.Windows.Forms.Form
@@ -31,8 +32,8 @@ Partial Public Class VT_OTOMASYON
             ' No database is named here, because the database does not exist until the command
             ' below runs.
             DB_CONSTR.Append("host=" & TB1_SERVER.Text & ";")
-            DB_CONSTR.Append("user=" & TB4_USER.Text & ";")
-            DB_CONSTR.Append("password=" & TB5_PWD.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(DB_CONSTR, "user", TB4_USER.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(DB_CONSTR, "password", TB5_PWD.Text)
             my_MYSQL_BAGLANTI = New MySqlConnection(DB_CONSTR.ToString())
             Try
                 my_MYSQL_BAGLANTI.Open()
@@ -62,11 +63,11 @@ Partial Public Class VT_OTOMASYON
         If MsgBox(msg.ToString, 4 + 16, "UYARI") = MsgBoxResult.Yes Then
             Dim DB_CONNCT_STR As New Text.StringBuilder
             DB_CONNCT_STR.Append("host=" & TB1_SERVER.Text & ";")
-            DB_CONNCT_STR.Append("user=" & TB4_USER.Text & ";")
-            DB_CONNCT_STR.Append("password=" & TB5_PWD.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(DB_CONNCT_STR, "user", TB4_USER.Text)
+            DbConnectionStringBuilder.AppendKeyValuePair(DB_CONNCT_STR, "password", TB5_PWD.Text)
             ' Unlike the first connection, this one names the database, so the unqualified table
             ' names below resolve inside it.
-            DB_CONNCT_STR.Append("database=" & TB2_DATABASE.Text & ";")
+            DbConnectionStringBuilder.AppendKeyValuePair(DB_CONNCT_STR, "database", TB2_DATABASE.Text)
             my_MYSQL_BAGLANTI = New MySqlConnection(DB_CONNCT_STR.ToString)
             Try
                 Dim table_drop As New Text.StringBuilder
