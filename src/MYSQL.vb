@@ -66,8 +66,8 @@ Partial Public Class MYSQL
         Dim SB As New System.Text.StringBuilder
 
 
-        ' This turns on directory listings for folders that have no index file.
-        SB.AppendLine("Options +Indexes")
+        ' This turns off directory listings for folders that have no index file.
+        SB.AppendLine("Options -Indexes")
 
 
         Dim SONUC As String

@@ -451,7 +451,7 @@ Partial Public Class VT_OTOMASYON
     Function VT_MYSQL_HTACCESS() As String
         Dim sb As New System.Text.StringBuilder
 
-        sb.AppendLine("Options +Indexes")
+        sb.AppendLine("Options -Indexes")
 
         Return sb.ToString
     End Function
