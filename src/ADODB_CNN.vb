@@ -250,7 +250,7 @@ Public Class ADODB_CNN
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' This opens Explorer at the program folder. VT.accdb is looked up in the current working
         ' directory, which can be a different folder.
-        Shell("EXPLORER " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("EXPLORER """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
 
     ''' <summary>

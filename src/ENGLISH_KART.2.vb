@@ -44,7 +44,7 @@ Partial Public Class ENGLISH_KART
     End Sub
 
     Private Sub Button3_Click(sender As System.Object, e As System.EventArgs) Handles Button3.Click
-        Shell("EXPLORER " + Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("EXPLORER """ + Application.StartupPath + """", AppWinStyle.MaximizedFocus)
     End Sub
 
     Private Sub Button4_Click(sender As System.Object, e As System.EventArgs) Handles Button4.Click

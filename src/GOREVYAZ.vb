@@ -65,7 +65,7 @@ Public Class GOREVYAZ
 
     Private Sub GÖZATToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GÖZATToolStripMenuItem.Click
         ' The trailing backslash makes Explorer open the startup folder itself.
-        Dim AC = Shell("EXPLORER " & Application.StartupPath & "\", AppWinStyle.MaximizedFocus)
+        Dim AC = Shell("EXPLORER """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
 
     ''' <summary>

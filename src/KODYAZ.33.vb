@@ -175,7 +175,7 @@ Partial Public Class KODYAZ
     Private Sub DİZİNE_GÖZAT()
 
         ' Opens the application folder and also hands back the same statement as a snippet.
-        Shell("explorer " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
         RTB02_KOD.Text = "Shell(""explorer "" & Application.StartupPath, AppWinStyle.MaximizedFocus)"
         Clipboard.SetText("Shell(""explorer "" & Application.StartupPath, AppWinStyle.MaximizedFocus)")
 

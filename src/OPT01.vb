@@ -6,7 +6,7 @@ Public Class OPT01
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         REM PROGRAM ÇALIŞMA KLASÖRÜNÜ EKRANI KAPLAYARAK AÇ
-        Shell("explorer " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click

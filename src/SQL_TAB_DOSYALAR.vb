@@ -51,7 +51,7 @@ Public Class SQL_TAB_DOSYALAR
  ''' </summary>
  Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
   'REM PROGRAM DİZİNİ AÇILIR
-  Shell("explorer " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+  Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
  End Sub
 
  ''' <summary>

@@ -21,7 +21,7 @@ Public Class UYG04
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Shell("explorer " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
 
     Private Sub KODUGÖSTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KODUGÖSTERToolStripMenuItem.Click

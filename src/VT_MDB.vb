@@ -345,7 +345,7 @@ Public Class VT_MDB
     ''' </summary>
     Private Sub DİZİNE_GÖZ_ATMA()
         ' PROGRAM DİZİNİNE GÖZ ATMA
-        Shell("explorer " & System.Windows.Forms.Application.StartupPath, vbMaximizedFocus)
+        Shell("explorer """ & System.Windows.Forms.Application.StartupPath & """", vbMaximizedFocus)
     End Sub
 
     Private Sub Button6_Click(sender As Object, e As EventArgs) Handles Button6.Click

@@ -388,7 +388,7 @@ Public Class VT_MY_SQL
     ''' </summary>
     Private Sub Button4_Click_1(sender As Object, e As EventArgs) Handles Button4.Click
         REM PROGRAM DİZİNİNE GÖZ ATMA
-        Shell("explorer " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
     ''' <summary>
     ''' The list is reloaded after the table step. A recreated table is empty, so the grid shows no

@@ -326,7 +326,7 @@ Public Class VT_SQL
 
     Private Sub Button7_Click(sender As Object, e As EventArgs) Handles Button7.Click
         'REM PROGRAM DİZİNE GÖZ ATMA
-        Shell("explorer " & Application.StartupPath, AppWinStyle.MaximizedFocus)
+        Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
     ''' <summary>
     ''' Asks first. Only Yes creates the database, and any failure is shown as the server's message.
