@@ -27,6 +27,7 @@ Public Class OPT02_GETPUT
         ' Counts only whole records and adds one, so the new record is appended. For example, a
         ' file holding 3 records gives 4, and an empty file gives 1.
         Dim KAYITNO As Integer = FileLen("ELEMANLAR.TXT") \ Len(ELEMANLAR) + 1
+        Try
         ' FilePut writes these strings at their fixed lengths of 50, 50 and 10 characters.
         ELEMANLAR.ADSOYAD = InputBox("AD VE SOYAD:", "BİLGİ GİRİŞİ ", "AHMET YILDIZ(" & KAYITNO & ")")
         ELEMANLAR.SEHIR = InputBox("ŞEHİR", "BİLGİ GİRİŞİ", "ZONGULDAK(" & KAYITNO & ")")
@@ -39,7 +40,9 @@ Public Class OPT02_GETPUT
         ELEMANLAR.GIRIS = InputBox("GİRİŞ TARİHİ:", "BİLGİ GİRİŞİ", "06.11.1986")
         ' Record numbers are 1-based, so record N starts at (N - 1) times the record length.
         FilePut(1, ELEMANLAR, KAYITNO)
+        Finally
         FileClose(1)
+        End Try
         MsgBox(KAYITNO & " ADET KAYIT OLDU...")
     End Sub
 
