@@ -13,7 +13,9 @@ Public Class OPT12_piston
         Static ACI As Single : Dim CIZ As Graphics : CIZ = Panel1.CreateGraphics : Dim p1(2) As Point
         ' Painting a 200-pixel-wide line in the form's back colour from x 500 to 1000 wipes the
         ' band y 100–300, which erases last tick's crank, rod and circle before they are redrawn.
-        CIZ.DrawLine(New Pen(Me.BackColor, 200), 500, 200, 1000, 200)
+        Using P As New Pen(Me.BackColor, 200)
+            CIZ.DrawLine(P, 500, 200, 1000, 200)
+        End Using
 
         ' Static keeps the angle between ticks; a step of 0.062 rad wrapping at 6.283 gives about
         ' 101 ticks per turn.
@@ -24,15 +26,22 @@ Public Class OPT12_piston
         ' previous tick.
         p1(2).X = Label2.Left + Label2.Width : p1(2).Y = Label2.Top + Label2.Height / 2
 
-        CIZ.DrawLine(New Pen(Color.Tomato, 10), p1(0).X, p1(0).Y, p1(1).X, p1(1).Y)
-        CIZ.DrawLine(New Pen(Color.Green, 10), p1(1).X, p1(1).Y, p1(2).X, p1(2).Y)
+        Using P As New Pen(Color.Tomato, 10)
+            CIZ.DrawLine(P, p1(0).X, p1(0).Y, p1(1).X, p1(1).Y)
+        End Using
+        Using P As New Pen(Color.Green, 10)
+            CIZ.DrawLine(P, p1(1).X, p1(1).Y, p1(2).X, p1(2).Y)
+        End Using
         ' This uses the same cosine as the crank pin, so Left swings from 300 at angle 0 to 100 at
         ' angle π.
         Label1.Left = 200 + Math.Cos(ACI) * RADYUS
         ' This keeps Label2 flush against Label1's right edge.
         Label2.Left = 200 + Math.Cos(ACI) * RADYUS + Label1.Width
         ' This box is centred on (875, 200) with radius 100, matching the crank centre and RADYUS.
-        CIZ.DrawEllipse(New Pen(Color.Black, 10), 775, 100, 200, 200)
+        Using P As New Pen(Color.Black, 10)
+            CIZ.DrawEllipse(P, 775, 100, 200, 200)
+        End Using
+        CIZ.Dispose()
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs)
