@@ -85,9 +85,9 @@ Public Class OPT16_GENELORTALAMA
         DataGridView1_SAVE()
     End Sub
     Sub DataGridView1_SAVE()
-        ' With On Error Resume Next, a failing step is skipped and the routine goes on. A write
-        ' failure gives no message, and explorer is still started.
-        On Error Resume Next
+        ' A failing step ends the routine with a message, so explorer is not started after a
+        ' write failure.
+        On Error GoTo KAYIT_HATASI
         SaveFileDialog1.InitialDirectory = Application.StartupPath
         SaveFileDialog1.Filter = "txt|*.txt|*.*|*.*"
         SaveFileDialog1.FileName = "NOTLAR.TXT"
@@ -119,6 +119,9 @@ Public Class OPT16_GENELORTALAMA
             ' path is quoted so a name with spaces stays one argument.
             Shell("explorer """ & SaveFileDialog1.FileName & """", vbMaximizedFocus)
         End If
+        Exit Sub
+KAYIT_HATASI:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
@@ -198,7 +201,7 @@ Public Class OPT16_GENELORTALAMA
         Dim R1 As New ArrayList
         For C As Integer = 0 To DG.ColumnCount - 1 : R1.Add(DG(C, 0).Value) : Next
         KONTUR(KONTUR.Count).Add(R1.ToArray)
-        For R As Integer = 0 To DG.Rows.Count - 1
+        For R As Integer = 1 To DG.Rows.Count - 1
             R1 = New ArrayList
             For C As Integer = 0 To DG.ColumnCount - 1 : R1.Add(DG(C, R).Value) : Next
             ' Each row is compared with the first row of the current run. A value that returns
@@ -412,12 +415,13 @@ Public Class OPT16_GENELORTALAMA
     End Sub
     Sub AKTİF_SATIRI_SİL()
         ' Needs a current row. With no rows, CurrentRow is Nothing.
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         DataGridView1.Rows.Remove(DataGridView1.CurrentRow)
     End Sub
     Sub AKTİF_SATIRIN_ÖNÜNE_SATIR_EKLE()
         ' Inserts one empty row at the current row's index and pushes the current row down. The
         ' new row's term cell is empty, so no single-term calculation includes it.
-        DataGridView1.Rows.Insert(DataGridView1.CurrentRow.Index, 1)
+        DataGridView1.Rows.Insert(If(DataGridView1.CurrentRow Is Nothing, 0, DataGridView1.CurrentRow.Index), 1)
     End Sub
 
     ''' <summary>
