@@ -25,9 +25,9 @@ Public Class OPT18_TOPLAOKU
         ' Stopping at Count - 2 skips the grid's trailing new-row placeholder, which exists
         ' because user row adding is left at its default.
         For r = 0 To DataGridView1.Rows.Count - 2
-            ' Value is Object, so the addition is late-bound; an empty cell is Nothing and counts
-            ' as zero.
-            topla += DataGridView1(0, r).Value
+            ' Value is Object, so the addition is late-bound; only numeric values are added, so an
+            ' empty cell or non-numeric text counts as zero.
+            If IsNumeric(DataGridView1(0, r).Value) Then topla += DataGridView1(0, r).Value
         Next
         For r = 0 To DataGridView1.Rows.Count - 2
             ' Typed cells hold text, and the column's "N2" format only applies to numeric values,
@@ -48,6 +48,7 @@ Public Class OPT18_TOPLAOKU
         ' The digit split below only reaches the 10^11 place, so anything from 10^12 up gets this
         ' fixed message instead of words.
         If R1 >= 10 ^ 12 Then YTLOKU = "ÖZÜR DİLERİM BUNU OKUYAMAM!" : Exit Function
+        If R1 < 0 Then YTLOKU = "-" & YTLOKU(-R1) : Exit Function
         Dim OKUNAN As String = ""
         Dim BIRLER() As String = {"", "bir", "iki", "üç", "dört", "beş", "altı", "yedi", "sekiz", "dokuz"}
         Dim ONLAR() As String = {"", "on", "yirmi", "otuz", "kırk", "elli", "altmış", "yetmiş", "seksen", "doksan"}
@@ -61,6 +62,7 @@ Public Class OPT18_TOPLAOKU
         ' fraction error: 1234.56 gives D2 = 1234 and a fraction times 100 of about
         ' 56.0000000000006, so KURUS = 56.
         Dim KURUS As Int16 = (D1 - D2) * 100
+        If KURUS = 100 Then D2 = D2 + 1 : KURUS = 0
         Dim SAYI = CDbl(D2)
         ' Splits the whole part into one digit per place from 10^11 down to 10^0; 1234567 gives
         ' milyon 1, yuzbin 2, onbin 3, bin 4, yuz 5, ONN 6, bir 7.
