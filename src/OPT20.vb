@@ -54,9 +54,11 @@ Public Class OPT20
         MsgBox(DateDiff(DateInterval.Year, CDate("15/5/1965"), Date.Now))
     End Sub
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
-        ' InputBox returns a String that is converted to Date implicitly. Cancel or unreadable
-        ' text makes that conversion throw.
-        Dim tarih As Date = InputBox("Bir tarih giriniz", "DATEPART", Date.Today)
+        ' InputBox returns a String that is converted to Date. Cancel or unreadable text ends
+        ' the handler without showing anything.
+        Dim giris As String = InputBox("Bir tarih giriniz", "DATEPART", Date.Today)
+        If Not IsDate(giris) Then Exit Sub
+        Dim tarih As Date = CDate(giris)
         ' The box title is the entered date. "ww" counts weeks from 1 January with Sunday as the
         ' first day.
         MsgBox("GÜN:" & DatePart("d", tarih), MsgBoxStyle.Information, tarih)
@@ -100,6 +102,7 @@ Public Class OPT20
     Private Sub Button15_Click(sender As Object, e As EventArgs) Handles Button15.Click
         ' File number 1 is opened for Output, which creates or truncates gizli.txt in the current
         ' directory. FileClose() with no argument closes every open file number.
+        If IO.File.Exists("gizli.txt") Then SetAttr("gizli.txt", FileAttribute.Normal)
         FileOpen(1, "gizli.txt", OpenMode.Output) : Print(1, "Gizli dosya olacak") : FileClose()
         ' SetAttr replaces all attributes, so the file ends up with Hidden alone.
         SetAttr("gizli.txt", FileAttribute.Hidden)

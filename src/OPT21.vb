@@ -309,10 +309,13 @@ Partial Public Class OPT21
 
     Private Sub Button12_Click(sender As Object, e As EventArgs) Handles Button12.Click
         Dim tarih1, tarih2 As Date
-        ' The InputBox text is converted to Date using the current culture. If the text cannot be
-        ' converted, including the empty string that Cancel returns, an exception is raised.
-        tarih1 = InputBox("İLK TARİHİ GİRİNİZ", "UYARI", "1/1/" & Today.Year)
-        tarih2 = InputBox("SON TARİHİ GİRİNİZ", "UYARI", "31/12/" & Today.Year)
+        ' The InputBox text is converted to Date using the current culture. Cancel, which returns
+        ' the empty string, or text that cannot be converted ends the handler.
+        Dim giris1 As String = InputBox("İLK TARİHİ GİRİNİZ", "UYARI", "1/1/" & Today.Year)
+        If Not IsDate(giris1) Then Exit Sub
+        Dim giris2 As String = InputBox("SON TARİHİ GİRİNİZ", "UYARI", "31/12/" & Today.Year)
+        If Not IsDate(giris2) Then Exit Sub
+        tarih1 = giris1 : tarih2 = giris2
         ListBox11.Items.Clear()
         ' If the first date is after the second, the list stays empty. Weekday returns 1 for
         ' Sunday when Sunday is the first day of the week.
