@@ -143,7 +143,7 @@ Partial Public Class OPT21
     End Sub
 
     Function faktoriyel_bul(ByVal rakam As Integer) As Long
-        If rakam = 0 Then Return 1
+        If rakam <= 0 Then Return 1
         ' The product is formed as a Double and converted to Long on return.
         Dim b = CDbl(faktoriyel_bul(rakam - 1))
         Dim y = b * rakam
