@@ -285,14 +285,17 @@ Partial Public Class OPT21
         ' its Image, so it stays after the control repaints. The square and circle share one
         ' bounding box, so the circle is inscribed.
         Dim pencere As New Bitmap(PictureBox1.Width, PictureBox1.Height)
-        Dim palet As Graphics = Graphics.FromImage(pencere)
+        Using palet As Graphics = Graphics.FromImage(pencere), mavi As New Pen(Color.Blue, 8), kirmizi As New Pen(Color.Red, 8), yesil As New Pen(Color.Green, 3), yazi As New Font("Arial", 14)
 
-        palet.DrawRectangle(New Pen(Color.Blue, 8), 20, 20, 160, 160)
-        palet.DrawEllipse(New Pen(Color.Red, 8), 20, 20, 160, 160)
-        palet.DrawLine(New Pen(Color.Green, 3), 20, 20, 20 + 160, 20 + 160)
-        palet.DrawLine(New Pen(Color.Green, 3), 20 + 160, 20, 20, 20 + 160)
-        palet.DrawString("B.Ü.", New Font("Arial", 14), Brushes.Black, 80, 50)
+            palet.DrawRectangle(mavi, 20, 20, 160, 160)
+            palet.DrawEllipse(kirmizi, 20, 20, 160, 160)
+            palet.DrawLine(yesil, 20, 20, 20 + 160, 20 + 160)
+            palet.DrawLine(yesil, 20 + 160, 20, 20, 20 + 160)
+            palet.DrawString("B.Ü.", yazi, Brushes.Black, 80, 50)
+        End Using
+        Dim eski As Image = PictureBox1.Image
         PictureBox1.Image = pencere
+        If eski IsNot Nothing Then eski.Dispose()
     End Sub
 
     Private Sub PictureBox1_MouseMove(sender As Object, e As MouseEventArgs) Handles PictureBox1.MouseMove
