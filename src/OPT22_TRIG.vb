@@ -75,6 +75,7 @@ Public Class OPT22_TRIG
         ' Column edges in mm, four 30 mm columns from 50 to 170. Entry C is the right edge of grid
         ' column C - 1, so this list must have one more entry than the grid has columns.
         Dim CC As ArrayList = New ArrayList({50, 80, 110, 140, 170})
+        Dim KALEM As New Pen(Brushes.Black, 0.5)
 
         ' Set before any drawing; every position below, and in TEXT_ROTATED_STR, is read in
         ' millimetres. Font sizes stay in points.
@@ -91,7 +92,7 @@ Public Class OPT22_TRIG
             TEXT_ROTATED_STR(CIZ, DataGridView1.Columns(C - 1).HeaderCell.Value, 0, _
                              CC(C), DY + SY / 2, "SAĞ", _
                           "ARIAL", 14, Brushes.Black, FontStyle.Bold)
-            CIZ.DrawRectangle(New Pen(Brushes.Black, 0.5), _
+            CIZ.DrawRectangle(KALEM, _
                        CC(C - 1), DY, CC(C) - CC(C - 1), SY)
         Next C
 
@@ -105,13 +106,14 @@ Public Class OPT22_TRIG
                 TEXT_ROTATED_STR(CIZ, DataGridView1(C - 1, R).Value, 0, _
                                    CC(C), DY + SY / 2, "SAĞ", _
                                 "ARIAL", 14, Brushes.Black, FontStyle.Regular)
-                CIZ.DrawRectangle(New Pen(Brushes.Black, 0.5), _
+                CIZ.DrawRectangle(KALEM, _
                       CC(C - 1), DY, CC(C) - CC(C - 1), SY)
             Next C
 
         Next R
 
         ' Same bound as the row loop, so the caller can pass the result back as the next R1.
+        KALEM.Dispose()
         Return Math.Min(R1 + SATIRSAYISI, DataGridView1.Rows.Count - 1)
     End Function
     '[/ÖZELLİKLER]-----------------------------------------------------
@@ -154,6 +156,7 @@ Public Class OPT22_TRIG
 
         Dim CIZ As Graphics = Graphics.FromImage(RESIM)
         ÇİZİM(CIZ, R1, SATIRSAYISI)
+        CIZ.Dispose()
 
         ' The box takes the full bitmap size; the form's AutoScroll lets it be scrolled into view.
         PictureBox1.Size = New Size(
@@ -161,7 +164,9 @@ Public Class OPT22_TRIG
             PrintDialog1.PrinterSettings.DefaultPageSettings.PaperSize.Height)
 
         PictureBox1.SizeMode = PictureBoxSizeMode.Normal
+        Dim ESKI_RESIM As Image = PictureBox1.Image
         PictureBox1.Image = RESIM
+        If ESKI_RESIM IsNot Nothing Then ESKI_RESIM.Dispose()
     End Sub
 
     Sub TEXT_ROTATED_STR(ByVal CIZ As Graphics, Optional METIN As String = "VBNET", _
@@ -183,6 +188,7 @@ Public Class OPT22_TRIG
         Dim YAZI_SOL As New StringFormat
         YAZI_SOL.LineAlignment = StringAlignment.Center
         YAZI_SOL.Alignment = StringAlignment.Near
+        Dim YAZI_FONT As New Font(FONTADI, FONTSIZE, FONT_STYLE)
 
         Dim GR = CIZ.Save
         ' ResetTransform makes X1, Y1 absolute page positions in the current PageUnit; Save and
@@ -195,10 +201,11 @@ Public Class OPT22_TRIG
 
         ' Only ORTA, SAĞ and SOL draw; any other FORMAT draws nothing. SAĞ puts the text's right
         ' end at X1, SOL its left end.
-        If FORMAT = "ORTA" Then CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, YAZI_ORTA)
-        If FORMAT = "SAĞ" Then CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, YAZI_SAG)
-        If FORMAT = "SOL" Then CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, YAZI_SOL)
+        If FORMAT = "ORTA" Then CIZ.DrawString(METIN, YAZI_FONT, RENK, 0, 0, YAZI_ORTA)
+        If FORMAT = "SAĞ" Then CIZ.DrawString(METIN, YAZI_FONT, RENK, 0, 0, YAZI_SAG)
+        If FORMAT = "SOL" Then CIZ.DrawString(METIN, YAZI_FONT, RENK, 0, 0, YAZI_SOL)
         CIZ.Restore(GR)
+        YAZI_FONT.Dispose() : YAZI_ORTA.Dispose() : YAZI_SAG.Dispose() : YAZI_SOL.Dispose()
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
