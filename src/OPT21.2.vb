@@ -25,6 +25,7 @@ Partial Public Class OPT21
 
 
     Private Sub Button20_Click(sender As System.Object, e As System.EventArgs) Handles Button20.Click
+        If Not IsNumeric(TextBox16.Text) Or Not IsNumeric(TextBox18.Text) Then Exit Sub
         Dim sayı As Long = TextBox16.Text
         Dim taban As Long = TextBox18.Text
         TextBox19.Text = ""
@@ -86,6 +87,7 @@ Partial Public Class OPT21
         ' Reversed so each character's position equals its power: "1F" in base 16 reads as 15 + 1
         ' × 16 = 31.
         Dim sayı As String = StrReverse(TextBox30.Text)
+        If Not IsNumeric(TextBox32.Text) Then Exit Sub
         Dim taban As Long = TextBox32.Text
         Dim spt As Long
         Dim top As Long
@@ -132,6 +134,7 @@ Partial Public Class OPT21
     End Sub
 
     Private Sub Button22_Click(sender As System.Object, e As System.EventArgs) Handles Button22.Click
+        If Not IsNumeric(TextBox20.Text) Then Exit Sub
         Dim sayi As Integer = TextBox20.Text
         Dim sonuc As Long = 1
         ' Inputs 0 and 1 skip the loop and give 1; 20 is the largest value whose factorial fits in
@@ -151,6 +154,7 @@ Partial Public Class OPT21
     End Function
 
     Private Sub Button23_Click(sender As System.Object, e As System.EventArgs) Handles Button23.Click
+        If Not IsNumeric(TextBox20.Text) Then Exit Sub
         Dim sayi As Integer = TextBox20.Text
         MsgBox(faktoriyel_bul(sayi))
     End Sub

@@ -358,12 +358,12 @@ Partial Public Class OPT21
     End Sub
 
     Private Sub TextBox7_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox7.KeyDown
-        If e.KeyCode <> Keys.Return Then Exit Sub
+        If e.KeyCode <> Keys.Return Or Not IsNumeric(TextBox7.Text) Then Exit Sub
         ListBox12.Items.Add(TextBox7.Text)
         Dim toplam As Double
         For Each r In ListBox12.Items
-            ' Entries are stored as text and converted as they are summed, so text that is not a
-            ' number raises an error. The whole list is summed again on each Enter.
+            ' Entries are stored as text and converted as they are summed; text that is not a number
+            ' is not added. The whole list is summed again on each Enter.
             toplam += r
         Next
         TextBox8.Text = toplam

@@ -3,10 +3,15 @@ Imports System.Text
 Public Class OPT23_PASCAL
 
     Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Option Strict Off lets the text be converted to a number here, so text that is not
-        ' numeric throws. Rows 0 and 1 are seeded below, so the table always has max + 2 rows. For
+        ' Text that is not numeric is refused with a message before any row is built. Rows 0 and 1
+        ' are seeded below, so the table always has max + 2 rows. For
         ' example, 6 gives 7 rows.
-        Dim max As Integer = TextBox1.Text - 1
+        Dim deger As Double
+        If Not Double.TryParse(TextBox1.Text, deger) Then
+            MessageBox.Show("Lütfen geçerli bir sayı girin.")
+            Exit Sub
+        End If
+        Dim max As Integer = deger - 1
         Dim SATIR As New Collection : Dim SUTUN As Collection
         SUTUN = New Collection : SUTUN.Add(1) : SATIR.Add(SUTUN)
         SUTUN = New Collection : SUTUN.Add(1) : SUTUN.Add(1) : SATIR.Add(SUTUN)

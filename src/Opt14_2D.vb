@@ -6,8 +6,9 @@ Public Class Opt14_2D
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         Dim A, B, C, DELTA, X1, X2 As Single
-        ' Option Strict is off here, so each box is converted from text to Single implicitly; an
-        ' empty or non-numeric box throws before anything is shown.
+        ' Option Strict is off here, so each box is converted from text to Single implicitly; with
+        ' an empty or non-numeric box nothing is shown.
+        If Not IsNumeric(TextBox1.Text) Or Not IsNumeric(TextBox2.Text) Or Not IsNumeric(TextBox3.Text) Then Exit Sub
         A = TextBox1.Text : B = TextBox2.Text : C = TextBox3.Text
         ' Example with the start-up values A=2, B=5, C=2: DELTA = 25 - 16 = 9, so X1 = (-5 - 3) /
         ' 4 = -2 and X2 = (-5 + 3) / 4 = -0.5. B ^ 2 is computed as Double and narrowed back to
@@ -48,6 +49,7 @@ Public Class Opt14_2D
     ''' </summary>
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim A, B, C, DELTA, X1, X2 As Single
+        If Not IsNumeric(TextBox1.Text) Or Not IsNumeric(TextBox2.Text) Or Not IsNumeric(TextBox3.Text) Then Exit Sub
         A = TextBox1.Text : B = TextBox2.Text : C = TextBox3.Text
         DELTA = B ^ 2 - 4 * A * C
 
