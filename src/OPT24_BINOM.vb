@@ -31,7 +31,12 @@ Public Class OPT24_BINOM
         RichTextBox1.Rtf = "{\rtf\fs44 " & TextBox1.Text & "\super 2" & "}"
         Dim DEGERLER As New Collection
         Dim SATIR As Collection
-        Dim US As Integer = TextBox3.Text
+        Dim US As Integer
+        If Not Integer.TryParse(TextBox3.Text, US) Then
+            MsgBox("HESAPLAYAMAM!", MsgBoxStyle.Critical)
+            RichTextBox1.Text = ""
+            Exit Sub
+        End If
         ' The cap keeps KOMBINASYON within Long range, because 21! would overflow.
         If US > 20 Then
             MsgBox("HESAPLAYAMAM!", MsgBoxStyle.Critical)
