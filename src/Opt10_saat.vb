@@ -28,19 +28,21 @@ Public Class Opt10_saat
         ' the second hand, while the hour hand is 180.
         Dim dkX As Integer = 300 + 200 * Math.Cos(Math.PI / 180 * (Now.Minute + 45) * 6)
         Dim dkY As Integer = 300 + 200 * Math.Sin(Math.PI / 180 * (Now.Minute + 45) * 6)
-        CIZ.DrawLine(New Pen(Color.Black, 4), 300, 300, SaX, SaY)
-        CIZ.DrawLine(New Pen(Color.Black, 4), 300, 300, dkX, dkY)
-        CIZ.DrawLine(New Pen(Color.Red, 2), 300, 300, SnX, SnY)
+        Dim KALEM As New Pen(Color.Black, 4), KALEM_SN As New Pen(Color.Red, 2), YAZI As New Font("Arial", 25, FontStyle.Bold)
+        Dim KALEM_KADRAN As New Pen(Color.Blue, 4), KALEM_CENTIK As New Pen(Color.Blue, 2)
+        CIZ.DrawLine(KALEM, 300, 300, SaX, SaY)
+        CIZ.DrawLine(KALEM, 300, 300, dkX, dkY)
+        CIZ.DrawLine(KALEM_SN, 300, 300, SnX, SnY)
         ' The numeral positions are fixed by hand near the top, right, bottom and left of the
         ' dial.
-        CIZ.DrawString("12", New Font("Arial", 25, FontStyle.Bold), Brushes.Red, 270, 40)
-        CIZ.DrawString("3", New Font("Arial", 25, FontStyle.Bold), Brushes.Red, 520, 275)
-        CIZ.DrawString("6", New Font("Arial", 25, FontStyle.Bold), Brushes.Red, 285, 525)
-        CIZ.DrawString("9", New Font("Arial", 25, FontStyle.Bold), Brushes.Red, 40, 270)
+        CIZ.DrawString("12", YAZI, Brushes.Red, 270, 40)
+        CIZ.DrawString("3", YAZI, Brushes.Red, 520, 275)
+        CIZ.DrawString("6", YAZI, Brushes.Red, 285, 525)
+        CIZ.DrawString("9", YAZI, Brushes.Red, 40, 270)
         Dim RADYUS As Integer = 220
         ' The box 80 to 520 gives centre 300 and radius 220, the same as the outer end of the
         ' ticks.
-        CIZ.DrawEllipse(New Pen(Color.Blue, 4), 80, 80, 440, 440)
+        CIZ.DrawEllipse(KALEM_KADRAN, 80, 80, 440, 440)
         For L As Integer = 0 To 11
             ' There are 12 ticks, one every 30 degrees, running from radius 220 in to 200. L = 0
             ' is the 3 o'clock position.
@@ -48,8 +50,10 @@ Public Class Opt10_saat
             Dim X2 As Integer = 300 + 200 * Math.Cos(Math.PI / 180 * L * 30)
             Dim Y1 As Integer = 300 + 220 * Math.Sin(Math.PI / 180 * L * 30)
             Dim Y2 As Integer = 300 + 200 * Math.Sin(Math.PI / 180 * L * 30)
-            CIZ.DrawLine(New Pen(Color.Blue, 2), X1, Y1, X2, Y2)
+            CIZ.DrawLine(KALEM_CENTIK, X1, Y1, X2, Y2)
         Next
+        KALEM.Dispose() : KALEM_SN.Dispose() : YAZI.Dispose() : KALEM_KADRAN.Dispose() : KALEM_CENTIK.Dispose()
+        CIZ.Dispose()
     End Sub
 
     ''' <summary>
