@@ -39,11 +39,15 @@ Public Class Opt13_bayrak
         YILDIZ.Add(New Point(312, 152))
         YILDIZ.Add(New Point(312, 188))
         ÇİZ.FillPolygon(Brushes.White, YILDIZ.ToArray)
+        ÇİZ.Dispose()
 
+        Dim ESKİ As Image = PictureBox1.Image
         PictureBox1.Image = RESİM
+        If ESKİ IsNot Nothing Then ESKİ.Dispose()
     End Sub
     Private Sub BAYRAK_HAFIZAYA_AL()
         ' Needs an image. After RESİM_TEMİZLE, PictureBox1.Image is Nothing.
+        If PictureBox1.Image Is Nothing Then Exit Sub
         Clipboard.SetImage(PictureBox1.Image)
         MsgBox("RESİM HAFIZAYA ALINDI" & Chr(10) & " DİĞER PROGRAMLARDA YAPIŞTIR KOMUTU İLE KULLANILABİLİR...")
     End Sub
@@ -53,6 +57,7 @@ Public Class Opt13_bayrak
         SaveFileDialog1.FileName = "bayrak"
         If SaveFileDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
         ' Writes PNG whatever extension the user typed, and needs PictureBox1.Image to be set.
+        If PictureBox1.Image Is Nothing Then Exit Sub
         PictureBox1.Image.Save(SaveFileDialog1.FileName, System.Drawing.Imaging.ImageFormat.Png)
         ' The quotes keep paths with spaces as one argument, so explorer opens the saved file
         ' itself.
@@ -74,19 +79,26 @@ Public Class Opt13_bayrak
         OpenFileDialog1.DefaultExt = "Png"
         OpenFileDialog1.Filter = "(*.Png)|*.Png|Tüm dosyalar (*.*)|*.*"
         If OpenFileDialog1.ShowDialog <> Windows.Forms.DialogResult.OK Then Exit Sub
-        ' Image.FromFile keeps the file open for as long as the image lives.
-        PictureBox1.Image = Image.FromFile(OpenFileDialog1.FileName)
+        ' Image.FromFile keeps the file open for as long as the image lives, so the picture is read
+        ' from a copy of the file's bytes, as stored, and the file is closed.
+        Dim ESKİ As Image = PictureBox1.Image
+        PictureBox1.Image = Image.FromStream(New IO.MemoryStream(IO.File.ReadAllBytes(OpenFileDialog1.FileName)))
+        If ESKİ IsNot Nothing Then ESKİ.Dispose()
     End Sub
     Private Sub PrintDocument1_PrintPage(ByVal sender As System.Object, ByVal e As System.Drawing.Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Printer page units are hundredths of an inch. The rule runs from 1" to 7" at 1.5" down,
         ' the title sits at 3" on it, and the image is printed 6" x 4" starting 2" down.
-        e.Graphics.DrawLine(New Pen(Color.Black, 3), 100, 150, 700, 150)
-        e.Graphics.DrawString("TÜRK BAYRAĞI", New Font("Arial", 16, FontStyle.Bold), Brushes.Blue, 300, 150)
-        ' PictureBox1.Image must be set. After RESİM_TEMİZLE it is Nothing.
-        e.Graphics.DrawImage(PictureBox1.Image, 100, 200, PictureBox1.Width, PictureBox1.Height)
+        Using KALEM As New Pen(Color.Black, 3), YAZI As New Font("Arial", 16, FontStyle.Bold)
+            e.Graphics.DrawLine(KALEM, 100, 150, 700, 150)
+            e.Graphics.DrawString("TÜRK BAYRAĞI", YAZI, Brushes.Blue, 300, 150)
+        End Using
+        ' After RESİM_TEMİZLE PictureBox1.Image is Nothing and only the title is printed.
+        If PictureBox1.Image IsNot Nothing Then e.Graphics.DrawImage(PictureBox1.Image, 100, 200, PictureBox1.Width, PictureBox1.Height)
     End Sub
     Private Sub RESİM_TEMİZLE()
+        Dim ESKİ As Image = PictureBox1.Image
         PictureBox1.Image = Nothing ' RESİM SİLİNİR
+        If ESKİ IsNot Nothing Then ESKİ.Dispose()
     End Sub
     Private Sub PictureBox1_Click(sender As Object, e As EventArgs) Handles PictureBox1.Click
     End Sub
