@@ -179,8 +179,8 @@ Public Class Opt14_2D
         My.Computer.Registry.SetValue(
          "HKEY_CURRENT_USER\SOFTWARE\VBNET", "SaveFileDialog1.FileName", IO.Path.GetDirectoryName(OpenFileDialog1.FileName))
 
-        ' Boxes are cleared first. A file with fewer than six lines throws at the first missing
-        ' index, after the earlier boxes are filled and the rest left empty.
+        ' Boxes are cleared first. A file with fewer than six lines fills the earlier boxes and
+        ' leaves the rest empty.
         DEĞERLERİ_TEMİZLE()
         Dim A1 As New ArrayList
         FileOpen(1, OpenFileDialog1.FileName, OpenMode.Input)
@@ -189,6 +189,9 @@ Public Class Opt14_2D
             A1.Add(LineInput(1))
         Loop
         FileClose()
+        Do While A1.Count < 6
+            A1.Add("")
+        Loop
         TextBox1.Text = A1.Item(0)
         TextBox2.Text = A1.Item(1)
         TextBox3.Text = A1.Item(2)
