@@ -13,9 +13,12 @@ Public Class PISTON_ANIMASYON
         ' equals the crank radius used in Timer1_Tick.
         CIZ.TranslateTransform(90, 90)
         CIZ.RotateTransform(ACI)
-        CIZ.DrawEllipse(New Pen(Color.Blue, 8), -87, -87, 174, 174)
-        CIZ.FillEllipse(Brushes.Blue, -20, -20, 40, 40)
-        CIZ.DrawLine(New Pen(Color.Blue, 8), -88, 0, 0, 0)
+        Using KALEM As New Pen(Color.Blue, 8)
+            CIZ.DrawEllipse(KALEM, -87, -87, 174, 174)
+            CIZ.FillEllipse(Brushes.Blue, -20, -20, 40, 40)
+            CIZ.DrawLine(KALEM, -88, 0, 0, 0)
+        End Using
+        CIZ.Dispose()
         Return RESIM
     End Function
 
@@ -44,7 +47,10 @@ Public Class PISTON_ANIMASYON
         CIZ.FillPolygon(Brushes.LightGreen, POL3.ToArray)
         ' The outline is drawn 2 px right and down of the fill.
         CIZ.TranslateTransform(2, 2)
-        CIZ.DrawLines(New Pen(Brushes.Blue, 4), POL3.ToArray)
+        Using KALEM As New Pen(Brushes.Blue, 4)
+            CIZ.DrawLines(KALEM, POL3.ToArray)
+        End Using
+        CIZ.Dispose()
         Return RESIM
     End Function
 
@@ -63,8 +69,11 @@ Public Class PISTON_ANIMASYON
         POL3.Add(New Point(472, 130))
         POL3.Add(New Point(472, 110))
         POL3.Add(New Point(120, 110))
-        CIZ.DrawLines(New Pen(Brushes.Black, 0), POL3.ToArray)
+        Using KALEM As New Pen(Brushes.Black, 0)
+            CIZ.DrawLines(KALEM, POL3.ToArray)
+        End Using
         CIZ.FillPolygon(Brushes.Blue, POL3.ToArray)
+        CIZ.Dispose()
         Return RESIM
     End Function
     Dim DOSYA As Long = 0
@@ -78,7 +87,9 @@ Public Class PISTON_ANIMASYON
         Dim RESIM As New Bitmap(846, 244)
         Dim CIZ As Graphics = Graphics.FromImage(RESIM)
         CIZ.Clear(Me.BackColor)
-        CIZ.DrawImage(GOVDE, 0, 0, 600, 300)
+        Dim ARKA As Bitmap = GOVDE()
+        CIZ.DrawImage(ARKA, 0, 0, 600, 300)
+        ARKA.Dispose()
         ' X and Y are the crank pin offset from the wheel centre. The +180 matches the wheel's
         ' spoke, which points to -x before rotation. Storing into Long rounds, so DON=0 gives
         ' X=-87, Y=0, and DON=90 gives X=0, Y=-87 (pin at the top).
@@ -87,20 +98,29 @@ Public Class PISTON_ANIMASYON
 
         ' The piston shifts by X, so its left edge travels from 13 to 187 px. The rod's horizontal
         ' span stays 202 px.
-        CIZ.DrawImage(PISTON, X + 100, 0, 800, 400)
+        Dim PIS As Bitmap = PISTON()
+        CIZ.DrawImage(PIS, X + 100, 0, 800, 400)
+        PIS.Dispose()
         ' The wheel image is placed at 665,33, so its 90,90 pivot sits at 755,123.
-        CIZ.DrawImage(CARK(DON), 665, 33, 190, 190)
+        Dim TEKER As Bitmap = CARK(DON)
+        CIZ.DrawImage(TEKER, 665, 33, 190, 190)
+        TEKER.Dispose()
 
         ' The rod runs from the piston pin at 550+X to the crank pin. 752/120 plus the 7 px dot
         ' radius lands near the wheel centre (755, 123) plus the pin offset.
-        CIZ.DrawLine(New Pen(Brushes.Red, 5), X + 550, 120, 752 + X, 120 + Y)
+        Dim KALEM As New Pen(Brushes.Red, 5)
+        CIZ.DrawLine(KALEM, X + 550, 120, 752 + X, 120 + Y)
+        KALEM.Dispose()
         CIZ.FillEllipse(Brushes.Red, X + 543, 113, 14, 14)
         CIZ.FillEllipse(Brushes.Red, 747 + X, 114 + Y, 14, 14)
         ' This runs after drawing, so the first frame shows angle 0. The control allows -100 to
         ' 100, and negative steps turn the wheel backwards. VB Mod keeps the sign, so DON stays
         ' within -359..359, which Cos and Sin accept. A step of 0 freezes the motion.
         DON = (DON + NumericUpDown1.Value) Mod 360
+        CIZ.Dispose()
+        Dim ESKI As Image = PictureBox1.Image
         PictureBox1.Image = RESIM
+        If ESKI IsNot Nothing Then ESKI.Dispose()
         If CheckBox1.Checked = True Then
             DOSYA += 1
             ' At most 400 frames are saved per checked period. The counter keeps rising past 400
