@@ -11,8 +11,8 @@ Public Class REGISTRY_GET
         ComboBox1.Items.Add("Bilgisayar\HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName)
         ComboBox1.SelectedIndex = 0
         ' Assigning TextBox1.Text here fires TextChanged, which writes the loaded value straight
-        ' back through REGISTRY_SETVALUE. If the value is missing, the third argument supplies the
-        ' default path.
+        ' back through REGISTRY_SETVALUE. If the value or its key is missing, REGISTRY_GETVALUE
+        ' supplies the default path.
         REGISTRY_GETVALUE()
     End Sub
 
@@ -21,8 +21,8 @@ Public Class REGISTRY_GET
                                       "TextBox1.Text", TextBox1.Text)
     End Sub
     Sub REGISTRY_GETVALUE()
-        TextBox1.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName & "\" & Me.Name, _
-                        "TextBox1.Text", "HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName & "\" & Me.Name)
+        TextBox1.Text = If(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, _
+                        "TextBox1.Text", Nothing), "HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName & "\" & Me.Name)
 
     End Sub
 
