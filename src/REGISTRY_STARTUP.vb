@@ -129,8 +129,8 @@ Public Class REGISTRY_STARTUP
         Dim baseKey = RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Registry64)
 
         ' A1(0)(0) is the stripped path stored as the header, so the header and the opened key
-        ' always match. Write access is requested here, as in REG_HLM_RUN.
-        Dim key As RegistryKey = baseKey.OpenSubKey(A1(0)(0), RegistryKeyPermissionCheck.ReadWriteSubTree)
+        ' always match. Only read access is requested here.
+        Dim key As RegistryKey = baseKey.OpenSubKey(A1(0)(0), RegistryKeyPermissionCheck.ReadSubTree)
         For Each ValueName As String In key.GetValueNames()
             Dim DEGER As Object = ValueName
             Dim Value As Object = key.GetValue(ValueName) 'Get the value (data) of the specified value name.
@@ -197,10 +197,10 @@ Public Class REGISTRY_STARTUP
     ''' and switches to the third tab. Runs at load and from the context menu.
     ''' </summary>
     Sub REG_ÖZEL()
-        ' With On Error Resume Next, a failing statement is skipped and the sub carries on. The
+        ' With On Error GoTo HATA, a failing statement jumps to HATA, which shows the error. The
         ' tab switch at the end still runs when the key cannot be opened or read, and no error
         ' reaches the caller.
-        On Error Resume Next
+        On Error GoTo HATA
         Dim T1 As String = TextBox3.Text
         ' InStr = 1 requires the hive name at the very start of the text. An empty box, or text
         ' that starts with neither hive name, changes nothing except the selected tab.
@@ -209,7 +209,7 @@ Public Class REGISTRY_STARTUP
             A1.Add(New ArrayList({Replace(T1, "HKEY_LOCAL_MACHINE\", "")}))
             Dim baseKey = RegistryKey.OpenBaseKey(RegistryHive.LocalMachine, RegistryView.Registry64)
 
-            Dim key As RegistryKey = baseKey.OpenSubKey(A1(0)(0), RegistryKeyPermissionCheck.ReadWriteSubTree)
+            Dim key As RegistryKey = baseKey.OpenSubKey(A1(0)(0), RegistryKeyPermissionCheck.ReadSubTree)
             For Each ValueName As String In key.GetValueNames()
                 Dim DEGER As Object = ValueName
                 Dim Value As Object = key.GetValue(ValueName) 'Get the value (data) of the specified value name.
@@ -251,7 +251,7 @@ Public Class REGISTRY_STARTUP
             Dim A1 As New ArrayList
             A1.Add(New ArrayList({Replace(T1, "HKEY_CURRENT_USER\", "")}))
             ' Unlike the HKEY_LOCAL_MACHINE branch, keys under HKEY_CURRENT_USER are opened
-            ' read-only through the default view.
+            ' through the default view.
             Dim SUBKEY As RegistryKey = Registry.CurrentUser.OpenSubKey(A1(0)(0))
 
             For Each ValueName As String In SUBKEY.GetValueNames()
@@ -283,6 +283,10 @@ Public Class REGISTRY_STARTUP
         End If
 
         ' Index 2 is TabPage3, the tab holding ListView3 and TextBox3.
+        TabControl1.SelectedIndex = 2
+        Exit Sub
+HATA:
+        MsgBox(Err.Description)
         TabControl1.SelectedIndex = 2
     End Sub
 
