@@ -97,9 +97,9 @@ Public Class RENKLE_LSP
             While index <> -1 And index <> VEYA_SCH2.Text.Length
                 index = VEYA_SCH2.Find(OB, index, VEYA_SCH2.Text.Length, RichTextBoxFinds.None)
                 VEYA_SCH2.SelectionLength = OB.Length
-                If index >= 1 Then
+                If index >= 0 Then
                     ' When no vbCr follows, Find gives -1 and selectEnd is negative, so only the
-                    ' semicolon is coloured. A semicolon at position 0 also colours only itself.
+                    ' semicolon is coloured.
                     selectEnd = VEYA_SCH2.Find(vbCr, index, VEYA_SCH2.Text.Length, RichTextBoxFinds.None) - index
                     If selectEnd > 0 Then
                         VEYA_SCH2.SelectionStart = index
@@ -117,6 +117,7 @@ Public Class RENKLE_LSP
 
 
         VEYA_SCH.Rtf = VEYA_SCH2.Rtf
+        VEYA_SCH2.Dispose()
 
         ' Setting 1.0 first makes the next value differ from the current one, so the saved zoom is
         ' applied again after the Rtf replacement.
