@@ -613,6 +613,7 @@ Partial Public Class ARDUINO
             a = rtbSearchedMe.Text.IndexOf(Chr(34), b + 1)
         End While
         rtbMeToSearch.Rtf = rtbSearchedMe.Rtf
+        rtbSearchedMe.Dispose()
         ' Mono's RTF round trip adds line ends after the text: they are cut off again.
         If rtbMeToSearch.TextLength > sb.Length Then
             rtbMeToSearch.Select(sb.Length, rtbMeToSearch.TextLength - sb.Length)

@@ -193,7 +193,7 @@ Public Class KODGÖSTER_KOPYALANIR
             Do While RTBpos <> -1 And RTBpos <> vRTB.Text.Length
                 RTBpos = vRTB.Find(cmnd, RTBpos, vRTB.Text.Length, RichTextBoxFinds.None)
                 vRTB.SelectionLength = cmnd.Length
-                If RTBpos >= 1 Then
+                If RTBpos >= 0 Then
                     ' When a line end follows the marker, the green run goes from the marker to
                     ' it; otherwise only the marker is coloured.
                     RTBpos2 = vRTB.Find(vbCr, RTBpos, vRTB.Text.Length, RichTextBoxFinds.None) - RTBpos
@@ -231,6 +231,7 @@ Public Class KODGÖSTER_KOPYALANIR
         Next
 
         RTB.Rtf = vRTB.Rtf
+        vRTB.Dispose()
         ' Setting 1 first makes the saved zoom take effect again after the Rtf assignment.
         RTB.ZoomFactor = 1
         RTB.ZoomFactor = vz

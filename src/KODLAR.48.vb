@@ -420,6 +420,7 @@ Partial Public Class KODLAR
         Next
         ' The visible box is changed once, with the finished result, rather than once per match.
         rtbMeToSearch.Rtf = rtbSearchedMe.Rtf
+        rtbSearchedMe.Dispose()
         ' Setting the zoom to 1 first makes the following assignment take effect, even when the
         ' saved zoom equals the value the control already holds.
         rtbMeToSearch.ZoomFactor = 1

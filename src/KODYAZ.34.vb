@@ -333,10 +333,9 @@ SONRAKİ1:
                 rtbFind = rtb2.Find(KLM01, rtbFind, rtb2.Text.Length, RichTextBoxFinds.None)
                 rtb2.SelectionLength = KLM01.Length
 
-                ' From position 1 on, the green runs from the marker to the next vbCr. Math.Min
-                ' gives 1 for both markers. Example: marker at 10 and vbCr at 14 give a length of
-                ' 5.
-                If rtbFind >= 1 Then
+                ' The green runs from the marker to the next vbCr. Math.Min gives 1 for both
+                ' markers. Example: marker at 10 and vbCr at 14 give a length of 5.
+                If rtbFind >= 0 Then
                     Dim Sonraki = rtb2.Find(vbCr, rtbFind, rtb2.Text.Length, RichTextBoxFinds.None) - rtbFind
                     ' When no vbCr follows, Find returns -1, Sonraki is negative, and only the
                     ' marker itself turns green.

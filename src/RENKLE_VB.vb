@@ -89,7 +89,7 @@ Public Class RENKLE_VB
                 While Not intResultado = -1 And Not intResultado = RanText1.Text.Length
                     intResultado = RanText1.Find(str1, intResultado, RanText1.Text.Length, RichTextBoxFinds.None)
                     RanText1.SelectionLength = str1.Length
-                    If intResultado >= 1 Then
+                    If intResultado >= 0 Then
                         ' This is the distance to the next line break. When none is found the
                         ' value is not positive, and only the marker itself stays selected.
                         intZoom = RanText1.Find(vbCr, intResultado, RanText1.Text.Length, RichTextBoxFinds.None) - intResultado
@@ -130,6 +130,7 @@ Public Class RENKLE_VB
             Next
 
             .Rtf = RanText1.Rtf
+            RanText1.Dispose()
             ' Setting 1 first makes the restore below a real change, so the saved zoom is applied
             ' again.
             .ZoomFactor = 1
