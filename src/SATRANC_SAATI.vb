@@ -28,20 +28,25 @@ Public Class SATRANC_SAATI
         ' seconds field holds.
         Dim SANIYE As Integer = 45
         Dim RESIM As New Bitmap(PictureBox1.Width, PictureBox1.Height)
-        Dim CIZ As Graphics = Graphics.FromImage(RESIM)
-        ' Moves the origin to the centre of the 200 x 200 box, so the hand is drawn from (0, 0).
-        CIZ.TranslateTransform(100, 100)
-        CIZ.DrawEllipse(New Pen(Brushes.Red, 3), -100, -100, 196, 196)
-        ' Seconds become a GDI+ angle at 6 degrees each. Zero degrees points right and y grows
-        ' downward, so the +45 offset turns zero seconds into 270 degrees, straight up. Example:
-        ' 15 seconds gives (15 + 45) * 6 = 360, pointing right, and the 90 pixel hand ends at (90,
-        ' 0).
-        Dim SANIYE_X As Integer = 90 * Math.Cos(6 * SANIYE * Math.PI / 180)
-        Dim SANIYE_Y As Integer = 90 * Math.Sin(6 * SANIYE * Math.PI / 180)
-        CIZ.DrawLine(New Pen(Color.Blue, 4), 0, 0, SANIYE_X, SANIYE_Y)
+        Using CIZ As Graphics = Graphics.FromImage(RESIM), KIRMIZI As New Pen(Brushes.Red, 3), MAVI As New Pen(Color.Blue, 4)
+            ' Moves the origin to the centre of the 200 x 200 box, so the hand is drawn from (0, 0).
+            CIZ.TranslateTransform(100, 100)
+            CIZ.DrawEllipse(KIRMIZI, -100, -100, 196, 196)
+            ' Seconds become a GDI+ angle at 6 degrees each. Zero degrees points right and y grows
+            ' downward, so the +45 offset turns zero seconds into 270 degrees, straight up. Example:
+            ' 15 seconds gives (15 + 45) * 6 = 360, pointing right, and the 90 pixel hand ends at (90,
+            ' 0).
+            Dim SANIYE_X As Integer = 90 * Math.Cos(6 * SANIYE * Math.PI / 180)
+            Dim SANIYE_Y As Integer = 90 * Math.Sin(6 * SANIYE * Math.PI / 180)
+            CIZ.DrawLine(MAVI, 0, 0, SANIYE_X, SANIYE_Y)
+        End Using
+        Dim ESKI1 As Image = PictureBox1.Image
+        Dim ESKI2 As Image = PictureBox2.Image
         PictureBox1.Image = RESIM
         ' One bitmap serves both boxes until each side's first tick replaces its own.
         PictureBox2.Image = RESIM
+        If ESKI1 IsNot Nothing Then ESKI1.Dispose()
+        If ESKI2 IsNot Nothing AndAlso ESKI2 IsNot ESKI1 Then ESKI2.Dispose()
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         RESET()
@@ -68,6 +73,7 @@ Public Class SATRANC_SAATI
         Timer2.Stop()
     End Sub
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
+        If SURE_BEYAZ_SANİYE <= 0 Then Timer1.Stop() : Exit Sub
         ' The count drops before the display, so the first tick after starting already shows one
         ' second less.
         SURE_BEYAZ_SANİYE -= 1
@@ -79,14 +85,17 @@ Public Class SATRANC_SAATI
         Dim SANIYE As Integer = TextBox4.Text + 45
 
         Dim RESIM As New Bitmap(PictureBox1.Width, PictureBox1.Height)
-        Dim CIZ As Graphics = Graphics.FromImage(RESIM)
-        CIZ.TranslateTransform(100, 100)
-        CIZ.DrawEllipse(New Pen(Brushes.Red, 3), -100, -100, 196, 196)
+        Using CIZ As Graphics = Graphics.FromImage(RESIM), KIRMIZI As New Pen(Brushes.Red, 3), MAVI As New Pen(Color.Blue, 4)
+            CIZ.TranslateTransform(100, 100)
+            CIZ.DrawEllipse(KIRMIZI, -100, -100, 196, 196)
 
-        Dim SANIYE_X As Integer = 90 * Math.Cos(6 * SANIYE * Math.PI / 180)
-        Dim SANIYE_Y As Integer = 90 * Math.Sin(6 * SANIYE * Math.PI / 180)
-        CIZ.DrawLine(New Pen(Color.Blue, 4), 0, 0, SANIYE_X, SANIYE_Y)
+            Dim SANIYE_X As Integer = 90 * Math.Cos(6 * SANIYE * Math.PI / 180)
+            Dim SANIYE_Y As Integer = 90 * Math.Sin(6 * SANIYE * Math.PI / 180)
+            CIZ.DrawLine(MAVI, 0, 0, SANIYE_X, SANIYE_Y)
+        End Using
+        Dim ESKI As Image = PictureBox1.Image
         PictureBox1.Image = RESIM
+        If ESKI IsNot Nothing AndAlso ESKI IsNot PictureBox2.Image Then ESKI.Dispose()
         ' Stops at zero, so the count does not go negative while this timer drives it.
         If SURE_BEYAZ_SANİYE <= 0 Then Timer1.Stop()
     End Sub
@@ -94,20 +103,24 @@ Public Class SATRANC_SAATI
     ''' Mirrors Timer1_Tick for black, using TextBox5, TextBox6 and PictureBox2.
     ''' </summary>
     Private Sub Timer2_Tick(sender As Object, e As EventArgs) Handles Timer2.Tick
+        If SURE_SİYAH_SANİYE <= 0 Then Timer2.Stop() : Exit Sub
         SURE_SİYAH_SANİYE -= 1
         TextBox5.Text = SURE_SİYAH_SANİYE \ 60
         TextBox6.Text = SURE_SİYAH_SANİYE - (SURE_SİYAH_SANİYE \ 60) * 60
 
         Dim SANIYE As Integer = TextBox6.Text + 45
         Dim RESIM As New Bitmap(PictureBox2.Width, PictureBox2.Height)
-        Dim CIZ As Graphics = Graphics.FromImage(RESIM)
-        CIZ.TranslateTransform(100, 100)
-        CIZ.DrawEllipse(New Pen(Brushes.Red, 3), -100, -100, 196, 196)
+        Using CIZ As Graphics = Graphics.FromImage(RESIM), KIRMIZI As New Pen(Brushes.Red, 3), MAVI As New Pen(Color.Blue, 4)
+            CIZ.TranslateTransform(100, 100)
+            CIZ.DrawEllipse(KIRMIZI, -100, -100, 196, 196)
 
-        Dim SANIYE_X As Integer = 90 * Math.Cos(6 * SANIYE * Math.PI / 180)
-        Dim SANIYE_Y As Integer = 90 * Math.Sin(6 * SANIYE * Math.PI / 180)
-        CIZ.DrawLine(New Pen(Color.Blue, 4), 0, 0, SANIYE_X, SANIYE_Y)
+            Dim SANIYE_X As Integer = 90 * Math.Cos(6 * SANIYE * Math.PI / 180)
+            Dim SANIYE_Y As Integer = 90 * Math.Sin(6 * SANIYE * Math.PI / 180)
+            CIZ.DrawLine(MAVI, 0, 0, SANIYE_X, SANIYE_Y)
+        End Using
+        Dim ESKI As Image = PictureBox2.Image
         PictureBox2.Image = RESIM
+        If ESKI IsNot Nothing AndAlso ESKI IsNot PictureBox1.Image Then ESKI.Dispose()
         If SURE_SİYAH_SANİYE <= 0 Then Timer2.Stop()
     End Sub
 
