@@ -107,7 +107,9 @@ Partial Public Class SCREEN1
             SEme.TransparencyKey = Nothing
             SEme.AllowTransparency = False
         ElseIf SE02 = False Then
-            RichTextBox3.BackColor = Color.White
+            If TabControl1.SelectedIndex = 0 Then RichTextBox1.BackColor = Color.White
+            If TabControl1.SelectedIndex = 1 Then RichTextBox2.BackColor = Color.White
+            If TabControl1.SelectedIndex = 2 Then RichTextBox3.BackColor = Color.White
             ' Every pure white pixel of the form becomes see-through, which is why text box
             ' backgrounds are set to white first.
             SEme.TransparencyKey = Color.White
@@ -222,6 +224,14 @@ Partial Public Class SCREEN1
         SESS.TopMost = False
         REGISTRY_SETVALUE()
     End Sub
+    Private Sub CIZIM_KALDIR(ByVal AD As String)
+        Dim ESKİ As Label = TryCast(Me.Controls(AD), Label)
+        Me.Controls.RemoveByKey(AD)
+        If ESKİ IsNot Nothing Then
+            If ESKİ.Image IsNot Nothing Then ESKİ.Image.Dispose()
+            ESKİ.Dispose()
+        End If
+    End Sub
     Sub ÖLÇÜ()
         'AÇI HESAPLAMASI
         Dim RSBD As New Bitmap(8000, 8000)
@@ -238,9 +248,10 @@ Partial Public Class SCREEN1
         RSBD_BRS = ColorDialog1.Color
         Dim RSBD_FR As New SolidBrush(RSBD_BRS)
         Static RSBD_ANGLE As Integer = 0
-        ' InputBox returns text that is implicitly converted to Integer. An empty entry, a
-        ' cancelled box or a non-numeric entry throws InvalidCastException.
-        RSBD_ANGLE = InputBox("AÇI", "AÇI", RSBD_ANGLE)
+        ' InputBox returns text that is converted to Integer. An empty entry, a
+        ' cancelled box or a non-numeric entry keeps the previous angle.
+        Dim RSBD_ANGLE_YENİ As Double
+        If Double.TryParse(InputBox("AÇI", "AÇI", RSBD_ANGLE), RSBD_ANGLE_YENİ) Then RSBD_ANGLE = CInt(RSBD_ANGLE_YENİ)
         ' GDI+ rotates clockwise because y grows downward, so negating the angle makes a positive
         ' entry turn counterclockwise on screen.
         RSBD_G.RotateTransform(0 - RSBD_ANGLE)
@@ -256,7 +267,8 @@ Partial Public Class SCREEN1
         Static RSBD_BS As Integer = 200
         ' The Double is rounded when stored in the Integer. ANGLE_START.X is 0, so the line length
         ' is the typed value, for example 200.
-        RSBD_BS = CDbl(InputBox("ÇİZGİ BOYU", "ÇİZGİ OLUŞTURMA", RSBD_BS)) + ANGLE_START.X
+        Dim RSBD_BS_YENİ As Double
+        If Double.TryParse(InputBox("ÇİZGİ BOYU", "ÇİZGİ OLUŞTURMA", RSBD_BS), RSBD_BS_YENİ) Then RSBD_BS = RSBD_BS_YENİ + ANGLE_START.X
         Dim RSBD_END As New Point(RSBD_BS, 0)
         Dim RSBD_TRI_END As New List(Of Point)
         RSBD_TRI_END.Add(New Point(RSBD_END.X, RSBD_END.Y))
@@ -264,7 +276,9 @@ Partial Public Class SCREEN1
         RSBD_TRI_END.Add(New Point(RSBD_END.X - 20, RSBD_END.Y - 6))
         RSBD_G.FillPolygon(RSBD_FR, RSBD_TRI_END.ToArray)
         ' The line is inset 4 px at each end so that it starts and stops under the arrowheads.
-        RSBD_G.DrawLine(New Pen(RSBD_BRS, 3), New Point(ANGLE_START.X + 4, ANGLE_START.Y), New Point(RSBD_END.X - 4, RSBD_END.Y))
+        Using RSBD_PEN As New Pen(RSBD_BRS, 3)
+            RSBD_G.DrawLine(RSBD_PEN, New Point(ANGLE_START.X + 4, ANGLE_START.Y), New Point(RSBD_END.X - 4, RSBD_END.Y))
+        End Using
         'YAZI GÖSTERİMİ
         Dim RSBD_TEXT_END As New Point(ANGLE_START.X + Math.Abs((ANGLE_START.X - RSBD_END.X) \ 2), 0)
         ' LineAlignment Far puts the bottom of the text at the point, so the label sits above the
@@ -275,7 +289,12 @@ Partial Public Class SCREEN1
        }
         Static RSBD_TEXT As String = "VB NET"
         RSBD_TEXT = InputBox("METİN", "BİLGİ GİRİŞİ", RSBD_TEXT)
-        RSBD_G.DrawString(RSBD_TEXT, New Font("ARIAL", 20), RSBD_FR, RSBD_TEXT_END, RSBD_TEXT_DIZ)
+        Using RSBD_FONT As New Font("ARIAL", 20)
+            RSBD_G.DrawString(RSBD_TEXT, RSBD_FONT, RSBD_FR, RSBD_TEXT_END, RSBD_TEXT_DIZ)
+        End Using
+        RSBD_FR.Dispose()
+        RSBD_TEXT_DIZ.Dispose()
+        RSBD_G.Dispose()
         '===========================================
         Dim RSBD_LBL As New Label
         ' A fixed name lets RemoveByKey drop the previous drawing, so only one drawing label is on
@@ -283,7 +302,7 @@ Partial Public Class SCREEN1
         RSBD_LBL.Name = "CIZIM"
         RSBD_LBL.Left = Me.Width
         RSBD_LBL.Dock = DockStyle.Fill
-        Me.Controls.RemoveByKey(RSBD_LBL.Name)
+        CIZIM_KALDIR(RSBD_LBL.Name)
         Me.Controls.Add(RSBD_LBL)
         ' The image is sized from the label after it is docked to fill the form.
         Dim RSBD_LBL_IMG As New Bitmap(RSBD_LBL.Width, RSBD_LBL.Height)
@@ -292,6 +311,8 @@ Partial Public Class SCREEN1
         ' of the label. For a 600x400 label the offset is (300-4000, 200-4000) = (-3700, -3800).
         RSBD_LBL_IMG_G.TranslateTransform(CInt(RSBD_LBL_IMG.Width \ 2 - RSBD.Width \ 2), CInt(RSBD_LBL_IMG.Height \ 2 - RSBD.Height \ 2))
         RSBD_LBL_IMG_G.DrawImage(RSBD, 0, 0, RSBD.Width, RSBD.Height)
+        RSBD_LBL_IMG_G.Dispose()
+        RSBD.Dispose()
         RSBD_LBL.Visible = True
         RSBD_LBL.Image = RSBD_LBL_IMG
         RSBD_LBL.BringToFront()
@@ -312,7 +333,8 @@ Partial Public Class SCREEN1
         Dim RSBD_FR As New SolidBrush(RSBD_BRS)
         RSBD_G.TranslateTransform(RSBD.Height \ 2, RSBD.Width \ 2)
         Static RSBD_ANGLE As Integer = 0
-        RSBD_ANGLE = InputBox("AÇI", "AÇI", RSBD_ANGLE)
+        Dim RSBD_ANGLE_YENİ As Double
+        If Double.TryParse(InputBox("AÇI", "AÇI", RSBD_ANGLE), RSBD_ANGLE_YENİ) Then RSBD_ANGLE = CInt(RSBD_ANGLE_YENİ)
         RSBD_G.RotateTransform(0 - RSBD_ANGLE)
         Dim ANGLE_START As New Point(0, 0)
         Dim RSBD_TRI_START As New List(Of Point)
@@ -322,9 +344,12 @@ Partial Public Class SCREEN1
         RSBD_G.FillPolygon(RSBD_FR, RSBD_TRI_START.ToArray)
         'ÖLÇÜ GÖSTERİMİ
         Static RSBD_BS As Integer = 200
-        RSBD_BS = CDbl(InputBox("ÇİZGİ BOYU", "ÇİZGİ OLUŞTURMA", RSBD_BS)) + ANGLE_START.X
+        Dim RSBD_BS_YENİ As Double
+        If Double.TryParse(InputBox("ÇİZGİ BOYU", "ÇİZGİ OLUŞTURMA", RSBD_BS), RSBD_BS_YENİ) Then RSBD_BS = RSBD_BS_YENİ + ANGLE_START.X
         Dim RSBD_END As New Point(RSBD_BS, 0)
-        RSBD_G.DrawLine(New Pen(RSBD_BRS, 3), New Point(ANGLE_START.X + 4, ANGLE_START.Y), New Point(RSBD_END.X - 4, RSBD_END.Y))
+        Using RSBD_PEN As New Pen(RSBD_BRS, 3)
+            RSBD_G.DrawLine(RSBD_PEN, New Point(ANGLE_START.X + 4, ANGLE_START.Y), New Point(RSBD_END.X - 4, RSBD_END.Y))
+        End Using
         'YAZI GÖSTERİMİ
         Dim RSBD_TEXT_END As New Point(ANGLE_START.X + Math.Abs((ANGLE_START.X - RSBD_END.X) \ 2), 0)
         Dim RSBD_TEXT_DIZ As New StringFormat With {
@@ -333,18 +358,25 @@ Partial Public Class SCREEN1
         }
         Static RSBD_TEXT As String = "VB NET"
         RSBD_TEXT = InputBox("METİN", "BİLGİ GİRİŞİ", RSBD_TEXT)
-        RSBD_G.DrawString(RSBD_TEXT, New Font("ARIAL", 20), RSBD_FR, RSBD_TEXT_END, RSBD_TEXT_DIZ)
+        Using RSBD_FONT As New Font("ARIAL", 20)
+            RSBD_G.DrawString(RSBD_TEXT, RSBD_FONT, RSBD_FR, RSBD_TEXT_END, RSBD_TEXT_DIZ)
+        End Using
+        RSBD_FR.Dispose()
+        RSBD_TEXT_DIZ.Dispose()
+        RSBD_G.Dispose()
         '===========================================
         Dim RSBD_LBL As New Label
         RSBD_LBL.Name = "CIZIM"
         RSBD_LBL.Left = Me.Width
         RSBD_LBL.Dock = DockStyle.Fill
-        Me.Controls.RemoveByKey(RSBD_LBL.Name)
+        CIZIM_KALDIR(RSBD_LBL.Name)
         Me.Controls.Add(RSBD_LBL)
         Dim RSBD_LBL_IMG As New Bitmap(RSBD_LBL.Width, RSBD_LBL.Height)
         Dim RSBD_LBL_IMG_G As Graphics = Graphics.FromImage(RSBD_LBL_IMG)
         RSBD_LBL_IMG_G.TranslateTransform(CInt(RSBD_LBL_IMG.Width \ 2 - RSBD.Width \ 2), CInt(RSBD_LBL_IMG.Height \ 2 - RSBD.Height \ 2))
         RSBD_LBL_IMG_G.DrawImage(RSBD, 0, 0, RSBD.Width, RSBD.Height)
+        RSBD_LBL_IMG_G.Dispose()
+        RSBD.Dispose()
         RSBD_LBL.Visible = True
         RSBD_LBL.Image = RSBD_LBL_IMG
         RSBD_LBL.BringToFront()
