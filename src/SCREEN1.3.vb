@@ -15,11 +15,13 @@ Partial Public Class SCREEN1
         FIRCA = New SolidBrush(RENK)
         ÇİZ.TranslateTransform(RESİM.Height \ 2, RESİM.Width \ 2)
         Static AÇI As Integer = 0
-        AÇI = InputBox("AÇI", "AÇI", AÇI)
+        Dim GİRİŞ As String = InputBox("AÇI", "AÇI", AÇI)
+        If IsNumeric(GİRİŞ) Then AÇI = CInt(GİRİŞ)
         ÇİZ.RotateTransform(-AÇI)
         Dim BAS As New Point(0, 0)
         Static UZUNLUK As Integer = 200
-        UZUNLUK = InputBox("ÇİZGİ BOYU", "ÇİZGİ OLUŞTURMA", UZUNLUK) + BAS.X
+        Dim BOY As String = InputBox("ÇİZGİ BOYU", "ÇİZGİ OLUŞTURMA", UZUNLUK)
+        If IsNumeric(BOY) Then UZUNLUK = CInt(BOY) + BAS.X
         Dim SON As New Point(UZUNLUK, 0)
         Dim OQ As New List(Of Point)
         OQ.Add(New Point(SON.X, SON.Y))
@@ -28,7 +30,9 @@ Partial Public Class SCREEN1
         OQ.Add(New Point(SON.X - 20, SON.Y + 6))
         OQ.Add(New Point(SON.X - 20, SON.Y - 6))
         ÇİZ.FillPolygon(FIRCA, OQ.ToArray)
-        ÇİZ.DrawLine(New Pen(RENK, 3), New Point(BAS.X + 4, BAS.Y), New Point(SON.X - 4, SON.Y))
+        Using KALEM As New Pen(RENK, 3)
+            ÇİZ.DrawLine(KALEM, New Point(BAS.X + 4, BAS.Y), New Point(SON.X - 4, SON.Y))
+        End Using
         ' The text anchor is the middle of the shaft, for example x = 100 for a length of 200.
         Dim TEXT_BAS As New Point(BAS.X + Math.Abs((BAS.X - SON.X) \ 2), 0)
         Dim TEXTFORMAT As New StringFormat
@@ -38,14 +42,18 @@ Partial Public Class SCREEN1
         TEXTFORMAT.Alignment = StringAlignment.Center
         Static YAZI As String = "VB NET"
         YAZI = InputBox("METİN", "BİLGİ GİRİŞİ", YAZI)
-        ÇİZ.DrawString(YAZI, New Font("ARIAL", 20), FIRCA, TEXT_BAS, TEXTFORMAT)
+        Using YAZITİPİ As New Font("ARIAL", 20)
+            ÇİZ.DrawString(YAZI, YAZITİPİ, FIRCA, TEXT_BAS, TEXTFORMAT)
+        End Using
         Dim ETİKET As New Label
         ETİKET.Name = "CIZIM"
         ETİKET.Left = Me.Width
         ETİKET.Dock = DockStyle.Fill
         ' Removing by name first makes each call replace the previous drawing instead of stacking
         ' labels.
+        Dim ESKİ As Control = Me.Controls("CIZIM")
         Me.Controls.RemoveByKey("CIZIM")
+        If ESKİ IsNot Nothing Then Me.BeginInvoke(New Action(Of Control)(AddressOf ESKİ_ÇİZİMİ_AT), ESKİ)
         Me.Controls.Add(ETİKET)
         ' The label's size is read after it is added with Dock.Fill, so this bitmap matches the
         ' area the label fills.
@@ -53,6 +61,11 @@ Partial Public Class SCREEN1
         Dim ÇİZ2 As Graphics = Graphics.FromImage(RESİM2)
         ÇİZ2.TranslateTransform((RESİM2.Width \ 2) - (RESİM.Width \ 2), (RESİM2.Height \ 2) - (RESİM.Height \ 2))
         ÇİZ2.DrawImage(RESİM, 0, 0, RESİM.Width, RESİM.Height)
+        ÇİZ2.Dispose()
+        ÇİZ.Dispose()
+        RESİM.Dispose()
+        FIRCA.Dispose()
+        TEXTFORMAT.Dispose()
         ETİKET.Visible = True
         ETİKET.Image = RESİM2
         ETİKET.BringToFront()
@@ -114,13 +127,13 @@ Partial Public Class SCREEN1
         Label1.Text = "*" & Path.GetExtension(OpenFileDialog1.FileName)
 
         If TabControl1.SelectedIndex = 0 Then
-            RichTextBox1.LoadFile(OpenFileDialog1.FileName)
+            DOSYA_YÜKLE(RichTextBox1, OpenFileDialog1.FileName)
         End If
         If TabControl1.SelectedIndex = 1 Then
-            RichTextBox2.LoadFile(OpenFileDialog1.FileName)
+            DOSYA_YÜKLE(RichTextBox2, OpenFileDialog1.FileName)
         End If
         If TabControl1.SelectedIndex = 2 Then
-            RichTextBox3.LoadFile(OpenFileDialog1.FileName)
+            DOSYA_YÜKLE(RichTextBox3, OpenFileDialog1.FileName)
         End If
         RTF_KAYDET()
         RTF_GÖSTER()
@@ -275,9 +288,13 @@ Partial Public Class SCREEN1
         If TabControl1.SelectedIndex = 2 Then
             RTB = RichTextBox3
         End If
-        RTB.Find(RTB.Lines(RTB.GetLineFromCharIndex(RTB.SelectionStart)).ToString)
+        Dim SATIRNO As Integer = RTB.GetLineFromCharIndex(RTB.SelectionStart)
+        Dim BAŞ As Integer = RTB.GetFirstCharIndexFromLine(SATIRNO)
+        Dim SON As Integer = RTB.GetFirstCharIndexFromLine(SATIRNO + 1)
+        If SON < 0 Then SON = RTB.TextLength
+        RTB.Select(BAŞ, SON - BAŞ)
         RTB.SelectionColor = System.Drawing.Color.Red
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".ForeColor.ToArgb", System.Drawing.Color.Red.ToArgb)
         RTB.SelectionLength = 0
         RTF_GÖSTER()
     End Sub
@@ -325,7 +342,7 @@ Partial Public Class SCREEN1
         ' Clearing every background first leaves only the chosen line highlighted.
         RTB.SelectAll()
         RTB.SelectionBackColor = RTB.BackColor
-        If SATIR_ <= ARRAY_.Count - 1 Then
+        If SATIR_ >= 0 AndAlso SATIR_ <= ARRAY_.Count - 1 Then
             RTB.SelectionStart = ARRAY_(SATIR_)(1)
             RTB.SelectionLength = ARRAY_(SATIR_)(2)
         Else
@@ -337,7 +354,7 @@ Partial Public Class SCREEN1
         ColorDialog1.ShowDialog()
         YEDEK = ColorDialog1.Color
         RTB.SelectionBackColor = YEDEK
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".SelectionBackColor.ToArgb", YEDEK.ToArgb)
         RTB.SelectionLength = 0
         RTF_GÖSTER()
     End Sub
@@ -395,7 +412,7 @@ Partial Public Class SCREEN1
             RENK = ColorDialog1.Color
         End If
         RTB.SelectionBackColor = RENK
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".SelectionBackColor.ToArgb", RENK.ToArgb)
 
         RTB.SelectionLength = 0
         ' Moves the caret one character back, to the end of the previous line. At index 0 the Abs
@@ -457,7 +474,7 @@ Partial Public Class SCREEN1
             RENK = ColorDialog1.Color
         End If
         RTB.SelectionBackColor = RENK
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb)
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".SelectionBackColor.ToArgb", RENK.ToArgb)
 
         RTB.SelectionLength = 0
         RTB.SelectionStart = Math.Abs(RTB.SelectionStart - 1)
@@ -520,5 +537,17 @@ Partial Public Class SCREEN1
         ' a value named "<box name>.BackColor.ToArgb".
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".BackColor.ToArgb", ColorDialog1.Color.ToArgb)
         RTF_GÖSTER()
+    End Sub
+    Private Sub ESKİ_ÇİZİMİ_AT(ByVal ESKİ As Control)
+        Dim ETK As Label = TryCast(ESKİ, Label)
+        If ETK IsNot Nothing AndAlso ETK.Image IsNot Nothing Then ETK.Image.Dispose()
+        ESKİ.Dispose()
+    End Sub
+    Private Sub DOSYA_YÜKLE(ByVal RTB As RichTextBox, ByVal DOSYA_ADI As String)
+        Try
+            RTB.LoadFile(DOSYA_ADI)
+        Catch ex As ArgumentException
+            RTB.LoadFile(DOSYA_ADI, RichTextBoxStreamType.PlainText)
+        End Try
     End Sub
 End Class

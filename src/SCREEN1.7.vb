@@ -211,7 +211,7 @@ Partial Public Class SCREEN1
         ColorDialog1.ShowDialog()
         BC = ColorDialog1.Color
         RTB1.SelectionBackColor() = BC
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb) 'REGISTRY YAZIYORUZ
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".SelectionBackColor.ToArgb", ColorDialog1.Color.ToArgb) 'REGISTRY YAZIYORUZ
         RTB1.SelectionLength = 0
         RTF_GÖSTER()
     End Sub
