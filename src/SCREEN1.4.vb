@@ -172,10 +172,11 @@ Partial Public Class SCREEN1
 
             Rich.ForeColor = Color.Red
             Rich.AppendText(Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName) & vbNewLine)
-            Dim img As Image = Image.FromFile(OpenFileDialog1.FileName)
-            ' The picture is inserted by pasting, so this replaces whatever was on the clipboard.
-            Clipboard.SetDataObject(img)
-            Rich.Paste()
+            Using img As Image = Image.FromFile(OpenFileDialog1.FileName)
+                ' The picture is inserted by pasting, so this replaces whatever was on the clipboard.
+                Clipboard.SetDataObject(img, True)
+                Rich.Paste()
+            End Using
             'RESİM
             RTF_KAYDET()
             REGISTRY_SETVALUE()
@@ -214,7 +215,7 @@ Partial Public Class SCREEN1
         If TabControl1.SelectedIndex = 1 Then Rich = RichTextBox2
         If TabControl1.SelectedIndex = 2 Then Rich = RichTextBox3
 
-        My.Computer.Registry.SetValue(("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name), "SONDOSYA", SONRAKİDOSYA)
+        My.Computer.Registry.SetValue(("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name), "SONDOSYA" & TabControl1.SelectedIndex, SONRAKİDOSYA)
 
         Rich.Clear()
         If TabControl1.SelectedIndex = 0 Or TabControl1.SelectedIndex = 2 Then Rich.SelectionAlignment = System.Windows.Forms.HorizontalAlignment.Left
