@@ -170,8 +170,8 @@ Partial Public Class SCREEN1
         If TabControl1.SelectedIndex = 2 Then
             RichTextBox = RichTextBox3
         End If
-        ' Unlike the other stepping routines, this writes SONDOSYA with no tab index.
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, "SONDOSYA", NewFileName)
+        ' Like the other stepping routines, this writes SONDOSYA followed by the tab index.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, "SONDOSYA" & TabControl1.SelectedIndex, NewFileName)
         RichTextBox.Clear()
         If TabControl1.SelectedIndex = 0 Or TabControl1.SelectedIndex = 2 Then
             RichTextBox.SelectionAlignment = HorizontalAlignment.Left
@@ -186,8 +186,9 @@ Partial Public Class SCREEN1
         Dim Img As Image = Bitmap.FromFile(NewFileName)
         ' RichTextBox has no direct call for inserting an image, so it goes through the clipboard.
         ' This replaces whatever the user had on the clipboard.
-        Clipboard.SetDataObject(Img)
+        Clipboard.SetDataObject(Img, True)
         RichTextBox.Paste()
+        Img.Dispose()
         RTF_KAYDET()
         ' Resets the zoom field, because a new picture is shown at zoom 1.
         TB03_ZOOM.Text = 1
@@ -234,8 +235,9 @@ Partial Public Class SCREEN1
         RichTextBox.AppendText(System.IO.Path.GetFileNameWithoutExtension(NewFileName) & vbCrLf)
         RichTextBox.SelectionStart = RichTextBox.TextLength + 1
         Dim Img As Image = Bitmap.FromFile(NewFileName)
-        Clipboard.SetDataObject(Img)
+        Clipboard.SetDataObject(Img, True)
         RichTextBox.Paste()
+        Img.Dispose()
         RTF_KAYDET()
         TB03_ZOOM.Text = 1
         REGISTRY_SETVALUE()
@@ -280,8 +282,9 @@ Partial Public Class SCREEN1
         RichTextBox.AppendText(System.IO.Path.GetFileNameWithoutExtension(NewFileName) & vbCrLf)
         RichTextBox.SelectionStart = RichTextBox.TextLength + 1
         Dim Img As Image = Bitmap.FromFile(NewFileName)
-        Clipboard.SetDataObject(Img)
+        Clipboard.SetDataObject(Img, True)
         RichTextBox.Paste()
+        Img.Dispose()
         TB03_ZOOM.Text = 1
         RTF_KAYDET()
         REGISTRY_SETVALUE()
@@ -297,9 +300,8 @@ Partial Public Class SCREEN1
         If OpenFileDialog1.ShowDialog() = DialogResult.OK Then
             REGISTRY_GETVALUE()
             REGISTRY_SETVALUE()
-            RichTextBox1.AppendText(System.IO.Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName) & vbCrLf)
             Dim LIMG As Image = Bitmap.FromFile(OpenFileDialog1.FileName)
-            Clipboard.SetDataObject(LIMG)
+            Clipboard.SetDataObject(LIMG, True)
             Dim SCRN = New RichTextBox
             If TabControl1.SelectedIndex = 0 Then
                 SCRN = RichTextBox1
@@ -315,9 +317,11 @@ Partial Public Class SCREEN1
             ElseIf TabControl1.SelectedIndex = 1 Then
                 SCRN.SelectionAlignment = HorizontalAlignment.Center
             End If
+            SCRN.AppendText(System.IO.Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName) & vbCrLf)
             ' The newline makes the pasted picture start on a new line.
             SCRN.AppendText(vbCrLf)
             SCRN.Paste()
+            LIMG.Dispose()
             RTF_KAYDET()
             RTF_GÖSTER()
         End If
@@ -428,7 +432,7 @@ Partial Public Class SCREEN1
         RTF_GÖSTER()
     End Sub
     Sub CM_FONT()
-        FontDialog1.ShowDialog()
+        If FontDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim SCRN = New RichTextBox
         If TabControl1.SelectedIndex = 0 Then
             SCRN = RichTextBox1
@@ -445,7 +449,7 @@ Partial Public Class SCREEN1
         RTF_GÖSTER()
     End Sub
     Sub CM_RENK()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> DialogResult.OK Then Exit Sub
         Dim RichTextBox = New RichTextBox
         If TabControl1.SelectedIndex = 0 Then
             RichTextBox = RichTextBox1
