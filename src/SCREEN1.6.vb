@@ -173,7 +173,7 @@ Partial Public Class SCREEN1
         If TabControl1.SelectedIndex = 2 Then RTB = My.Forms.SCREEN4.RichTextBox3
         If e.KeyCode = Keys.Up Or e.KeyCode = Keys.Right Then
             RTB.ZoomFactor = Math.Round(RTB.ZoomFactor + 0.05, 2)
-        ElseIf e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left Then
+        ElseIf (e.KeyCode = Keys.Down Or e.KeyCode = Keys.Left) And Math.Round(RTB.ZoomFactor - 0.05, 2) > 1 / 64 Then
             RTB.ZoomFactor = Math.Round(RTB.ZoomFactor - 0.05, 2)
         End If
         TB03_ZOOM.Text = RTB.ZoomFactor
@@ -364,7 +364,8 @@ Partial Public Class SCREEN1
         ListBox1.Dock = DockStyle.Fill
 
         ' The bitmap only provides a Graphics object to measure item text.
-        Dim g = Graphics.FromImage(New Bitmap(Width, Height))
+        Dim bmp As New Bitmap(Width, Height)
+        Dim g = Graphics.FromImage(bmp)
         Dim maxWidth As Integer = 0
         For i As Integer = 0 To A1.Count - 1
             maxWidth = Math.Max(maxWidth, g.MeasureString(A1.Item(i), ListBox1.Font).Width)
@@ -374,6 +375,8 @@ Partial Public Class SCREEN1
         ' Height is one text line per item plus 50, capped at the primary screen's working area,
         ' e.g. 40 items of 15 px give 650.
         F1.Height = Math.Min(A1.Count * g.MeasureString("A", ListBox1.Font).Height + 50, maxSize.Height)
+        g.Dispose()
+        bmp.Dispose()
         Dim posLeft = MousePosition.X '...copy the current mouse position
         ' The popup opens at the cursor's X position and is centered vertically on the cursor.
         Dim posTop = MousePosition.Y - F1.Height \ 2
