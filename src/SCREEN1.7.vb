@@ -74,7 +74,7 @@ Partial Public Class SCREEN1
         RTB1.SelectionBackColor() = BC
         ' Saved under HKEY_CURRENT_USER\SOFTWARE\VBNET\ plus the form name, with one value name
         ' per box.
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb) 'REGISTRY YAZIYORUZ
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".SelectionBackColor.ToArgb", BC.ToArgb) 'REGISTRY YAZIYORUZ
         RTB1.SelectionLength = 0
         ' Moves the caret back one character. Abs keeps it non-negative, so offset 0 becomes 1.
         RTB1.SelectionStart = Abs(RTB1.SelectionStart - 1)
@@ -130,7 +130,7 @@ Partial Public Class SCREEN1
             BC = ColorDialog1.Color
         End If
         RTB1.SelectionBackColor() = BC
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb) 'REGISTRY YAZIYORUZ
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".SelectionBackColor.ToArgb", BC.ToArgb) 'REGISTRY YAZIYORUZ
         RTB1.SelectionLength = 0
         RTB1.SelectionStart = Abs(RTB1.SelectionStart - 1)
         RTF_GÖSTER()
@@ -145,11 +145,11 @@ Partial Public Class SCREEN1
         If RTB1.SelectionLength = 0 Then
             Exit Sub
         End If
-        ' Find selects the first place in the box where the caret line's text occurs, so an
-        ' identical earlier line is the one coloured red.
-        RTB1.Find(RTB1.Lines(RTB1.GetLineFromCharIndex(RTB1.SelectionStart)).ToString)
+        ' Find searches from the start of the caret line, so that line itself is the one
+        ' coloured red.
+        RTB1.Find(RTB1.Lines(RTB1.GetLineFromCharIndex(RTB1.SelectionStart)).ToString, RTB1.GetFirstCharIndexFromLine(RTB1.GetLineFromCharIndex(RTB1.SelectionStart)), RichTextBoxFinds.None)
         RTB1.SelectionColor() = Color.Red
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".ForeColor.ToArgb", ColorDialog1.Color.ToArgb) 'REGISTRY YAZIYORUZ
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER" & "\SOFTWARE\VBNET\" & Me.Name, RTB1.Name + ".ForeColor.ToArgb", Color.Red.ToArgb) 'REGISTRY YAZIYORUZ
         RTB1.SelectionLength = 0
         RTF_GÖSTER()
     End Sub
@@ -201,7 +201,7 @@ Partial Public Class SCREEN1
         Next
         RTB1.SelectAll()
         RTB1.SelectionBackColor = RTB1.BackColor
-        If J <= TList.Count - 1 Then
+        If J >= 0 AndAlso J <= TList.Count - 1 Then
             RTB1.SelectionStart = TList(J)(1)
             RTB1.SelectionLength = TList(J)(2)
         Else
