@@ -253,8 +253,8 @@ Partial Public Class SCREEN1
         Dim KEY As String = "HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Name
 
         If CheckBox1.Checked Then
-            SCREEN2.Left = My.Computer.Registry.GetValue(KEY, "SCREEN2.Left", 50)
-            SCREEN2.Top = My.Computer.Registry.GetValue(KEY, "SCREEN2.Top", 150)
+            SCREEN2.Left = If(My.Computer.Registry.GetValue(KEY, "SCREEN2.Left", 50), 50)
+            SCREEN2.Top = If(My.Computer.Registry.GetValue(KEY, "SCREEN2.Top", 150), 150)
             SCREEN2.Show()
             TabControl1.SelectedIndex = 0
         Else
