@@ -452,7 +452,9 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
         For Each ÖĞE As Object In ComboBox1.Items
             CLIPBOARD_STRING_BUILDER.AppendLine(ÖĞE)
         Next
-        Clipboard.SetText(CLIPBOARD_STRING_BUILDER.ToString)
+        If CLIPBOARD_STRING_BUILDER.Length > 0 Then
+            Clipboard.SetText(CLIPBOARD_STRING_BUILDER.ToString)
+        End If
 
 
     End Sub

@@ -38,9 +38,11 @@ Partial Public Class SQL_SERVER
             sonuc.AppendLine(item)
         Next
 
-        ' Clipboard.SetText throws on an empty string, so this needs ComboBox2 to hold at least
-        ' one item that yields text.
-        Clipboard.SetText(sonuc.ToString())
+        ' Clipboard.SetText throws on an empty string, so nothing is copied when ComboBox2 yields
+        ' no text.
+        If sonuc.Length > 0 Then
+            Clipboard.SetText(sonuc.ToString())
+        End If
     End Sub
 
     ''' <summary>
