@@ -59,6 +59,13 @@ Public Class TABAN_ARİTMATİĞİ
             Exit Sub
         End If
 
+        ' Negative numbers and values beyond the Long range are rejected like other invalid input.
+        If CDbl(TB01_SAYI.Text) < 0 Or CDbl(TB01_SAYI.Text) >= Long.MaxValue Then
+            TB03_SONUÇ.Clear()
+            DGV.Rows.Clear()
+            Exit Sub
+        End If
+
         Dim SAYI As Long = TB01_SAYI.Text
         Dim TABAN As Long = TB02_TABAN.Text
 
@@ -307,10 +314,12 @@ Public Class TABAN_ARİTMATİĞİ
     Private Sub TB02_TABAN_KeyUp(sender As Object, e As KeyEventArgs) Handles TB02_TABAN.KeyUp
         ' Up and Down step the base, and the upper clamp sits between them so Up never goes past
         ' 36. The lower clamp stops at 1, which HESAPLA_ÇEVİR then rejects and clears.
-        If e.KeyCode = Keys.Up Then TB02_TABAN.Text += 1
-        If TB02_TABAN.Text >= 37 Then TB02_TABAN.Text = 36
-        If e.KeyCode = Keys.Down Then TB02_TABAN.Text -= 1
-        If TB02_TABAN.Text <= 0 Then TB02_TABAN.Text = 1
+        If IsNumeric(TB02_TABAN.Text) Then
+            If e.KeyCode = Keys.Up Then TB02_TABAN.Text += 1
+            If TB02_TABAN.Text >= 37 Then TB02_TABAN.Text = 36
+            If e.KeyCode = Keys.Down Then TB02_TABAN.Text -= 1
+            If TB02_TABAN.Text <= 0 Then TB02_TABAN.Text = 1
+        End If
         HESAPLA_ÇEVİR()
     End Sub
 
@@ -324,6 +333,7 @@ Public Class TABAN_ARİTMATİĞİ
             If IsNumeric(TB01_SAYI.Text) = False Then TB01_SAYI.Text = 1
             Dim SAYI As Long = TB01_SAYI.Text
             Dim TABAN As Integer = TB02_TABAN.Text
+            If TABAN <= 1 Then Exit Sub
             Dim A1 As New List(Of Long)
             Dim N1 As Long = 0
             ' For 0 the loop runs once and ends at a sum of 1, giving 0. The bound SAYI only caps
@@ -350,6 +360,7 @@ Public Class TABAN_ARİTMATİĞİ
             If IsNumeric(TB01_SAYI.Text) = False Then TB01_SAYI.Text = 1
             Dim SAYI As Long = TB01_SAYI.Text
             Dim TABAN As Integer = TB02_TABAN.Text
+            If TABAN <= 1 Then Exit Sub
             SAYI *= TABAN
             Dim A1 As New List(Of Long)
             For R = 0 To SAYI
