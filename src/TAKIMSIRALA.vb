@@ -78,7 +78,7 @@ Public Class TAKIMSIRALA
         For R = 0 To DataGridView1.Rows.Count - 1
             ' Win 3, draw 1, loss 0. The three tests cannot overlap, so a row gets exactly one of
             ' these results.
-            If DataGridView1(2, R).Value < DataGridView1(3, R).Value Then
+            If CDbl(DataGridView1(2, R).Value) < CDbl(DataGridView1(3, R).Value) Then
                 DataGridView1(4, R).Value = 0
                 DataGridView1(5, R).Value = 3
                 ' Column 6 is the home side's goal difference and column 7 is always its negative:
@@ -87,13 +87,13 @@ Public Class TAKIMSIRALA
                 DataGridView1(7, R).Value = DataGridView1(3, R).Value - DataGridView1(2, R).Value
             End If
 
-            If DataGridView1(2, R).Value = DataGridView1(3, R).Value Then
+            If CDbl(DataGridView1(2, R).Value) = CDbl(DataGridView1(3, R).Value) Then
                 DataGridView1(4, R).Value = 1
                 DataGridView1(5, R).Value = 1
                 DataGridView1(6, R).Value = DataGridView1(2, R).Value - DataGridView1(3, R).Value
                 DataGridView1(7, R).Value = DataGridView1(3, R).Value - DataGridView1(2, R).Value
             End If
-            If DataGridView1(2, R).Value > DataGridView1(3, R).Value Then
+            If CDbl(DataGridView1(2, R).Value) > CDbl(DataGridView1(3, R).Value) Then
                 DataGridView1(4, R).Value = 3
                 DataGridView1(5, R).Value = 0
                 DataGridView1(6, R).Value = DataGridView1(2, R).Value - DataGridView1(3, R).Value
