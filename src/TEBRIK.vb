@@ -177,6 +177,12 @@ Public Class TEBRIK
         MsgBox("KAYIT TAMAMLANDI")
     End Sub
 
+    Private R1 As Integer = -1
+
+    Private Sub PrintDocument1_BeginPrint(sender As Object, e As Printing.PrintEventArgs) Handles PrintDocument1.BeginPrint
+        R1 = -1
+    End Sub
+
     Private Sub PrintDocument1_PrintPage(sender As Object, e As Printing.PrintPageEventArgs) Handles PrintDocument1.PrintPage
         ' Alignment and LineAlignment both set to Center mean the point passed to DrawString is
         ' the middle of the text, not its top-left corner.
@@ -186,27 +192,30 @@ Public Class TEBRIK
         ' From here on, positions are in millimetres. Font sizes are still in points, since these
         ' Font constructors default to GraphicsUnit.Point.
         e.Graphics.PageUnit = GraphicsUnit.Millimeter
-        ' Static keeps R1 between PrintPage calls, so each call prints the next row. The initial
-        ' -1 is applied only once per form instance. After that, only the reset at the end of a
-        ' run puts it back, so the next print or preview starts again at row 0.
-        Static R1 As Integer = -1 : R1 += 1
+        ' R1 is a form field, so it keeps its value between PrintPage calls and each call prints
+        ' the next row. BeginPrint sets it to -1 at the start of every print or preview, so each
+        ' run starts again at row 0.
+        R1 += 1
         ' The last grid row is the empty new-row placeholder (AllowUserToAddRows is True), so
         ' Rows.Count - 2 is the last data row. With three data rows, Rows.Count is 4 and R1 is
-        ' capped at 2. This needs at least one data row; with only the placeholder, the cap is -1
-        ' and Rows(-1) is read.
+        ' capped at 2. This needs at least one data row; with only the placeholder, the job is
+        ' cancelled before any row is read.
+        If DataGridView1.Rows.Count < 2 Then YAZI_ORTA.Dispose() : e.Cancel = True : Exit Sub
         R1 = Math.Min(R1, DataGridView1.Rows.Count - 2)
         Dim R As DataGridViewRow = DataGridView1.Rows(R1)
+        Dim BASLIK_FONT As New Font("ARIAL", 14, FontStyle.Underline Or FontStyle.Italic Or FontStyle.Bold)
+        Dim YAZI_FONT As New Font("ARIAL", 14, FontStyle.Bold)
 
-        e.Graphics.DrawString("ALICI", New Font("ARIAL", 14, FontStyle.Underline Or FontStyle.Italic Or FontStyle.Bold),
+        e.Graphics.DrawString("ALICI", BASLIK_FONT,
                    Brushes.Black, 150, 160)
 
         e.Graphics.DrawString(R.Cells(0).Value & " " & R.Cells(1).Value & " " & R.Cells(2).Value,
-                    New Font("ARIAL", 14, FontStyle.Bold), Brushes.Black, 150, 170)
+                    YAZI_FONT, Brushes.Black, 150, 170)
 
-        e.Graphics.DrawString(R.Cells(3).Value, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(R.Cells(3).Value, YAZI_FONT,
                     Brushes.Black, 150, 180)
 
-        e.Graphics.DrawString(R.Cells(4).Value, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(R.Cells(4).Value, YAZI_FONT,
                     Brushes.Black, 150, 190)
         ' The message is centred on (140, 95) mm and the closing line on (140, 110) mm, drawn in
         ' the combo boxes' own fonts.
@@ -217,14 +226,15 @@ Public Class TEBRIK
         ' Sender block in the top-left corner: heading at (20, 20) mm, then the three text boxes
         ' 10 mm apart.
         e.Graphics.DrawString("GÖNDEREN",
-                 New Font("ARIAL", 14, FontStyle.Underline Or FontStyle.Italic Or FontStyle.Bold),
+                 BASLIK_FONT,
                  Brushes.Black, 20, 20)
-        e.Graphics.DrawString(TextBox1.Text, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(TextBox1.Text, YAZI_FONT,
                  Brushes.Black, 20, 30)
-        e.Graphics.DrawString(TextBox2.Text, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(TextBox2.Text, YAZI_FONT,
                  Brushes.Black, 20, 40)
-        e.Graphics.DrawString(TextBox3.Text, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(TextBox3.Text, YAZI_FONT,
                  Brushes.Black, 20, 50)
+        BASLIK_FONT.Dispose() : YAZI_FONT.Dispose() : YAZI_ORTA.Dispose()
 
         ' With three data rows, the pages run at R1 = 0, 1 and 2. On R1 = 2 the test 2 < 2 fails,
         ' so the counter returns to -1 and the job ends after three pages.
@@ -248,31 +258,34 @@ Public Class TEBRIK
         Dim R As DataGridViewRow = DataGridView1.Rows(DataGridView1.CurrentRow.Index)
 
         PrintDocument2.DocumentName = R.Cells(1).Value & " " & R.Cells(2).Value
+        Dim BASLIK_FONT As New Font("ARIAL", 14, FontStyle.Underline Or FontStyle.Italic Or FontStyle.Bold)
+        Dim YAZI_FONT As New Font("ARIAL", 14, FontStyle.Bold)
 
-        e.Graphics.DrawString("ALICI", New Font("ARIAL", 14, FontStyle.Underline Or FontStyle.Italic Or FontStyle.Bold),
+        e.Graphics.DrawString("ALICI", BASLIK_FONT,
                    Brushes.Black, 150, 160)
 
         e.Graphics.DrawString(R.Cells(0).Value & " " & R.Cells(1).Value & " " & R.Cells(2).Value,
-                    New Font("ARIAL", 14, FontStyle.Bold), Brushes.Black, 150, 170)
+                    YAZI_FONT, Brushes.Black, 150, 170)
 
-        e.Graphics.DrawString(R.Cells(3).Value, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(R.Cells(3).Value, YAZI_FONT,
                     Brushes.Black, 150, 180)
 
-        e.Graphics.DrawString(R.Cells(4).Value, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(R.Cells(4).Value, YAZI_FONT,
                     Brushes.Black, 150, 190)
         e.Graphics.DrawString(ComboBox1.Text, ComboBox1.Font, Brushes.Black, 140,
                                      95, YAZI_ORTA)
         e.Graphics.DrawString(ComboBox2.Text, ComboBox2.Font,
                                      Brushes.Black, 140, 110, YAZI_ORTA)
         e.Graphics.DrawString("GÖNDEREN",
-                    New Font("ARIAL", 14, FontStyle.Underline Or FontStyle.Italic Or FontStyle.Bold),
+                    BASLIK_FONT,
                     Brushes.Black, 20, 20)
-        e.Graphics.DrawString(TextBox1.Text, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(TextBox1.Text, YAZI_FONT,
                     Brushes.Black, 20, 30)
-        e.Graphics.DrawString(TextBox2.Text, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(TextBox2.Text, YAZI_FONT,
                     Brushes.Black, 20, 40)
-        e.Graphics.DrawString(TextBox3.Text, New Font("ARIAL", 14, FontStyle.Bold),
+        e.Graphics.DrawString(TextBox3.Text, YAZI_FONT,
                     Brushes.Black, 20, 50)
+        BASLIK_FONT.Dispose() : YAZI_FONT.Dispose() : YAZI_ORTA.Dispose()
         PrintDocument2.Dispose()
     End Sub
     Sub REGISTRY_PDF_CREATER_YAZICI_AÇ()
@@ -584,9 +597,8 @@ Public Class TEBRIK
         PrintDocument1.DefaultPageSettings.Landscape = True
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = PrintDialog1.PrinterSettings.PrinterName
         PrintPreviewDialog1.WindowState = FormWindowState.Maximized
-        ' The preview renders all pages through the Static counter in PrintDocument1_PrintPage.
-        ' The counter is reset after the last page, so a later print still starts at the first
-        ' row.
+        ' The preview renders all pages through the row counter R1 of PrintDocument1_PrintPage.
+        ' BeginPrint resets the counter, so a later print still starts at the first row.
         PrintPreviewDialog1.Document = PrintDocument1
         PrintPreviewDialog1.ShowDialog()
     End Sub
