@@ -226,7 +226,7 @@ Partial Class OPT20
         Me.Button9.Name = "Button9"
         Me.Button9.Size = New System.Drawing.Size(576, 34)
         Me.Button9.TabIndex = 2
-        Me.Button9.Text = "MsgBox(DateDiff(DateInterval.Year, CDate(""15/5/1965""), Date.Now))"
+        Me.Button9.Text = "MsgBox(DateDiff(DateInterval.Year, #5/15/1965#, Date.Now))"
         Me.Button9.TextAlign = System.Drawing.ContentAlignment.TopLeft
         Me.Button9.UseVisualStyleBackColor = True
         '

@@ -49,9 +49,9 @@ Public Class OPT20
         MsgBox(DateAdd(DateInterval.Hour, -325, CDate("12/02/2012")))
     End Sub
     Private Sub Button9_Click(sender As Object, e As EventArgs) Handles Button9.Click
-        ' "15/5/1965" only parses where the day comes first. DateDiff by Year counts year
+        ' A #...# literal is always month/day, whatever the culture. DateDiff by Year counts year
         ' boundaries crossed, so it is the current year minus 1965 whatever the month and day.
-        MsgBox(DateDiff(DateInterval.Year, CDate("15/5/1965"), Date.Now))
+        MsgBox(DateDiff(DateInterval.Year, #5/15/1965#, Date.Now))
     End Sub
     Private Sub Button10_Click(sender As Object, e As EventArgs) Handles Button10.Click
         ' InputBox returns a String that is converted to Date. Cancel or unreadable text ends
@@ -177,7 +177,7 @@ Public Class OPT20
         sb.AppendLine(" \cf1 End\cf2  \cf1 Sub\cf2\par")
         sb.AppendLine("\par")
         sb.AppendLine(" \cf1 Private\cf2  \cf1 Sub\cf2  Button9_Click(\cf1 ByVal\cf2  sender \cf1 As\cf2  System.Object, \cf1 ByVal\cf2  e \cf1 As\cf2  System.EventArgs) \cf1 Handles\cf2  Button9.Click\par")
-        sb.AppendLine("  MsgBox(DateDiff(DateInterval.Year, \cf1 CDate\cf2 (\cf4 ""15/5/1965""\cf2 ), \cf1 Date\cf2 .Now))\par")
+        sb.AppendLine("  MsgBox(DateDiff(DateInterval.Year, #5/15/1965#, \cf1 Date\cf2 .Now))\par")
         sb.AppendLine(" \cf1 End\cf2  \cf1 Sub\cf2\par")
         sb.AppendLine("\par")
         sb.AppendLine(" \cf1 Private\cf2  \cf1 Sub\cf2  Button10_Click(\cf1 ByVal\cf2  sender \cf1 As\cf2  System.Object, \cf1 ByVal\cf2  e \cf1 As\cf2  System.EventArgs) \cf1 Handles\cf2  Button10.Click\par")

@@ -1,9 +1,8 @@
 Public Class UYG04
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' The string converts using the current culture. This day.month.year text only works where
-        ' that order applies. Elsewhere "31.12.2012" fails to convert.
-        Dim date1 As Date = "1.1.2012"
-        Dim date2 As Date = "31.12.2012"
+        ' Date literals are always read as month/day/year, whatever the current culture.
+        Dim date1 As Date = #1/1/2012#
+        Dim date2 As Date = #12/31/2012#
 
         ' Output mode replaces any existing file. The relative name resolves against the current
         ' directory.
@@ -34,8 +33,8 @@ Public Class UYG04
         VB.AppendLine("\viewkind4\uc1\pard\cf1\highlight2\f0\fs19 Public\cf3  \cf1 Class\cf3  \cf4 UYG04\cf3\par")
         VB.AppendLine("\par")
         VB.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button1_Click(\cf1 ByVal\cf3  sender \cf1 As\cf3  System.\cf4 Object\cf3 , \cf1 ByVal\cf3  e \cf1 As\cf3  System.\cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button1.Click\par")
-        VB.AppendLine("  \cf1 Dim\cf3  date1 \cf1 As\cf3  \cf1 Date\cf3  = \cf5 ""1.1.2012""\cf3\par")
-        VB.AppendLine("  \cf1 Dim\cf3  date2 \cf1 As\cf3  \cf1 Date\cf3  = \cf5 ""31.12.2012""\cf3\par")
+        VB.AppendLine("  \cf1 Dim\cf3  date1 \cf1 As\cf3  \cf1 Date\cf3  = #1/1/2012#\par")
+        VB.AppendLine("  \cf1 Dim\cf3  date2 \cf1 As\cf3  \cf1 Date\cf3  = #12/31/2012#\par")
         VB.AppendLine("\par")
         VB.AppendLine("  FileOpen(1, \cf5 ""2012.txt""\cf3 , \cf4 OpenMode\cf3 .Output)\par")
         VB.AppendLine("\par")
