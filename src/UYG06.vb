@@ -4,7 +4,7 @@ Public Class UYG06
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         ' The bitmap matches the 600x600 PictureBox, so line coordinates are picture pixels.
         Dim RESIM As New Bitmap(600, 600)
-        Dim ÇİZ As Graphics = Graphics.FromImage(RESIM)
+        Using ÇİZ As Graphics = Graphics.FromImage(RESIM), KALEM As New Pen(Color.Black, 3)
         ' x1 runs from -600 to 600 so the lines still reach the corners. At x1 = -600 one line
         ' runs from (-600,0) to (0,600) and only touches the bottom-left corner. That gives 25
         ' passes, 50 pixels apart.
@@ -12,10 +12,13 @@ Public Class UYG06
             ' A 600 horizontal shift over the 600 pixel height gives slope 1, which is 45°.
             ' Swapping the ends in the second line gives 135°.
             Dim x2 = x1 + 600
-            ÇİZ.DrawLine(New Pen(Color.Black, 3), x1, 0, x2, 600)
-            ÇİZ.DrawLine(New Pen(Color.Black, 3), x2, 0, x1, 600)
+            ÇİZ.DrawLine(KALEM, x1, 0, x2, 600)
+            ÇİZ.DrawLine(KALEM, x2, 0, x1, 600)
         Next
+        End Using
+        Dim ESKİ As Image = PictureBox1.Image
         PictureBox1.Image = RESIM
+        If ESKİ IsNot Nothing Then ESKİ.Dispose()
     End Sub
 
     Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
