@@ -2,13 +2,16 @@ Option Strict On
 Public Class UYG10
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        ' Cancel or non-numeric text makes CDbl throw InvalidCastException; the decimal separator
+        ' Cancel or non-numeric text ends the handler without a result; the decimal separator
         ' follows the current culture.
-        Dim AÇI1 As Double = CDbl(InputBox("AÇI1:"))
-        Dim AÇI2 As Double = CDbl(InputBox("AÇI2:"))
+        Dim AÇI1 As Double
+        Dim AÇI2 As Double
+        If Not Double.TryParse(InputBox("AÇI1:"), AÇI1) OrElse Not Double.TryParse(InputBox("AÇI2:"), AÇI2) Then
+            Exit Sub
+        End If
 
-        ' The two angles must sum below 180 so the third one stays positive.
-        If AÇI1 + AÇI2 >= 180 Then
+        ' Each angle must be positive and the two must sum below 180 so the third one stays positive.
+        If AÇI1 <= 0 OrElse AÇI2 <= 0 OrElse AÇI1 + AÇI2 >= 180 Then
             MsgBox("BÖYLE BİR ÜÇGEN YOKTUR!")
             Exit Sub
         End If
