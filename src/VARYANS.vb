@@ -16,19 +16,21 @@ Public Class VARYANS
         'SAYI DİZİSİ HAZIRLAMA İŞLEMLERİ
         Dim SAYILAR As New ArrayList
         ' InputBox returns text that is converted to Integer here. Cancel or an empty answer gives
-        ' "", which fails that conversion and raises an error; 0 or a negative count leaves the
-        ' loop unrun and the table empty.
-        Dim SAYIADET As Integer = InputBox("SAYI ADEDİ", "BİLGİ GİRİŞİ", 10)
-        Dim SAYIMAX As Integer = InputBox("EN BÜYÜK SAYI", "BİLGİ GİRİŞİ", 20)
+        ' "", which cannot be converted, so the click ends without changing the table; 0 or a
+        ' negative count leaves the loop unrun and the table empty.
+        Dim SAYIADET As Integer
+        If Not Integer.TryParse(InputBox("SAYI ADEDİ", "BİLGİ GİRİŞİ", 10), SAYIADET) Then Exit Sub
+        Dim SAYIMAX As Integer
+        If Not Integer.TryParse(InputBox("EN BÜYÜK SAYI", "BİLGİ GİRİŞİ", 20), SAYIMAX) Then Exit Sub
 
         ' Seeds Rnd from the system timer, so each click gives a different sequence.
         Randomize()
         Dim SAYIRASGELE As Integer
         For S As Integer = 1 To SAYIADET
-            ' Rnd returns a value from 0 up to but not including 1. Assigning to Integer rounds to
-            ' nearest rather than truncating, so results run from 1 to SAYIMAX + 1. With SAYIMAX
-            ' 20, Rnd 0.99 gives 20.8, stored as 21; Rnd 0.01 gives 1.2, stored as 1.
-            SAYIRASGELE = Rnd() * SAYIMAX + 1
+            ' Rnd returns a value from 0 up to but not including 1. Int truncates before adding 1,
+            ' so results run from 1 to SAYIMAX. With SAYIMAX 20, Rnd 0.99 gives 19.8, truncated
+            ' to 19 and stored as 20; Rnd 0.01 gives 0.2, truncated to 0 and stored as 1.
+            SAYIRASGELE = Int(Rnd() * SAYIMAX) + 1
             SAYILAR.Add(SAYIRASGELE)
         Next
 
@@ -207,8 +209,7 @@ Public Class VARYANS
 
     ''' <summary>
     ''' Returns [label, sorted values sharing the highest count, those values joined with ", ", that
-    ''' count]. It needs at least one row: with an empty table d1 has no items, and reading item
-    ''' d1.Count (0) raises an error.
+    ''' count]. With an empty table d1 has no items, so the count is 0 and no values are listed.
     ''' </summary>
     Function FN03_FAZLA_SAYILAR() As ArrayList
         'TABLO BİRİNCİ SÜTUNU DİZİYE ALINIYOR
@@ -252,7 +253,7 @@ Public Class VARYANS
         Next R
 
         'EN FAZLA SAYIDA OLANLARI BULMA 
-        Dim ENÇOKADET As Integer = d1(d1.Count)(1)
+        Dim ENÇOKADET As Integer = If(d1.Count > 0, d1(d1.Count)(1), 0)
         Dim SAYILAR As New ArrayList
         For Each S In d1
             ' Every value whose count equals the top count is kept, so ties all appear.
