@@ -31,17 +31,17 @@ Public Class VBNET_POST_MESAJ
         MESAJ_EKLE()
     End Sub
     Sub MESAJ_EKLE()
-        On Error Resume Next
+        Try
         Dim istek As WebRequest = WebRequest.Create("http://www.mesajdepo.example/depo/" & TABLO() & "/ekleform.php")
         istek.Method = "POST"
         Dim Veri As String =
-        "AD SOYAD=" & TextBox1.Text & "&" &
-        "BÖLÜM=" & TextBox2.Text & "&" &
-        "SORU1=" & TextBox3.Text & "&" &
-        "SORU2=" & TextBox4.Text & "&" &
-        "TALEP=" & TextBox5.Text & "&" &
-        "MAİL=" & TextBox6.Text & "&" &
-        "TARİH=" & TextBox7.Text
+        "AD SOYAD=" & WebUtility.UrlEncode(TextBox1.Text) & "&" &
+        "BÖLÜM=" & WebUtility.UrlEncode(TextBox2.Text) & "&" &
+        "SORU1=" & WebUtility.UrlEncode(TextBox3.Text) & "&" &
+        "SORU2=" & WebUtility.UrlEncode(TextBox4.Text) & "&" &
+        "TALEP=" & WebUtility.UrlEncode(TextBox5.Text) & "&" &
+        "MAİL=" & WebUtility.UrlEncode(TextBox6.Text) & "&" &
+        "TARİH=" & WebUtility.UrlEncode(TextBox7.Text)
 
         Dim veridizisi As Byte() = Encoding.UTF8.GetBytes(Veri)
         istek.ContentType = "application/x-www-form-urlencoded"
@@ -55,6 +55,9 @@ Public Class VBNET_POST_MESAJ
         VeriGonderimi.Close()
 
         MESAJLARI_OKU()
+        Catch ex As Exception
+            MsgBox(ex.Message)
+        End Try
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
@@ -74,17 +77,20 @@ Public Class VBNET_POST_MESAJ
             VeriGonderimi.Write(veridizisi, 0, veridizisi.Length)
             VeriGonderimi.Close()
 
-            Dim cevap As WebResponse = istek.GetResponse()
-            VeriGonderimi = cevap.GetResponseStream
-            Dim oku As New StreamReader(VeriGonderimi)
-            Dim okunanveri As String = oku.ReadToEnd
-            cevap.Close()
-            VeriGonderimi.Close()
-            oku.Close()
+            Dim okunanveri As String = ""
+            Using cevap As WebResponse = istek.GetResponse()
+                VeriGonderimi = cevap.GetResponseStream
+                Using oku As New StreamReader(VeriGonderimi)
+                    okunanveri = oku.ReadToEnd
+                    cevap.Close()
+                    VeriGonderimi.Close()
+                    oku.Close()
+                End Using
+            End Using
 
             WebBrowser1.DocumentText = okunanveri
         Catch ex As Exception
-
+            MsgBox(ex.Message)
         End Try
 
     End Sub

@@ -493,7 +493,7 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
-    Public Sub VBNET_POST_MESAJ_posts_quietly_when_the_server_is_unreachable()
+    Public Sub VBNET_POST_MESAJ_tells_when_the_server_is_unreachable()
         Dim Texts = UI.Answer(Sub()
                                   Open("VBNET_POST_MESAJ")
                                   Dim F = UI.Forms.VBNET_POST_MESAJ
@@ -503,7 +503,8 @@ Public Class SystemNetTests
                                   Assert.Equal("", UI.AllControls(F.WebBrowser1).OfType(Of TextBox)().First().Text)
                                   F.Close()
                               End Sub)
-        Assert.Empty(Texts)
+        Assert.Equal(3, Texts.Count)
+        Assert.All(Texts, Sub(T) Assert.NotEqual("", T))
     End Sub
 
     <Fact>
@@ -513,6 +514,6 @@ Public Class SystemNetTests
                                   UI.Forms.VBNET_POST_MESAJ.Button3.PerformClick()
                                   UI.Forms.VBNET_POST_MESAJ.Close()
                               End Sub)
-        Assert.Empty(Texts)
+        Assert.Equal(1, Texts.Count)
     End Sub
 End Class
