@@ -120,13 +120,17 @@ Public Class VT_MDB
         SQL.AppendLine(")")
         ' The clipboard receives the DDL text before the statement runs.
         Clipboard.SetText(SQL.ToString)
-        MsgBox(TABLO() & " tablosu oluşturuldu ve SQL hafızaya kopyalandı...", vbInformation)
 
         ' Opened on the chosen path, not on VT(), so the table is created in whatever file the
         ' dialog returned.
         Dim CNN As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source='" & SaveFileDialog1.FileName & "'")
         Dim CM As New OleDb.OleDbCommand(SQL.ToString, CNN)
         CNN.Open() : CM.ExecuteNonQuery() : CNN.Close()
+        If Err.Number = 0 Then
+            MsgBox(TABLO() & " tablosu oluşturuldu ve SQL hafızaya kopyalandı...", vbInformation)
+        Else
+            MsgBox(TABLO() & " tablosu oluşturulamadı: " & Err.Description, MsgBoxStyle.Critical, "Problem")
+        End If
 
         Process.Start(SaveFileDialog1.FileName)
 
@@ -145,12 +149,15 @@ Public Class VT_MDB
         ' whatever path was picked when creating it.
         Dim CNN As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & VT())
         CNN.Open()
-        Dim DA As New OleDbDataAdapter(SQL.ToString, CNN)
-        Dim DT As New DataTable
-        DA.Fill(DT)
-        ' Binding a new DataTable replaces the grid's columns and rows each time.
-        DataGridView1.DataSource = DT
-        CNN.Close()
+        Try
+            Dim DA As New OleDbDataAdapter(SQL.ToString, CNN)
+            Dim DT As New DataTable
+            DA.Fill(DT)
+            ' Binding a new DataTable replaces the grid's columns and rows each time.
+            DataGridView1.DataSource = DT
+        Finally
+            CNN.Close()
+        End Try
     End Sub
 
     Private Sub KAYIT_EKLEME()
@@ -242,8 +249,16 @@ Public Class VT_MDB
         ' ExecuteNonQuery affects zero rows.
         CM.Parameters.AddWithValue("@KEY", TextBox1.Text)
         Clipboard.SetText(SQL.ToString)
-        CM.ExecuteNonQuery()
-        CNN.Close()
+        Dim N As Integer
+        Try
+            N = CM.ExecuteNonQuery()
+        Finally
+            CNN.Close()
+        End Try
+        If N = 0 Then
+            MessageBox.Show(TextBox1.Text & " NOLU KAYIT BULUNAMADI...", "Kayıt")
+            Exit Sub
+        End If
 
         TEMİZLE()
         KAYITLAR_TÜMÜNÜ_GÖRÜNTÜLE()
@@ -297,9 +312,14 @@ Public Class VT_MDB
         DA.SelectCommand.Parameters.AddWithValue("@AD", TextBox7.Text & "%")
         DA.SelectCommand.Parameters.AddWithValue("@SOYAD", TextBox7.Text & "%")
         Dim DT As New DataTable
-        DA.Fill(DT)
-        DataGridView1.DataSource = DT
-        CNN.Close()
+        Try
+            DA.Fill(DT)
+            DataGridView1.DataSource = DT
+        Catch ex As OleDbException
+            ' The grid keeps the previous list while the typed pattern cannot be run.
+        Finally
+            CNN.Close()
+        End Try
     End Sub
 
     ''' <summary>
@@ -312,6 +332,7 @@ Public Class VT_MDB
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
 
         ' GÜNCELLEME AMACIYLA SATIR VERİLERİNİ METİN KUTULARINA ÇAĞIRMAK
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         TextBox1.Text = DataGridView1.CurrentRow.Cells("TC NO").Value.ToString
         TextBox2.Text = DataGridView1.CurrentRow.Cells("AD").Value.ToString
         TextBox3.Text = DataGridView1.CurrentRow.Cells("SOYAD").Value.ToString

@@ -278,6 +278,7 @@ Public Class VT_SQL
     End Sub
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         'REM GÜNCELLEME AMACIYLA SATIR VERİLERİNİ METİN KUTULARINA AKTARMAK
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         TextBox1.Text = Trim(DataGridView1.CurrentRow.Cells("ID").Value.ToString)
         TextBox2.Text = Trim(DataGridView1.CurrentRow.Cells("AD").Value.ToString)
         TextBox3.Text = Trim(DataGridView1.CurrentRow.Cells("SOYAD").Value.ToString)
