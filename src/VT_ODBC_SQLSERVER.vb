@@ -22,9 +22,7 @@ Public Class VT_ODBC_SQLSERVER
         SB.AppendLine("DSN=" & VT() & ";")
         SB.AppendLine("UID ='appuser';")
         SB.AppendLine("PWD ='YOUR_PASSWORD';")
-        ' Every call puts the connection string on the clipboard, replacing what the user copied.
         ' Every query in this form calls this.
-        Clipboard.SetText(SB.ToString)
         Return SB.ToString
     End Function
 
@@ -306,6 +304,7 @@ Public Class VT_ODBC_SQLSERVER
     ''' </summary>
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         'GÜNCELLEME AMACIYLA SATIR VERİLERİNİ METİN KUTULARINA ÇAĞIRMAK
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         TextBox1.Text = DataGridView1.CurrentRow.Cells("TC NO").Value.ToString
         ' A NULL in the nullable columns comes back as DBNull, whose ToString gives an empty box.
         TextBox2.Text = DataGridView1.CurrentRow.Cells("AD").Value.ToString
@@ -341,6 +340,8 @@ Public Class VT_ODBC_SQLSERVER
             MsgBox(VT() & " VERİ TABANI BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
+        Finally
+            CNN.Dispose()
         End Try
     End Sub
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -402,10 +403,11 @@ Public Class VT_ODBC_SQLSERVER
     End Sub
 
     ''' <summary>
-    ''' KeyDown comes before the key changes TextBox8, so this search still uses the earlier
-    ''' database name through VT().
+    ''' The search runs only when Enter is pressed, so it uses the whole database name typed into
+    ''' TextBox8 through VT().
     ''' </summary>
     Private Sub TextBox8_KeyDown(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyDown
+        If e.KeyCode <> Keys.Enter Then Exit Sub
         KAYIT_ARAMA()
     End Sub
 

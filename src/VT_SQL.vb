@@ -349,11 +349,12 @@ Public Class VT_SQL
                 ' becomes [a]]b]. The statement fails, and the server's message is shown, if a
                 ' database of that name already exists.
                 SQL.AppendLine("CREATE DATABASE [" & TB02_Veri_Tabanı.Text.Replace("]", "]]") & "];")
-                Dim CNN As New SqlConnection(VTDB)
-                Dim CM As New SqlCommand(SQL.ToString, CNN)
-                CNN.Open()
-                CM.ExecuteNonQuery()
-                CNN.Close()
+                Using CNN As New SqlConnection(VTDB)
+                    Dim CM As New SqlCommand(SQL.ToString, CNN)
+                    CNN.Open()
+                    CM.ExecuteNonQuery()
+                    CNN.Close()
+                End Using
                 MsgBox(TB02_Veri_Tabanı.Text & " VERİ TABANI BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)

@@ -33,6 +33,10 @@ Namespace Global.System.Data.SqlClient
             Db.Close()
             Db = Nothing
         End Sub
+
+        Public Sub Dispose()
+            Close()
+        End Sub
     End Class
 
     Public Class SqlParameter
