@@ -14,7 +14,7 @@ Partial Public Class VT_OTOMASYON
 
         ' With no columns the loop compares nothing and would leave CLMNx True, so an empty grid
         ' always forces a rebuild.
-        If DG2_SQL_EKLE.Columns.Count = 0 Then CLMNx = False
+        If DG2_SQL_EKLE.Columns.Count = 0 OrElse CLMN.Count <> DG2_SQL_EKLE.Columns.Count Then CLMNx = False
         ' Matching headers keep the current grid and any values typed into it.
         If CLMNx = True Then Exit Sub
         Dim DT As New DataTable()
@@ -244,9 +244,10 @@ Partial Public Class VT_OTOMASYON
         ' than showing text. The item strings must match those in VT_ASPX exactly.
         If CB1_ASPX.Text = "KAYDET ASPX SQL SERVER TABLE" Then KAYDET_ASPX_SQL_SERVER_TABLE()
         If CB1_ASPX.Text = "ASPX WEB KAYDET" Then VT_ASPX_WEB_KAYDET()
-        ' This runs for every selection, so the table name is on the clipboard before any of the
-        ' actions above.
-        Clipboard.SetText(TB3_TABLOADI.Text) : RENKLE(RT1_ASPX)
+        ' This runs for every selection that has a table name, so the table name is on the
+        ' clipboard before any of the actions above.
+        If TB3_TABLOADI.Text <> "" Then Clipboard.SetText(TB3_TABLOADI.Text)
+        RENKLE(RT1_ASPX)
     End Sub
 
     Function VT_ASPX_Default_aspx_designer_vb() As String
@@ -292,6 +293,7 @@ Partial Public Class VT_OTOMASYON
         YAZ = New System.IO.StreamWriter(Z & "Default.aspx.vb", False, System.Text.Encoding.Default) : YAZ.WriteLine(VT_ASPX_Default_aspx_vb()) : YAZ.Close()
         YAZ = New System.IO.StreamWriter(Z & "Web.config", False, System.Text.Encoding.Default) : YAZ.WriteLine(VT_ASPX_Web_config()) : YAZ.Close()
         YAZ = New System.IO.StreamWriter(Z & "Default.aspx.designer.vb", False, System.Text.Encoding.Default) : YAZ.WriteLine(VT_ASPX_Default_aspx_designer_vb()) : YAZ.Close()
+        If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical) : Exit Sub
         Shell("EXPLORER """ & Z & """", AppWinStyle.MaximizedFocus)
     End Sub
 

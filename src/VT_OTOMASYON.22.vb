@@ -170,7 +170,7 @@ Partial Public Class VT_OTOMASYON
     ''' goes to the clipboard.
     ''' </summary>
     Private Sub ASPX_VISUAL_STUDIO_YARDIM()
-        Clipboard.SetText(TB3_TABLOADI.Text)
+        If TB3_TABLOADI.Text <> "" Then Clipboard.SetText(TB3_TABLOADI.Text)
         Dim msgstring As New System.Text.StringBuilder
         msgstring.AppendLine("{\rtf1\ansi\ansicpg1254\deff0\nouicompat\deflang1055{\fonttbl{\f0\fnil Cascadia Mono;}{\f1\fnil\fcharset162 Cascadia Mono;}}")
         msgstring.AppendLine("{\colortbl ;\red0\green128\blue0;\red255\green0\blue0;\red0\green128\blue64;\red0\green0\blue255;\red0\green0\blue0;}")
