@@ -98,10 +98,10 @@ Partial Public Class VT_OTOMASYON
         SS.AppendLine("<add namespace=""System.Web.UI.HtmlControls""/>")
         SS.AppendLine("</namespaces>")
         SS.AppendLine("</pages>")
-        SS.AppendLine("<customErrors mode=""Off""/>")
+        SS.AppendLine("<customErrors mode=""RemoteOnly""/>")
         SS.AppendLine("</system.web>")
         SS.AppendLine("<system.webServer>")
-        SS.AppendLine("<directoryBrowse enabled=""true""/>")
+        SS.AppendLine("<directoryBrowse enabled=""false""/>")
         SS.AppendLine("</system.webServer>")
         SS.AppendLine("</configuration>")
 
@@ -213,9 +213,9 @@ Partial Public Class VT_OTOMASYON
     End Function
 
     Public Sub VT_ASP_MSSQL_WEB_KAYDET()
-        ' With errors resumed, a file that fails to open or write is skipped silently and the next
-        ' file is still attempted.
-        On Error Resume Next
+        ' If the folder or a file cannot be created or written, saving stops and the error is
+        ' shown instead of opening the folder.
+        On Error GoTo KAYDET_HATA
         ' The startup path is returned only when the value is missing. If the key itself does not
         ' exist yet, the call yields Nothing.
         SaveFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", (Application.StartupPath & "\"))
@@ -275,6 +275,9 @@ Partial Public Class VT_OTOMASYON
 
 
         End If
+        Exit Sub
+KAYDET_HATA:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     ''' <summary>

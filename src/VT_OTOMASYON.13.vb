@@ -470,7 +470,7 @@ Partial Public Class VT_OTOMASYON
     ''' index.html, oku.asp, up.asp and the database TB2_DATABASE & ".mdb" that the pages open.
     ''' </summary>
     Public Sub VT_ASP_WEB_KAYDET()
-        On Error Resume Next
+        On Error GoTo KAYDET_HATA
         SaveFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", (Application.StartupPath & "\"))
         ' The save dialog serves as a folder picker; only the directory of the result is used.
         SaveFileDialog1.ValidateNames = False
@@ -507,6 +507,9 @@ Partial Public Class VT_OTOMASYON
             VT_ASP_SAVE_MDB(DIZIN)
             Process.Start(DIZIN)
         End If
+        Exit Sub
+KAYDET_HATA:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
 End Class
