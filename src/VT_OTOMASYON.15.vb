@@ -105,7 +105,7 @@ Partial Public Class VT_OTOMASYON
         Next
 
         Dim SB As New StringBuilder
-        SB.AppendLine("<% if request.form(""T1"")<>""12"" then %>")
+        SB.AppendLine("<% if request.form(""T1"")<>""12"" and request.form(""T1"")<>""121212"" then %>")
         SB.AppendLine("<form method=post>")
         SB.AppendLine("<br><br><br><br><br><br><br>")
         SB.AppendLine("<p><b><center><font color='RED'>Bilgileri okumak için şifreyi giriniz...</CENTER>")
@@ -141,6 +141,7 @@ Partial Public Class VT_OTOMASYON
         SB.AppendLine("loop")
         SB.AppendLine("Response.Write(""</table>"")")
         SB.AppendLine("rs.close")
+        SB.AppendLine("conn.close")
         SB.AppendLine("Response.Write( ""<a href="" & ""."" & "">"" & ""Ana sayfaya Dön"" & ""</a><BR>"" & ""<BR>"")")
         SB.AppendLine("Response.end")
         SB.AppendLine("end if %>")
