@@ -105,18 +105,19 @@ Partial Public Class VT_OTOMASYON
         SB.AppendLine("Dim SQL As New System.Text.StringBuilder")
         SB.AppendLine("SQL.Append(""Select * from ["" & TABLO() & ""] Where "")")
         SB.AppendLine("SQL.Append(""[" & LISTF(0) & "] LIKE @ARAMA + '%'"")")
-        If LISTF.Count > 2 Then
+        If LISTF.Count > 1 Then
             SB.AppendLine("SQL.Append("" OR "")")
 
             SB.AppendLine("SQL.Append(""[" & LISTF(1) & "] LIKE @ARAMA + '%'"")")
         End If
-        If LISTF.Count > 3 Then
+        If LISTF.Count > 2 Then
             SB.AppendLine("SQL.Append("" OR "")")
             SB.AppendLine("SQL.Append(""[" & LISTF(2) & "] LIKE @ARAMA + '%'"")")
 
         End If
         SB.AppendLine("Dim CNN As New SqlConnection(VT.ToString)")
         SB.AppendLine("CNN.Open()")
+        SB.AppendLine("Try")
         SB.AppendLine("Dim DT1 As New DataTable")
         SB.AppendLine("Dim ADTR As New SqlDataAdapter(SQL.ToString, CNN)")
         ' The search box is the one numbered after the last field. Its text is passed as a
@@ -124,7 +125,9 @@ Partial Public Class VT_OTOMASYON
         SB.AppendLine("ADTR.SelectCommand.Parameters.AddWithValue(""@ARAMA"", TextBox" & LISTF.Count + 1 & ".Text)")
         SB.AppendLine("ADTR.Fill(DT1)")
         SB.AppendLine("DataGridView1.DataSource = DT1")
+        SB.AppendLine("Finally")
         SB.AppendLine("CNN.Close()")
+        SB.AppendLine("End Try")
         SB.AppendLine("")
         SB.AppendLine("End Sub")
         SB.AppendLine("Sub KAYIT_LİSTELEME()")
@@ -134,11 +137,14 @@ Partial Public Class VT_OTOMASYON
         SB.AppendLine("Dim SQL As String = ""Select * from "" & ""["" & TABLO() &""]""")
         SB.AppendLine("Dim CNN As New SqlConnection(VT.ToString)")
         SB.AppendLine("CNN.Open()")
+        SB.AppendLine("Try")
         SB.AppendLine("Dim DT1 As New DataTable")
         SB.AppendLine("Dim ADTR As New SqlDataAdapter(Sql.ToString, CNN)")
         SB.AppendLine("ADTR.Fill(DT1)")
         SB.AppendLine("DataGridView1.DataSource = DT1")
+        SB.AppendLine("Finally")
         SB.AppendLine("CNN.Close()")
+        SB.AppendLine("End Try")
         SB.AppendLine("End Sub")
         SB.AppendLine("Sub KAYIT_EKLEME()")
         SB.AppendLine("REM KAYIT EKLEME")
