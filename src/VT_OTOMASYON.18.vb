@@ -146,6 +146,7 @@ Partial Public Class VT_OTOMASYON
         S.AppendLine("MsgBox(CNN.DataSource & "" BULUNAMADI..."")")
         S.AppendLine("Exit Sub")
         S.AppendLine("End If")
+        S.AppendLine("Try")
         S.AppendLine("CNN.Open()")
         S.AppendLine("Dim komut As New OleDbCommand(SQL.ToString, CNN)")
         For k = 0 To ALAN_listesi_PLUS.Count - 1
@@ -154,7 +155,12 @@ Partial Public Class VT_OTOMASYON
         S.AppendLine("komut.Parameters.AddWithValue(""@P" & ALAN_listesi_PLUS.Count + 1 & """, TextBox" & CB2_VBACCDB_PRIMARY.SelectedIndex + 1 & ".Text)")
         S.AppendLine("Clipboard.SetText(SQL.ToString)")
         S.AppendLine("komut.ExecuteNonQuery()")
+        S.AppendLine("Catch ex As Exception")
+        S.AppendLine("MsgBox(ex.Message, MsgBoxStyle.Critical, ""Problem"")")
+        S.AppendLine("Exit Sub")
+        S.AppendLine("Finally")
         S.AppendLine("CNN.Close()")
+        S.AppendLine("End Try")
         S.AppendLine()
         S.AppendLine("TEMİZLE()")
         S.AppendLine("SQL_TÜM_KAYITLARI_LİSTELE()")
@@ -177,12 +183,18 @@ Partial Public Class VT_OTOMASYON
         S.AppendLine("MsgBox(CNN.DataSource & "" BULUNAMADI..."")")
         S.AppendLine("Exit Sub")
         S.AppendLine("End If")
+        S.AppendLine("Try")
         S.AppendLine("CNN.Open()")
         S.AppendLine("Dim komut As New OleDbCommand(SQL.ToString, CNN)")
         S.AppendLine("komut.Parameters.AddWithValue(""@P1"", TextBox" & CB2_VBACCDB_PRIMARY.SelectedIndex + 1 & ".Text)")
         S.AppendLine("Clipboard.SetText(SQL.ToString)")
         S.AppendLine("komut.ExecuteNonQuery()")
+        S.AppendLine("Catch ex As Exception")
+        S.AppendLine("MsgBox(ex.Message, MsgBoxStyle.Critical, ""Problem"")")
+        S.AppendLine("Exit Sub")
+        S.AppendLine("Finally")
         S.AppendLine("CNN.Close()")
+        S.AppendLine("End Try")
         S.AppendLine()
         S.AppendLine("SQL_TÜM_KAYITLARI_LİSTELE()")
         S.AppendLine("End Sub")
@@ -220,12 +232,16 @@ Partial Public Class VT_OTOMASYON
         S.AppendLine("CNN.Open()")
         S.AppendLine("Try")
         S.AppendLine("Dim adtr As New OleDbDataAdapter(""select * from ["" & TABLO() & ""] where "" & _")
-        S.AppendLine("""" & ALAN_listesi_PLUS(0) & " like ?"" & _")
-        S.AppendLine("""" & " OR " & ALAN_listesi_PLUS(1) & " like ?"" & _")
-        S.AppendLine("""" & " OR " & ALAN_listesi_PLUS(2) & " like ?"", CNN)")
-        S.AppendLine("adtr.SelectCommand.Parameters.AddWithValue(""@P1"", TextBox7.Text & ""%"")")
-        S.AppendLine("adtr.SelectCommand.Parameters.AddWithValue(""@P2"", TextBox7.Text & ""%"")")
-        S.AppendLine("adtr.SelectCommand.Parameters.AddWithValue(""@P3"", TextBox7.Text & ""%"")")
+        For k = 0 To ALAN_listesi_PLUS.Count - 1
+            If k = ALAN_listesi_PLUS.Count - 1 Then
+                S.AppendLine("""" & If(k = 0, "", " OR ") & ALAN_listesi_PLUS(k) & " like ?"", CNN)")
+            Else
+                S.AppendLine("""" & If(k = 0, "", " OR ") & ALAN_listesi_PLUS(k) & " like ?"" & _")
+            End If
+        Next
+        For k = 0 To ALAN_listesi_PLUS.Count - 1
+            S.AppendLine("adtr.SelectCommand.Parameters.AddWithValue(""@P" & k + 1 & """, TextBox" & ALAN_listesi.Count + 1 & ".Text & ""%"")")
+        Next
         S.AppendLine("Dim TB As New DataTable")
         S.AppendLine("adtr.Fill(TB)")
         S.AppendLine("DataGridView1.DataSource = TB")
