@@ -103,6 +103,10 @@ Public Class ExerciseTests
         Assert.Contains("AD VE SOYAD: ALİ VELİ", T(0))
         Assert.Contains("MAAŞ :1500,5", T(0))
         Assert.Contains("GİRİŞ: 6.11.1986", T(0))
+        ' An age that is not a number stops the add; the file is closed, so the next add works.
+        Assert.ThrowsAny(Of Exception)(Sub() UI.Answer(Sub() Click(UI.Forms.OPT02_GETPUT.Button2), "A", "B", "5", "x"))
+        T = UI.Answer(Sub() Click(UI.Forms.OPT02_GETPUT.Button2), "VELİ", "İZMİR", "5551234568", "31", "1600", "07.11.1986")
+        Assert.Equal("2 ADET KAYIT OLDU...", T.Last())
         UI.Run(Sub() UI.Forms.OPT02_GETPUT.Close())
     End Sub
 
@@ -214,6 +218,7 @@ Public Class ExerciseTests
         Act.Modal(Sub()
                       UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(4).PerformClick()
                       Assert.Null(UI.Forms.Opt13_bayrak.PictureBox1.Image)
+                      UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(2).PerformClick()
                       UI.Forms.Opt13_bayrak.OpenFileDialog1.InitialDirectory = Empty
                       UI.Forms.Opt13_bayrak.ContextMenuStrip1.Items(5).PerformClick()
                   End Sub, Act.FileName(PNG))
@@ -261,6 +266,7 @@ Public Class ExerciseTests
         Assert.Equal({"3", "5", "2", "1", "-1", "-0,6666667"}, File.ReadAllLines(TXT).Take(6).ToArray())
         Act.Modal(Sub()
                       Act.Menu(UI.Forms.Opt14_2D, UI.Forms.Opt14_2D.ContextMenuStrip1, "DEĞERLERİ_TEMİZLE")
+                      UI.Forms.Opt14_2D.Button1.PerformClick()
                       UI.Forms.Opt14_2D.AÇToolStripMenuItem.PerformClick()
                   End Sub, Act.FileName(TXT))
         UI.Run(Sub()
@@ -459,6 +465,15 @@ Public Class ExerciseTests
                    Assert.Empty(Items(UI.Forms.UYG03.ListBox1))
                    UI.Forms.UYG03.Close()
                    Open("UYG04")
+                   ' Also where dates are written month first: the 366 days are the same.
+                   Dim C = Thread.CurrentThread.CurrentCulture
+                   Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
+                   Try
+                       Click(UI.Forms.UYG04.Button1)
+                   Finally
+                       Thread.CurrentThread.CurrentCulture = C
+                   End Try
+                   Assert.Equal(366, File.ReadAllLines("2012.txt").Length)
                    Click(UI.Forms.UYG04.Button1)
                    Click(UI.Forms.UYG04.Button2)
                    UI.Forms.UYG04.Close()
@@ -672,6 +687,43 @@ Public Class ExerciseTests
                    Assert.Empty(Items(UI.Forms.DIZILER.ListBox2))
                    Assert.Empty(Column(UI.Forms.DIZILER.DataGridView1, 0))
                    UI.Forms.DIZILER.Close()
+                   Open("UYG10")
+               End Sub)
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.UYG10.Button1), "x"))
+        UI.Run(Sub()
+                   UI.Forms.UYG10.Close()
+                   Open("OPT20")
+               End Sub)
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.OPT20.Button10), "x"))
+        UI.Run(Sub()
+                   UI.Forms.OPT20.Close()
+                   Open("OPT23_PASCAL")
+                   UI.Forms.OPT23_PASCAL.TextBox1.Text = "x"
+               End Sub)
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.OPT23_PASCAL.Button1)))
+        UI.Run(Sub()
+                   UI.Forms.OPT23_PASCAL.Close()
+                   Open("OPT24_BINOM")
+                   UI.Forms.OPT24_BINOM.TextBox3.Text = "x"
+               End Sub)
+        Assert.Equal({"HESAPLAYAMAM!"}, UI.Answer(Sub() Click(UI.Forms.OPT24_BINOM.Button1)).ToArray())
+        UI.Run(Sub()
+                   UI.Forms.OPT24_BINOM.Close()
+                   Open("OPT18_TOPLAOKU")
+                   Dim G = UI.Forms.OPT18_TOPLAOKU.DataGridView1
+                   G.Rows.Add("x") : G.Rows.Add("5")
+                   G.CurrentCell = G(0, 1)
+                   Assert.Equal("5,00 ₺", UI.Forms.OPT18_TOPLAOKU.TextBox1.Text)
+                   UI.Forms.OPT18_TOPLAOKU.Close()
+                   Open("TABAN_ARİTMATİĞİ")
+                   Dim T = UI.Forms.TABAN_ARİTMATİĞİ
+                   T.TB01_SAYI.Text = "12345678901234567890"
+                   Click(T.Button5)
+                   Assert.Equal("", T.TB03_SONUÇ.Text)
+                   T.TB01_SAYI.Text = "255" : T.TB02_TABAN.Text = ""
+                   Raise(T.TB02_TABAN, "OnKeyUp", New KeyEventArgs(Keys.Back))
+                   Assert.Equal("", T.TB03_SONUÇ.Text)
+                   T.Close()
                End Sub)
     End Sub
 
@@ -858,6 +910,7 @@ Public Class ExerciseTests
         File.Delete("bilgi.txt")
         UI.Run(Sub() Open("OPT21"))
         UI.Answer(Sub() Click(UI.Forms.OPT21.Button12), "1/2/2026", "28/2/2026")
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.OPT21.Button12), "x"))
         UI.Run(Sub()
                    Dim F = UI.Forms.OPT21
                    Assert.Equal({"1.02.2026----Pazar", "8.02.2026----Pazar", "15.02.2026----Pazar", "22.02.2026----Pazar"}, Items(F.ListBox11))
@@ -914,6 +967,10 @@ Public Class ExerciseTests
                    Assert.Equal("120", F.TextBox21.Text)
                End Sub)
         Assert.Equal({"120"}, UI.Answer(Sub() Click(UI.Forms.OPT21.Button23)).ToArray())
+        Assert.Equal({"1"}, UI.Answer(Sub()
+                                          UI.Forms.OPT21.TextBox20.Text = "-1"
+                                          Click(UI.Forms.OPT21.Button23)
+                                      End Sub).ToArray())
         Dim T = UI.Answer(Sub()
                               UI.Forms.OPT21.TextBox18.Text = "201"
                               Click(UI.Forms.OPT21.Button20)
