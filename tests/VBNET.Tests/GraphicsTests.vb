@@ -210,7 +210,15 @@ Public Class GraphicsTests
                    F.Button2.PerformClick()
                    Assert.Equal("1:3", F.TextBox3.Text & ":" & F.TextBox4.Text)
                    Assert.Equal("1:4", F.TextBox5.Text & ":" & F.TextBox6.Text)
-                   F.Close()
+                   ' A clock at zero stays at zero when its side is started.
+                   F.TextBox1.Text = "0" : F.TextBox2.Text = "0"
+                   F.Button1.PerformClick()
+                   F.Button4.PerformClick()
+               End Sub)
+        Wait(1300)
+        UI.Run(Sub()
+                   Assert.Equal("0:0", UI.Forms.SATRANC_SAATI.TextBox3.Text & ":" & UI.Forms.SATRANC_SAATI.TextBox4.Text)
+                   UI.Forms.SATRANC_SAATI.Close()
                End Sub)
     End Sub
 
@@ -316,6 +324,9 @@ Public Class GraphicsTests
         N = PdfCount()
         Modal(Sub() UI.Forms.TEBRIK.Button2.PerformClick(), "OK")
         Assert.Equal(1, WaitPdfs(N, 1))
+        ' With every row deleted, TÜMÜNÜ YAZDIR reads no row.
+        UI.Run(Sub() UI.Forms.TEBRIK.DataGridView1.Rows.Clear())
+        Modal(Sub() UI.Forms.TEBRIK.Button2.PerformClick(), "OK")
         UI.Run(Sub()
                    GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(UI.Forms.TEBRIK, {EventArgs.Empty})
                    UI.Forms.TEBRIK.Close()
@@ -424,6 +435,12 @@ Public Class GraphicsTests
                    Assert.Equal(New Size(550, 90), F.Size)
                    F.Button2.PerformClick()
                    Assert.NotEqual(New Size(550, 90), F.Size)
+                   ' Down 25 times in the zoom box leaves the overlay's zoom above zero.
+                   For I = 1 To 25
+                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TB03_ZOOM, {New KeyEventArgs(Keys.Down)})
+                   Next
+                   Assert.True(UI.Forms.SCREEN2.RichTextBox1.ZoomFactor > 0)
+                   UI.Forms.SCREEN2.RichTextBox1.ZoomFactor = 1
                    GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F, {New KeyEventArgs(Keys.A)})
                    F.CheckBox1.Checked = False
                    HideScreens()
@@ -455,6 +472,8 @@ Public Class GraphicsTests
                    R.Select(4, 3)
                    Assert.Equal(UI.Forms.SCREEN1.ColorDialog1.Color.ToArgb(), R.SelectionBackColor.ToArgb())
                End Sub)
+        ' Line 0 highlights no line.
+        Modal(Sub() Pick("ARKAPLAN_SATIR_RENGİNİ_BELİRLE"), "0", "OK")
         UI.Run(Sub()
                    Pick("TRANSPARENT (")
                    HideScreens()
