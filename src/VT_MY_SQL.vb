@@ -94,6 +94,7 @@ Public Class VT_MY_SQL
                 CM.ExecuteNonQuery()
                 CNN.Close()
             Catch ex As Exception
+                If CNN IsNot Nothing Then CNN.Close()
                 MsgBox(ex.Message, MsgBoxStyle.Information)
             End Try
         End If
@@ -287,8 +288,8 @@ Public Class VT_MY_SQL
         Cursor.Current = Cursors.WaitCursor
         REM TÜM KAYITLARI LİSTELEME
 
+        Dim CNN As New MySqlConnection(VT.ToString)
         Try
-            Dim CNN As New MySqlConnection(VT.ToString)
             CNN.Open()
             Dim DT1 As New DataTable
             Dim ADTR As New MySqlDataAdapter("Select * from PERSONEL", CNN)
@@ -298,6 +299,7 @@ Public Class VT_MY_SQL
             CNN.Close()
             CNN = Nothing
         Catch ex As Exception
+            CNN.Close()
             MsgBox(ex.Message, MsgBoxStyle.Information)
             Exit Sub
         End Try
