@@ -69,7 +69,13 @@ Public Class MySqlTests
                               F.Button3.PerformClick()
                           End Sub, "Yes", "", "Yes", "")
         Assert.Equal({"KAYIT güncellendi...", "KAYIT SİLİNDİ..."}, {Texts(1), Texts(3)})
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "9" : F.TextBox2.Text = "CAN"
+                              F.Button2.PerformClick()
+                          End Sub, "Yes", "")
+        Assert.Equal("9 NOLU KAYIT BULUNAMADI...", Texts(1))
         UI.Run(Sub()
+                   Assert.Equal("CAN", F.TextBox2.Text)
                    Assert.Equal({"1|MEHMET|DEMO|ANKARA|5551234|a@b.c"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().
                        Select(Function(r) String.Join("|", Enumerable.Range(0, 6).Select(Function(i) CStr(r.Cells(i).Value)))))
                    F.Close()
@@ -99,6 +105,11 @@ Public Class MySqlTests
                       Clipboard.SetText("1AD" & vbCrLf & "_SOYAD" & vbCrLf & "12TEL")
                       DG1Command(F, "CM_DG1_ALANLAR_YAPISTIR")
                       Assert.Equal({"AD", "SOYAD", "TEL"}, Fields())
+                      ' The generated VB.NET programs search every field, from the search box after the last field.
+                      F.TabControl1.SelectedTab = F.TP_VBMSSQL
+                      Assert.Contains("[TEL] LIKE @ARAMA", F.RT1_VBMSSQL.Text)
+                      F.TabControl1.SelectedTab = F.TP_VBACCDB
+                      Assert.Contains("""@P3"", TextBox4.Text & ""%"")", F.RT1_VBACCDB.Text)
                       F.Close()
                   End Sub)
     End Sub
@@ -172,6 +183,13 @@ Public Class MySqlTests
                    Clipboard.SetText("1AD" & vbCrLf & "_SOYAD" & vbCrLf & "12TEL")
                    MenuItem(F.DG1_ALANLAR, MouseButtons.Right, "YAPIŞTIR")
                    Assert.Equal({"AD", "SOYAD", "TEL"}, F.DG1_ALANLAR.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).Select(Function(r) CStr(r.Cells(0).Value)))
+               End Sub)
+        ' SATIR SİL on an emptied list has no row to delete: it asks nothing.
+        Assert.Empty(UI.Answer(Sub()
+                                   F.DG1_ALANLAR.Rows.Clear()
+                                   MenuItem(F.DG1_ALANLAR, MouseButtons.Right, "SATIR SİL")
+                               End Sub))
+        UI.Run(Sub()
                    F.Close()
                    UI.Forms.KODGÖSTER_KOPYALANIR.Close()
                End Sub)
@@ -207,6 +225,11 @@ Public Class MySqlTests
                    Assert.Contains("`ZAMAN` VARCHAR(255) ) ENGINE=myisam DEFAULT CHARSET=utf8; SET autocommit=1;", T)
                    Assert.Contains("VALUES ('1', 'ALİ', 'KAYA', 'ANKARA', '555', 'a@b.c', ''), ('2', 'O''NUR', 'ER', '', '', '', '');", T)
                    Assert.Contains("ALTER TABLE `PERSONEL` ADD PRIMARY KEY (`TC NO`);", T)
+                   ' A field added to the list gets its column in the rows' grid.
+                   F.TabControl1.SelectedTab = F.TP_DB
+                   F.DG1_ALANLAR.Rows.Add("NOT")
+                   F.TabControl1.SelectedTab = F.TP_SQLEKLE
+                   Assert.Equal("NOT", F.DG2_SQL_EKLE.Columns.Cast(Of DataGridViewColumn)().Last().HeaderText)
                    F.Close()
                End Sub)
     End Sub
@@ -233,7 +256,19 @@ Public Class MySqlTests
         Assert.StartsWith("PERSONEL", Texts(0))
         Assert.Equal({"Default.aspx", "Default.aspx.designer.vb", "Default.aspx.vb", "SQLTABLO.TXT", "Web.config"}, Files())
         Assert.Contains("Inherits=""PERSONEL._Default""", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "Default.aspx")))
-        UI.Run(Sub() F.Close())
+        ' Without a table name the page texts and the Visual Studio help still show.
+        UI.Run(Sub()
+                   Try
+                       F.TB3_TABLOADI.Text = ""
+                       F.CB1_ASPX.Text = "Default.aspx"
+                       Assert.StartsWith("<%@ Page", F.RT1_ASPX.Text)
+                       F.Button2.PerformClick()
+                       Assert.Contains("KODLARIN VISUAL STUDIODA HAZIRLANMASI", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
+                   Finally
+                       UI.Forms.KODGÖSTER_KOPYALANIR.Close()
+                       F.Close()
+                   End Try
+               End Sub)
     End Sub
 
     ' Runs a command of DG1_ALANLAR's right-click list (a popup form with a ListBox) as Enter on the item does.
