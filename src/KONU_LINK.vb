@@ -325,7 +325,6 @@ Public Class KONU_LINK
         SB.AppendLine("}")
         SB.AppendLine("?>")
         SB.AppendLine("")
-        SB.AppendLine("?>")
         Dim SW As New StreamWriter(SaveFileDialog1.FileName, False, (New System.Text.UTF8Encoding(False)))
         SW.Write(SB.ToString)
         SW.Close()
@@ -409,7 +408,6 @@ Public Class KONU_LINK
         SB.AppendLine("}")
         SB.AppendLine("?>")
         SB.AppendLine("")
-        SB.AppendLine("?>")
         Dim SW As New StreamWriter(SaveFileDialog1.FileName, False, (New System.Text.UTF8Encoding(False)))
         SW.Write(SB.ToString)
         SW.Close()
@@ -840,6 +838,7 @@ Public Class KONU_LINK
             SB.AppendLine(Join(AL.ToArray, Chr(9)))
         Next
         Clipboard.SetText(SB.ToString)
+        WB.Dispose()
 
     End Sub
     Private Sub LINK_TABLO_YAPIŞTIR_YOUTUBE()
@@ -949,6 +948,7 @@ FOR_BAŞLA:
         For I = 0 To DataGridView1.Rows.Count - 1
             DataGridView1.Rows(I).HeaderCell.Value = (I + 1).ToString()
         Next
+        WB.Dispose()
 
     End Sub
     Private Sub LINK_BAŞLIKLI_TABLO_YAPIŞTIR()
@@ -1036,6 +1036,7 @@ FOR_BAŞLA:
         For I = 0 To DataGridView1.Rows.Count - 1
             DataGridView1.Rows(I).HeaderCell.Value = (I + 1).ToString
         Next
+        WB.Dispose()
 
 
     End Sub
@@ -1087,6 +1088,7 @@ FOR_BAŞLA:
         For I = 0 To DataGridView1.Rows.Count - 1
             DataGridView1.Rows(I).HeaderCell.Value = (I + 1).ToString()
         Next
+        WB.Dispose()
 
     End Sub
 
@@ -1414,9 +1416,9 @@ FOR_BAŞLA:
                 End If
             Next
             If R.Cells(1).Value.ToString <> "" Then
-                SB.AppendLine("echo ""<a href=" + A_HREF + "> <p2>" + SIRA + "</p2>" + NUMARASIZ_LINK + "</a>"";")
+                SB.AppendLine("echo ""<a href=" + A_HREF + "> <p2>" + SIRA + "</p2>" + PHP_METİN(NUMARASIZ_LINK) + "</a>"";")
             ElseIf R.Cells(1).Value.ToString = "" Then
-                SB.AppendLine("echo ""<p1>" & R.Cells(0).Value & "</p1>"";")
+                SB.AppendLine("echo ""<p1>" & PHP_METİN(R.Cells(0).Value.ToString) & "</p1>"";")
 
             End If
         Next
@@ -1432,6 +1434,10 @@ FOR_BAŞLA:
 
     End Sub
 
+
+    Private Function PHP_METİN(ByVal S As String) As String
+        Return S.Replace("\", "\\").Replace("""", "\""").Replace("$", "\$")
+    End Function
 
     Public Sub SAVE_NO_indexphp1()
         Dim DGV12 As DataGridView = DataGridView1
@@ -1511,7 +1517,7 @@ FOR_BAŞLA:
                     Exit For
                 End If
             Next
-            SB.AppendLine("echo """ + NUMARASIZ_LINK + """;")
+            SB.AppendLine("echo """ + PHP_METİN(NUMARASIZ_LINK) + """;")
             SB.AppendLine("echo ""</a>"";")
             SB.AppendLine("echo ""</P>"";")
         Next
@@ -1697,8 +1703,8 @@ FOR_BAŞLA:
         Dim DIZIN_ADI As String
         Dim LINK As String
         For Each R As DataGridViewRow In DataGridView1.Rows
-            DIZIN_ADI = DZN + Format(R.Index + 1, "00-") & DOSYA_ADI_DÜZELT(R.Cells(0).Value) & "\"
-            LINK = R.Cells(1).Value
+            DIZIN_ADI = DZN + Format(R.Index + 1, "00-") & DOSYA_ADI_DÜZELT(R.Cells(0).Value.ToString) & "\"
+            LINK = R.Cells(1).Value.ToString
 
             IO.Directory.CreateDirectory(DIZIN_ADI)
 
@@ -1756,7 +1762,7 @@ FOR_BAŞLA:
     Public Function SB_INDEX_PHP_ALT(Optional LINK As String = "") As String
         Dim SB_SEÇİLEN_DZN As New System.Text.StringBuilder
         SB_SEÇİLEN_DZN.AppendLine("<?php")
-        SB_SEÇİLEN_DZN.AppendLine("echo ""<meta http-equiv=""Content-Type"" content=""text/html; charset=utf-8"" />"";")
+        SB_SEÇİLEN_DZN.AppendLine("echo ""<meta http-equiv='Content-Type' content='text/html; charset=utf-8' />"";")
         SB_SEÇİLEN_DZN.AppendLine("if (isset($_POST[""T1""])) {$T1=$_POST[""T1""];}ELSE{$T1="""";}")
         SB_SEÇİLEN_DZN.AppendLine("if ($T1!="""")")
         SB_SEÇİLEN_DZN.AppendLine("{ ")
@@ -1764,12 +1770,12 @@ FOR_BAŞLA:
         SB_SEÇİLEN_DZN.AppendLine("echo ""<br><br><br><br>"";")
         SB_SEÇİLEN_DZN.AppendLine("echo ""<center> <a href='http://www.valritia.tk/depo/YOKLAMALAR/YOKLAMA_BDT101_2021/oku.php'>")
         SB_SEÇİLEN_DZN.AppendLine("DEVAM DURUMU</a>"";")
-        SB_SEÇİLEN_DZN.AppendLine("echo ""<p><b><center><font color=""RED"">")
+        SB_SEÇİLEN_DZN.AppendLine("echo ""<p><b><center><font color='RED'>")
         SB_SEÇİLEN_DZN.AppendLine("YAKINDA ERİŞİM ŞİFRESİ BİLDİRİLECEKTİR...<BR>")
         SB_SEÇİLEN_DZN.AppendLine("DEVAM İÇİN (ENTER) TUŞUNA BASINIZ...")
         SB_SEÇİLEN_DZN.AppendLine("</CENTER>"";")
-        SB_SEÇİLEN_DZN.AppendLine("echo ""<p><center>ŞİFRE<input type=""password"" name=""T1"" style=""text-align: center"" size=""20""tabindex=""0"">"";")
-        SB_SEÇİLEN_DZN.AppendLine("echo ""<input type=""submit"" value=""Gönder"" name=""B1""></center>"";")
+        SB_SEÇİLEN_DZN.AppendLine("echo ""<p><center>ŞİFRE<input type='password' name='T1' style='text-align: center' size='20'tabindex='0'>"";")
+        SB_SEÇİLEN_DZN.AppendLine("echo ""<input type='submit' value='Gönder' name='B1'></center>"";")
         SB_SEÇİLEN_DZN.AppendLine("echo ""<br><br><br><br><br><br><br><br><br><br><br><br><br><br><br>"";")
         SB_SEÇİLEN_DZN.AppendLine("echo ""</form>"";")
         SB_SEÇİLEN_DZN.AppendLine("}")
@@ -1789,7 +1795,7 @@ FOR_BAŞLA:
         If e.Button = Windows.Forms.MouseButtons.Right Then FARESAĞ_FORM_LİSTBOX_GÖSTER(K1)
         If e.Button = Windows.Forms.MouseButtons.Left Then
             If DataGridView1.CurrentCell.ColumnIndex = 1 Then
-                If DataGridView1.CurrentCell.Value = "" Then Exit Sub
+                If Convert.ToString(DataGridView1.CurrentCell.Value) = "" Then Exit Sub
                 Process.Start(DataGridView1.CurrentCell.Value)
             End If
         End If
@@ -2003,6 +2009,7 @@ LNK_KNSL_D_VE_LNK_SATIRLARI:
         For I = 0 To DataGridView1.Rows.Count - 1
             DataGridView1.Rows(I).HeaderCell.Value = (I + 1).ToString
         Next
+        WB.Dispose()
     End Sub
     Public Sub FARESAĞ_FORM_LİSTBOX_GÖSTER(A1 As ArrayList)
 
@@ -2017,7 +2024,8 @@ LNK_KNSL_D_VE_LNK_SATIRLARI:
         ListBox1.Parent = F1
         ListBox1.Dock = DockStyle.Fill
 
-        Dim ZEM = Graphics.FromImage(New Bitmap(Me.Width, Me.Height))
+        Dim ZEM_BMP As New Bitmap(Me.Width, Me.Height)
+        Dim ZEM = Graphics.FromImage(ZEM_BMP)
         '------------------------------------------------------------------------
         Dim EN As Integer = 0
         For I = 0 To A1.Count - 1
@@ -2027,6 +2035,8 @@ LNK_KNSL_D_VE_LNK_SATIRLARI:
         F1.Width = EN + 40
         Dim EKRAN As Size = Screen.AllScreens(0).Bounds.Size
         F1.Height = Math.Min((A1.Count) * ZEM.MeasureString("A", ListBox1.Font).Height, EKRAN.Height - 50)
+        ZEM.Dispose()
+        ZEM_BMP.Dispose()
         Dim YERİ As New Point(MousePosition.X, MousePosition.Y - F1.Height \ 2)
         F1.StartPosition = FormStartPosition.Manual
         F1.Location = YERİ
