@@ -340,6 +340,10 @@ Public Class AveragesTests
                    F.ComboBox1.Text = "1"
                    F.Button6.PerformClick()
                    Assert.Equal("30", F.TextBox1.Text)
+                   F.Button4.PerformClick()
+                   ContextMenu(F.DataGridView1, "AKTİF SATIRI SİL")
+                   ContextMenu(F.DataGridView1, "AKTİF SATIRIN ÖNÜNE SATIR EKLE")
+                   Assert.Equal(1, F.DataGridView1.Rows.Count)
                    F.Close()
                End Sub)
     End Sub
@@ -348,8 +352,17 @@ Public Class AveragesTests
     Public Sub Varyans_statistics_of_the_numbers()
         Dim Texts = UI.Answer(Sub()
                                   Dim F = CType(Open("VARYANS"), VARYANS)
+                                  F.Button2.PerformClick()
                                   F.Button1.PerformClick()
-                              End Sub, "9", "5")
+                                  Assert.Equal(0, F.DataGridView1.Rows.Count)
+                                  F.Button1.PerformClick()
+                                  Assert.Equal(Enumerable.Repeat("1", 20), F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
+                              End Sub, "", "20", "1")
+        Assert.Equal(3, Texts.Count)
+        Texts = UI.Answer(Sub()
+                              Dim F = UI.Forms.VARYANS
+                              F.Button1.PerformClick()
+                          End Sub, "9", "5")
         Assert.Equal(2, Texts.Count)
         UI.Run(Sub()
                    Dim F = UI.Forms.VARYANS
@@ -416,6 +429,10 @@ Public Class AveragesTests
                                   IO.File.Delete(F.SaveFileDialog1.FileName)
                                   Assert.Equal(Before, Rows(G))
                                   UI.RowsFitFont(G)
+                                  G(2, 3).Value = "10"
+                                  F.Button4.PerformClick()
+                                  F.Button5.PerformClick()
+                                  Assert.Equal({"TAKIM04|6|4|3|1|6001", "TAKIM01|4|5|4|1|4001", "TAKIM03|4|6|13|-7|3993", "TAKIM02|3|12|7|5|3005"}, Rows(F.DataGridView2))
                                   F.Close()
                               End Sub)
         Assert.Contains("BİLGİLER YÜKLENDİ", Texts)

@@ -152,6 +152,9 @@ Public Class SystemNetTests
                    F.Button2.PerformClick()
                    Assert.Equal("Bilgisayar\HKEY_CURRENT_USER\SOFTWARE\vbnet", Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\Microsoft\Windows\CurrentVersion\Applets\Regedit", "LastKey", Nothing))
                    F.Close()
+                   Open("REGISTRY_GET")
+                   Assert.Equal(K, UI.Forms.REGISTRY_GET.TextBox1.Text)
+                   UI.Forms.REGISTRY_GET.Close()
                End Sub)
     End Sub
 
@@ -505,6 +508,53 @@ Public Class SystemNetTests
                               End Sub)
         Assert.Equal(3, Texts.Count)
         Assert.All(Texts, Sub(T) Assert.NotEqual("", T))
+    End Sub
+
+    <Fact>
+    Public Sub VBNET_POST_MESAJ_posts_the_fields_and_shows_the_reply()
+        Dim Server = Net.Sockets.TcpListener.Create(0)
+        Server.Start()
+        Dim Bodies As New Concurrent.ConcurrentQueue(Of String)
+        Dim Serve As New Threading.Thread(Sub()
+                                              Try
+                                                  Do
+                                                      Using C = Server.AcceptTcpClient(), S = C.GetStream()
+                                                          Dim Head As New Text.StringBuilder
+                                                          Do Until Head.ToString().EndsWith(vbCrLf & vbCrLf)
+                                                              Head.Append(ChrW(S.ReadByte()))
+                                                          Loop
+                                                          Dim Length = CInt(Text.RegularExpressions.Regex.Match(Head.ToString(), "Content-Length: (\d+)").Groups(1).Value)
+                                                          Dim Body(Length - 1) As Byte
+                                                          For I = 0 To Length - 1 : Body(I) = CByte(S.ReadByte()) : Next
+                                                          Bodies.Enqueue(Text.Encoding.UTF8.GetString(Body))
+                                                          Dim Reply = Text.Encoding.UTF8.GetBytes("HTTP/1.1 200 OK" & vbCrLf & "Content-Length: 8" & vbCrLf & "Connection: close" & vbCrLf & vbCrLf & "MESAJLAR")
+                                                          S.Write(Reply, 0, Reply.Length)
+                                                      End Using
+                                                  Loop
+                                              Catch ex As Net.Sockets.SocketException
+                                              End Try
+                                          End Sub) With {.IsBackground = True}
+        Serve.Start()
+        Dim Before = Net.WebRequest.DefaultWebProxy
+        Net.WebRequest.DefaultWebProxy = New Net.WebProxy("http://localhost:" & CType(Server.LocalEndpoint, Net.IPEndPoint).Port)
+        Try
+            Dim Texts = UI.Answer(Sub()
+                                      Open("VBNET_POST_MESAJ")
+                                      Dim F = UI.Forms.VBNET_POST_MESAJ
+                                      F.TextBox1.Text = "Ahmet Kaya"
+                                      F.TextBox3.Text = "Soru & cevap"
+                                      F.Button1.PerformClick()
+                                      Assert.Equal("MESAJLAR", UI.AllControls(F.WebBrowser1).OfType(Of TextBox)().First().Text)
+                                      F.Close()
+                                  End Sub)
+            Assert.Empty(Texts)
+            Dim Fields = Bodies.ToArray()(1).Split("&"c).Select(Function(x) x.Split("="c)).ToDictionary(Function(x) x(0), Function(x) Net.WebUtility.UrlDecode(x.Last()))
+            Assert.Equal({"Ahmet Kaya", "Soru & cevap", ""}, {Fields("AD SOYAD"), Fields("SORU1"), Fields("SORU2")})
+            Assert.Equal("T1=12", Bodies.ToArray()(2))
+        Finally
+            Net.WebRequest.DefaultWebProxy = Before
+            Server.Stop()
+        End Try
     End Sub
 
     <Fact>
