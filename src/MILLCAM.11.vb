@@ -186,6 +186,10 @@ Partial Public Class MILLCAM
             CEVAPKMDX = ""
             ' Blocks until the form closes; the answer is read only after that.
             .ShowDialog()
+            .Controls.Remove(DGVKMDX)
+            Dim FNTKMDX As Font = .Font
+            .Dispose()
+            FNTKMDX.Dispose()
         End With
 
         Return CEVAPKMDX
@@ -465,6 +469,10 @@ Partial Public Class MILLCAM
             AddHandler BTNDXY2ENTER.Click, AddressOf BTNDXY2_ENTER_Click
             CEVAPDXY2 = ""
             .ShowDialog()
+            .Controls.Remove(DGVDXY2)
+            Dim FNTDXY2 As Font = .Font
+            .Dispose()
+            FNTDXY2.Dispose()
         End With
 
         ' Values are saved whichever button closed the dialog, so edits are kept even after KAPAT.
