@@ -95,12 +95,116 @@ Public Class ArduinoCamTests
         UI.Run(Sub()
                    Assert.Equal({"150", "80", "10"}, {F.TB01_YATAY_BOY.Text, F.TB02_DUSEY_BOY.Text, F.TB03_KALINLIK.Text})
                    Assert.True(F.DataGridView1.RowCount > 18)
+                   F.DataGridView1.Rows.Clear()
                End Sub)
+        ' Closed with KAPAT after an earlier ENTER, and a zero hole count: the grid stays as it was.
+        Assert.Equal(0, Cycle(F, "MİLLERE_KAMA_KANALI_AÇMA_DXY", "KAPAT"))
+        Assert.Equal(0, Cycle(F, "MİLLERE_KAMA_KANALI_AÇMA_DXY2", "ENTER", "4", "0", "0", "-4", "0", "4", "6", "4", "150", "80", "10"))
         For I = 1 To 2
             UI.Run(Sub() RightClick(F.Button1))
             Dim T = Dialogs(Sub() ClickItem(F.ContextMenuStrip1, "DAİRESEL_KANAL_ÇEMBER_AÇMA"), "KAPAT")
             Assert.Equal(1, T.Count)
         Next
+    End Sub
+
+    ''' <summary>Picks Item of Button1's menu; its input dialog gets Values in its value column, from the top, and
+    ''' the button Answer. Returns the rows of the program grid then.</summary>
+    Private Shared Function Cycle(F As MILLCAM, Item As String, Answer As String, ParamArray Values() As String) As Integer
+        Dim N As Integer = 0
+        UI.Run(Sub() RightClick(F.Button1))
+        Act.Modal(Sub() ClickItem(F.ContextMenuStrip1, Item), Sub(D)
+                                                                  Dim G = UI.AllControls(D).OfType(Of DataGridView)().First()
+                                                                  For I = 0 To Values.Length - 1
+                                                                      G(1, I).Value = Values(I)
+                                                                  Next
+                                                                  UI.AllControls(D).OfType(Of Button)().First(Function(B) B.Text = Answer).PerformClick()
+                                                              End Sub)
+        UI.Run(Sub() N = F.DataGridView1.RowCount)
+        Return N
+    End Function
+
+    <Fact>
+    Public Sub Millcam_circular_channel_holes_fill_one_turn()
+        Dim F As MILLCAM = Nothing
+        UI.Run(Sub() F = CType(Open("MILLCAM"), MILLCAM))
+        ' Rows: 4 start rows, a move and a drill row for each hole and for the centre, 4 end rows.
+        ' Drill 4 in a 14 channel: 7.63 holes fit, so 7; drill 8 in a 24 channel: exactly 6.
+        Assert.Equal(4 + 2 * (7 + 1) + 4, Cycle(F, "DAİRESEL_KANAL_ÇEMBER_AÇMA", "ENTER", "4", "14"))
+        Assert.Equal(4 + 2 * (6 + 1) + 4, Cycle(F, "DAİRESEL_KANAL_ÇEMBER_AÇMA", "ENTER", "8", "24"))
+        UI.Run(Sub() F.DataGridView1.Rows.Clear())
+        ' Drill 0 is refused, and KAPAT after an earlier ENTER changes nothing.
+        Assert.Equal(0, Cycle(F, "DAİRESEL_KANAL_ÇEMBER_AÇMA", "ENTER", "0", "40"))
+        Assert.Equal(0, Cycle(F, "DAİRESEL_KANAL_ÇEMBER_AÇMA", "KAPAT"))
+    End Sub
+
+    <Fact>
+    Public Sub Millcam_step_back_to_absolute_mode_stays_in_the_NC_program()
+        Dim NC = Path.Combine(Act.TempDir(), "P.NC")
+        Dim F As MILLCAM = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MILLCAM"), MILLCAM)
+                   With F.DataGridView1
+                       .Rows.Clear()
+                       .Rows.Add("", "90", "", "", "", "", "", "", "", "")
+                       .Rows.Add("", "71", "", "", "", "", "", "", "", "")
+                       .Rows.Add("", "", "", "0", "0", "10", "1", "3", "1", "")
+                       .Rows.Add("", "91", "", "", "", "", "", "", "", "")
+                       .Rows.Add("", "01", "", "10", "", "", "", "", "60", "")
+                       .Rows.Add("", "90", "", "", "", "", "", "", "", "")
+                       .Rows.Add("", "00", "", "0", "0", "", "", "", "", "")
+                       .Rows.Add("", "", "30", "", "", "", "", "", "", "")
+                   End With
+                   RightClick(F.DataGridView1)
+                   ClickItem(F.ContextMenuStrip1, "COPY_NC")
+               End Sub)
+        Dim G = Lines("G90", "G71", "G00 X0 Y0 Z10 T1", "G91", "G01 X10 F60", "G90", "G00 X0 Y0", "M30")
+        UI.Run(Sub() Assert.Equal(G, Clipboard.GetText()))
+        Act.Modal(Sub() Act.Menu(F.DataGridView1, F.ContextMenuStrip1, "SAVE_NC"), Act.FileName(NC))
+        Assert.Equal(G, File.ReadAllText(NC))
+        ' A grid of fewer rows than the three start rows gives nothing to copy.
+        UI.Run(Sub()
+                   For I = 1 To 6 : F.DataGridView1.Rows.RemoveAt(0) : Next
+                   RightClick(F.DataGridView1)
+                   ClickItem(F.ContextMenuStrip1, "COPY_NC")
+                   Assert.Equal(G, Clipboard.GetText())
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Millcam_program_saves_as_PRG_in_hundredths()
+        Dim PRG = Path.Combine(Act.TempDir(), "G.PRG")
+        Dim F As MILLCAM = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MILLCAM"), MILLCAM)
+                   With F.DataGridView1
+                       .Rows.Clear()
+                       .Rows.Add("", "90", "", "", "", "", "", "", "", "")
+                       .Rows.Add("", "00", "", "1.234", "0,07", "2", "", "", "", "")
+                       .Rows.Add("", "00", "", "-5", "-2.5", "10", "", "", "", "")
+                   End With
+               End Sub)
+        Act.Modal(Sub() Act.Menu(F.DataGridView1, F.ContextMenuStrip1, "SAVE_MILLCAM"), Act.FileName(PRG))
+        Assert.Equal({"90 29", "00 123 7 200 29", "00 -500 -250 1000 0"}, File.ReadAllLines(PRG).Skip(15).Take(3))
+    End Sub
+
+    <Fact>
+    Public Sub Millcam_AutoLISP_of_a_bolt_circle_and_of_a_point_path()
+        Dim F As MILLCAM = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("MILLCAM"), MILLCAM)
+                   RightClick(F.Button1)
+                   ClickItem(F.ContextMenuStrip1, "DELİK_DELME_G86")
+                   F.DataGridView1(3, 5).Value = "75.5"
+                   F.DataGridView1(6, 6).Value = "20,5"
+               End Sub)
+        UI.Answer(AddressOf F.KOPYALA_CIRCLE_G81_G83_G85_G86_LSP, "")
+        UI.Run(Sub() Assert.Contains("(COMMAND ""CIRCLE"" (LIST 96 40 ) ""D"" 10)", Clipboard.GetText()))
+        ' Each picked point goes to the NC file too; the table's first cut is as deep as the NC file's (Z-4).
+        UI.Answer(AddressOf F.G90_G01, "")
+        UI.Run(Sub()
+                   Assert.Contains("(PRINC (strcat ""\n"" ""G01"" "" X"" (RTOS(CAR P1)2 2) "" Y"" (RTOS(CADR P1)2 2) "" F60"")F2)", Clipboard.GetText())
+                   Assert.Contains("""01"" ""\t"" ""\t""(RTOS(CAR P1)2 2) ""\t""(RTOS(CADR P1)2 2) ""\t"" ""-4""", Clipboard.GetText())
+               End Sub)
     End Sub
 
     <Fact>
