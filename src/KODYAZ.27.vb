@@ -184,7 +184,7 @@ Partial Public Class KODYAZ
         SB.AppendLine(";;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;NC;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;;")
         SB.AppendLine("")
         SB.AppendLine("(PRINC (STRCAT ""\nG00 X60"" ))")
-        SB.AppendLine("(PRINC (STRCAT ""\nG00 Z3"" )F1)")
+        SB.AppendLine("(PRINC (STRCAT ""\nG00 X60"" )F1)")
         SB.AppendLine(";;;;NC")
         SB.AppendLine("));IF")
         SB.AppendLine("(SETQ SIRA(+ SIRA 1)));REPEAT L1")
@@ -262,7 +262,7 @@ Partial Public Class KODYAZ
 
         Dim SB = New StringBuilder
 
-        SB.AppendLine("Dim FRM_FFFF_FRM As New Form, FRM_FFFF_DGV As New DataGridView, FRM_FFFF_CEVAP As String")
+        SB.AppendLine("Dim FRM_FFFF_FRM As New Form, FRM_FFFF_DGV As New DataGridView, FRM_FFFF_CEVAP As Boolean")
         SB.AppendLine("Dim FRM_FFFF_BTN_ENTER As Button, FRM_FFFF_BTN_CANCEL As Button")
         SB.AppendLine("Sub FRM_FFFF_KOMUT_ÇALIŞTIR()")
         SB.AppendLine("If FRM_FFFF_FRM_SHOW() = False Then Exit Sub")
@@ -366,6 +366,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("AddHandler FRM_FFFF_BTN_ENTER.Click, AddressOf FRM_FFFF_BTN_ENTER_Click")
         SB.AppendLine("RemoveHandler FRM_FFFF_FRM.Resize, AddressOf FRM_FFFF_FRM_Resize")
         SB.AppendLine("AddHandler FRM_FFFF_FRM.Resize, AddressOf FRM_FFFF_FRM_Resize")
+        SB.AppendLine("FRM_FFFF_CEVAP = False")
         SB.AppendLine("FRM_FFFF_FRM.ShowDialog()")
         SB.AppendLine("Return FRM_FFFF_CEVAP")
         SB.AppendLine("End Function")
