@@ -1235,7 +1235,7 @@ Partial Public Class KODYAZ
         SB.Append("(IF (= NN 0)(PROGN" & vbNewLine)
         SB.Append("(PRINC (STRCAT ""P1.add ("" (CHR 34) ""PLINE1"" (CHR 34) "","" (CHR 34) ""BLACK"" (CHR 34)"","" X1 "","" Y1 "")\n"" ))" & vbNewLine)
         SB.Append("))" & vbNewLine)
-        SB.Append("(IF (AND (< NN (LENGTH N1)) (> NN 0)) (PROGN" & vbNewLine)
+        SB.Append("(IF (AND (< NN (-(LENGTH N1)1)) (> NN 0)) (PROGN" & vbNewLine)
         SB.Append("(PRINC (STRCAT ""P1.add ("" (CHR 34) ""PLINE2"" (CHR 34) "","" (CHR 34) ""BLACK"" (CHR 34)"",""X1 "","" Y1 "")\n"" ))" & vbNewLine)
         SB.Append("))" & vbNewLine)
         SB.Append("(IF (= NN (-(LENGTH N1)1)) (PROGN" & vbNewLine)

@@ -168,16 +168,15 @@ Partial Public Class KODYAZ
         S1.AppendLine(";;;;NC")
         S1.AppendLine(";;;;;;;;;;")
         S1.AppendLine("(SETQ NN 0)")
-        ' The first vertex prints as PLINE1 and later ones as PLINE2. The last one matches both
-        ' later tests, so it prints as PLINE2 and again as PLINE3. A one-vertex list prints PLINE1
-        ' and PLINE3.
+        ' The first vertex prints as PLINE1, the middle ones as PLINE2 and the last one as
+        ' PLINE3. A one-vertex list prints PLINE1 and PLINE3.
         S1.AppendLine("(REPEAT (LENGTH N1)(PROGN")
         S1.AppendLine("(SETQ X1(RTOS(CAR(NTH NN N1))2 0 ))")
         S1.AppendLine("(SETQ Y1(RTOS(CADR(NTH NN N1))2 0 ))")
         S1.AppendLine("(IF (= NN 0)(PROGN")
         S1.AppendLine("(PRINC (STRCAT ""P1.add ({"" (CHR 34) ""PLINE1"" (CHR 34) "","" (CHR 34) ""BLACK"" (CHR 34)"","" X1 "","" Y1 ""})\n"" ))")
         S1.AppendLine("))")
-        S1.AppendLine("(IF (AND (< NN (LENGTH N1)) (> NN 0)) (PROGN")
+        S1.AppendLine("(IF (AND (< NN (-(LENGTH N1)1)) (> NN 0)) (PROGN")
         S1.AppendLine("(PRINC (STRCAT ""P1.add ({"" (CHR 34) ""PLINE2"" (CHR 34) "","" (CHR 34) ""BLACK"" (CHR 34)"",""X1 "","" Y1 ""})\n"" ))")
         S1.AppendLine("))")
         S1.AppendLine("(IF (= NN (-(LENGTH N1)1)) (PROGN")
