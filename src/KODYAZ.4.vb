@@ -84,6 +84,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        sb.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         sb.AppendLine("(setq X1S(rtos x1 2 0))")
         sb.AppendLine("(setq Y1S(rtos y1 2 0))")
         ' \" inside the LISP string puts a literal quote into the printed line, so the text and
@@ -175,6 +176,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        sb.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         sb.AppendLine("(setq X1S(rtos x1 2 0))")
         sb.AppendLine("(setq Y1S(rtos y1 2 0))")
         ' (chr 34) supplies the double quote here instead of an escape inside the string.
@@ -261,6 +263,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        sb.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         sb.AppendLine("(setq X1S(rtos x1 2 0))")
         sb.AppendLine("(setq Y1S(rtos y1 2 0))")
         sb.AppendLine("(princ (STRCAT ""\nP1.add array("" (chr 34) ""TEXT"" (chr 34) "","" (chr 34) RENK (chr 34) "","" (chr 34) YAZI (chr 34) "",""")
@@ -336,6 +339,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
         sb.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        sb.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         sb.AppendLine("(setq X1S(rtos x1 2 0))")
         sb.AppendLine("(setq Y1S(rtos y1 2 0))")
         sb.AppendLine("(princ (STRCAT ""\nPictureBox1.CreateGraphics.DrawString("" ""\"""" YAZI ""\"",New Font(\""ARIAL\"", 10),New SolidBrush(ColorTranslator.FromOle(""")

@@ -359,6 +359,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         STR1.AppendLine("")
         STR1.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        STR1.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         STR1.AppendLine("(setq X1S(rtos x1 2 0))")
         STR1.AppendLine("(setq Y1S(rtos y1 2 0))")
         STR1.AppendLine("(setq ACIS(rtos ACI 2 0))")

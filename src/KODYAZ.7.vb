@@ -353,10 +353,11 @@ Partial Public Class KODYAZ
         SB.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
         SB.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
         SB.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        SB.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         SB.AppendLine("(setq X1S(rtos x1 2 0))")
         SB.AppendLine("(setq Y1S(rtos y1 2 0))")
         ' \"" in the LISP string gives a literal quote, so the text sits inside a VB string
-        ' literal; a quote in the text itself would end that literal early.
+        ' literal; a quote in the text itself is doubled above.
         SB.AppendLine("(princ (STRCAT ""\nCIZ.DrawString("" ""\"""" YAZI ""\"""",New Font(\""ARIAL\"", 10),Brushes."" ""black"" "","" X1S "","" Y1S "","" ""MC"" "")""))")
         SB.AppendLine("));TEXT")
 

@@ -17,6 +17,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("(setq x1(car(cdr (assoc 10 E1))))")
         S1.AppendLine("(setq y1(cadr(cdr (assoc 10 E1))))")
         S1.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        S1.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         ' rtos mode 2 with 0 decimals rounds to whole numbers, e.g. 12.6 becomes "13", so detail
         ' below one unit is lost in the output.
         S1.AppendLine("(setq X1S(rtos x1 2 0))")

@@ -130,6 +130,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         SB.AppendLine("")
         SB.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
+        SB.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         SB.AppendLine("(setq X1S(rtos x1 2 0))")
         SB.AppendLine("(setq Y1S(rtos y1 2 0))")
         SB.AppendLine("(setq ACIS(rtos ACI 2 0))")
