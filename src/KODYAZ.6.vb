@@ -167,7 +167,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine("(setq A2(cdr (assoc 51 E1)))")
         STR1.AppendLine("(setq A2DEG(/(* A2 180)PI))")
         ' When A2 is less than A1 the arc crosses 0°, and 360 is added to keep the sweep positive.
-        STR1.AppendLine("(if (< A2DEG A1DEG) (setq FARKDEG(rtos (- (+ 360 A2DEG -1) A1DEG) 2 0)) )")
+        STR1.AppendLine("(if (< A2DEG A1DEG) (setq FARKDEG(rtos (- (+ 360 A2DEG 1) A1DEG) 2 0)) )")
         STR1.AppendLine("(if (>= A2DEG A1DEG) (setq FARKDEG(rtos (- A2DEG A1DEG -1) 2 0)) )")
         STR1.AppendLine("(setq A1DEG (rtos A1DEG 2 0))")
         ' Flipping Y turns counter-clockwise into clockwise, the direction GDI+ sweeps. The arc
@@ -295,7 +295,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) ""))"" ) )))")
         STR1.AppendLine("")
         STR1.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
-        STR1.AppendLine("(IF (= (CAR O)0) (PROGN")
+        STR1.AppendLine("(IF T (PROGN")
         STR1.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))(setq y1(* Y1 -1))")
         STR1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) ""))"" ) )))")
         STR1.AppendLine("))")
@@ -325,7 +325,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine(")")
         STR1.AppendLine("")
         STR1.AppendLine(";;;;;;;;;;;;;;;;;CIZ_DRAWSTRING;;;;;;;;;;;;;;;;")
-        STR1.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)")
+        STR1.AppendLine("(setq SIRA 0)(SETQ KONT1 NILL)(SETQ MM ""StringAlignment.Near"")")
         STR1.AppendLine("")
         STR1.AppendLine("(REPEAT (SSLENGTH SECIM)(PROGN")
         STR1.AppendLine("(SETQ AD(cdr(assoc 0 (ENTGET(SSNAME SECIM SIRA))) ))")
@@ -347,13 +347,14 @@ Partial Public Class KODYAZ
         STR1.AppendLine("(setq fontsizes(rtos fontsize 2 0))")
         STR1.AppendLine("")
         ' Only justification 0, 1 and 2 are mapped. Other values leave MM as set by an earlier
-        ' TEXT.
+        ' TEXT, or Near before the first.
         STR1.AppendLine("(IF (=(cdr(assoc 72 E1) )0)(SETQ MM ""StringAlignment.Near""))")
         STR1.AppendLine("(IF (=(cdr(assoc 72 E1) )1)(SETQ MM ""StringAlignment.Center""))")
         STR1.AppendLine("(IF (=(cdr(assoc 72 E1) )2)(SETQ MM ""StringAlignment.Far""))")
         STR1.AppendLine("")
-        STR1.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
-        STR1.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))(setq y1(* Y1 -1))")
+        STR1.AppendLine("(setq PT(if (and (= (cdr(assoc 72 E1))0) (member (cdr(assoc 73 E1)) (list nil 0))) 10 11))")
+        STR1.AppendLine("(setq x1(car(cdr (assoc PT E1))))")
+        STR1.AppendLine("(setq y1(cadr(cdr (assoc PT E1))))(setq y1(* Y1 -1))")
         STR1.AppendLine("(setq ACI(cdr (assoc 50 E1)))")
         ' Radians to degrees; 307 rounds to whole degrees.
         STR1.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
