@@ -620,10 +620,11 @@ Partial Public Class KODYAZ
         SB.Append("(setq fontsize (cdr(assoc 40 E1) ))" & vbNewLine)
         SB.Append("(setq fontsizes(rtos fontsize 2 0))" & vbNewLine)
         SB.Append("" & vbNewLine)
-        ' Group 11 is the text alignment point. It is used together with the centred alignment
-        ' passed in the emitted call.
-        SB.Append("(setq x1(car(cdr (assoc 11 E1))))" & vbNewLine)
-        SB.Append("(setq y1(cadr(cdr (assoc 11 E1))))(setq y1(* Y1 -1))" & vbNewLine)
+        ' Group 11 is the text alignment point, or group 10 for left-justified text, whose group
+        ' 11 is unset. It is used together with the centred alignment passed in the emitted call.
+        SB.Append("(setq PT (if (and (= 0 (cdr (assoc 72 E1))) (member (cdr (assoc 73 E1)) '(nil 0))) (cdr (assoc 10 E1)) (cdr (assoc 11 E1))))" & vbNewLine)
+        SB.Append("(setq x1(car PT))" & vbNewLine)
+        SB.Append("(setq y1(cadr PT))(setq y1(* Y1 -1))" & vbNewLine)
         SB.Append("(setq ACI(cdr (assoc 50 E1)))" & vbNewLine)
         ' Group 50 is the rotation in radians. It is turned into degrees and negated because the Y
         ' flip reverses the turning direction, so 30° in the drawing becomes −30.
@@ -896,8 +897,9 @@ Partial Public Class KODYAZ
         SB.Append(";;;;;;;;;;;;;;;;;;;" & vbNewLine)
         SB.Append("(IF (= AD ""TEXT"")(PROGN" & vbNewLine)
         SB.Append("(setq E1(ENTGET(SSNAME L1 SIRA )) )" & vbNewLine)
-        SB.Append("(setq x1(car(cdr (assoc 11 E1))))" & vbNewLine)
-        SB.Append("(setq y1(cadr(cdr (assoc 11 E1))))" & vbNewLine)
+        SB.Append("(setq PT (if (and (= 0 (cdr (assoc 72 E1))) (member (cdr (assoc 73 E1)) '(nil 0))) (cdr (assoc 10 E1)) (cdr (assoc 11 E1))))" & vbNewLine)
+        SB.Append("(setq x1(car PT))" & vbNewLine)
+        SB.Append("(setq y1(cadr PT))" & vbNewLine)
         SB.Append("(setq YAZI(cdr (assoc 1 E1)))" & vbNewLine)
         SB.Append("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))" & vbNewLine)
         SB.Append("(setq X1S(rtos x1 2 0))" & vbNewLine)

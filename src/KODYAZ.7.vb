@@ -349,9 +349,11 @@ Partial Public Class KODYAZ
 
         SB.AppendLine("(IF (= AD ""TEXT"")(PROGN")
         SB.AppendLine("(setq E1(ENTGET(SSNAME L1 SIRA )) )")
-        ' The position comes from group 11, the alignment point, and MC centres the string on it.
-        SB.AppendLine("(setq x1(car(cdr (assoc 11 E1))))")
-        SB.AppendLine("(setq y1(cadr(cdr (assoc 11 E1))))")
+        ' The position comes from group 11, the alignment point, or from group 10 for
+        ' left-justified text, whose group 11 is unset; MC centres the string on it.
+        SB.AppendLine("(setq PT (if (and (= 0 (cdr (assoc 72 E1))) (member (cdr (assoc 73 E1)) '(nil 0))) (cdr (assoc 10 E1)) (cdr (assoc 11 E1))))")
+        SB.AppendLine("(setq x1(car PT))")
+        SB.AppendLine("(setq y1(cadr PT))")
         SB.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
         SB.AppendLine("(setq YER 0)(while (setq YER (vl-string-search (CHR 34) YAZI YER))(setq YAZI (vl-string-subst (STRCAT (CHR 34) (CHR 34)) (CHR 34) YAZI YER) YER (+ YER 2)))")
         SB.AppendLine("(setq X1S(rtos x1 2 0))")
