@@ -213,7 +213,7 @@ Partial Public Class KODYAZ
         sb1.appendline("(PRINC (STRCAT ""\n"" DOSYA1))")
         sb1.appendline("(PRINC (STRCAT ""\n"" DOSYA2))")
         sb1.appendline("(TEXTSCR)")
-        sb1.appendline("(startapp (strcat ""explorer "" DOSYA2 ))")
+        sb1.appendline("(startapp (strcat ""explorer "" (chr 34) DOSYA2 (chr 34)))")
         sb1.appendline("(PRINC)")
         sb1.appendline(")")
         ' Pasting this last line runs the command just defined by the defun above.

@@ -239,7 +239,7 @@ Partial Public Class KODYAZ
         _PROSES.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         _PROSES.AppendLine("(PRINC (STRCAT ""\n"" DOSYA2))")
         _PROSES.AppendLine("(TEXTSCR)")
-        _PROSES.AppendLine("(startapp (strcat ""explorer "" DOSYA2 ))")
+        _PROSES.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA2 (chr 34)))")
         _PROSES.AppendLine("(PRINC)")
         _PROSES.AppendLine(")")
         ' The bare command name runs the command just defined when the text is pasted.

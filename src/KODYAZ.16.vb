@@ -87,7 +87,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("(CLOSE F1)(CLOSE F2)")
         sb.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         sb.AppendLine("(PRINC (STRCAT ""\n"" DOSYA2))")
-        sb.AppendLine(" (startapp (strcat ""explorer "" DOSYA2 ))")
+        sb.AppendLine(" (startapp (strcat ""explorer "" (chr 34) DOSYA2 (chr 34)))")
         sb.AppendLine("(PRINC)")
         sb.AppendLine(")")
         ' This line follows the defun, so pasting the script at the command line defines the
@@ -200,7 +200,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("(CLOSE F1)(CLOSE F2)")
         sb.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         sb.AppendLine("(PRINC (STRCAT ""\n"" DOSYA2))")
-        sb.AppendLine(" (startapp (strcat ""explorer "" DOSYA2 ))")
+        sb.AppendLine(" (startapp (strcat ""explorer "" (chr 34) DOSYA2 (chr 34)))")
         sb.AppendLine("(PRINC)")
         sb.AppendLine(")")
         sb.AppendLine("G91_G81")

@@ -945,7 +945,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("")
         SB.AppendLine("(PRINC (STRCAT DIZIN DOSYA))(PRINC)")
         ' startapp opens the file through Explorer with its default program.
-        SB.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        SB.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         SB.AppendLine("(PRINC)")
         SB.AppendLine(";;;;;;;;;;;</END>;;;;;;;;;;;;;;;;;;;;;;;;")
 

@@ -944,7 +944,7 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(CLOSE F1)")
         CMDLST.AppendLine("(PRINC (STRCAT DIZIN DOSYA))(PRINC)")
         ' The written file is opened through Explorer with its default program.
-        CMDLST.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        CMDLST.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         CMDLST.AppendLine("(PRINC)")
         CMDLST.AppendLine(";;;;;;;;;;;</END>;;;;;;;;;;;;;;;;;;;;;;;;")
 

@@ -946,7 +946,7 @@ Partial Public Class KODYAZ
         B.AppendLine("")
         B.AppendLine("(PRINC (STRCAT DIZIN DOSYA))(PRINC)")
         ' explorer opens the written file with its associated program.
-        B.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        B.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         B.AppendLine("(PRINC)")
         B.AppendLine(";;;;;;;;;;;</END>;;;;;;;;;;;;;;;;;;;;;;;;")
         B.AppendLine(")")

@@ -928,7 +928,7 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(CLOSE F1)")
         SBM.AppendLine("(PRINC (STRCAT DIZIN DOSYA))(PRINC)")
         ' Explorer is handed the file path and opens the text file.
-        SBM.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        SBM.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         SBM.AppendLine("(PRINC)")
         SBM.AppendLine(";;;;;;;;;;;</END>;;;;;;;;;;;;;;;;;;;;;;;;")
         SBM.AppendLine(")")

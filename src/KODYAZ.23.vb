@@ -448,7 +448,7 @@ Partial Public Class KODYAZ
         S1.AppendLine("")
         S1.AppendLine("(PRINC (STRCAT ""\n"" DIZIN DOSYA))(PRINC)")
         ' The file is opened through explorer, which uses the default program for .TXT.
-        S1.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        S1.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         S1.AppendLine("(PRINC)")
         S1.AppendLine(")")
         S1.AppendLine("DWG2VB")

@@ -230,7 +230,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(PRINC (STRCAT """ & "\n" & """ DOSYA2))")
         PROGRAM.AppendLine("(TEXTSCR)")
         ' startapp hands the .NC path to explorer, which opens it with its associated application.
-        PROGRAM.AppendLine("(startapp (strcat ""explorer "" DOSYA2 ))")
+        PROGRAM.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA2 (chr 34)))")
         PROGRAM.AppendLine("(PRINC)")
         PROGRAM.AppendLine(")")
         ' The bare command name after the defun runs it as soon as the pasted text reaches the
@@ -440,7 +440,7 @@ Partial Public Class KODYAZ
         PROGRAM.AppendLine("(PRINC (STRCAT """ & "\n" & """ DOSYA1))")
         PROGRAM.AppendLine("(PRINC (STRCAT """ & "\n" & """ DOSYA2))")
         PROGRAM.AppendLine("(TEXTSCR)")
-        PROGRAM.AppendLine("(startapp (strcat ""explorer "" DOSYA2 ))")
+        PROGRAM.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA2 (chr 34)))")
         PROGRAM.AppendLine("(PRINC)")
         PROGRAM.AppendLine(")")
         PROGRAM.AppendLine("PL_G91_TORNA")

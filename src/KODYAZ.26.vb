@@ -219,7 +219,7 @@ Partial Public Class KODYAZ
         str.AppendLine("")
         str.AppendLine("(CLOSE F1)")
         ' Hands the finished file path to Explorer once the file is closed.
-        str.AppendLine("(startapp (strcat ""explorer "" DOSYA1 ))")
+        str.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA1 (chr 34)))")
         str.AppendLine("(PRINC)")
         str.AppendLine(")")
         ' Entered after the defun, this line runs the new command as soon as the script is pasted.
@@ -405,7 +405,7 @@ Partial Public Class KODYAZ
         str.AppendLine("(PRINC (STRCAT ""\n056 END NEWPART"")F1)")
         str.AppendLine("")
         str.AppendLine("(CLOSE F1)")
-        str.AppendLine("(startapp (strcat ""explorer "" DOSYA1 ))")
+        str.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA1 (chr 34)))")
         str.AppendLine("(PRINC)")
         str.AppendLine(")")
         str.AppendLine("TKONTUR1_ALT_DYN")

@@ -401,7 +401,7 @@ Partial Public Class KODYAZ
         TX.AppendLine("(CLOSE F1)")
         TX.AppendLine("")
         TX.AppendLine("(PRINC (STRCAT ""\n"" DIZIN DOSYA))(PRINC)")
-        TX.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        TX.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         TX.AppendLine("(PRINC)")
         TX.AppendLine(")")
         ' Calling the command right after the defun means pasting the whole text into the command

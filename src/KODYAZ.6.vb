@@ -399,7 +399,7 @@ Partial Public Class KODYAZ
         STR1.AppendLine("")
         STR1.AppendLine("(PRINC (STRCAT ""\n"" DIZIN DOSYA))(PRINC)")
         ' Explorer opens the file with its associated program.
-        STR1.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        STR1.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         STR1.AppendLine("(PRINC)")
         STR1.AppendLine(")")
         ' When pasted at the command line, this line runs the command just defined.

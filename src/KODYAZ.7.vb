@@ -191,7 +191,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("")
         ' Switches to the text window so the printed lines can be copied.
         SB.AppendLine("(TEXTSCR)")
-        SB.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        SB.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         SB.AppendLine("(PRINC)")
         SB.AppendLine(")")
 
@@ -598,7 +598,7 @@ Partial Public Class KODYAZ
 
         SB.AppendLine("(PRINC (STRCAT ""\nPictureBox1.image=RESIM"" ))")
         SB.AppendLine("(TEXTSCR)")
-        SB.AppendLine("(startapp (strcat ""explorer "" DIZIN DOSYA ))")
+        SB.AppendLine("(startapp (strcat ""explorer "" (chr 34) DIZIN DOSYA (chr 34)))")
         SB.AppendLine("(PRINC)")
         SB.AppendLine(")")
 

@@ -88,7 +88,7 @@ Partial Public Class MILLCAM
         SB.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         SB.AppendLine("(PRINC (STRCAT ""\n"" DOSYA2))")
         ' Opens the .TAB file through Explorer with its associated program.
-        SB.AppendLine(" (startapp (strcat ""explorer "" DOSYA1 ))")
+        SB.AppendLine(" (startapp (strcat ""explorer "" (chr 34) DOSYA1 (chr 34)))")
         SB.AppendLine("(PRINC)")
         SB.AppendLine(")")
         ' The command name follows the defun, so pasting into the command line defines the routine

@@ -340,7 +340,7 @@ Partial Public Class MILLCAM
         SB.AppendLine("(CLOSE F1)(CLOSE F2)")
         SB.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         SB.AppendLine("(PRINC (STRCAT ""\n"" DOSYA2))")
-        SB.AppendLine(" (startapp (strcat ""explorer "" DOSYA1 ))")
+        SB.AppendLine(" (startapp (strcat ""explorer "" (chr 34) DOSYA1 (chr 34)))")
         SB.AppendLine("(PRINC)")
         SB.AppendLine(")")
         ' This last line runs the command, so pasting the text both defines it and starts it.

@@ -371,7 +371,7 @@ Partial Public Class MILLCAM
         Neco.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         Neco.AppendLine("(PRINC (STRCAT ""\n"" DOSYA2))")
         Neco.AppendLine("(TEXTSCR)")
-        Neco.AppendLine("(startapp (strcat ""explorer "" DOSYA1 ))")
+        Neco.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA1 (chr 34)))")
         Neco.AppendLine("(PRINC)")
         Neco.AppendLine(")")
         Neco.AppendLine("PL_G90")
