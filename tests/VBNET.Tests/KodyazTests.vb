@@ -74,8 +74,9 @@ Public Class KodyazTests
 
     <Fact>
     Public Sub Collection_builders_turn_the_source_lines_into_code()
+        Dim F As VBNET.KODYAZ = Nothing
         UI.Run(Sub()
-                   Dim F As VBNET.KODYAZ = Open("KODYAZ")
+                   F = Open("KODYAZ")
                    Assert.Equal(Sample.Split(vbLf), F.RTB01_KAYNAK.Lines)
                    Komut(F, "AYLAR")
                    Dim Aylar = F.RTB01_KAYNAK.Lines
@@ -88,6 +89,21 @@ Public Class KodyazTests
                    Assert.Equal({"Function C1_ADD() As Collection", "C1.ADD (""OCAK"")", "End Function"}, {C1(0), C1(3), C1(16)})
                    Menu(F, F.Button33, "LİST_OF_STRING")
                    Assert.StartsWith("Function L1_Add()As List(Of String)" & Environment.NewLine & "Dim L1 As New List(Of String)" & Environment.NewLine & "L1.Add(""AY ADI"")", Clipboard.GetText())
+                   ' An empty source gives an empty two-dimensional array.
+                   F.RTB01_KAYNAK.Text = ""
+                   Menu(F, F.Button5, "D1 (""..."",""..."")As String")
+                   Assert.StartsWith("Dim D1(-1,-1) As String", F.RTB02_KOD.Text)
+                   F.RTB02_KOD.Text = ""
+               End Sub)
+        ' The key column prompt: cancel builds nothing; key 2 skips the blank last line.
+        UI.Answer(Sub() Menu(F, F.Button1, "C1.Add (New ArrayList({""...""}),KEY)"), "")
+        UI.Run(Sub() Assert.Equal("", F.RTB02_KOD.Text))
+        UI.Answer(Sub()
+                      F.RTB01_KAYNAK.Text = Sample & vbLf
+                      Menu(F, F.Button1, "C1.Add ({""...""},KEY)")
+                  End Sub, "2")
+        UI.Run(Sub()
+                   Assert.Equal("C1.Add ({""AYŞE"",""80"",""65,5""},""65,5"")", F.RTB02_KOD.Lines(4))
                    F.Close()
                End Sub)
     End Sub
@@ -141,7 +157,13 @@ Public Class KodyazTests
             Next
         Next
         Assert.Equal(32, Done.Count)
-        UI.Run(Sub() F.Close())
+        UI.Run(Sub()
+                   ' The automation's own layout, pasted with a line break at the end.
+                   F.RTB01_KAYNAK.Text = "AD" & vbTab & "FORMÜL" & vbTab & "DEĞER" & vbTab & "SONUÇ" & vbLf & "A=2" & vbTab & "B=3" & vbLf & "X=A*B" & vbLf
+                   Menu(F, F.Button22, "DT1_YAZILIM_ÜRETME_OTOMASYONU")
+                   Assert.Contains("Dtbl.Rows.Add(""X"",""A*B"",A*B,X)", F.RTB02_KOD.Text)
+                   F.Close()
+               End Sub)
     End Sub
 
     ' Fills the find/replace form's BUL and DEĞİŞTİR values and presses the named button.
@@ -159,8 +181,11 @@ Public Class KodyazTests
         UI.Run(Sub()
                    Dim F As VBNET.KODYAZ = Open("KODYAZ")
                    KodlarTests.Mouse(F.RTB01_KAYNAK, "OnMouseUp", MouseButtons.Right, 0)
-                   Assert.Equal(37, UI.AllControls(F.F1_LB01).OfType(Of ListBox)().First().Items.Count)
-                   F.F1_LB01.Dispose()
+                   Dim LB = UI.AllControls(F.F1_LB01).OfType(Of ListBox)().First()
+                   Assert.Equal(37, LB.Items.Count)
+                   ' Escape closes the list before anything is chosen.
+                   Key(LB, Keys.Escape)
+                   Assert.True(F.F1_LB01.IsDisposed)
                    Komut(F, "AYLAR")
                    Komut(F, "SIRALA_METİN_ARTAN")
                    Assert.Equal({"AĞUSTOS", "ARALIK", "AY ADI"}, F.RTB01_KAYNAK.Lines.Take(3).ToArray())
@@ -253,6 +278,11 @@ Public Class KodyazTests
         Return Items.Cast(Of ToolStripItem)().SelectMany(Function(x) {x.Text}.Concat(If(TypeOf x Is ToolStripMenuItem, MenuTexts(CType(x, ToolStripMenuItem).DropDownItems), {})))
     End Function
 
+    ' The item with the given text in the menu or one of its submenus.
+    Private Shared Function MenuItem(Items As ToolStripItemCollection, Text As String) As ToolStripItem
+        Return Items.Cast(Of ToolStripItem)().SelectMany(Function(x) {x}.Concat(If(TypeOf x Is ToolStripMenuItem, CType(x, ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem)(), {}))).First(Function(x) x.Text = Text)
+    End Function
+
     <Fact>
     Public Sub Lsp_menu_behind_the_key_puts_the_programs_on_the_clipboard()
         Dim F As VBNET.KODYAZ = Nothing
@@ -285,6 +315,13 @@ Public Class KodyazTests
                    ' A segment (10,5)-(30,8) is turned as X 2*(8-5) = 6, Z 30-10 = 20.
                    Assert.Contains("(SETQ X1(-(NTH 4 O)(NTH 2 O)))(SETQ Z1(-(NTH 3 O)(NTH 1 O)))" & Environment.NewLine & "(SETQ X1(* X1 2))", G91)
                    Assert.Contains("""\nG91""", G91)
+               End Sub)
+        ' The incremental milling header says G91, and an upper contour's later counter-clockwise arcs keep the minus sign.
+        UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "LSP_CNC_FREZE_TXT").PerformClick())
+        UI.Run(Sub() Assert.Contains("(DEFUN C:NC_G91_TXT()" & Environment.NewLine & "(PRINC ""\nCNC KOMUTLARI"")" & Environment.NewLine & "(PRINC ""\nG91"")", Clipboard.GetText()))
+        UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "TKONTUR1_UST_DYN").PerformClick())
+        UI.Run(Sub()
+                   Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(Clipboard.GetText(), "GOlR-").Count)
                    F.Close()
                End Sub)
     End Sub
