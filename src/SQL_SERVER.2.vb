@@ -79,7 +79,7 @@ Partial Public Class SQL_SERVER
     ''' </summary>
     Sub KAYDET_DB2003()
 
-        On Error Resume Next
+        On Error GoTo HATA
 
         SaveFileDialog1.FileName = "fabrika2"
         SaveFileDialog1.InitialDirectory = Application.StartupPath & "\"
@@ -112,7 +112,7 @@ Partial Public Class SQL_SERVER
             Next
         Next
 
-        Dim INPUT_SAYI As Integer = CInt(InputBox("KAYIT SAYISI", "UYARI", "2000"))
+        Dim INPUT_SAYI As Integer : Integer.TryParse(InputBox("KAYIT SAYISI", "UYARI", "2000"), INPUT_SAYI)
 
         For i = 1 To INPUT_SAYI
 
@@ -128,10 +128,14 @@ Partial Public Class SQL_SERVER
 
             ' GİRİŞ is joined as a Date, so its text follows the current culture's date format.
             SQL = "INSERT INTO ELEMANLAR ([AD SOYAD],[ŞEHİR],[TELEFON],[YAŞ],[MAAŞ],[GİRİŞ])VALUES( '" &
-ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & MAAŞ & " ', '" & GİRİŞ & " ')"
+ADI_SOYADI & "', '" & ŞEHİR & "', '" & TELEFON & "', '" & YAŞ & "', '" & MAAŞ & "', '" & GİRİŞ & "')"
             COM = New OleDbCommand(SQL, CNN) : COM.ExecuteNonQuery()
 
         Next : CNN.Close() : MsgBox("DOSYA OLUŞTURULDU...")
+        Exit Sub
+HATA:
+        If CNN IsNot Nothing Then CNN.Close()
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
 
     End Sub
 
@@ -143,10 +147,11 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
 
         DataGridView1.DataSource = Nothing
         Try
-            Dim CNN As SqlConnection = New SqlConnection(VT().ToString)
-            Dim DA As SqlDataAdapter = New SqlDataAdapter(SQL, CNN)
-            CNN.Open()
-            Dim DT As DataTable = New DataTable : DA.Fill(DT) : DataGridView1.DataSource = DT : CNN.Close()
+            Using CNN As SqlConnection = New SqlConnection(VT().ToString)
+                Dim DA As SqlDataAdapter = New SqlDataAdapter(SQL, CNN)
+                CNN.Open()
+                Dim DT As DataTable = New DataTable : DA.Fill(DT) : DataGridView1.DataSource = DT : CNN.Close()
+            End Using
         Catch ex As Exception
 
         End Try
@@ -165,9 +170,10 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
     ''' </summary>
     Sub CNN_KAYIT_GÜNCELLE(Optional ByVal SQL As String = "DELETE FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'TELAT%'")
         Try
-            Dim CNN As SqlConnection = New SqlConnection(VT())
-            Dim COM As SqlCommand = New SqlCommand(SQL, CNN)
-            CNN.Open() : COM.ExecuteNonQuery() : CNN.Close()
+            Using CNN As SqlConnection = New SqlConnection(VT())
+                Dim COM As SqlCommand = New SqlCommand(SQL, CNN)
+                CNN.Open() : COM.ExecuteNonQuery() : CNN.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -217,6 +223,8 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
                 MsgBox(TB2_DATABASE.Text & " ADLI VERİ TABANI BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Finally
+                CNN.Close()
             End Try
 
         End If
@@ -243,6 +251,8 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
                 MsgBox(TABLO_ADI() & " TABLOSU BAŞARIYLA SİLİNDİ...", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Finally
+                CNN.Close()
             End Try
 
         End If
@@ -276,6 +286,8 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
                 MsgBox(TABLO_ADI() & " TABLOSU BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical)
+            Finally
+                CNN.Close()
             End Try
         End If
 
@@ -298,7 +310,7 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
                 Next
             Next
 
-            Dim INPUT_SAYI As Integer = CInt(InputBox("KAYIT SAYISI", "UYARI", "2000"))
+            Dim INPUT_SAYI As Integer : Integer.TryParse(InputBox("KAYIT SAYISI", "UYARI", "2000"), INPUT_SAYI)
 
             For i = 1 To INPUT_SAYI
 
@@ -313,8 +325,8 @@ ADI_SOYADI & " ', '" & ŞEHİR & " ', '" & TELEFON & " ', '" & YAŞ & " ', '" & 
                 Dim GİRİŞ As Date = DateAdd("D", -1 * Int(Rnd() * 365) * Int(Rnd() * 20), Today)
 
                 FARK_SQL = New StringBuilder
-                ' Inserts always target [ELEMANLAR], whatever TABLO_ADI() returns.
-                FARK_SQL.Append("INSERT INTO [ELEMANLAR]" &
+                ' Inserts target the table named by TABLO_ADI().
+                FARK_SQL.Append("INSERT INTO [" & TABLO_ADI() & "]" &
                                 "([AD SOYAD],[ŞEHİR],[TELEFON],[YAŞ],[MAAŞ],[GİRİŞ])" &
                                 " VALUES('" & ADI_SOYADI & "', '" &
                                 ŞEHİR & "', '" & TELEFON & "', '" & YAŞ & "', '" & MAAŞ & "', '" & Format(GİRİŞ, "yyyy-MM-dd") & "')")

@@ -90,8 +90,8 @@ Public Class SQL_TAB_DOSYALAR
   Next
 
   ' The InputBox answer is text converted to Integer, with 2000 offered as the default. An empty
-  ' answer (which is what Cancel returns) or a non-numeric answer fails this conversion.
-  Dim ADET As Integer = InputBox("KAYIT SAYISI", "UYARI", "2000")
+  ' answer (which is what Cancel returns) or a non-numeric answer leaves ADET at 0.
+  Dim ADET As Integer : Integer.TryParse(InputBox("KAYIT SAYISI", "UYARI", "2000"), ADET)
   Dim A1, S1 As New ArrayList
 
   For K = 1 To ADET

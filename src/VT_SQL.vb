@@ -114,11 +114,12 @@ Public Class VT_SQL
         Try
             ' Uses VT, so the table is created inside the database named in TB02_Veri_Tabanı,
             ' which must already exist.
-            Dim CNN As New SqlConnection(VT)
-            Dim CM As New SqlCommand(SQL.ToString, CNN)
-            CNN.Open()
-            CM.ExecuteNonQuery()
-            CNN.Close()
+            Using CNN As New SqlConnection(VT)
+                Dim CM As New SqlCommand(SQL.ToString, CNN)
+                CNN.Open()
+                CM.ExecuteNonQuery()
+                CNN.Close()
+            End Using
             MsgBox(TABLO_ADI() & " VERİ TABANI BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)

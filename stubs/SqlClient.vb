@@ -12,6 +12,7 @@ Imports Mono.Data.Sqlite
 Namespace Global.System.Data.SqlClient
 
     Public Class SqlConnection
+        Implements IDisposable
         Public Property ConnectionString As String = ""
         Friend Db As SqliteConnection
 
@@ -34,7 +35,7 @@ Namespace Global.System.Data.SqlClient
             Db = Nothing
         End Sub
 
-        Public Sub Dispose()
+        Public Sub Dispose() Implements IDisposable.Dispose
             Close()
         End Sub
     End Class
