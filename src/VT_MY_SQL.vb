@@ -264,18 +264,21 @@ Public Class VT_MY_SQL
             CM.Parameters.AddWithValue("@TELEFON", TextBox5.Text)
             CM.Parameters.AddWithValue("@EMAIL", TextBox6.Text)
             ' The row is chosen by the text in TextBox1. If no row has that ID, nothing changes,
-            ' but the success message below is still shown.
+            ' and that is reported.
             CM.Parameters.AddWithValue("@ID", TextBox1.Text)
-            CM.ExecuteNonQuery()
-            MsgBox("KAYIT güncellendi...", MsgBoxStyle.Information)
+            If CM.ExecuteNonQuery() = 0 Then
+                MsgBox(TextBox1.Text & " NOLU KAYIT BULUNAMADI...")
+            Else
+                MsgBox("KAYIT güncellendi...", MsgBoxStyle.Information)
+                TEMİZLE()
+            End If
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
         CNN.Close()
 
-        ' The boxes are cleared and the list reloaded after both success and failure, so typed
-        ' values are lost when the update fails.
-        TEMİZLE()
+        ' The boxes are cleared only after a successful update, so typed values stay when it
+        ' fails; the list is reloaded either way.
         KAYIT_LİSTELEME()
 
     End Sub

@@ -133,6 +133,7 @@ Public Class VT_ODBC_ACCDB
             ' contents.
             KAYITLAR_TÜMÜNÜ_LİSTELE()
             MsgBox("Kayıt başarı ile eklenmiştir...", MsgBoxStyle.Information, "BİLGİ")
+            TEMİZLE()
         Catch ex As Exception
             ' A TC NO that already exists breaks the primary key, so the insert fails and ends
             ' here.
@@ -173,12 +174,18 @@ Public Class VT_ODBC_ACCDB
             cmd.Parameters.AddWithValue("@EMAIL", TextBox6.Text)
             ' The key parameter is added last to line up with the ? in the WHERE clause.
             cmd.Parameters.AddWithValue("@KEY", TextBox1.Text)
-            Dim da As New Odbc.OdbcDataAdapter(cmd)
-            Dim DT As New DataTable
-            da.Fill(DT)
-            CNN.Close()
-            DataGridView1.DataSource = DT
+            Dim N As Integer
+            CNN.Open()
+            Try
+                N = cmd.ExecuteNonQuery()
+            Finally
+                CNN.Close()
+            End Try
             KAYITLAR_TÜMÜNÜ_LİSTELE()
+            If N = 0 Then
+                MsgBox(TextBox1.Text & " NOLU KAYIT BULUNAMADI...", MsgBoxStyle.Critical, "Kayıt")
+                Exit Sub
+            End If
             MsgBox("Kayıt güncellendi", MsgBoxStyle.Information, "Kayıt")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -311,6 +318,7 @@ Public Class VT_ODBC_ACCDB
     ''' </summary>
     Private Sub DataGridView1_CellDoubleClick(sender As Object, e As DataGridViewCellEventArgs) Handles DataGridView1.CellDoubleClick
         'GÜNCELLEME AMACIYLA SATIR VERİLERİNİ METİN KUTULARINA ÇAĞIRMAK
+        If DataGridView1.CurrentRow Is Nothing Then Exit Sub
         TextBox1.Text = DataGridView1.CurrentRow.Cells("TC NO").Value.ToString
         TextBox2.Text = DataGridView1.CurrentRow.Cells("AD").Value.ToString
         TextBox3.Text = DataGridView1.CurrentRow.Cells("SOYAD").Value.ToString
@@ -340,6 +348,7 @@ Public Class VT_ODBC_ACCDB
             ' The ACE OLE DB provider must be installed with the same bitness as this process for
             ' Create to succeed.
             MDB.Create("Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & SaveFileDialog1.FileName)
+            MDB.ActiveConnection.Close()
             MDB = Nothing
             MsgBox(SaveFileDialog1.FileName & vbCrLf & "  ADLI VERİ TABANI OLUŞTURULDU...")
             ' Starting a file path hands it to the shell, which opens it in the application
@@ -370,6 +379,7 @@ Public Class VT_ODBC_ACCDB
         Try
             Dim MDB As Catalog = New Catalog()
             MDB.Create("Provider=Microsoft.ACE.OLEDB.12.0;" & "Data Source=" & SaveFileDialog1.FileName)
+            MDB.ActiveConnection.Close()
             MDB = Nothing
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -421,10 +431,9 @@ Public Class VT_ODBC_ACCDB
     End Sub
 
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
+        ' KAYIT_EKLEME runs TEMİZLE itself, only after a successful insert, so the typed values
+        ' are kept when the insert fails.
         KAYIT_EKLEME()
-        ' TEMİZLE runs whether or not the insert succeeded, because KAYIT_EKLEME reports its own
-        ' errors and returns nothing. The typed values are cleared either way.
-        TEMİZLE()
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
@@ -457,9 +466,10 @@ Public Class VT_ODBC_ACCDB
     End Sub
 
     Private Sub TextBox8_KeyUp(sender As Object, e As KeyEventArgs) Handles TextBox8.KeyUp
-        ' KAYIT_ARAMA connects by the DSN name read from this box, so each key release searches
-        ' the data source named by the text typed so far. A partial name that matches no DSN
-        ' raises the error box.
+        ' KAYIT_ARAMA connects by the DSN name read from this box, so the search runs only when
+        ' Enter is released after the name is typed. A name that matches no DSN raises the error
+        ' box.
+        If e.KeyCode <> Keys.Enter Then Exit Sub
         KAYIT_ARAMA()
 
     End Sub

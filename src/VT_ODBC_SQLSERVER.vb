@@ -138,12 +138,13 @@ Public Class VT_ODBC_SQLSERVER
             DataGridView1.DataSource = DT
             KAYITLAR_TÜMÜNÜ_LİSTELE()
             MsgBox("Kayıt başarı ile eklenmiştir...", MsgBoxStyle.Information, "BİLGİ")
+            TEMİZLE()
         Catch ex As Exception
             MsgBox("Kayıt eklenemedi" & vbCrLf & ex.Message, MsgBoxStyle.Critical)
         End Try
     End Sub
     Private Sub KAYIT_GÜNCELLEME() ' KAYIT GÜNCELLEME
-        ' Only an empty key is refused. Whether the key exists is not checked here.
+        ' Only an empty key is refused here. A key that matches no row is reported after the update.
         If TextBox1.Text = "" Then
             MsgBox("KAYIT SEÇİMİ YAPILMADI...")
             Exit Sub
@@ -164,7 +165,7 @@ Public Class VT_ODBC_SQLSERVER
             ' The seven values fill the markers in order: six for the set list, then KEY for the
             ' where clause. TC NO is both set and matched from TextBox1, so this update never
             ' changes a key. If TextBox1 was edited after the double-click, the where clause looks
-            ' for the new value and updates that row or none, and the message below still appears.
+            ' for the new value and updates that row, or reports that none has it.
             cmd.Parameters.AddWithValue("TCNO", TextBox1.Text)
             cmd.Parameters.AddWithValue("AD", TextBox2.Text)
             cmd.Parameters.AddWithValue("SOYAD", TextBox3.Text)
@@ -172,12 +173,18 @@ Public Class VT_ODBC_SQLSERVER
             cmd.Parameters.AddWithValue("TELEFON", TextBox5.Text)
             cmd.Parameters.AddWithValue("EMAIL", TextBox6.Text)
             cmd.Parameters.AddWithValue("KEY", TextBox1.Text)
-            Dim da As New Odbc.OdbcDataAdapter(cmd)
-            Dim DT As New DataTable
-            da.Fill(DT)
-            CNN.Close()
-            DataGridView1.DataSource = DT
+            Dim N As Integer
+            CNN.Open()
+            Try
+                N = cmd.ExecuteNonQuery()
+            Finally
+                CNN.Close()
+            End Try
             KAYITLAR_TÜMÜNÜ_LİSTELE()
+            If N = 0 Then
+                MsgBox(TextBox1.Text & " NOLU KAYIT BULUNAMADI...", MsgBoxStyle.Critical, "Kayıt")
+                Exit Sub
+            End If
             MsgBox("Kayıt güncellendi", MsgBoxStyle.Information, "Kayıt")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -362,7 +369,6 @@ Public Class VT_ODBC_SQLSERVER
     ''' </summary>
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button5.Click
         KAYIT_EKLEME()
-        TEMİZLE()
     End Sub
     ''' <summary>
     ''' Handles Button6, the GÜNCELLE button.

@@ -184,6 +184,7 @@ Public Class VT_SQL
             DataGridView1.DataSource = DT
             KAYIT_LİSTELEME()
             MsgBox("KAYIT EKLENDİ...")
+            TEMİZLE()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -201,8 +202,7 @@ Public Class VT_SQL
         SQL.AppendLine("TELEFON=" & "@TELEFON" & ",")
         SQL.AppendLine("EMAIL=" & "@EMAIL")
         ' The row is found by the ID in TextBox1, and ID is set to that same value, so the key
-        ' never changes here. If no row has that ID, nothing changes, no error is raised, and the
-        ' message still appears.
+        ' never changes here. If no row has that ID, nothing changes and that is reported.
         SQL.AppendLine(" where ID=" & "@ID")
 
         Try
@@ -214,10 +214,18 @@ Public Class VT_SQL
             DA.SelectCommand.Parameters.AddWithValue("@ADRES", TextBox4.Text)
             DA.SelectCommand.Parameters.AddWithValue("@TELEFON", TextBox5.Text)
             DA.SelectCommand.Parameters.AddWithValue("@EMAIL", TextBox6.Text)
-            Dim DT As New DataTable
-            DA.Fill(DT)
-            DataGridView1.DataSource = DT
+            Dim N As Integer
+            CNN.Open()
+            Try
+                N = DA.SelectCommand.ExecuteNonQuery()
+            Finally
+                CNN.Close()
+            End Try
             KAYIT_LİSTELEME()
+            If N = 0 Then
+                MsgBox(TextBox1.Text & " NOLU KAYIT BULUNAMADI...")
+                Exit Sub
+            End If
             MsgBox("KAYIT GÜNCELLENDİ...")
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
@@ -291,7 +299,6 @@ Public Class VT_SQL
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         'REM KAYIT EKLEME
         KAYIT_EKLEME()
-        TEMİZLE()
         KAYIT_LİSTELEME()
     End Sub
 
