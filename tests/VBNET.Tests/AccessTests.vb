@@ -134,6 +134,10 @@ Public Class AccessTests
         OpenFromMenu("SQL_TAB_DOSYALAR")
         Dim F As VBNET.SQL_TAB_DOSYALAR = Nothing
         UI.Run(Sub() F = UI.Forms.SQL_TAB_DOSYALAR)
+        ' A count that is no number (Cancel gives "") writes no record.
+        WithFile("ELEMANLAR.tab", Function() UI.Answer(Sub() F.Button1.PerformClick(), "", ""))
+        Assert.Empty(IO.File.ReadAllLines("ELEMANLAR.tab"))
+        IO.File.Delete("ELEMANLAR.tab")
         WithFile("ELEMANLAR.tab", Function() UI.Answer(Sub() F.Button1.PerformClick(), "", "30"))
         Assert.Equal(30, IO.File.ReadAllLines("ELEMANLAR.tab").Length)
         UI.Run(Sub()
@@ -217,6 +221,25 @@ Public Class AccessTests
                           End Sub)
         Assert.Equal({"Kayıt başarı ile eklenmiştir..."}, Texts)
         UI.Run(Sub() Assert.Equal({"VELİ"}, Column(F.DataGridView1, "SOYAD")))
+        ' The same TC NO again is refused; the typed values stay.
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "111" : F.TextBox2.Text = "AYŞE"
+                              F.Button4.PerformClick()
+                          End Sub)
+        Assert.StartsWith("Kayıt eklenemedi", Texts.Single())
+        UI.Run(Sub() Assert.Equal("AYŞE", F.TextBox2.Text))
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "112"
+                              F.Button5.PerformClick()
+                          End Sub)
+        Assert.Equal({"112 NOLU KAYIT BULUNAMADI..."}, Texts)
+        ' A DSN name typed in part (a key released) searches nothing until Enter.
+        Texts = UI.Answer(Sub()
+                              F.TextBox8.Text = "fabrika.acc"
+                              GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TextBox8, {New KeyEventArgs(Keys.C)})
+                              F.TextBox8.Text = "fabrika.accdb"
+                          End Sub)
+        Assert.Empty(Texts)
         Texts = UI.Answer(Sub()
                               F.TextBox1.Text = "111" : F.TextBox2.Text = "ALİ" : F.TextBox3.Text = "DEMİR"
                               F.Button5.PerformClick()
@@ -400,6 +423,10 @@ Public Class AccessTests
                                                                   F.TextBox1.Text = ""
                                                                   F.Button3.PerformClick()
                                                               End Sub))
+        Assert.Equal({"6 NOLU KAYIT BULUNAMADI..."}, UI.Answer(Sub()
+                                                                   F.TextBox1.Text = "6"
+                                                                   F.Button3.PerformClick()
+                                                               End Sub))
         UI.Run(Sub()
                    Assert.Equal({"5"}, Column(F.DataGridView1, "TC NO"))
                    F.Close()

@@ -73,6 +73,7 @@ Public Class SqlServerTests
         Assert.Equal(1, Texts.Count)
         Assert.DoesNotContain("KAYIT EKLENDİ", Texts(0))
         UI.Run(Sub()
+                   Assert.Equal("CAN", F.TextBox2.Text)
                    Assert.Equal({"1|ALİ|VELİ|||", "2|AYŞE|KAYA|||"}, Rows(F.DataGridView1))
                    F.TextBox7.Text = "AL"
                    Assert.Equal({"1|ALİ|VELİ|||"}, Rows(F.DataGridView1))
@@ -85,6 +86,13 @@ Public Class SqlServerTests
                           End Sub)
         Assert.Equal({"KAYIT GÜNCELLENDİ..."}, Texts)
         UI.Run(Sub() Assert.Equal({"1|ALİ|KAYA|||", "2|AYŞE|KAYA|||"}, Rows(F.DataGridView1)))
+        ' An ID that no row has: nothing is updated, and that is said.
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "9"
+                              F.Button5.PerformClick()
+                              F.TextBox1.Text = "1"
+                          End Sub)
+        Assert.Equal({"9 NOLU KAYIT BULUNAMADI..."}, Texts)
         Texts = UI.Answer(Sub() F.Button6.PerformClick())
         Assert.Equal({"KAYIT SİLİNDİ..."}, Texts)
         UI.Run(Sub()
@@ -187,9 +195,17 @@ Public Class SqlServerTests
         Assert.Equal({"Kayıt başarı ile eklenmiştir...", "Kayıt başarı ile eklenmiştir..."}, Texts)
         UI.Run(Sub()
                    Assert.Equal({"5|Ayşe|Kaya|||", "12345678901|MEHMET|YILMAZ|||"}, Rows(F.DataGridView1))
+                   ' The search leaves the clipboard as the user left it.
+                   Clipboard.SetText("KOPYA")
                    F.TextBox7.Text = "Ay"
                    Assert.Equal({"5|Ayşe|Kaya|||"}, Rows(F.DataGridView1))
+                   Assert.Equal("KOPYA", Clipboard.GetText())
                End Sub)
+        Texts = UI.Answer(Sub()
+                              F.TextBox1.Text = "6"
+                              F.Button6.PerformClick()
+                          End Sub)
+        Assert.Equal({"6 NOLU KAYIT BULUNAMADI..."}, Texts)
         Texts = UI.Answer(Sub()
                               F.TextBox1.Text = "5" : F.TextBox2.Text = "AYŞE" : F.TextBox3.Text = "KAYA"
                               F.Button6.PerformClick()
@@ -265,6 +281,28 @@ Public Class SqlServerTests
                End Sub)
     End Sub
 
+    ' SQL_SERVER: Button4 adds the records to the table named in TB3_TABLOADI; a count that is no number adds none.
+    <Fact>
+    Public Sub SQL_SERVER_adds_the_records_to_the_table_it_names()
+        Clean()
+        Open("SQL_SERVER")
+        Dim F As SQL_SERVER = Nothing
+        UI.Run(Sub()
+                   F = UI.Forms.SQL_SERVER
+                   F.TB3_TABLOADI.Text = "PERSONEL2"
+               End Sub)
+        Dim Texts = UI.Answer(Sub() F.Button4.PerformClick(), "Yes", "", "Yes", "", "Yes", "", "Yes", "3")
+        Assert.Equal(8, Texts.Count)
+        Texts = UI.Answer(Sub() F.Button4.PerformClick(), "No", "No", "No", "Yes", "")
+        Assert.Equal("KAYIT SAYISI", Texts(4))
+        UI.Run(Sub()
+                   F.RichTextBox1.Text = "SELECT * FROM [PERSONEL2]"
+                   F.Button2.PerformClick()
+                   Assert.Equal("3 adet", F.Label2.Text)
+                   F.Close()
+               End Sub)
+    End Sub
+
     ' SQL_SERVER: Button1's menu (opened by a mouse press) writes the yyyy-MM-dd script to the file its dialog suggests,
     ' beside the program, and to the clipboard.
     <Fact>
@@ -303,7 +341,19 @@ Public Class SqlServerTests
                                   F.Close()
                               End Sub, "", "5")
         Assert.Equal({"KAYIT SAYISI", "DOSYA OLUŞTURULDU..."}, Texts.Skip(1))
-        Assert.True(File.Exists(Mdb))
+        ' The values are stored as made: the phone fits its TEXT(9), no value ends in a space.
+        Dim Cnn As New ADODB.Connection
+        Cnn.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Mdb)
+        Dim Rs As New ADODB.Recordset
+        Rs.Open("ELEMANLAR", Cnn, ADODB.CursorTypeEnum.adOpenKeyset, ADODB.LockTypeEnum.adLockOptimistic)
+        Dim N = 0
+        Do Until Rs.EOF
+            Assert.Equal(9, CStr(Rs.Fields(2).Value).Length)
+            Assert.False(CStr(Rs.Fields(0).Value).EndsWith(" "))
+            N += 1 : Rs.MoveNext()
+        Loop
+        Cnn.Close()
+        Assert.Equal(5, N)
         File.Delete(Mdb)
     End Sub
 
