@@ -9,10 +9,14 @@ Public NotInheritable Class UI
     Private Shared Function NewHost() As Control
         Dim Ready As New ManualResetEvent(False)
         Dim C As Control = Nothing
+        ' Ready is set even when the control cannot be made (no display): the tests then fail instead of waiting.
         Dim T As New Thread(Sub()
-                                C = New Control()
-                                Dim H As IntPtr = C.Handle
-                                Ready.Set()
+                                Try
+                                    C = New Control()
+                                    Dim H As IntPtr = C.Handle
+                                Finally
+                                    Ready.Set()
+                                End Try
                                 Application.Run()
                             End Sub)
         T.SetApartmentState(ApartmentState.STA)
