@@ -82,7 +82,6 @@ Partial Public Class ALTYAZI
 
 
         Altyazi_ArrayList = SRT_Terminatör()
-        If Altyazi_ArrayList Is Nothing Then Exit Sub
 
 
         For i = 0 To Altyazi_ArrayList.Count - 1

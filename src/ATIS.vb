@@ -18,7 +18,7 @@ Public Class ATIS
         ' the drawing.
         Dim X, Y As Long
         If Not IsNumeric(TextBox1.Text) OrElse Not IsNumeric(TextBox2.Text) Then
-            T = 0 : Timer1.Enabled = False : Timer1.Stop()
+            T = 0 : Timer1.Stop()
             Exit Sub
         End If
         T += 1

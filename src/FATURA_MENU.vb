@@ -397,7 +397,7 @@ Public Class FATURA_MENU
         On Error Resume Next
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
-        DT1.Rows.InsertAt(R1, TABLO_SATIR_NO())
+        DT1.Rows.InsertAt(R1, DataGridView1.CurrentRow.Index)
         DataGridView1.CurrentCell = DataGridView1(0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0))
         'REM SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
@@ -415,7 +415,7 @@ Public Class FATURA_MENU
 
         ' An insert index equal to Rows.Count appends, so on the last row the new row goes to the
         ' end. Math.Min keeps the index within that bound.
-        DT1.Rows.InsertAt(R1, Math.Min(TABLO_SATIR_NO() + 1, DataGridView1.Rows.Count))
+        DT1.Rows.InsertAt(R1, Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count))
         ' The current cell moves down one row, clamped to the last row.
         DataGridView1.CurrentCell = DataGridView1(0,
         Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1))

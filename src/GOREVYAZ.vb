@@ -64,7 +64,7 @@ Public Class GOREVYAZ
     End Sub
 
     Private Sub GÖZATToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles GÖZATToolStripMenuItem.Click
-        ' The trailing backslash makes Explorer open the startup folder itself.
+        ' The quotes keep a path with spaces as one argument.
         Dim AC = Shell("EXPLORER """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
     End Sub
 

@@ -27,7 +27,7 @@ Partial Public Class HTML
         ' I.
         str.AppendLine("function ucase(tbox)")
         str.AppendLine("{")
-        str.AppendLine("tbox.value=tbox.value.replace(/ı/g,""I"");")
+        str.AppendLine("tbox.value=tbox.value.replace(""ı"",""I"");")
         str.AppendLine("tbox.value=tbox.value.replace(/i/g,""İ"");")
         str.AppendLine("tbox.value=tbox.value.toUpperCase();")
         str.AppendLine("}")

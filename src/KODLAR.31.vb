@@ -229,7 +229,6 @@ Partial Public Class KODLAR
         Q.Add({"Selection.Words(5).Bold = True"})
         ' Collapsing to the end makes the next Find start after the current match.
         Q.Add({"Selection.Collapse wdCollapseEnd"})
-        Q.Add({"If Selection.Find.Found = False Then Exit For"})
         Q.Add({"Next"})
         Q.Add({"End Sub"})
         Q.Add({""})

@@ -31,7 +31,6 @@ Partial Public Class KODYAZ
         ' PART_VBC.TXT beside it. Opening with "w" replaces an older file.
         B.AppendLine("(setq DIZIN(getvar ""dwgprefix""))")
         B.AppendLine("(setq DOSYA (strcat(vl-filename-base (getvar ""dwgname"")) ""_VBC.TXT""))")
-        B.AppendLine("(setq F1 nil)")
         B.AppendLine("(SETQ C1(LIST))")
         B.AppendLine("(SETQ RENKSON nil)")
         B.AppendLine("(SETQ PEN ""PEN1"")")
@@ -135,8 +134,8 @@ Partial Public Class KODYAZ
         B.AppendLine("(IF (= LAYER ""KESİK"")(SETQ PEN ""PEN3""))")
         B.AppendLine("(IF (= LAYER ""EKSEN"")(SETQ PEN ""PEN4""))")
         ' RENKSON is the last pen and color written, and a color assignment is emitted only when
-        ' PEN and RENK differ from it. It starts nil, so the first entity reaching here always emits one. VB
-        ' is case-insensitive, so ".COLOR=COLOR." compiles as Color.
+        ' PEN or RENK differs from it. It starts nil, so the first entity reaching here always
+        ' emits one. VB is case-insensitive, so ".COLOR=COLOR." compiles as Color.
         B.AppendLine("(IF (/= RENKSON (STRCAT PEN RENK))(CC1(strcat PEN "".COLOR=COLOR."" RENK)))")
         B.AppendLine("(SETQ RENKSON (STRCAT PEN RENK))")
         B.AppendLine("")
@@ -195,8 +194,7 @@ Partial Public Class KODYAZ
         B.AppendLine("(setq ACI(* (/ 180 PI)ACI) )")
         B.AppendLine("")
         B.AppendLine("(setq YAZI(cdr (assoc 1 E1)))")
-        B.AppendLine("(setq YAZIQ """" N 1)")
-        B.AppendLine("(REPEAT (STRLEN YAZI)(setq CH (SUBSTR YAZI N 1) YAZIQ (STRCAT YAZIQ CH (IF (= CH (CHR 34)) CH """")) N (1+ N)))")
+        B.AppendLine("(SETQ QN 0)(WHILE (SETQ QN (vl-string-search (CHR 34) YAZI QN))(SETQ YAZI (vl-string-subst (STRCAT (CHR 34)(CHR 34)) (CHR 34) YAZI QN) QN (+ QN 2)))")
         B.AppendLine("(setq X1S(rtos x1 2 0))")
         B.AppendLine("(setq Y1S(rtos y1 2 0))")
         B.AppendLine("(setq ACIS(rtos ACI 2 0))")
@@ -207,7 +205,7 @@ Partial Public Class KODYAZ
         ' text, angle, x, y, alignment code, font, size, brush, one empty argument, ANGLE, DX and
         ' DY. (CHR 34) puts the double quotes of the VB string literals around the text values.
         B.AppendLine("""TEXT_ROTATED_MC(CIZ, PB"" "",""")
-        B.AppendLine("(CHR 34) YAZIQ (CHR 34) "",""")
+        B.AppendLine("(CHR 34) YAZI (CHR 34) "",""")
         B.AppendLine("ACIS "","" X1S "","" Y1S "",""")
         B.AppendLine("(CHR 34) ALIGMENT (CHR 34) "","" (CHR 34) ""ARIAL"" (CHR 34) "",""")
         B.AppendLine("fontsizes "","" ""Brushes."" RENK "", , ANGLE, DX, DY)""")

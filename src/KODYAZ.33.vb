@@ -176,8 +176,8 @@ Partial Public Class KODYAZ
 
         ' Opens the application folder and also hands back the same statement as a snippet.
         Shell("explorer """ & Application.StartupPath & """", AppWinStyle.MaximizedFocus)
-        RTB02_KOD.Text = "Shell(""explorer "" & Application.StartupPath, AppWinStyle.MaximizedFocus)"
-        Clipboard.SetText("Shell(""explorer "" & Application.StartupPath, AppWinStyle.MaximizedFocus)")
+        RTB02_KOD.Text = "Shell(""explorer """""" & Application.StartupPath & """""""", AppWinStyle.MaximizedFocus)"
+        Clipboard.SetText("Shell(""explorer """""" & Application.StartupPath & """""""", AppWinStyle.MaximizedFocus)")
 
     End Sub
 

@@ -117,8 +117,8 @@ Partial Public Class MYSQL
         ' The user name is written on every close, including cancel, under HKCU\SOFTWARE\<product
         ' name>, value "<form name>\RTB1.Text".
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\" & Application.ProductName, Me.Name & "\RTB1.Text", RTB1.Text)
-        F1.Dispose()
         F1.Font.Dispose()
+        F1.Dispose()
         ' DialogResult here is this form's own property, set by the button handlers, not F1's.
         If DialogResult = Windows.Forms.DialogResult.Yes Then
             ' Reset so the next LOGIN1 call does not read a leftover result.

@@ -191,7 +191,7 @@ Public Class RENKLE_LSP
         SB.AppendLine("(IF F1 (CLOSE F1))")
         SB.AppendLine("(PRINC (STRCAT ""\n"" DOSYA1))")
         SB.AppendLine("(TEXTSCR)")
-        SB.AppendLine("(startapp (strcat ""explorer "" DOSYA1 ))")
+        SB.AppendLine("(startapp (strcat ""explorer "" (chr 34) DOSYA1 (chr 34)))")
         SB.AppendLine("(princ)")
         SB.AppendLine(")")
         RichTextBox1.Text = SB.ToString

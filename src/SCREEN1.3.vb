@@ -51,9 +51,7 @@ Partial Public Class SCREEN1
         ETİKET.Dock = DockStyle.Fill
         ' Removing by name first makes each call replace the previous drawing instead of stacking
         ' labels.
-        Dim ESKİ As Control = Me.Controls("CIZIM")
-        Me.Controls.RemoveByKey("CIZIM")
-        If ESKİ IsNot Nothing Then Me.BeginInvoke(New Action(Of Control)(AddressOf ESKİ_ÇİZİMİ_AT), ESKİ)
+        CIZIM_KALDIR("CIZIM")
         Me.Controls.Add(ETİKET)
         ' The label's size is read after it is added with Dock.Fill, so this bitmap matches the
         ' area the label fills.
@@ -537,11 +535,6 @@ Partial Public Class SCREEN1
         ' a value named "<box name>.BackColor.ToArgb".
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\" & Me.Name, RTB.Name & ".BackColor.ToArgb", ColorDialog1.Color.ToArgb)
         RTF_GÖSTER()
-    End Sub
-    Private Sub ESKİ_ÇİZİMİ_AT(ByVal ESKİ As Control)
-        Dim ETK As Label = TryCast(ESKİ, Label)
-        If ETK IsNot Nothing AndAlso ETK.Image IsNot Nothing Then ETK.Image.Dispose()
-        ESKİ.Dispose()
     End Sub
     Private Sub DOSYA_YÜKLE(ByVal RTB As RichTextBox, ByVal DOSYA_ADI As String)
         Try

@@ -168,7 +168,7 @@ HATA:
     ''' Runs one non-query statement on its own connection. An error is shown and does not
     ''' propagate.
     ''' </summary>
-    Sub CNN_KAYIT_GÜNCELLE(Optional ByVal SQL As String = "DELETE FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'TELAT%'")
+    Sub CNN_KAYIT_GÜNCELLE(Optional ByVal SQL As String = "DELETE * FROM ELEMANLAR WHERE [AD SOYAD] LIKE 'TELAT%'")
         Try
             Using CNN As SqlConnection = New SqlConnection(VT())
                 Dim COM As SqlCommand = New SqlCommand(SQL, CNN)

@@ -187,6 +187,7 @@ Public Class VT_ODBC_ACCDB
                 Exit Sub
             End If
             MsgBox("Kayıt güncellendi", MsgBoxStyle.Information, "Kayıt")
+            TEMİZLE()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -437,10 +438,8 @@ Public Class VT_ODBC_ACCDB
     End Sub
 
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button5.Click
+        ' After a successful update the list is loaded twice, inside KAYIT_GÜNCELLEME and by TEMİZLE.
         KAYIT_GÜNCELLEME()
-        ' After an update the list is loaded twice, once inside KAYIT_GÜNCELLEME and once by
-        ' TEMİZLE.
-        TEMİZLE()
 
     End Sub
 

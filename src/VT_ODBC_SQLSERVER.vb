@@ -186,6 +186,7 @@ Public Class VT_ODBC_SQLSERVER
                 Exit Sub
             End If
             MsgBox("Kayıt güncellendi", MsgBoxStyle.Information, "Kayıt")
+            TEMİZLE()
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
@@ -375,7 +376,6 @@ Public Class VT_ODBC_SQLSERVER
     ''' </summary>
     Private Sub Button5_Click(sender As Object, e As EventArgs) Handles Button6.Click
         KAYIT_GÜNCELLEME()
-        TEMİZLE()
     End Sub
 
     ''' <summary>

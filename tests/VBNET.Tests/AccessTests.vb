@@ -236,7 +236,7 @@ Public Class AccessTests
         ' A DSN name typed in part (a key released) searches nothing until Enter.
         Texts = UI.Answer(Sub()
                               F.TextBox8.Text = "fabrika.acc"
-                              GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TextBox8, {New KeyEventArgs(Keys.C)})
+                              ExerciseTests.Raise(F.TextBox8, "OnKeyUp", New KeyEventArgs(Keys.C))
                               F.TextBox8.Text = "fabrika.accdb"
                           End Sub)
         Assert.Empty(Texts)

@@ -293,22 +293,16 @@ Public Class AveragesTests
     <InlineData("DGV1_GENEL_ORTALAMA_TÜMÜNÜ_HESAPLAMA")>
     <InlineData("DT1_GENEL_ORTALAMA_HESAPLAMA")>
     Public Sub Linq_fractional_credit_under_a_point_decimal_culture(Name As String)
+        Dim Culture As Globalization.CultureInfo = Nothing
         UI.Run(Sub()
-                   Dim Culture = Threading.Thread.CurrentThread.CurrentCulture
+                   Culture = Threading.Thread.CurrentThread.CurrentCulture
                    Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("en-US")
-                   Dim F As Form = Nothing
-                   Try
-                       F = Open(Name)
-                       CType(UI.AllControls(F).First(Function(c) c.Name = "Button1"), Button).PerformClick()
-                       Dim G = CType(UI.AllControls(F).First(Function(c) c.Name = "DataGridView2"), DataGridView)
-                       Dim Averages = G.Rows.Cast(Of DataGridViewRow)().Where(Function(r) Not r.IsNewRow).
-                           Select(Function(r) r.Cells.Cast(Of DataGridViewCell)().Select(Function(c) c.Value).OfType(Of Double)().Select(Function(v) Math.Round(v, 4)).Last()).ToArray()
-                       Assert.Equal({3.0391, 1.9333}, Averages)
-                   Finally
-                       If F IsNot Nothing Then F.Close()
-                       Threading.Thread.CurrentThread.CurrentCulture = Culture
-                   End Try
                End Sub)
+        Try
+            Linq_weighted_average_per_student_highest_first(Name)
+        Finally
+            UI.Run(Sub() Threading.Thread.CurrentThread.CurrentCulture = Culture)
+        End Try
     End Sub
 
     ' A credit typed as text counts as no credit instead of stopping the calculation.

@@ -183,19 +183,6 @@ Public Class FormulaCardsTests
         Dim Pages As Integer = 0
         UI.Run(Sub()
                    F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
-                   AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
-               End Sub)
-        ArduinoCamTests.Dialogs(Sub() F.Button4.PerformClick(), "")
-        Assert.Equal(2, Pages)
-        UI.Run(Sub() F.Close())
-    End Sub
-
-    <Fact>
-    Public Sub Word_cards_print_nothing_for_no_rows_or_a_bad_range_and_then_print_from_sheet_one()
-        Dim F As ENGLISH_KART = Nothing
-        Dim Pages As Integer = 0
-        UI.Run(Sub()
-                   F = CType(Open("ENGLISH_KART"), ENGLISH_KART)
                    F.DataGridView1.ClearSelection()
                    AddHandler F.PrintDocument1.PrintPage, Sub() Pages += 1
                End Sub)

@@ -147,33 +147,13 @@ Public Class GraphicsTests
                                   F.TextBox1.Text = "" : F.TextBox2.Text = "45"
                                   F.Button1.PerformClick()
                                   Try
-                                      Dim SW = Stopwatch.StartNew()
-                                      While SW.ElapsedMilliseconds < 500
-                                          Application.DoEvents() : Threading.Thread.Sleep(10)
-                                      End While
+                                      Wait(500)
                                       Assert.False(F.Timer1.Enabled)
                                   Finally
                                       F.Close()
                                   End Try
                               End Sub)
         Assert.Empty(Texts)
-    End Sub
-
-    <Fact>
-    Public Sub BARCODE_codes_a_lower_case_i_and_draws_whole_bars_at_both_edges()
-        Open("BARCODE")
-        UI.Run(Sub()
-                   Dim F = UI.Forms.BARCODE
-                   Assert.Equal(F.KOD39_02("VBNET-I"), F.KOD39_02("vbnet-i"))
-                   F.TextBox1.Text = "AB-12"
-                   Dim B = DirectCast(F.PictureBox1.Image, Bitmap)
-                   ' The start and stop characters begin and end with a bar: 4 px wide at each edge.
-                   For X = 0 To 3
-                       Assert.Equal(Color.Black.ToArgb(), B.GetPixel(X, 100).ToArgb())
-                       Assert.Equal(Color.Black.ToArgb(), B.GetPixel(B.Width - 1 - X, 100).ToArgb())
-                   Next
-                   F.Close()
-               End Sub)
     End Sub
 
     <Fact>
@@ -185,6 +165,13 @@ Public Class GraphicsTests
                    F.TextBox1.Text = "AB-12"
                    Assert.Equal("100101101101011010100101101011010010110100101011011011010010101101011001010110100101101101", F.TextBox2.Text)
                    Assert.Equal(New Size(360, 250), F.PictureBox1.Image.Size)
+                   Dim B = DirectCast(F.PictureBox1.Image, Bitmap)
+                   ' The start and stop characters begin and end with a bar: 4 px wide at each edge.
+                   For X = 0 To 3
+                       Assert.Equal(Color.Black.ToArgb(), B.GetPixel(X, 100).ToArgb())
+                       Assert.Equal(Color.Black.ToArgb(), B.GetPixel(B.Width - 1 - X, 100).ToArgb())
+                   Next
+                   Assert.Equal(F.KOD39_02("VBNET-I"), F.KOD39_02("vbnet-i"))
                    Clipboard.Clear()
                    F.Button1.PerformClick()
                    Assert.True(Clipboard.ContainsImage())
@@ -437,7 +424,7 @@ Public Class GraphicsTests
                    Assert.NotEqual(New Size(550, 90), F.Size)
                    ' Down 25 times in the zoom box leaves the overlay's zoom above zero.
                    For I = 1 To 25
-                       GetType(Control).GetMethod("OnKeyDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.TB03_ZOOM, {New KeyEventArgs(Keys.Down)})
+                       ExerciseTests.Raise(F.TB03_ZOOM, "OnKeyDown", New KeyEventArgs(Keys.Down))
                    Next
                    Assert.True(UI.Forms.SCREEN2.RichTextBox1.ZoomFactor > 0)
                    UI.Forms.SCREEN2.RichTextBox1.ZoomFactor = 1

@@ -106,22 +106,13 @@ Public Class HtmlLessonsTests
                   Clipboard.Clear()
                   Menu(F.RichTextBox4, F.ContextMenuStrip1, "TÜMÜNÜ KOPYALA")
                   Assert.Equal("<p class=""a"">x</p>", Clipboard.GetText().TrimEnd())
+                  ' A line comment is green to its end.
+                  F.RichTextBox4.Text = "<p>x</p> // yorum" & vbLf & "<b>y</b>"
+                  Menu(F.RichTextBox4, F.ContextMenuStrip1, "RENKLE")
+                  F.RichTextBox4.Select(F.RichTextBox4.Text.IndexOf("yorum"), 5)
+                  Assert.Equal(Color.Green.ToArgb(), F.RichTextBox4.SelectionColor.ToArgb())
                   F.Close()
               End Sub)
-    End Sub
-
-    <Fact>
-    Public Sub HTML_colouring_greens_a_line_comment_to_its_end()
-        UI.Run(Sub()
-                   Open("HTML")
-                   Dim F = UI.Forms.HTML
-                   F.TabControl1.SelectedTab = F.TabPage3
-                   F.RichTextBox4.Text = "<p>x</p> // yorum" & vbLf & "<b>y</b>"
-                   Menu(F.RichTextBox4, F.ContextMenuStrip1, "RENKLE")
-                   F.RichTextBox4.Select(F.RichTextBox4.Text.IndexOf("yorum"), 5)
-                   Assert.Equal(Color.Green.ToArgb(), F.RichTextBox4.SelectionColor.ToArgb())
-                   F.Close()
-               End Sub)
     End Sub
 
     <Fact>

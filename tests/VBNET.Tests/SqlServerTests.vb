@@ -341,6 +341,7 @@ Public Class SqlServerTests
                                   F.Close()
                               End Sub, "", "5")
         Assert.Equal({"KAYIT SAYISI", "DOSYA OLUŞTURULDU..."}, Texts.Skip(1))
+        Assert.True(File.Exists(Mdb))
         ' The values are stored as made: the phone fits its TEXT(9), no value ends in a space.
         Dim Cnn As New ADODB.Connection
         Cnn.Open("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & Mdb)
