@@ -74,8 +74,8 @@ Partial Public Class VT_OTOMASYON
     End Sub
     '                             MDB VERİ TABANI TABLOSU OLUŞTURMAK
     Public Sub VT_MDB_TABLO_KAYDET()
-        ' Any error below is skipped and the next statement runs.
-        On Error Resume Next
+        ' Any error below stops the save and is shown to the user.
+        On Error GoTo HATA
         Dim ALANLAR As New ArrayList
         Dim Satır As DataGridViewRow
         SaveFileDialog1.InitialDirectory = Application.StartupPath & "\"
@@ -97,6 +97,7 @@ Partial Public Class VT_OTOMASYON
         Dim oCatalog As New ADOX.Catalog
         ' Engine Type=5 makes a Jet 4 .mdb file, matching the extension.
         oCatalog.Create("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=5")
+        oCatalog.ActiveConnection.Close()
         oCatalog = Nothing
         Dim adoCon As New OleDbConnection("Provider=Microsoft.ACE.OLEDB.12.0;Data Source='" & SaveFileDialog1.FileName & "'")
         Dim SQL = New System.Text.StringBuilder
@@ -120,6 +121,10 @@ Partial Public Class VT_OTOMASYON
         CMD.ExecuteNonQuery()
         adoCon.Close()
         Shell("EXPLORER " & SaveFileDialog1.FileName, AppWinStyle.MaximizedFocus, False, -1)
+        Exit Sub
+HATA:
+        If adoCon IsNot Nothing Then adoCon.Close()
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 #End Region
 
@@ -157,6 +162,8 @@ Partial Public Class VT_OTOMASYON
                 MsgBox(Me.TB2_DATABASE.Text & " VERİ TABANI BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
             Catch exp As Exception
                 MsgBox(exp.Message, MsgBoxStyle.Critical)
+            Finally
+                SqlConn.Close()
             End Try
         End If
         ''** Veri Tabanı Oluşudu yeniden oluşturulacak ise**
@@ -203,6 +210,8 @@ Partial Public Class VT_OTOMASYON
                 MsgBox(Me.TB3_TABLOADI.Text & " ADLI TABLO BAŞARIYLA OLUŞTURULDU...", MsgBoxStyle.Information)
             Catch exp As Exception
                 MsgBox(exp.Message, MsgBoxStyle.Critical)
+            Finally
+                SqlConn.Close()
             End Try
         End If
     End Sub
@@ -255,7 +264,7 @@ Partial Public Class VT_OTOMASYON
         ' With rows 2 and 5 selected, removing 2 first would move the old row 5 to index 4.
         SAT_NO.Reverse()
         For Each Row In SAT_NO
-            DT1.Rows.RemoveAt(Row)
+            DT1.Rows.Remove(CType(DG2_SQL_EKLE.Rows(Row).DataBoundItem, DataRowView).Row)
         Next
         ' Row header numbers are set by hand, so they are rewritten after a delete to stay 1..N.
         For i = 0 To DG2_SQL_EKLE.Rows.Count - 1
@@ -316,7 +325,7 @@ Partial Public Class VT_OTOMASYON
     End Sub
 
     Private Sub DG2_SQL_EKLE_KAYDET()
-        On Error Resume Next
+        On Error GoTo HATA
         SaveFileDialog1.FileName = Me.TB3_TABLOADI.Text & ".TXT"
         SaveFileDialog1.InitialDirectory = Application.StartupPath & "\"
         SaveFileDialog1.Filter = "TXT|*.txt|Tüm dosyalar (*.*)|*.*"
@@ -338,8 +347,12 @@ Partial Public Class VT_OTOMASYON
         ' resulting blank line.
         SW1.WriteLine(CLP.ToString)
         SW1.Close()
-        Clipboard.SetText(CLP.ToString)
+        ' An empty list is saved too; the clipboard takes no empty text.
+        If CLP.Length > 0 Then Clipboard.SetText(CLP.ToString)
         Shell("explorer " & SaveFileDialog1.FileName, AppWinStyle.MaximizedFocus, False, -1)
+        Exit Sub
+HATA:
+        MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 
     Public Sub DG2_SQL_EKLE_YAPIŞTIR()
