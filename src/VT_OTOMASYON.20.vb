@@ -84,11 +84,11 @@ Partial Public Class VT_OTOMASYON
                 ' A REM at position 0 colours only the four REM characters, not the rest of its
                 ' line.
                 If arama >= 1 Then
-                    Dim siradakisatirsonuna As Integer = rtbtemp.Find(vbCr, arama, rtbtemp.Text.Length, RichTextBoxFinds.None) - arama
+                    Dim siradakisatirsonuna As Integer = rtbtemp.Text.IndexOf(vbLf, arama) - arama
                     If siradakisatirsonuna > 0 Then
                         rtbtemp.SelectionStart = arama
-                        ' Math.Min gives 1 here, so REM at 5 with the next vbCr at 10 selects from
-                        ' 5 with length 6, up to and including the vbCr.
+                        ' Math.Min gives 1 here, so REM at 5 with the next vbLf at 10 selects from
+                        ' 5 with length 6, up to and including the vbLf.
                         rtbtemp.SelectionLength = Math.Min(remector.Length, 1) + siradakisatirsonuna
                     End If
                 End If
@@ -106,6 +106,7 @@ Partial Public Class VT_OTOMASYON
 
 
         For Each remector As String In tasınacakstringbegins
+            tasınacakstringends.Clear()
             arama = rtbtemp.Find(remector, 0, rtbtemp.Text.Length, RichTextBoxFinds.None)
             While arama <> -1 And arama <> rtbtemp.Text.Length
                 arama = rtbtemp.Find(remector, arama, rtbtemp.Text.Length, RichTextBoxFinds.None)
@@ -118,7 +119,7 @@ Partial Public Class VT_OTOMASYON
                 End If
             End While
 
-            For tg As Integer = 0 To tasınacakstringends.Count - 1 Step 2
+            For tg As Integer = 0 To tasınacakstringends.Count - 2 Step 2
                 rtbtemp.SelectionStart = tasınacakstringends.Item(tg)
                 ' Positions are paired in order, so quotes found at 4 and 9 colour 4 to 9, length
                 ' 6.
@@ -128,6 +129,7 @@ Partial Public Class VT_OTOMASYON
         Next
 
         rtb1.Rtf = rtbtemp.Rtf
+        rtbtemp.Dispose()
         ' Setting 1 first makes the next assignment a change even when the saved zoom is already
         ' 1.
         rtb1.ZoomFactor = 1
