@@ -265,9 +265,10 @@ Partial Public Class VT_OTOMASYON
         SB.AppendLine("CM.Connection = CNN")
         ' Binds @P1 to @P(Count), and Count now includes "ZAMAN". Each @Pk must match the
         ' numbering used in the Set list above.
-        For i = 0 To ALANLAR.Count - 1
+        For i = 0 To ALANLAR.Count - 2
             SB.AppendLine("CM.Parameters.AddWithValue(" & Chr(34) & "@P" & i + 1 & Chr(34) & ", TextBox" & i + 1 & ".Text)")
         Next
+        SB.AppendLine("CM.Parameters.AddWithValue(" & Chr(34) & "@P" & ALANLAR.Count & Chr(34) & ", Now.ToString)")
         SB.AppendLine("CM.ExecuteNonQuery()")
         SB.AppendLine("MsgBox(" & Chr(34) & "KAYIT güncellendi..." & Chr(34) & ", MsgBoxStyle.Information)")
         SB.AppendLine("Catch ex As Exception")
