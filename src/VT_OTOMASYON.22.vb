@@ -10,10 +10,11 @@ Partial Public Class VT_OTOMASYON
     End Function
 
     Private Sub MYSQL_VERİTABANI_TABLO_EKLE()
-        ' Grid values are gathered before any confirmation. Each value becomes one column name, in
-        ' row order.
+        ' Grid values are gathered before any confirmation. Each non-empty value becomes one column
+        ' name, in row order.
         Dim CBX_NOT_TABLES As New ArrayList()
         For Each row As DataGridViewRow In DG1_ALANLAR.Rows
+            If row.IsNewRow OrElse String.IsNullOrWhiteSpace(Convert.ToString(row.Cells(0).Value)) Then Continue For
             CBX_NOT_TABLES.Add(row.Cells(0).Value)
         Next
         Dim my_MYSQL_BAGLANTI As New MySqlConnection()
