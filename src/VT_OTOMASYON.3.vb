@@ -131,10 +131,12 @@ Partial Public Class VT_OTOMASYON
         For Each i In LİSTE_BAŞLIKLAR
             sb_SQL.AppendLine("`" & i & "` VARCHAR(100) ,")
         Next
-        ' Every column line ends in a comma, and this line is the one that follows the last of
-        ' them.
+        ' Every column line ends in a comma. The primary key line follows the last of them, or
+        ' that last comma is removed when there is no key.
         If Not TB4_PRIMARY_KEY.Text = "" Then
             sb_SQL.AppendLine("PRIMARY KEY (" & "`" & TB4_PRIMARY_KEY.Text & "`)")
+        ElseIf LİSTE_BAŞLIKLAR.Count > 0 Then
+            sb_SQL.Remove(sb_SQL.Length - Environment.NewLine.Length - 1, 1)
         End If
         sb_SQL.AppendLine(") ENGINE=myisam Default CHARSET=utf8;")
         RT1_DB.Text = sb_SQL.ToString
