@@ -26,7 +26,7 @@ Partial Public Class VT_OTOMASYON
         'now create the database:
 
         DBnew = New ADOX.Catalog
-        DBnew.Create("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB: Engine Type=5")
+        DBnew.Create("Provider=Microsoft.ACE.OLEDB.12.0;Data Source=" & SaveFileDialog1.FileName & ";Jet OLEDB:Engine Type=5")
         DBnew = Nothing
 
         Dim TSQL As New System.Text.StringBuilder
@@ -92,12 +92,14 @@ Partial Public Class VT_OTOMASYON
             Conn.Close()
             MsgBox(SaveFileDialog1.FileName & vbNewLine & "  ADLI VERİ TABANI OLUŞTURULDU...", vbInformation)
         Catch ex As System.Exception
+            Conn.Close()
             MsgBox(ex.Message)
         End Try
 
         '**********tablo oluştur
         Dim TB As New ArrayList
         For Each R As DataGridViewRow In DG1_ALANLAR.Rows
+            If R.IsNewRow Then Continue For
             ' Spaces become underscores and ] is doubled so each grid value fits inside [ ] as a
             ' column name.
             TB.Add(Replace(Replace(R.Cells(0).Value, " ", "_"), "]", "]]"))
@@ -119,9 +121,9 @@ Partial Public Class VT_OTOMASYON
 
         Dim T As New StringBuilder
         T.Append("Data Source=(LocalDB)\MSSQLLocalDB;")
-        ' This connection attaches the new .mdf file directly, so the table is created inside that
-        ' file.
-        T.Append("AttachDbFilename=" & SaveFileDialog1.FileName & ";")
+        ' This connection opens the database created above by name, so the table is created inside
+        ' the new .mdf file.
+        T.Append("Database=" & kName & ";")
         T.AppendLine("Integrated Security=True;Connect Timeout=5")
 
         ' This step runs even when the database step above showed an error, and a failure here
@@ -164,6 +166,7 @@ Partial Public Class VT_OTOMASYON
         ' Rows also holds the blank new-row entry while AllowUserToAddRows is True. The text-file
         ' loader turns that off.
         For Each r As DataGridViewRow In DG1_ALANLAR.Rows
+            If r.IsNewRow Then Continue For
 
             alanlar.Add(r.Cells(0).Value)
         Next
@@ -225,6 +228,7 @@ Partial Public Class VT_OTOMASYON
 
         Dim alanlar As New ArrayList
         For Each r As DataGridViewRow In DG1_ALANLAR.Rows
+            If r.IsNewRow Then Continue For
 
             alanlar.Add(r.Cells(0).Value)
         Next
