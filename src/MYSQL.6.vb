@@ -68,10 +68,9 @@ Partial Public Class MYSQL
                     ITEM = Replace(ITEM, CStr(IHA), "")
                 End If
             Next
-            ' Double spaces are deleted, not collapsed, so "AD  SOYAD" becomes "ADSOYAD" while
-            ' single spaces stay.
+            ' Double spaces are collapsed to one, so "AD  SOYAD" becomes "AD SOYAD".
             For i As Integer = 1 To 3
-                ITEM = Replace(ITEM, "  ", "")
+                ITEM = Replace(ITEM, "  ", " ")
             Next
             ITEM = Trim(ITEM)
             If ITEM = "" Then Continue For

@@ -93,10 +93,9 @@ Partial Class VT_OTOMASYON
 
             For Each _KAYIT In KAYITLAR
                 Dim MODELDOSYA As String = _KAYIT
-                ' A Nothing cell ends the whole routine before the grid is rebuilt, so the grid
-                ' keeps its old rows.
+                ' A Nothing cell, such as an empty one, is skipped.
                 If MODELDOSYA Is Nothing Then
-                    Exit Sub
+                    Continue For
                 End If
                 Dim MODELDOSYA_DIZI() As Char = MODELDOSYA.ToArray
 
@@ -112,7 +111,7 @@ Partial Class VT_OTOMASYON
                 If MODELDOSYA = "" Then
                 Else
                     ' Duplicates are checked before transliteration. "ŞEHİR" and "SEHIR" both
-                    ' survive here and both end as "SEHIR".
+                    ' survive here; the later one is dropped when the grid is refilled.
                     If Not YENI_KAYITLAR.Contains(MODELDOSYA) Then
                         YENI_KAYITLAR.Add(MODELDOSYA)
                     End If
@@ -159,8 +158,12 @@ Partial Class VT_OTOMASYON
             ' The grid is cleared and refilled in the cleaned order. Row 0 may now hold a
             ' different name than TB4_PRIMARY_KEY.
             .Rows.Clear()
+            Dim EKLENENLER As New ArrayList
             For Each A In YENI_KAYITLAR
-                .Rows.Add(A)
+                If Not EKLENENLER.Contains(A) Then
+                    EKLENENLER.Add(A)
+                    .Rows.Add(A)
+                End If
             Next
             .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
         End With
@@ -188,7 +191,7 @@ Partial Class VT_OTOMASYON
             For Each _KAYIT In KAYITLAR
                 Dim MODELDOSYA As String = _KAYIT
                 If MODELDOSYA Is Nothing Then
-                    Exit Sub
+                    Continue For
                 End If
                 Dim MODELDOSYA_DIZI() As Char = MODELDOSYA.ToArray
 
@@ -198,9 +201,9 @@ Partial Class VT_OTOMASYON
                     End If
                 Next
                 For D = 1 To 3
-                    ' Double spaces are removed entirely here, not collapsed, so "TC  NO" becomes
-                    ' "TCNO".
-                    MODELDOSYA = Replace(MODELDOSYA, "  ", "")
+                    ' Double spaces are collapsed to one here, so "TC  NO" becomes
+                    ' "TC NO".
+                    MODELDOSYA = Replace(MODELDOSYA, "  ", " ")
                 Next
                 MODELDOSYA = Trim(MODELDOSYA)
                 If MODELDOSYA = "" Then
