@@ -24,7 +24,7 @@ Public Class YAZICI_BILGISI
         PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = _
         PrintDialog1.PrinterSettings.PrinterName
 
-        PrintDocument1.DefaultPageSettings.PrinterSettings.DefaultPageSettings.Landscape = _
+        PrintDocument1.DefaultPageSettings.Landscape = _
         PrintDialog1.PrinterSettings.DefaultPageSettings.Landscape
 
         ' Clearing first makes a repeated Button1 click replace the rows instead of appending a
@@ -106,7 +106,7 @@ Public Class YAZICI_BILGISI
         r.AppendLine("\cf1 If\cf3  PrintDialog1.ShowDialog() <> Windows.Forms.\cf4 DialogResult\cf3 .OK \cf1 Then\cf3  \cf1 Exit Sub\cf3\par")
         r.AppendLine("PrintDocument1.DefaultPageSettings.PrinterSettings.PrinterName = _\par")
         r.AppendLine("PrintDialog1.PrinterSettings.PrinterName\par")
-        r.AppendLine("PrintDocument1.DefaultPageSettings.PrinterSettings.DefaultPageSettings.Landscape = _\par")
+        r.AppendLine("PrintDocument1.DefaultPageSettings.Landscape = _\par")
         r.AppendLine("PrintDialog1.PrinterSettings.DefaultPageSettings.Landscape\par")
         r.AppendLine("\par")
         r.AppendLine("DataGridView1.Rows.Clear()\par")
