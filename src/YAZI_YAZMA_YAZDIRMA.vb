@@ -18,9 +18,11 @@ Public Class YAZI_YAZMA_YAZDIRMA
         ' After this flip positive Y points up and the origin sits at the centre. The rectangle
         ' from (-400, -200) therefore covers the whole canvas.
         CIZ.ScaleTransform(1, -1)
-        CIZ.DrawRectangle(New Pen(Brushes.Green, 4), -400, -200, 800, 400)
-        CIZ.DrawLine(New Pen(Brushes.Blue, 5), 0, -200, 0, 200)
-        CIZ.DrawLine(New Pen(Brushes.Red, 5), -400, 0, 400, 0)
+        Using P1 As New Pen(Brushes.Green, 4), P2 As New Pen(Brushes.Blue, 5), P3 As New Pen(Brushes.Red, 5)
+            CIZ.DrawRectangle(P1, -400, -200, 800, 400)
+            CIZ.DrawLine(P2, 0, -200, 0, 200)
+            CIZ.DrawLine(P3, -400, 0, 400, 0)
+        End Using
 
         TEXT_ROTATED_STR(CIZ, "(0,100)Sola yaslı yazma", 0, 0, 100, "SOL", "ARIAL", 10,
                    Brushes.Black, FontStyle.Bold Or FontStyle.Italic)
@@ -61,6 +63,7 @@ Public Class YAZI_YAZMA_YAZDIRMA
         RESIM.SetResolution(160, 160)
         Dim CIZ As Graphics = Graphics.FromImage(RESIM)
         ÇİZİM(CIZ)
+        CIZ.Dispose()
 
         PictureBox1.Size = RESIM.Size
         ' Normal mode shows the bitmap unscaled at the top-left, so one pixel equals one drawing
@@ -103,10 +106,15 @@ Public Class YAZI_YAZMA_YAZDIRMA
         CIZ.RotateTransform(ACI)
 
         ' A FORMAT matching none of the three values draws nothing and raises no error.
-        If FORMAT = "ORTA" Then CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, YAZI_ORTA)
-        If FORMAT = "SAĞ" Then CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, YAZI_SAG)
-        If FORMAT = "SOL" Then CIZ.DrawString(METIN, New Font(FONTADI, FONTSIZE, FONT_STYLE), RENK, 0, 0, YAZI_SOL)
+        Dim FNT As New Font(FONTADI, FONTSIZE, FONT_STYLE)
+        If FORMAT = "ORTA" Then CIZ.DrawString(METIN, FNT, RENK, 0, 0, YAZI_ORTA)
+        If FORMAT = "SAĞ" Then CIZ.DrawString(METIN, FNT, RENK, 0, 0, YAZI_SAG)
+        If FORMAT = "SOL" Then CIZ.DrawString(METIN, FNT, RENK, 0, 0, YAZI_SOL)
         CIZ.Restore(GR)
+        FNT.Dispose()
+        YAZI_ORTA.Dispose()
+        YAZI_SAG.Dispose()
+        YAZI_SOL.Dispose()
 
     End Sub
 
