@@ -57,9 +57,9 @@ Public Class YUKSEKLISANS
         For R = 0 To DataGridView1.Rows.Count - 2
             ' An empty or never-set cell equals "" in this comparison, so both get the default
             ' weight.
-            If DataGridView1(2, R).Value = "" Then DataGridView1(2, R).Value = "25"
-            If DataGridView1(4, R).Value = "" Then DataGridView1(4, R).Value = "25"
-            If DataGridView1(6, R).Value = "" Then DataGridView1(6, R).Value = "50"
+            If Convert.ToString(DataGridView1(2, R).Value) = "" Then DataGridView1(2, R).Value = "25"
+            If Convert.ToString(DataGridView1(4, R).Value) = "" Then DataGridView1(4, R).Value = "25"
+            If Convert.ToString(DataGridView1(6, R).Value) = "" Then DataGridView1(6, R).Value = "50"
 
             ' The text cells are converted to numbers for the arithmetic. Math.Round rounds halves
             ' to the even number. For example, 40*25/100 + 80*25/100 + 75*50/100 = 67.5 gives 68,
@@ -84,6 +84,17 @@ Public Class YUKSEKLISANS
     Private Sub SIRALAToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SIRALAToolStripMenuItem.Click
         DataGridView1.Sort(DataGridView1.Columns(7), _
                   System.ComponentModel.ListSortDirection.Descending)
+    End Sub
+
+    Private Sub DataGridView1_SortCompare(sender As Object, e As DataGridViewSortCompareEventArgs) Handles DataGridView1.SortCompare
+        If e.Column.Index <> 7 OrElse e.CellValue1 Is Nothing OrElse e.CellValue2 Is Nothing Then Exit Sub
+        If e.CellValue1.GetType() Is e.CellValue2.GetType() Then Exit Sub
+        If IsNumeric(e.CellValue1) AndAlso IsNumeric(e.CellValue2) Then
+            e.SortResult = CDbl(e.CellValue1).CompareTo(CDbl(e.CellValue2))
+        Else
+            e.SortResult = String.Compare(Convert.ToString(e.CellValue1), Convert.ToString(e.CellValue2))
+        End If
+        e.Handled = True
     End Sub
 
     Private Sub SATIRLARISİLToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles SATIRLARISİLToolStripMenuItem.Click
