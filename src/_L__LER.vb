@@ -105,15 +105,22 @@ Public Class ÖLÇÜLER
         For i = PB_BASLANGIC To PB_SON Step PB_SAYI_ARTIS
 
             '--kesintili çizgi--
-            g.DrawLine(New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK), CIZGI_POS, 0, CIZGI_POS, PB_ARALIK_YUKSEKLIK)
-            g.DrawString(i.ToString, PB_FONT, New SolidBrush(PB_CİZGİ_RENGİ3), CIZGI_POS, PB_ARALIK_YUKSEKLIK + PB_ARALIK_KALINLIK, sf)
+            Dim kalem As New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK)
+            Dim firca As New SolidBrush(PB_CİZGİ_RENGİ3)
+            g.DrawLine(kalem, CIZGI_POS, 0, CIZGI_POS, PB_ARALIK_YUKSEKLIK)
+            g.DrawString(i.ToString, PB_FONT, firca, CIZGI_POS, PB_ARALIK_YUKSEKLIK + PB_ARALIK_KALINLIK, sf)
+            kalem.Dispose()
+            firca.Dispose()
             CIZGI_POS = CIZGI_POS + PB_ARALIK
             '--------------------
         Next
         ' A pen is centred on its path, so drawing at half the pen width puts the baseline's top
         ' edge on y = 0. CIZGI_POS has already moved one spacing past the last tick, hence the
         ' subtraction: the line ends at the last tick, x = 400 with the defaults.
-        g.DrawLine(New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE), 0, PB_SAYI_MESAFE \ 2, CIZGI_POS - PB_ARALIK, PB_SAYI_MESAFE \ 2)
+        Dim cizgiKalem As New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE)
+        g.DrawLine(cizgiKalem, 0, PB_SAYI_MESAFE \ 2, CIZGI_POS - PB_ARALIK, PB_SAYI_MESAFE \ 2)
+        cizgiKalem.Dispose()
+        g.Dispose()
         ' Every redraw puts the new image on the clipboard. Redraws run on grid selection changes,
         ' tab switches and the shared-setting buttons, so each of these replaces whatever the
         ' clipboard held before.
@@ -121,7 +128,9 @@ Public Class ÖLÇÜLER
         ' The picture box takes the bitmap's size, so the image is shown pixel for pixel.
         PB01_YATAY.Width = resimCizgi.Width
         PB01_YATAY.Height = resimCizgi.Height
+        Dim eskiResim As Image = PB01_YATAY.Image
         PB01_YATAY.Image = resimCizgi
+        If eskiResim IsNot Nothing AndAlso resimCizgi IsNot Nothing Then eskiResim.Dispose()
     End Sub
 
     ''' <summary>
@@ -201,18 +210,27 @@ Public Class ÖLÇÜLER
         If PB_SAYI_ARTIS = 0 Then Exit Sub
         For i = PB_BASLANGIC To PB_SON Step PB_SAYI_ARTIS
             '--kesintili çizgi--
-            g.DrawLine(New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK), CIZGI_POS, Bmp.Height, CIZGI_POS, Bmp.Height - PB_ARALIK_YUKSEKLIK)
-            g.DrawString(i.ToString, PB_FONT, New SolidBrush(PB_CİZGİ_RENGİ3), CIZGI_POS, Bmp.Height - PB_ARALIK_YUKSEKLIK - PB_ARALIK_KALINLIK, sf)
+            Dim kalem As New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK)
+            Dim firca As New SolidBrush(PB_CİZGİ_RENGİ3)
+            g.DrawLine(kalem, CIZGI_POS, Bmp.Height, CIZGI_POS, Bmp.Height - PB_ARALIK_YUKSEKLIK)
+            g.DrawString(i.ToString, PB_FONT, firca, CIZGI_POS, Bmp.Height - PB_ARALIK_YUKSEKLIK - PB_ARALIK_KALINLIK, sf)
+            kalem.Dispose()
+            firca.Dispose()
             CIZGI_POS = CIZGI_POS + PB_ARALIK
             '--------------------
         Next
         ' Placing the baseline half its pen width above the bottom keeps the whole line inside the
         ' image.
-        g.DrawLine(New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE), 0, Bmp.Height - (PB_SAYI_MESAFE \ 2), CIZGI_POS - PB_ARALIK, Bmp.Height - (PB_SAYI_MESAFE \ 2))
+        Dim cizgiKalem As New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE)
+        g.DrawLine(cizgiKalem, 0, Bmp.Height - (PB_SAYI_MESAFE \ 2), CIZGI_POS - PB_ARALIK, Bmp.Height - (PB_SAYI_MESAFE \ 2))
+        cizgiKalem.Dispose()
+        g.Dispose()
         Clipboard.SetImage(resimCizgi)
         PB02_YATAY.Width = resimCizgi.Width
         PB02_YATAY.Height = resimCizgi.Height
+        Dim eskiResim As Image = PB02_YATAY.Image
         PB02_YATAY.Image = resimCizgi
+        If eskiResim IsNot Nothing AndAlso resimCizgi IsNot Nothing Then eskiResim.Dispose()
     End Sub
 
     ''' <summary>
@@ -623,23 +641,23 @@ Public Class ÖLÇÜLER
     End Sub
 
     ''' <summary>
-    ''' The dialog result is not checked. On Cancel the cell takes ColorDialog1.Color as it stands,
-    ''' which is the last colour picked on any tab, since all four grids share one dialog.
+    ''' On Cancel the cell keeps its colour. ColorDialog1.Color holds the last colour picked on any
+    ''' tab, since all four grids share one dialog.
     ''' </summary>
     Public Sub DG1_YATAY_ÇİZGİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG01_DEGER.Item(1, 8).Style.BackColor = ColorDialog1.Color  '_________________8
         DG01_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG1_ÖLÇÜ_ÇİZGİSİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG01_DEGER.Item(1, 9).Style.BackColor = ColorDialog1.Color  '_________________9
         DG01_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG1_SAYILARIN_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG01_DEGER.Item(1, 10).Style.BackColor = ColorDialog1.Color  '_________________10
         DG01_DEGER.ClearSelection()
     End Sub
@@ -755,22 +773,31 @@ Public Class ÖLÇÜLER
         If PB_SAYI_ARTIS = 0 Then Exit Sub
         For i = PB_BASLANGIC To PB_SON Step PB_SAYI_ARTIS
             '--kesintili çizgi--
-            g.DrawLine(New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK), Bmp.Width, CIZGI_POS, Bmp.Width - PB_ARALIK_YUKSEKLIK, CIZGI_POS)
+            Dim kalem As New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK)
+            Dim firca As New SolidBrush(PB_CİZGİ_RENGİ3)
+            g.DrawLine(kalem, Bmp.Width, CIZGI_POS, Bmp.Width - PB_ARALIK_YUKSEKLIK, CIZGI_POS)
             ' The numbers are anchored at x = width − tick length − gap and centred vertically on
             ' their tick.
-            g.DrawString(i.ToString, PB_FONT, New SolidBrush(PB_CİZGİ_RENGİ3), Bmp.Width - PB_ARALIK_YUKSEKLIK - PB_ARALIK_KALINLIK, CIZGI_POS, sf)
+            g.DrawString(i.ToString, PB_FONT, firca, Bmp.Width - PB_ARALIK_YUKSEKLIK - PB_ARALIK_KALINLIK, CIZGI_POS, sf)
+            kalem.Dispose()
+            firca.Dispose()
             CIZGI_POS = CIZGI_POS - PB_ARALIK
         Next
         ' The baseline sits half its pen width in from the right edge. It spans the shifted y
         ' range 0 to scale length, the same span as the ticks.
-        g.DrawLine(New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE), Bmp.Width - (PB_SAYI_MESAFE \ 2), 0, Bmp.Width - (PB_SAYI_MESAFE \ 2), DEP_GENİSLİK - PB_BOYA_eKLE)
+        Dim cizgiKalem As New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE)
+        g.DrawLine(cizgiKalem, Bmp.Width - (PB_SAYI_MESAFE \ 2), 0, Bmp.Width - (PB_SAYI_MESAFE \ 2), DEP_GENİSLİK - PB_BOYA_eKLE)
+        cizgiKalem.Dispose()
+        g.Dispose()
         '--------------------
         Clipboard.SetImage(resimCizgi)
         PB03_DIKEY.Width = resimCizgi.Width
         PB03_DIKEY.Height = resimCizgi.Height
         PB03_DIKEY.Top = Me.Height - PB03_DIKEY.Height - 200
         PB03_DIKEY.Top = 50
+        Dim eskiResim As Image = PB03_DIKEY.Image
         PB03_DIKEY.Image = resimCizgi
+        If eskiResim IsNot Nothing AndAlso resimCizgi IsNot Nothing Then eskiResim.Dispose()
         ' Refresh repaints the box immediately instead of waiting for the next paint.
         PB03_DIKEY.Refresh()
     End Sub
@@ -904,19 +931,19 @@ Public Class ÖLÇÜLER
     End Sub
 
     Public Sub DG3_YATAY_ÇİZGİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG03_DEGER.Item(1, 8).Style.BackColor = ColorDialog1.Color  '_________________8
         DG03_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG3_ÖLÇÜ_ÇİZGİSİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG03_DEGER.Item(1, 9).Style.BackColor = ColorDialog1.Color  '_________________9
         DG03_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG3_SAYILARIN_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG03_DEGER.Item(1, 10).Style.BackColor = ColorDialog1.Color  '_________________10
         DG03_DEGER.ClearSelection()
     End Sub
@@ -938,6 +965,7 @@ Public Class ÖLÇÜLER
     ''' click. It then opens the file through Explorer without waiting.
     ''' </summary>
     Private Sub PB02_DIKEY_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PB03_DIKEY.Click
+        If PB03_DIKEY.Image Is Nothing Then Exit Sub
         PB03_DIKEY.Image.Save("D1.PNG", System.Drawing.Imaging.ImageFormat.Png)
         Shell("EXPLORER D1.PNG", AppWinStyle.MaximizedFocus, False)
     End Sub
@@ -1019,19 +1047,19 @@ Public Class ÖLÇÜLER
     End Sub
 
     Public Sub DG4_YATAY_ÇİZGİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG04_DEGER.Item(1, 8).Style.BackColor = ColorDialog1.Color  '_________________8
         DG04_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG4_ÖLÇÜ_ÇİZGİSİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG04_DEGER.Item(1, 9).Style.BackColor = ColorDialog1.Color  '_________________9
         DG04_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG4_SAYILARIN_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG04_DEGER.Item(1, 10).Style.BackColor = ColorDialog1.Color  '_________________10
         DG04_DEGER.ClearSelection()
     End Sub
@@ -1129,20 +1157,29 @@ Public Class ÖLÇÜLER
         If PB_SAYI_ARTIS = 0 Then Exit Sub
         For i = PB_BASLANGIC To PB_SON Step PB_SAYI_ARTIS
             '--kesintili çizgi--
-            g.DrawLine(New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK), 0, CIZGI_POS, 0 + PB_ARALIK_YUKSEKLIK, CIZGI_POS)
-            g.DrawString(i.ToString, PB_FONT, New SolidBrush(PB_CİZGİ_RENGİ3), 0 + PB_ARALIK_YUKSEKLIK + PB_ARALIK_KALINLIK, CIZGI_POS, sf)
+            Dim kalem As New Pen(PB_CİZGİ_RENGİ2, PB_KALINLIK)
+            Dim firca As New SolidBrush(PB_CİZGİ_RENGİ3)
+            g.DrawLine(kalem, 0, CIZGI_POS, 0 + PB_ARALIK_YUKSEKLIK, CIZGI_POS)
+            g.DrawString(i.ToString, PB_FONT, firca, 0 + PB_ARALIK_YUKSEKLIK + PB_ARALIK_KALINLIK, CIZGI_POS, sf)
+            kalem.Dispose()
+            firca.Dispose()
             CIZGI_POS = CIZGI_POS - PB_ARALIK
         Next
         ' Placing the baseline half its pen width in from the left edge keeps the whole line
         ' inside the image.
-        g.DrawLine(New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE), 0 + PB_SAYI_MESAFE \ 2, 0, 0 + PB_SAYI_MESAFE \ 2, DEP_GENİSLİK - PB_BOYA_eKLE)
+        Dim cizgiKalem As New Pen(PB_CİZGİ_RENGİ, PB_SAYI_MESAFE)
+        g.DrawLine(cizgiKalem, 0 + PB_SAYI_MESAFE \ 2, 0, 0 + PB_SAYI_MESAFE \ 2, DEP_GENİSLİK - PB_BOYA_eKLE)
+        cizgiKalem.Dispose()
+        g.Dispose()
         '--------------------
         Clipboard.SetImage(resimCizgi)
         PG04_DIKEY.Width = resimCizgi.Width
         PG04_DIKEY.Height = resimCizgi.Height
         PG04_DIKEY.Top = Me.Height - PG04_DIKEY.Height - 200
         PG04_DIKEY.Top = 50
+        Dim eskiResim As Image = PG04_DIKEY.Image
         PG04_DIKEY.Image = resimCizgi
+        If eskiResim IsNot Nothing AndAlso resimCizgi IsNot Nothing Then eskiResim.Dispose()
         PG04_DIKEY.Refresh()
     End Sub
 
@@ -1223,19 +1260,19 @@ Public Class ÖLÇÜLER
 
 
     Public Sub DG2_YATAY_ÇİZGİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG02_DEGER.Item(1, 8).Style.BackColor = ColorDialog1.Color  '_________________8
         DG02_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG2_ÖLÇÜ_ÇİZGİSİ_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG02_DEGER.Item(1, 9).Style.BackColor = ColorDialog1.Color  '_________________9
         DG02_DEGER.ClearSelection()
     End Sub
 
     Public Sub DG2_SAYILARIN_RENGİ()
-        ColorDialog1.ShowDialog()
+        If ColorDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then Exit Sub
         DG02_DEGER.Item(1, 10).Style.BackColor = ColorDialog1.Color  '_________________10
         DG02_DEGER.ClearSelection()
     End Sub
@@ -1345,7 +1382,7 @@ Public Class ÖLÇÜLER
         On Error Resume Next
         Dim GENISLIK As Integer = DG01_DEGER.Item(1, 13).Value + 1
 
-        If IsNumeric(GENISLIK) = False Then
+        If IsNumeric(GENISLIK) = False OrElse Err.Number <> 0 Then
             Exit Sub
         End If
 
@@ -1368,7 +1405,7 @@ Public Class ÖLÇÜLER
         On Error Resume Next
         Dim GENISLIK As Integer = DG01_DEGER.Item(1, 13).Value - 1
 
-        If IsNumeric(GENISLIK) = False Then
+        If IsNumeric(GENISLIK) = False OrElse Err.Number <> 0 Then
             Exit Sub
         End If
 
@@ -1392,7 +1429,7 @@ Public Class ÖLÇÜLER
         On Error Resume Next
         Dim BOY As Integer = DG01_DEGER.Item(1, 14).Value - 1
 
-        If IsNumeric(BOY) = False Then
+        If IsNumeric(BOY) = False OrElse Err.Number <> 0 Then
             Exit Sub
         End If
 
@@ -1415,7 +1452,7 @@ Public Class ÖLÇÜLER
         On Error Resume Next
         Dim BOY As Integer = DG01_DEGER.Item(1, 14).Value + 1
 
-        If IsNumeric(BOY) = False Then
+        If IsNumeric(BOY) = False OrElse Err.Number <> 0 Then
             Exit Sub
         End If
 
@@ -1439,7 +1476,7 @@ Public Class ÖLÇÜLER
         On Error Resume Next
         Dim BOY As Integer = DG01_DEGER.Item(1, 2).Value - 1
 
-        If IsNumeric(BOY) = False Then
+        If IsNumeric(BOY) = False OrElse Err.Number <> 0 Then
             Exit Sub
         End If
 
@@ -1462,7 +1499,7 @@ Public Class ÖLÇÜLER
         On Error Resume Next
         Dim BOY As Integer = DG01_DEGER.Item(1, 2).Value + 1
 
-        If IsNumeric(BOY) = False Then
+        If IsNumeric(BOY) = False OrElse Err.Number <> 0 Then
             Exit Sub
         End If
 
