@@ -14,7 +14,9 @@ Public Class fontlar
 
         ' Setting the index raises SelectedIndexChanged, which fills the box and writes the index
         ' back before the size-30 font below is applied.
-        ComboBox1.SelectedIndex = CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "FONT_SECIMI", "0"))
+        Dim kayitliIndeks As Integer = CInt(My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "FONT_SECIMI", "0"))
+        If kayitliIndeks >= ComboBox1.Items.Count Then kayitliIndeks = 0
+        ComboBox1.SelectedIndex = kayitliIndeks
 
         Dim menü As New StringBuilder
         ' Chr maps 128 to 255 through the system ANSI code page, so those characters vary by
@@ -22,7 +24,7 @@ Public Class fontlar
         For say As Integer = 1 To 255
             menü.Append(Chr(say))
         Next
-        RichTextBox1.Font = New Font(ComboBox1.Text, 30)
+        RichTextBox1.Font = New Font(RichTextBox1.Font.FontFamily, 30, RichTextBox1.Font.Style)
         RichTextBox1.Text = menü.ToString
         RichTextBox1.Width = Me.Width - 100
         RichTextBox1.Height = Me.Height - 120
@@ -37,7 +39,13 @@ Public Class fontlar
             menü.Append(Chr(say))
         Next
         ' Keeps the current size; on the call made from Load this is still the designer default.
-        RichTextBox1.Font = New Font(ComboBox1.Text, RichTextBox1.Font.Size)
+        Dim aile As New FontFamily(ComboBox1.Text)
+        Dim stil As FontStyle = FontStyle.Regular
+        For Each s As FontStyle In {FontStyle.Bold, FontStyle.Italic, FontStyle.Bold Or FontStyle.Italic}
+            If aile.IsStyleAvailable(stil) Then Exit For
+            stil = s
+        Next
+        RichTextBox1.Font = New Font(aile, RichTextBox1.Font.Size, stil)
         RichTextBox1.Text = menü.ToString
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "FONT_SECIMI", ComboBox1.SelectedIndex)
     End Sub
