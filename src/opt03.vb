@@ -128,8 +128,9 @@ Public Class opt03
     ''' it again.
     ''' </summary>
     Public Sub RTB1_KONU01() 'RichTextBox Örneği
-        Dim RTB1 As New RichTextBox
+        Dim RTB1 As RichTextBox
         If Controls.ContainsKey("KONU01") = False Then
+            RTB1 = New RichTextBox
             Controls.Add(RTB1)
             RTB1.Name = "KONU01"
             ' Left is still 0 at this point because Location is set afterwards, so the width comes
@@ -143,7 +144,9 @@ Public Class opt03
             RTB1.Rtf = KONU01()
             RTB1.ZoomFactor = 1.4
         Else
+            Dim OLD_RTB As Control = Controls("KONU01")
             Controls.RemoveByKey("KONU01")
+            OLD_RTB.Dispose()
         End If
     End Sub
 
