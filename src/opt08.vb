@@ -6,10 +6,14 @@ Public Class opt08
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         ' InputBox returns a String that is converted to Integer here; Cancel or an empty or
-        ' non-numeric entry cannot be converted and throws.
-        Dim ILKDEGER As Integer = InputBox("KÜÇÜK SAYI", "UYARI", "3")
-        Dim SONDEGER As Integer = InputBox("BÜYÜK SAYI", "UYARI", "15")
-        Dim ARTI As Integer = InputBox("ARTMA MİKTARI", "UYARI", "3")
+        ' non-numeric entry cannot be converted, and the click then ends without running the loop.
+        Dim GIRIS1 As String = InputBox("KÜÇÜK SAYI", "UYARI", "3")
+        If Not IsNumeric(GIRIS1) Then Exit Sub
+        Dim GIRIS2 As String = InputBox("BÜYÜK SAYI", "UYARI", "15")
+        If Not IsNumeric(GIRIS2) Then Exit Sub
+        Dim GIRIS3 As String = InputBox("ARTMA MİKTARI", "UYARI", "3")
+        If Not IsNumeric(GIRIS3) Then Exit Sub
+        Dim ILKDEGER As Integer = GIRIS1, SONDEGER As Integer = GIRIS2, ARTI As Integer = GIRIS3
 
         ' Start, end and Step are read once when the loop starts. With 3, 15 and 3 it shows 3, 6,
         ' 9, 12, 15. If the start is above the end, the body never runs; a step of 0 repeats the
@@ -24,9 +28,13 @@ Public Class opt08
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim ILKDEGER As Integer = InputBox("BÜYÜK SAYI", "UYARI", "15")
-        Dim SONDEGER As Integer = InputBox("KÜÇÜK SAYI", "UYARI", "3")
-        Dim AZALMA As Integer = InputBox("AZALMA MİKTARI (NEGATİF SAYI)", "UYARI", "-3")
+        Dim GIRIS1 As String = InputBox("BÜYÜK SAYI", "UYARI", "15")
+        If Not IsNumeric(GIRIS1) Then Exit Sub
+        Dim GIRIS2 As String = InputBox("KÜÇÜK SAYI", "UYARI", "3")
+        If Not IsNumeric(GIRIS2) Then Exit Sub
+        Dim GIRIS3 As String = InputBox("AZALMA MİKTARI (NEGATİF SAYI)", "UYARI", "-3")
+        If Not IsNumeric(GIRIS3) Then Exit Sub
+        Dim ILKDEGER As Integer = GIRIS1, SONDEGER As Integer = GIRIS2, AZALMA As Integer = GIRIS3
 
         ' With 15, 3 and -3 it shows 15, 12, 9, 6, 3. A positive step with a start above the end
         ' skips the body entirely.
