@@ -1,8 +1,12 @@
 Public Class opt09
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
-        Dim ILKDEGER As Integer = InputBox("İLKDEGER", "UYARI", "5")
-        Dim SONDEGER As Integer = InputBox("SONDEGER", "UYARI", "15")
-        Dim ARTIM As Integer = InputBox("ARTIM", "UYARI", "3")
+        Dim GIRIS1 As String = InputBox("İLKDEGER", "UYARI", "5")
+        If Not IsNumeric(GIRIS1) Then Exit Sub
+        Dim GIRIS2 As String = InputBox("SONDEGER", "UYARI", "15")
+        If Not IsNumeric(GIRIS2) Then Exit Sub
+        Dim GIRIS3 As String = InputBox("ARTIM", "UYARI", "3")
+        If Not IsNumeric(GIRIS3) Then Exit Sub
+        Dim ILKDEGER As Integer = GIRIS1, SONDEGER As Integer = GIRIS2, ARTIM As Integer = GIRIS3
         ' Do...Loop While tests only at the bottom, so the first prompt always appears, even when
         ' the start value is already at or past the end value. With 5, 15, 3 it shows 5, 8, 11 and
         ' 14, then stops at 17.
@@ -17,9 +21,13 @@ Public Class opt09
     End Sub
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
-        Dim ILKDEGER As Integer = InputBox("İLKDEGER", "UYARI", "15")
-        Dim SONDEGER As Integer = InputBox("SONDEGER", "UYARI", "7")
-        Dim AZALT As Integer = InputBox("ARTIM", "UYARI", "3")
+        Dim GIRIS1 As String = InputBox("İLKDEGER", "UYARI", "15")
+        If Not IsNumeric(GIRIS1) Then Exit Sub
+        Dim GIRIS2 As String = InputBox("SONDEGER", "UYARI", "7")
+        If Not IsNumeric(GIRIS2) Then Exit Sub
+        Dim GIRIS3 As String = InputBox("ARTIM", "UYARI", "3")
+        If Not IsNumeric(GIRIS3) Then Exit Sub
+        Dim ILKDEGER As Integer = GIRIS1, SONDEGER As Integer = GIRIS2, AZALT As Integer = GIRIS3
         ' While tests before the body, so a start value at or below the end value skips straight
         ' to the exit message. With 15, 7, 3 it shows 15, 12 and 9, then stops at 6.
         While ILKDEGER > SONDEGER
