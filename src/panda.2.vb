@@ -15,7 +15,7 @@ Partial Public Class panda
         Dim nebile As New Bitmap(800, 400)
         ' Every call below paints into nebile through this object, so the scale set next applies
         ' to all of them alike.
-        Dim grafiks As Graphics = Graphics.FromImage(nebile)
+        Using grafiks As New StrokeCanvas(Graphics.FromImage(nebile))
 
         grafiks.TranslateTransform(0, 0)
         ' kx and ky arrive as Object and are converted to Single here, so each must hold a value
@@ -1010,10 +1010,40 @@ Partial Public Class panda
         grafiks.DrawLine(New Pen(Color.Black, 2), 87, 28, 76, 32)
         ' This closes the last trace at 99,28, its starting point.
         grafiks.DrawLine(New Pen(Color.Black, 2), 99, 28, 87, 28)
+        End Using
 
         ' Each call returns a freshly created bitmap that shares nothing with earlier results. The
         ' caller owns it and disposes it when done.
         Return nebile
 
     End Function
+
+    ' Passes drawing calls to the wrapped Graphics and releases each pen once its line is drawn.
+    Private NotInheritable Class StrokeCanvas
+        Implements IDisposable
+        Private ReadOnly g As Graphics
+        Public Sub New(target As Graphics)
+            g = target
+        End Sub
+        Public Sub TranslateTransform(dx As Single, dy As Single)
+            g.TranslateTransform(dx, dy)
+        End Sub
+        Public Sub ScaleTransform(sx As Single, sy As Single)
+            g.ScaleTransform(sx, sy)
+        End Sub
+        Public Sub RotateTransform(angle As Single)
+            g.RotateTransform(angle)
+        End Sub
+        Public Sub Clear(c As Color)
+            g.Clear(c)
+        End Sub
+        Public Sub DrawLine(p As Pen, x1 As Integer, y1 As Integer, x2 As Integer, y2 As Integer)
+            Using p
+                g.DrawLine(p, x1, y1, x2, y2)
+            End Using
+        End Sub
+        Public Sub Dispose() Implements IDisposable.Dispose
+            g.Dispose()
+        End Sub
+    End Class
 End Class

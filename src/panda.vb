@@ -19,7 +19,7 @@ Partial Public Class panda
         Dim bmo As New Bitmap(800, 400)
         ' Everything below draws through this Graphics into bmo. The transforms set on it apply to
         ' every DrawLine coordinate and to the pen width, but not to the bitmap size.
-        Dim graphic2 As Graphics = Graphics.FromImage(bmo)
+        Using graphic2 As New StrokeCanvas(Graphics.FromImage(bmo))
         ' GDI+ prepends each new transform, so the transform set first is applied to points last.
         ' The translation is set before the rotation, so points are rotated about the drawing
         ' origin and only then moved, which makes pixel (200, 200) the pivot. If the rotation were
@@ -1001,6 +1001,7 @@ Partial Public Class panda
         graphic2.DrawLine(New Pen(Color.Black, 2), -124, -168, -135, -162)
         graphic2.DrawLine(New Pen(Color.Black, 2), -113, -172, -124, -168)
         graphic2.DrawLine(New Pen(Color.Black, 2), -101, -172, -113, -172)
+        End Using
         ' The transforms belong to the Graphics and do not travel with the image. A different
         ' angle therefore needs a new call with another DON, which yields a separate bitmap.
         Return bmo
