@@ -4,7 +4,8 @@ Public Class soru01_rasyonel
         PAYDA3, PAY4, PAYDA4 As Double
 
         ' Three parts read as whole/numerator/denominator ("2/3/8" gives 19/8). Two parts read as
-        ' a plain fraction. Any other count leaves PAY1 and PAYDA1 at zero.
+        ' a plain fraction. One part reads as a whole number over 1 (an empty box gives 0/1). Any
+        ' other count leaves PAY1 and PAYDA1 at zero.
         Dim K1 = Split(TextBox1.Text, "/")
         If UBound(K1) = 2 Then
             PAY1 = CDbl(K1(0)) * CDbl(K1(2)) + CDbl(K1(1))
@@ -15,6 +16,9 @@ Public Class soru01_rasyonel
         ElseIf UBound(K1) = 1 Then
             PAY1 = CDbl(K1(0))
             PAYDA1 = CDbl(K1(1))
+        ElseIf UBound(K1) = 0 Then
+            PAY1 = Val(K1(0))
+            PAYDA1 = 1
         End If
 
         Dim K2 = Split(TextBox2.Text, "/")
@@ -25,6 +29,9 @@ Public Class soru01_rasyonel
         ElseIf UBound(K2) = 1 Then
             PAY2 = CDbl(K2(0))
             PAYDA2 = CDbl(K2(1))
+        ElseIf UBound(K2) = 0 Then
+            PAY2 = Val(K2(0))
+            PAYDA2 = 1
         End If
 
         ' Cross-multiplies onto the denominator PAYDA1*PAYDA2. Example: 19/8 + 7/13 gives 247/104
