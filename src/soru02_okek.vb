@@ -31,6 +31,11 @@ Public Class soru02_okek
     Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
         ' This drops any earlier ladder and keeps only the input row and the new-row.
         DataGridView1.RowCount = 2
+        ' Inputs that are all 1 give no ladder, so the last run's divisor on row 0 is cleared too.
+        DataGridView1(DataGridView1.Columns.Count - 1, 0).Value = ""
+        TextBox1.Text = ""
+        TextBox2.Text = ""
+        TextBox3.Text = ""
         ' MAX bounds the divisor search. The run time grows with the largest input, not with the
         ' number of inputs.
         Dim MAX As Double = DataGridView1(0, 0).Value
@@ -110,15 +115,18 @@ Public Class soru02_okek
 
         ' The LCM is the product of every ladder divisor: 2*2*3*3*5=180 for 45 and 60. Collection
         ' indexes start at 1.
-        Dim ÇARPIM As Long = SAYIOKEK(1)
-        TextBox1.Text = Replace(SAYIOKEK(1), "*", "")
+        Dim ÇARPIM As Long = 1
+        If SAYIOKEK.Count > 0 Then
+            ÇARPIM = SAYIOKEK(1)
+            TextBox1.Text = Replace(SAYIOKEK(1), "*", "")
 
-        For S = 2 To SAYIOKEK.Count
-            TextBox1.Text = TextBox1.Text & "*" & Replace(SAYIOKEK(S), "*", "")
-            ÇARPIM *= CLng(Replace(SAYIOKEK(S), "*", ""))
-        Next
+            For S = 2 To SAYIOKEK.Count
+                TextBox1.Text = TextBox1.Text & "*" & Replace(SAYIOKEK(S), "*", "")
+                ÇARPIM *= CLng(Replace(SAYIOKEK(S), "*", ""))
+            Next
 
-        TextBox1.Text = TextBox1.Text & "=" & ÇARPIM.ToString
+            TextBox1.Text = TextBox1.Text & "=" & ÇARPIM.ToString
+        End If
 
         If SAYIOBEB.Count > 0 Then
             ÇARPIM = SAYIOBEB(1)
