@@ -5,6 +5,9 @@ Public Class soru03_kombinasyon
 
         Dim DIZI1 As New ArrayList
         Dim DIZI2 As New ArrayList
+        ' k items cannot be chosen from fewer than k: C(n,k) = 0. Left to the products below, a
+        ' large k would overflow them.
+        If CDbl(TextBox2.Text) > CDbl(TextBox1.Text) Then TextBox3.Text = "0" : Exit Sub
 
         ' TextBox1 holds n, and its text converts to Long implicitly, so non-numeric text throws
         ' InvalidCastException. For n below 2 nothing is added and the numerator stays empty
@@ -42,7 +45,7 @@ Public Class soru03_kombinasyon
 
         Dim ÇARPIM1 As Long = 1
         For C = 0 To DIZI1.Count - 1
-            ÇARPIM1 *= DIZI1(C)
+            ÇARPIM1 *= CLng(DIZI1(C))
         Next
 
         Dim ÇARPIM2 As Long = 1
@@ -51,7 +54,7 @@ Public Class soru03_kombinasyon
         Next
 
         ' With the defaults n=8 and k=5 this gives 40320 / (120*6) = 56.
-        Dim SONUÇ As String = ÇARPIM1 / ÇARPIM2
+        Dim SONUÇ As String = ÇARPIM1 \ ÇARPIM2
         TextBox3.Text = SONUÇ
 
     End Sub
@@ -68,6 +71,7 @@ Public Class soru03_kombinasyon
         kod.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button1_Click(\cf1 ByVal\cf3  sender \cf1 As\cf3  System.\cf4 Object\cf3 , \cf1 ByVal\cf3  e \cf1 As\cf3  System.\cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button1.Click\par")
         kod.AppendLine("  \cf1 Dim\cf3  DIZI1 \cf1 As\cf3  \cf1 New\cf3  \cf4 ArrayList\cf3\par")
         kod.AppendLine("  \cf1 Dim\cf3  DIZI2 \cf1 As\cf3  \cf1 New\cf3  \cf4 ArrayList\cf3\par")
+        kod.AppendLine("  \cf1 If\cf3  \cf1 CDbl\cf3 (TextBox2.Text) > \cf1 CDbl\cf3 (TextBox1.Text) \cf1 Then\cf3  TextBox3.Text = ""0"" : \cf1 Exit\cf3  \cf1 Sub\cf3\par")
         kod.AppendLine("  \cf1 For\cf3  S \cf1 As\cf3  \cf1 Long\cf3  = 2 \cf1 To\cf3  TextBox1.Text : DIZI1.Add(S) : \cf1 Next\cf3\par")
         kod.AppendLine("  \cf1 For\cf3  S \cf1 As\cf3  \cf1 Long\cf3  = 2 \cf1 To\cf3  TextBox2.Text : DIZI2.Add(S) : \cf1 Next\cf3\par")
         kod.AppendLine("  \cf1 For\cf3  S \cf1 As\cf3  \cf1 Long\cf3  = 2 \cf1 To\cf3  (TextBox1.Text - TextBox2.Text) : DIZI2.Add(S) : \cf1 Next\cf3\par")
@@ -91,7 +95,7 @@ Public Class soru03_kombinasyon
         kod.AppendLine("\par")
         kod.AppendLine("  \cf1 Dim\cf3  \f1\'c7\f0 ARPIM1 \cf1 As\cf3  \cf1 Long\cf3  = 1\par")
         kod.AppendLine("  \cf1 For\cf3  C = 0 \cf1 To\cf3  DIZI1.Count - 1\par")
-        kod.AppendLine("   \f1\'c7\f0 ARPIM1 *= DIZI1(C)\par")
+        kod.AppendLine("   \f1\'c7\f0 ARPIM1 *= \cf1 CLng\cf3 (DIZI1(C))\par")
         kod.AppendLine("  \cf1 Next\cf3\par")
         kod.AppendLine("\par")
         kod.AppendLine("  \cf1 Dim\cf3  \f1\'c7\f0 ARPIM2 \cf1 As\cf3  \cf1 Long\cf3  = 1\par")
@@ -99,7 +103,7 @@ Public Class soru03_kombinasyon
         kod.AppendLine("   \f1\'c7\f0 ARPIM2 *= DIZI2(C)\par")
         kod.AppendLine("  \cf1 Next\cf3\par")
         kod.AppendLine("\par")
-        kod.AppendLine("  \cf1 Dim\cf3  SONU\f1\'c7\f0  \cf1 As\cf3  \cf1 String\cf3  = \f1\'c7\f0 ARPIM1 / \f1\'c7\f0 ARPIM2\par")
+        kod.AppendLine("  \cf1 Dim\cf3  SONU\f1\'c7\f0  \cf1 As\cf3  \cf1 String\cf3  = \f1\'c7\f0 ARPIM1 \\ \f1\'c7\f0 ARPIM2\par")
         kod.AppendLine("  TextBox3.Text = SONU\f1\'c7\f0\par")
         kod.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         kod.AppendLine("\par")
