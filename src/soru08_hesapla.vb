@@ -34,6 +34,10 @@ Public Class soru08_hesapla
         ' Subtraction becomes addition of a negative number. "7-2" gives 7, +, -2, and "8-2-1"
         ' adds up as 8 + -2 + -1 = 5.
         DEGER = Replace(DEGER, "-", "$+$-")
+        ' A minus before a function becomes -1 times it, so "1-COS60" gives 1, +, -1, *, COS, 60.
+        DEGER = Replace(DEGER, "-SİN$", "-1$*$SİN$")
+        DEGER = Replace(DEGER, "-COS$", "-1$*$COS$")
+        DEGER = Replace(DEGER, "-TAN$", "-1$*$TAN$")
         DEGER = Replace(DEGER, "_", "-")
         ' The result alternates operands and operators, e.g. "0$+$-5$+$6$/$3" gives 0, +, -5, +,
         ' 6, /, 3.
@@ -83,10 +87,12 @@ Public Class soru08_hesapla
                     COZ.Add(d2.ToString, , L)
                     VAR = 1 : Exit For
 
-                ElseIf COZ(L) = "^" Then
-                    ' The power is multiplied by the sign of the base because a minus stays glued
-                    ' to its number: "-2^2" becomes (-2)^2 = 4, times Sign(-2) = -1, giving -4.
-                    Dim D1 As String = CDbl(COZ(L - 1)) ^ CDbl(COZ(L + 1)) * Math.Sign(CDbl(COZ(L - 1)))
+                ElseIf COZ(L) = "^" AndAlso Array.IndexOf({"SİN", "COS", "TAN"}, COZ(L + 1)) < 0 Then
+                    ' A function in the exponent is reduced before the power.
+                    ' The power of the base's magnitude is multiplied by the sign of the base because
+                    ' a minus stays glued to its number: "-2^2" becomes 2^2 = 4, times Sign(-2) = -1,
+                    ' giving -4.
+                    Dim D1 As String = Math.Abs(CDbl(COZ(L - 1))) ^ CDbl(COZ(L + 1)) * Math.Sign(CDbl(COZ(L - 1)))
                     ' The operator and then the right operand are removed at L; removing L-1 last
                     ' takes out the left operand.
                     COZ.Remove(L) : COZ.Remove(L) : COZ.Remove(L - 1)
@@ -147,8 +153,13 @@ Public Class soru08_hesapla
         Loop
         ' Rounding to 12 places removes floating-point noise: Math.Sin for 30 degrees is
         ' 0.49999999999999994 and shows as 0.5.
-        Dim SONUC As Decimal = Math.Round(CDbl(COZ(1)), 12)
-        TextBox2.Text = SONUC
+        Try
+            Dim SONUC As Decimal = Math.Round(CDbl(COZ(1)), 12)
+            TextBox2.Text = SONUC
+        Catch ex As OverflowException
+            ' Infinity, NaN and values beyond the Decimal range are shown as computed.
+            TextBox2.Text = CStr(COZ(1))
+        End Try
     End Sub
 
     Private Sub KODUGÖSTERToolStripMenuItem_Click(sender As Object, e As EventArgs) Handles KODUGÖSTERToolStripMenuItem.Click
