@@ -35,23 +35,26 @@ Public Class soru09_ortalama
         If Dir("notlar.txt") <> "" Then Kill("notlar.txt")
 
         FileOpen(1, "notlar.txt", OpenMode.Random, OpenAccess.Write, , Len(NOTLAR))
+        Try
 
-        ' AllowUserToAddRows is False in the designer, so there is no empty new-entry row and
-        ' Count - 1 is the last real course.
-        For R = 0 To DataGridView1.Rows.Count - 1
-            ' Values go through implicit conversion, so a text credit such as "6" becomes the
-            ' Single 6. A credit that is not a number throws here while file number 1 is still
-            ' open.
-            NOTLAR.KOD = DataGridView1(0, R).Value
-            NOTLAR.DERS_ADI = DataGridView1(1, R).Value
-            NOTLAR.KREDI = DataGridView1(2, R).Value
-            NOTLAR.HARF = DataGridView1(3, R).Value
-            ' Random-mode record numbers start at 1, hence R + 1 for grid row R.
-            FilePut(1, NOTLAR, R + 1)
-        Next
+            ' AllowUserToAddRows is False in the designer, so there is no empty new-entry row and
+            ' Count - 1 is the last real course.
+            For R = 0 To DataGridView1.Rows.Count - 1
+                ' Values go through implicit conversion, so a text credit such as "6" becomes the
+                ' Single 6. A credit that is not a number throws here, and Finally still closes file
+                ' number 1.
+                NOTLAR.KOD = DataGridView1(0, R).Value
+                NOTLAR.DERS_ADI = DataGridView1(1, R).Value
+                NOTLAR.KREDI = DataGridView1(2, R).Value
+                NOTLAR.HARF = DataGridView1(3, R).Value
+                ' Random-mode record numbers start at 1, hence R + 1 for grid row R.
+                FilePut(1, NOTLAR, R + 1)
+            Next
 
-        ' With no arguments this closes every file opened with FileOpen, not only number 1.
-        FileClose()
+        Finally
+            ' With no arguments this closes every file opened with FileOpen, not only number 1.
+            FileClose()
+        End Try
 
         MsgBox("NOTLAR.TXT adlı dosyaya kaydedildi...")
     End Sub
