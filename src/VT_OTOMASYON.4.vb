@@ -155,7 +155,7 @@ Partial Public Class VT_OTOMASYON
         sbKOD.AppendLine("REM PROJECT>>>PROPERTIES>>>COMPILE>>>ANYCPU OLMALIDIR")
         sbKOD.AppendLine("On Error Resume Next")
         sbKOD.AppendLine("SaveFileDialog1.Filter = ""mdb files (*.mdb)|*.mdb|All files (*.*)|*.*""")
-        sbKOD.AppendLine("SaveFileDialog1.FileName = """ & TB2_DATABASE.Text & ".accdb""")
+        sbKOD.AppendLine("SaveFileDialog1.FileName = """ & TB2_DATABASE.Text & ".mdb""")
         sbKOD.AppendLine("If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.Cancel Then Exit Sub")
         sbKOD.AppendLine("If IO.File.Exists(SaveFileDialog1.FileName) <> True Then")
         sbKOD.AppendLine("Dim cat As New ADOX.Catalog()")
