@@ -38,9 +38,8 @@ Partial Public Class VT_OTOMASYON
             On Error Resume Next
             Dim listeye1 As New ArrayList
             For Each str1 As String In listadan1
-                ' A Nothing entry leaves the sub before Rows.Clear, so the grid keeps its old
-                ' contents.
-                If IsNothing(str1) Then Exit Sub
+                ' A Nothing entry, such as an empty cell, is skipped.
+                If IsNothing(str1) Then Continue For
                 Dim teksir As String = str1
                 For Each chr1 As Char In teksir
                     If alinacaklar.Contains(chr1) Then
@@ -49,8 +48,8 @@ Partial Public Class VT_OTOMASYON
                     End If
                 Next
                 For i1 = 1 To 3
-                    ' Double spaces are deleted outright, not collapsed; "A   B" becomes "A B".
-                    str1 = Replace(str1, "  ", "")
+                    ' Double spaces are collapsed to one; "A   B" becomes "A B".
+                    str1 = Replace(str1, "  ", " ")
                 Next
                 str1 = Trim(str1)
                 If str1 <> "" Then
@@ -145,7 +144,7 @@ Partial Public Class VT_OTOMASYON
 
         For Each drow As DataGridViewRow In DG1_ALANLAR.Rows
             ' Only the first character is raised; the rest stays in the lower case set above.
-            drow.Cells(0).Value = UCase(Mid(drow.Cells(0).Value, 1, 1)) & Mid(drow.Cells(0).Value, 2, Len(drow.Cells(0).Value))
+            drow.Cells(0).Value = UCase(Replace(Mid(drow.Cells(0).Value, 1, 1), "i", "İ")) & Mid(drow.Cells(0).Value, 2, Len(drow.Cells(0).Value))
         Next
 
         SATIR_ADLARINI_DUZELT_TÜRKÇE()
@@ -174,7 +173,7 @@ Partial Public Class VT_OTOMASYON
 
         For Each str1 As String In listeye
 
-            ' Unlike the grid cleanup, a Nothing entry here is skipped rather than ending the sub.
+            ' As in the grid cleanup, a Nothing entry here is skipped rather than ending the sub.
             If IsNothing(str1) Then Continue For
             Dim teksir As String = str1
             For Each chr1 As Char In teksir
@@ -184,7 +183,7 @@ Partial Public Class VT_OTOMASYON
                 End If
             Next
             For i1 = 1 To 3
-                str1 = Replace(str1, "  ", "")
+                str1 = Replace(str1, "  ", " ")
             Next
             str1 = Trim(str1)
             If str1 <> "" Then
