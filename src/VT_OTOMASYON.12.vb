@@ -216,6 +216,7 @@ Partial Public Class VT_OTOMASYON
         ' If the folder or a file cannot be created or written, saving stops and the error is
         ' shown instead of opening the folder.
         On Error GoTo KAYDET_HATA
+        Dim OKU As StreamWriter = Nothing
         ' The startup path is returned only when the value is missing. If the key itself does not
         ' exist yet, the call yields Nothing.
         SaveFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", (Application.StartupPath & "\"))
@@ -239,7 +240,6 @@ Partial Public Class VT_OTOMASYON
                 MkDir(DIZIN)
             End If
 
-            Dim OKU As StreamWriter
             ' Encoding.Default is the system ANSI code page. It matches the windows-1254 meta
             ' written into the pages only on a system using that code page. False overwrites an
             ' existing file.
@@ -277,6 +277,8 @@ Partial Public Class VT_OTOMASYON
         End If
         Exit Sub
 KAYDET_HATA:
+        ' A page whose text fails to build leaves no file open.
+        If OKU IsNot Nothing Then OKU.Close()
         MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 

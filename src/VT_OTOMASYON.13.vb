@@ -472,6 +472,7 @@ Partial Public Class VT_OTOMASYON
     ''' </summary>
     Public Sub VT_ASP_WEB_KAYDET()
         On Error GoTo KAYDET_HATA
+        Dim OKU As System.IO.StreamWriter = Nothing
         SaveFileDialog1.InitialDirectory = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\VT_OTOMASYON_ASP", "SaveFileDialog1.FileName", (Application.StartupPath & "\"))
         ' The save dialog serves as a folder picker; only the directory of the result is used.
         SaveFileDialog1.ValidateNames = False
@@ -484,7 +485,6 @@ Partial Public Class VT_OTOMASYON
             Dim DIZIN As String = System.IO.Path.GetDirectoryName(SaveFileDialog1.FileName) & "\" & TB3_TABLOADI.Text & "\"
             If Not My.Computer.FileSystem.DirectoryExists(DIZIN) Then MkDir(DIZIN)
 
-            Dim OKU As System.IO.StreamWriter
             OKU = New System.IO.StreamWriter(DIZIN & "SQLTABLO.TXT", False, System.Text.Encoding.Default)
             OKU.WriteLine(VT_ASP_TABLE())
             OKU.Close()
@@ -510,6 +510,8 @@ Partial Public Class VT_OTOMASYON
         End If
         Exit Sub
 KAYDET_HATA:
+        ' A page whose text fails to build leaves no file open.
+        If OKU IsNot Nothing Then OKU.Close()
         MsgBox(Err.Description, MsgBoxStyle.Critical)
     End Sub
 

@@ -389,7 +389,8 @@ Partial Public Class VT_OTOMASYON
                 MkDir(outDosya)
             End If
 
-            Dim dosyaYaz As IO.StreamWriter
+            Dim dosyaYaz As IO.StreamWriter = Nothing
+            Try
             dosyaYaz = New IO.StreamWriter(outDosya & "SQL.TXT", False, System.Text.Encoding.UTF8)
             dosyaYaz.WriteLine(VT_MYSQL_TABLE())
             dosyaYaz.Close()
@@ -429,6 +430,10 @@ Partial Public Class VT_OTOMASYON
             dosyaYaz = New IO.StreamWriter(outDosya & "SQL_EKLE.php", False, System.Text.Encoding.UTF8)
             dosyaYaz.WriteLine(VT_MYSQL_SQL_EKLE())
             dosyaYaz.Close()
+            Finally
+                ' A generator that fails leaves no file open.
+                If dosyaYaz IsNot Nothing Then dosyaYaz.Close()
+            End Try
 
             System.Diagnostics.Process.Start(outDosya)
 
