@@ -128,16 +128,16 @@ Partial Public Class MYSQL
         KOD.AppendLine("Public Class Form1")
         KOD.AppendLine("")
         KOD.AppendLine("Sub VBNET_KAYIT_EKLE()")
-        KOD.AppendLine("On Error Resume Next")
+        KOD.AppendLine("On Error GoTo HATA")
         KOD.AppendLine("Dim istek As WebRequest = WebRequest.Create(""http://www.site.example/depo/db/db11/" & FN_DOSYA_ADI_DUZELT(ComboBox1.Text) & "/ekleform.php"")")
         KOD.AppendLine("istek.Method = ""POST""")
         KOD.AppendLine("Dim Veri As String = _")
         For I = 0 To ALANLAR.Count - 1
             If I = ALANLAR.Count - 1 Then
-                KOD.AppendLine("""" & ALANLAR(I) & "="" & " & "TextBox" & I + 1 & ".Text")
+                KOD.AppendLine("""" & ALANLAR(I) & "="" & " & "Uri.EscapeDataString(TextBox" & I + 1 & ".Text)")
             End If
             If I <> ALANLAR.Count - 1 Then
-                KOD.AppendLine("""" & ALANLAR(I) & "=" & """ & " & "TextBox" & I + 1 & ".Text & ""&"" & _")
+                KOD.AppendLine("""" & ALANLAR(I) & "=" & """ & " & "Uri.EscapeDataString(TextBox" & I + 1 & ".Text) & ""&"" & _")
             End If
         Next
         KOD.AppendLine("")
@@ -158,6 +158,9 @@ Partial Public Class MYSQL
         KOD.AppendLine("cevap.Close()")
         KOD.AppendLine("VeriGonderimi.Close()")
         KOD.AppendLine("oku.Close()")
+        KOD.AppendLine("Exit Sub")
+        KOD.AppendLine("HATA:")
+        KOD.AppendLine("MsgBox(Err.Description)")
         KOD.AppendLine("End Sub")
         KOD.AppendLine("")
         KOD.AppendLine("Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click")
