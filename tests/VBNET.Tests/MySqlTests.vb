@@ -94,6 +94,12 @@ Public Class MySqlTests
                       F.CB03_METNİ.Text = "MYSQL_KAYIT_EKLE"
                       Assert.Contains("INSERT INTO `PERSONEL` (`TC NO`, `AD`, `SOYAD`, `ADRES`, `TELEFON`, `EMA", Flat(F.RT1_DB.Text))
                       Assert.Contains("VALUES ('TC NO1', 'AD1', 'SOYAD1', 'ADRES1', 'TELEFON1', 'EMA", Flat(F.RT1_DB.Text))
+                      ' Without a key the last field ends the column list (its key warning gets OK).
+                      F.TB4_PRIMARY_KEY.Text = ""
+                      F.CB03_METNİ.Text = "MYSQL_TABLO_EKLE"
+                      Assert.Contains(" VARCHAR(100) ) ENGINE=myisam", Flat(F.RT1_DB.Text))
+                      F.TB4_PRIMARY_KEY.Text = "TC NO"
+                      F.CB03_METNİ.Text = "MYSQL_KAYIT_EKLE"
                       F.CB02_SQL_DİLİ.Text = "MSSQL"
                       Assert.Equal("MSSQL_KAYIT_EKLE", F.CB03_METNİ.Text)
                       F.CB03_METNİ.Text = "MSSQL_TABLO_EKLE"
@@ -110,6 +116,17 @@ Public Class MySqlTests
                       Assert.Contains("[TEL] LIKE @ARAMA", F.RT1_VBMSSQL.Text)
                       F.TabControl1.SelectedTab = F.TP_VBACCDB
                       Assert.Contains("""@P3"", TextBox4.Text & ""%"")", F.RT1_VBACCDB.Text)
+                      F.TabControl1.SelectedTab = F.TP_DB
+                      ' An empty row added to the list does not stop the cleanups, a doubled separator stays one, and names
+                      ' that are one after the Turkish letters give one field.
+                      F.DG1_ALANLAR.CurrentCell = F.DG1_ALANLAR(0, 0)
+                      DG1Command(F, "SATIR_EKLE_SONRA")
+                      F.DG1_ALANLAR(0, 0).Value = "TC__NO"
+                      DG1Command(F, "SATIR_ADLARINI_DUZELT_TÜRKÇE")
+                      Assert.Equal({"TC NO", "SOYAD", "TEL"}, Fields())
+                      F.DG1_ALANLAR.Rows.Add("ŞEHİR") : F.DG1_ALANLAR.Rows.Add() : F.DG1_ALANLAR.Rows.Add("SEHIR")
+                      DG1Command(F, "SATIRLAR_DOSYA_ADI_DUZELT_ENG")
+                      Assert.Equal({"TC_NO", "SOYAD", "TEL", "SEHIR"}, Fields())
                       F.Close()
                   End Sub)
     End Sub
@@ -130,6 +147,8 @@ Public Class MySqlTests
         Assert.Equal({".htaccess", "SQL.TXT", "SQL_EKLE.php", "cnn.php", "ekleform.php", "index.html", "oku.php", "tabloekle.php", "tablosil.php", "up.php"},
                      IO.Directory.GetFiles(IO.Path.Combine(D, "PERSONEL")).Select(Function(x) IO.Path.GetFileName(x)).OrderBy(Function(x) x, StringComparer.Ordinal))
         Assert.Contains("`EMAİL`", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "SQL_EKLE.php")))
+        ' up.php parses: no doubled concatenation dot before " SET " / " WHERE ".
+        Assert.DoesNotContain(""".."" ", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "up.php")))
         Dim Texts = UI.Answer(Sub() F.BT2_MYSQLSERVER_TABLOEKLE.PerformClick(), "Yes", "", "Yes", "")
         Assert.Equal({"sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", "PERSONEL VERİ TABANI BAŞARIYLA OLUŞTURULDU..."}, {Texts(1), Texts(3)})
         Dim Table = CStr(Sql("SHOW CREATE TABLE PERSONEL", "sample_db").Rows(0)(1))
