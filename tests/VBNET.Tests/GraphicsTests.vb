@@ -267,6 +267,12 @@ Public Class GraphicsTests
                    Dim Rows = G.Rows.Cast(Of DataGridViewRow).Where(Function(r) Not r.IsNewRow).Select(Function(r) Cells(G, r.Index)).ToList()
                    Assert.Contains(Rows, Function(r) r.EndsWith("PaperSize.Width|827"))
                    Assert.Contains(Rows, Function(r) r.EndsWith("|210,058"))
+                   ' Landscape as chosen in the dialog (Mono's has no orientation choice) goes to the document.
+                   UI.Forms.YAZICI_BILGISI.PrintDialog1.PrinterSettings.DefaultPageSettings.Landscape = True
+               End Sub)
+        Modal(Sub() UI.Forms.YAZICI_BILGISI.Button1.PerformClick(), "OK")
+        UI.Run(Sub()
+                   Assert.True(UI.Forms.YAZICI_BILGISI.PrintDocument1.DefaultPageSettings.Landscape)
                    UI.Forms.YAZICI_BILGISI.Close()
                End Sub)
     End Sub
