@@ -378,6 +378,8 @@ Public Class AveragesTests
         Dim Texts = UI.Answer(Sub()
                                   Dim F = CType(Open("YUKSEKLISANS"), YUKSEKLISANS)
                                   F.BAŞVURULARToolStripMenuItem.PerformClick()
+                                  ' A weight typed and deleted again (.NET keeps DBNull there) takes the default 25.
+                                  F.DataGridView1(2, 0).Value = DBNull.Value
                                   F.HESAPLAToolStripMenuItem.PerformClick()
                                   F.SIRALAToolStripMenuItem.PerformClick()
                                   Assert.Equal({"FATMA GÜNER|85", "MERT KARACA|68", "AHMET YILDIZ|65", "AYŞE GÜNDÜZ|62", "VELİ GÜNEY|61"},

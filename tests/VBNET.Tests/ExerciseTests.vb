@@ -134,9 +134,11 @@ Public Class ExerciseTests
     Public Sub Opt07_conditions()
         UI.Run(Sub() Open("opt07"))
         Assert.Equal({"RAKAM İKİ BASAMAKLI", "RAKAM BİRDEN FAZLADIR"}, UI.Answer(Sub() Click(UI.Forms.opt07.Button1), "47").Skip(1).ToArray())
+        Assert.Equal({"RAKAM İKİ BASAMAKLI", "RAKAM BİRDEN KÜÇÜKTÜR"}, UI.Answer(Sub() Click(UI.Forms.opt07.Button1), "-50").Skip(1).ToArray())
         Assert.Equal("APPLE", UI.Answer(Sub() Click(UI.Forms.opt07.Button2), "2").Last())
         Assert.Equal("RAKAM 8 DEN BÜYÜK", UI.Answer(Sub() Click(UI.Forms.opt07.Button3), "9").Last())
         Assert.Equal("TEK", UI.Answer(Sub() Click(UI.Forms.opt07.Button4), "47").Last())
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.opt07.Button2), "x"))
         UI.Run(Sub() UI.Forms.opt07.Close())
     End Sub
 
@@ -149,6 +151,7 @@ Public Class ExerciseTests
         Assert.Equal({"15", "12", "9", "6", "3"}, T.Skip(3).Select(Function(x) x.Split(ChrW(10))(0)).ToArray())
         T = UI.Answer(Sub() Click(UI.Forms.opt08.Button4), "No")
         Assert.Equal({"0=SİYAH"}, T.Select(Function(x) x.Split(ChrW(10))(0)).ToArray())
+        Assert.Equal(2, UI.Answer(Sub() Click(UI.Forms.opt08.Button1), "3", "x").Count)
         UI.Run(Sub() UI.Forms.opt08.Close())
     End Sub
 
@@ -159,6 +162,7 @@ Public Class ExerciseTests
         Assert.Equal({"ILKDEGER=5", "ILKDEGER=8", "ILKDEGER=11", "ILKDEGER=14", "DO....LOOP DÖNGÜSÜNDEN ÇIKILDI..."}, T.Skip(3).Select(Function(x) x.Split(ChrW(10))(0)).ToArray())
         T = UI.Answer(Sub() Click(UI.Forms.opt09.Button2), "15", "7", "3", "Yes", "Yes", "Yes")
         Assert.Equal({"ILKDEGER=15", "ILKDEGER=12", "ILKDEGER=9", "WHILE....END WHILE  DÖNGÜSÜNDEN ÇIKILDI..."}, T.Skip(3).Select(Function(x) x.Split(ChrW(10))(0)).ToArray())
+        Assert.Single(UI.Answer(Sub() Click(UI.Forms.opt09.Button1), ""))
         UI.Run(Sub() UI.Forms.opt09.Close())
     End Sub
 
@@ -860,6 +864,14 @@ Public Class ExerciseTests
                    Click(F.Button7)
                    Assert.Equal(430, F.PB01_YATAY.Width)
                    F.TabControl1.SelectedIndex = 2
+                   Raise(F.PB03_DIKEY, "OnClick", EventArgs.Empty)
+                   ' Text in grid 1's ENE EKLE: + EN leaves the four grids as they are.
+                   F.DG01_DEGER(1, 13).Value = "x"
+                   Click(F.Button3)
+                   Assert.Equal("10", CStr(F.DG02_DEGER(1, 13).Value))
+                   ' A zero-width picture is not drawn; a click on the empty picture then does nothing.
+                   F.DG03_DEGER(1, 4).Value = 0 : F.DG03_DEGER(1, 5).Value = 0 : F.DG03_DEGER(1, 13).Value = 0
+                   Click(F.B02_DIKEY)
                    Raise(F.PB03_DIKEY, "OnClick", EventArgs.Empty)
                    F.Close()
                End Sub)
