@@ -520,6 +520,8 @@ Public Class ExerciseTests
                    Assert.Equal("5/6", Sum("1/2", "1/3"))
                    Assert.Equal("1", Sum("1/2", "1/2"))
                    Assert.Equal("-5/4", Sum("-1/1/2", "1/4"))
+                   Assert.Equal("3/1/2", Sum("3", "1/2"))
+                   Assert.Equal("1/2", Sum("", "1/2"))
                    F.Close()
                End Sub)
     End Sub
@@ -533,6 +535,12 @@ Public Class ExerciseTests
                    Assert.Equal({"2", "2", "3", "3", "5"}, Column(F.DataGridView1, 2).Where(Function(x) x <> "").Select(Function(x) x.TrimEnd("*"c)).ToArray())
                    Assert.Equal({"2*2*3*3*5=180", "3*5=15", "2*2=4"}, {F.TextBox1.Text, F.TextBox2.Text, F.TextBox3.Text})
                    UI.RowsFitFont(F.DataGridView1)
+                   F.DataGridView1(0, 0).Value = 7 : F.DataGridView1(1, 0).Value = 9
+                   Click(F.Button3)
+                   Assert.Equal({"3*3*7=63", "", ""}, {F.TextBox1.Text, F.TextBox2.Text, F.TextBox3.Text})
+                   F.DataGridView1(0, 0).Value = 1 : F.DataGridView1(1, 0).Value = 1
+                   Click(F.Button3)
+                   Assert.Equal({"", "", "", ""}, {F.TextBox1.Text, F.TextBox2.Text, F.TextBox3.Text, Column(F.DataGridView1, 2)(0)})
                    Click(F.Button4)
                    Assert.Equal("", F.TextBox1.Text)
                    Click(F.Button1)
@@ -548,7 +556,7 @@ Public Class ExerciseTests
         UI.Run(Sub()
                    Open("soru03_kombinasyon")
                    Dim F = UI.Forms.soru03_kombinasyon
-                   For Each C In {({"8", "5", "56"}), ({"20", "10", "184756"}), ({"5", "5", "1"})}
+                   For Each C In {({"8", "5", "56"}), ({"20", "10", "184756"}), ({"5", "5", "1"}), ({"5", "7", "0"}), ({"10", "30", "0"}), ({"60", "30", "118264581564861424"})}
                        F.TextBox1.Text = C(0) : F.TextBox2.Text = C(1)
                        Click(F.Button1)
                        Assert.Equal(C(2), F.TextBox3.Text)
@@ -562,7 +570,8 @@ Public Class ExerciseTests
         UI.Run(Sub()
                    Open("soru08_hesapla")
                    Dim F = UI.Forms.soru08_hesapla
-                   For Each C In {({"-5+6/3", "-3"}), ({"6/-3+cos(60)", "-1,5"}), ({"2,5*4", "10"}), ({"2^3*sin(30)", "4"})}
+                   For Each C In {({"-5+6/3", "-3"}), ({"6/-3+cos(60)", "-1,5"}), ({"2,5*4", "10"}), ({"2^3*sin(30)", "4"}),
+                                  ({"1-cos(60)", "0,5"}), ({"3-2^3", "-5"}), ({"2^sin(30)", "1,414213562373"}), ({"10^30", "1E+30"})}
                        F.TextBox1.Text = C(0)
                        Click(F.Button1)
                        Assert.Equal(C(1), F.TextBox2.Text)
@@ -581,6 +590,9 @@ Public Class ExerciseTests
                    F.DataGridView1(3, 0).Value = "AA" : F.DataGridView1(3, 1).Value = "BB"
                    Click(F.Button5)
                    Assert.Equal("0,35", F.TextBox1.Text)
+                   F.DataGridView1(2, 0).Value = "altı"
+                   Assert.ThrowsAny(Of InvalidCastException)(Sub() Click(F.Button1))
+                   F.DataGridView1(2, 0).Value = "6"
                    Click(F.Button4)
                    Click(F.Button5)
                    Dim Avg = F.TextBox1.Text
