@@ -237,16 +237,17 @@ Public Class VT_SQL
         SQL.AppendLine("Select * from " & TABLO_ADI())
 
         Try
-            Dim CNN As New SqlConnection(VT.ToString)
-            CNN.Open()
-            ' Fill leaves an already open connection open, so the explicit Close after it is
-            ' needed here. The other methods pass a closed connection, and Fill opens and closes
-            ' that one itself.
-            Dim DA As New SqlDataAdapter(SQL.ToString, CNN)
-            Dim DT As New DataTable
-            DA.Fill(DT)
-            DataGridView1.DataSource = DT
-            CNN.Close()
+            Using CNN As New SqlConnection(VT.ToString)
+                CNN.Open()
+                ' Fill leaves an already open connection open, so the explicit Close after it is
+                ' needed here. The other methods pass a closed connection, and Fill opens and closes
+                ' that one itself.
+                Dim DA As New SqlDataAdapter(SQL.ToString, CNN)
+                Dim DT As New DataTable
+                DA.Fill(DT)
+                DataGridView1.DataSource = DT
+                CNN.Close()
+            End Using
         Catch ex As Exception
             MsgBox(ex.Message, MsgBoxStyle.Critical)
         End Try
