@@ -151,6 +151,8 @@ Partial Public Class İNTERNETTE_SQL_DERSLERİ
     Private Sub ListView1_MouseDoubleClick(sender As Object, e As MouseEventArgs) Handles ListView1.MouseDoubleClick
         On Error Resume Next
         ' Errors are resumed here too, so a double-click with no selection does nothing.
+        ' A left double-click was already opened by the first click in MouseClick.
+        If e.Button = Windows.Forms.MouseButtons.Left Then Exit Sub
         Process.Start(ListView1.SelectedItems.Item(0).SubItems(1).Text)
     End Sub
 
