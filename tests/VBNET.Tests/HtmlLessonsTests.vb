@@ -239,18 +239,21 @@ Public Class HtmlLessonsTests
     End Sub
 
     ''' <summary>Runs Action (in UI.Run) with an xdg-open first on PATH that notes what it is asked to open;
-    ''' returns that.</summary>
+    ''' returns that, one line a launch.</summary>
     Private Shared Function Opened(Action As Action) As String
         Dim D = TempDir()
         Dim Note = Path.Combine(D, "opened")
-        File.WriteAllText(Path.Combine(D, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" > """ & Note & ".tmp"" && mv """ & Note & ".tmp"" """ & Note & """" & vbLf)
+        File.WriteAllText(Path.Combine(D, "xdg-open"), "#!/bin/sh" & vbLf & "echo ""$1"" >> """ & Note & ".all"" && cp """ & Note & ".all"" """ & Note & ".tmp"" && mv """ & Note & ".tmp"" """ & Note & """" & vbLf)
         Shell("chmod +x """ & Path.Combine(D, "xdg-open") & """", AppWinStyle.Hide, True)
         Dim OldPath = Environment.GetEnvironmentVariable("PATH")
         Environment.SetEnvironmentVariable("PATH", D & ":" & OldPath)
         Try
             UI.Run(Action)
             For I = 1 To 100
-                If File.Exists(Note) Then Return File.ReadAllText(Note).TrimEnd()
+                If File.Exists(Note) Then
+                    Threading.Thread.Sleep(1000)
+                    Return File.ReadAllText(Note).TrimEnd()
+                End If
                 Threading.Thread.Sleep(100)
             Next
             Return Nothing
@@ -268,7 +271,9 @@ Public Class HtmlLessonsTests
                                F.ListBox1.SelectedIndex = 9
                                F.ListView1.Items(1).Selected = True
                                Url = F.ListView1.Items(1).SubItems(1).Text
+                               ' A double-click: its first click opens the lesson, the second opens nothing more.
                                GetType(Control).GetMethod("OnMouseClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListView1, {New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0)})
+                               GetType(Control).GetMethod("OnMouseDoubleClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.ListView1, {New MouseEventArgs(MouseButtons.Left, 2, 1, 1, 0)})
                                F.Close()
                            End Sub)
         Assert.StartsWith("http", Url)
