@@ -188,9 +188,12 @@ Partial Public Class VT_OTOMASYON
             SB.Append(RT.Text)
             ' False overwrites any existing file. Encoding.Default is the system ANSI code page on
             ' .NET Framework, so characters outside that page are not saved as typed.
+            Err.Clear()
             Dim sw As New StreamWriter(SaveFileDialog1.FileName, False, System.Text.Encoding.Default)
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical) : Exit Sub
             sw.Write(SB.ToString)
             sw.Close()
+            If Err.Number <> 0 Then MsgBox(Err.Description, MsgBoxStyle.Critical) : Exit Sub
             Process.Start(SaveFileDialog1.FileName)
         End If
     End Sub
