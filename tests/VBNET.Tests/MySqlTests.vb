@@ -116,6 +116,13 @@ Public Class MySqlTests
                       Assert.Contains("[TEL] LIKE @ARAMA", F.RT1_VBMSSQL.Text)
                       F.TabControl1.SelectedTab = F.TP_VBACCDB
                       Assert.Contains("""@P3"", TextBox4.Text & ""%"")", F.RT1_VBACCDB.Text)
+                      ' The VB.NET + MySQL program's update stores the time in ZAMAN (@P4), not the search box's text.
+                      F.TabControl1.SelectedTab = F.TP_VBMYSQL
+                      F.CB1_VBMYSQL.Text = "MYSQL SERVER VERİ TABANLI YAZILIM HAZIRLAMA"
+                      Assert.Contains("""@P4"", Now.ToString)", F.RT1_VBMYSQL.Text)
+                      ' Its colouring pairs each kind of quote apart: code between strings is not coloured as a string.
+                      F.RT1_VBMYSQL.Select(F.RT1_VBMYSQL.Text.IndexOf("CM.ExecuteNonQuery()"), 2)
+                      Assert.NotEqual(Color.Magenta.ToArgb(), F.RT1_VBMYSQL.SelectionColor.ToArgb())
                       F.TabControl1.SelectedTab = F.TP_DB
                       ' An empty row added to the list does not stop the cleanups, a doubled separator stays one, and names
                       ' that are one after the Turkish letters give one field.
@@ -149,13 +156,29 @@ Public Class MySqlTests
         Assert.Contains("`EMAİL`", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "SQL_EKLE.php")))
         ' up.php parses: no doubled concatenation dot before " SET " / " WHERE ".
         Assert.DoesNotContain(""".."" ", IO.File.ReadAllText(IO.Path.Combine(D, "PERSONEL", "up.php")))
-        Dim Texts = UI.Answer(Sub() F.BT2_MYSQLSERVER_TABLOEKLE.PerformClick(), "Yes", "", "Yes", "")
+        ' A blank row left in the list (SATIR EKLE) makes no column.
+        Dim Texts = UI.Answer(Sub()
+                                  F.DG1_ALANLAR.Rows.Add("")
+                                  F.BT2_MYSQLSERVER_TABLOEKLE.PerformClick()
+                              End Sub, "Yes", "", "Yes", "")
         Assert.Equal({"sample_db VERİ TABANI BAŞARIYLA OLUŞTURULDU...", "PERSONEL VERİ TABANI BAŞARIYLA OLUŞTURULDU..."}, {Texts(1), Texts(3)})
         Dim Table = CStr(Sql("SHOW CREATE TABLE PERSONEL", "sample_db").Rows(0)(1))
         Assert.Contains("`EMAİL` varchar(100)", Table)
         Assert.Contains("`ZAMAN` varchar(255)", Table)
         Assert.Contains("PRIMARY KEY (`TC NO`)", Table)
         Assert.Contains("ENGINE=MyISAM", Table)
+        ' KAYDET of the text's menu to a file in use tells why it was not saved (the dialog's replace question, which
+        ' opens inside the dialog, is left out: UI.Answer answers the dialog first).
+        Dim Locked = IO.Path.Combine(D, "MYSQL WEB KAYDET")
+        Using New IO.FileStream(Locked, IO.FileMode.Create, IO.FileAccess.Write, IO.FileShare.None)
+            Texts = UI.Answer(Sub()
+                                  F.SaveFileDialog1.InitialDirectory = D
+                                  F.SaveFileDialog1.OverwritePrompt = False
+                                  MenuItem(F.RT1_MYSQL, MouseButtons.Right, "KAYDET")
+                              End Sub)
+        End Using
+        Assert.Equal(2, Texts.Count)
+        Assert.Contains(Locked, Texts(1))
         UI.Run(Sub()
                    F.Button8.PerformClick()
                    Assert.Contains("GRANT ALL ON sample_db.* TO 'sample_user'@'%'", UI.Forms.KODGÖSTER_KOPYALANIR.RichTextBox1.Text)
@@ -244,6 +267,13 @@ Public Class MySqlTests
                    Assert.Contains("`ZAMAN` VARCHAR(255) ) ENGINE=myisam DEFAULT CHARSET=utf8; SET autocommit=1;", T)
                    Assert.Contains("VALUES ('1', 'ALİ', 'KAYA', 'ANKARA', '555', 'a@b.c', ''), ('2', 'O''NUR', 'ER', '', '', '', '');", T)
                    Assert.Contains("ALTER TABLE `PERSONEL` ADD PRIMARY KEY (`TC NO`);", T)
+                   ' Sorted by a column, SEÇİLİ SATIRLARI SİL deletes the row selected.
+                   F.TabControl1.SelectedTab = F.TP_SQLEKLE
+                   F.DG2_SQL_EKLE.Sort(F.DG2_SQL_EKLE.Columns(1), ComponentModel.ListSortDirection.Descending)
+                   F.DG2_SQL_EKLE.ClearSelection()
+                   F.DG2_SQL_EKLE(0, 0).Selected = True
+                   MenuItem(F.DG2_SQL_EKLE, MouseButtons.Right, "SEÇİLİ SATIRLARI SİL")
+                   Assert.Equal({"1"}, F.DG2_SQL_EKLE.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
                    ' A field added to the list gets its column in the rows' grid.
                    F.TabControl1.SelectedTab = F.TP_DB
                    F.DG1_ALANLAR.Rows.Add("NOT")
@@ -353,10 +383,16 @@ Public Class MySqlTests
                           F.BT2_MDB_KAYDET.PerformClick()
                       End Sub)
             Assert.True(IO.File.Exists(Mdb))
-            UI.Run(Sub()
-                       Assert.StartsWith("CREATE TABLE [PERSONEL]( [TC NO] TEXT(64) ,[AD] TEXT(64) PRIMARY KEY ,[SOYAD] TEXT(64) ,", Flat(Clipboard.GetText()))
-                       F.Close()
-                   End Sub)
+            UI.Run(Sub() Assert.StartsWith("CREATE TABLE [PERSONEL]( [TC NO] TEXT(64) ,[AD] TEXT(64) PRIMARY KEY ,[SOYAD] TEXT(64) ,", Flat(Clipboard.GetText())))
+            ' A field twice in the list: the table cannot be made, and the save says why (after its dialog).
+            IO.File.Delete(Mdb)
+            Dim Texts = UI.Answer(Sub()
+                                      F.DG1_ALANLAR.Rows.Add("AD")
+                                      F.BT2_MDB_KAYDET.PerformClick()
+                                  End Sub)
+            Assert.Equal(2, Texts.Count)
+            Assert.Contains("AD", Texts(1))
+            UI.Run(Sub() F.Close())
         Finally
             IO.File.Delete(Mdb)
         End Try
