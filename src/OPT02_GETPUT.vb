@@ -32,12 +32,18 @@ Public Class OPT02_GETPUT
         ELEMANLAR.ADSOYAD = InputBox("AD VE SOYAD:", "BİLGİ GİRİŞİ ", "AHMET YILDIZ(" & KAYITNO & ")")
         ELEMANLAR.SEHIR = InputBox("ŞEHİR", "BİLGİ GİRİŞİ", "ZONGULDAK(" & KAYITNO & ")")
         ELEMANLAR.TELEFON = InputBox("TELEFON:", "BİLGİ GİRİŞİ", "5550001122")
-        ' The InputBox text is converted on assignment, so a value that isn't a number or date
-        ' throws here, before anything is written.
-        ELEMANLAR.YAS = InputBox("YAŞ:", "BİLGİ GİRİŞİ", "47")
-        ELEMANLAR.MAAS = InputBox("MAAŞ:", "BİLGİ GİRİŞİ", "1200")
+        ' Cancel or a value that isn't a number or date ends the add here, before anything is
+        ' written; Finally still closes the file.
+        Dim YAS As String = InputBox("YAŞ:", "BİLGİ GİRİŞİ", "47")
+        If Not IsNumeric(YAS) Then Exit Sub
+        ELEMANLAR.YAS = YAS
+        Dim MAAS As String = InputBox("MAAŞ:", "BİLGİ GİRİŞİ", "1200")
+        If Not IsNumeric(MAAS) Then Exit Sub
+        ELEMANLAR.MAAS = MAAS
         ' The default value is parsed with the current culture's date format.
-        ELEMANLAR.GIRIS = InputBox("GİRİŞ TARİHİ:", "BİLGİ GİRİŞİ", "06.11.1986")
+        Dim GIRIS As String = InputBox("GİRİŞ TARİHİ:", "BİLGİ GİRİŞİ", "06.11.1986")
+        If Not IsDate(GIRIS) Then Exit Sub
+        ELEMANLAR.GIRIS = GIRIS
         ' Record numbers are 1-based, so record N starts at (N - 1) times the record length.
         FilePut(1, ELEMANLAR, KAYITNO)
         Finally
