@@ -25,9 +25,11 @@ Partial Public Class HTML
         Next
 
         Dim sutun_no As Integer
-        ' The entry converts implicitly to Integer, so Cancel or non-numeric text raises an
-        ' exception. An entry of 0 removes the first column.
-        sutun_no = InputBox("SİLİNECEK SÜTUN", "BİLGİ GİRİŞİ", 0)
+        ' Cancel or non-numeric text ends here and leaves the text unchanged. An entry of 0
+        ' removes the first column.
+        Dim GIRIS As String = InputBox("SİLİNECEK SÜTUN", "BİLGİ GİRİŞİ", 0)
+        If Not IsNumeric(GIRIS) Then Exit Sub
+        sutun_no = GIRIS
 
         For i As Integer = 0 To DataArray.Count - 1
             RowArray = DataArray.Item(i)
