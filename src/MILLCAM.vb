@@ -78,8 +78,11 @@ Partial Public Class MILLCAM
                 End With
                 HÜCRELER.Add(SATIR)
             Next
-            ' The prompt appears even when no cell is current; then nothing is inserted.
-            ADET = InputBox("ÇOĞALTMA SAYISI?", "BİLGİ GİRİŞİ", 1)
+            ' The prompt appears even when no cell is current; then nothing is inserted. Cancel or
+            ' a non-number inserts nothing either.
+            Dim GIRIS As String = InputBox("ÇOĞALTMA SAYISI?", "BİLGİ GİRİŞİ", 1)
+            If Not IsNumeric(GIRIS) Then Exit Sub
+            ADET = GIRIS
 
             ' Each pass inserts the whole block again just below the current row, which does not
             ' move. The result is ADET copies of the block, and 0 inserts nothing.
