@@ -103,8 +103,11 @@ Public Class ExerciseTests
         Assert.Contains("AD VE SOYAD: ALİ VELİ", T(0))
         Assert.Contains("MAAŞ :1500,5", T(0))
         Assert.Contains("GİRİŞ: 6.11.1986", T(0))
-        ' An age that is not a number stops the add; the file is closed, so the next add works.
-        Assert.ThrowsAny(Of Exception)(Sub() UI.Answer(Sub() Click(UI.Forms.OPT02_GETPUT.Button2), "A", "B", "5", "x"))
+        ' An age that is not a number, or a salary left empty as Cancel leaves it, ends the add quietly: nothing
+        ' is written and the file is closed, so the next add works.
+        Assert.Equal(4, UI.Answer(Sub() Click(UI.Forms.OPT02_GETPUT.Button2), "A", "B", "5", "x").Count)
+        Assert.Equal(5, UI.Answer(Sub() Click(UI.Forms.OPT02_GETPUT.Button2), "A", "B", "5", "30", "").Count)
+        Assert.Equal(126, New FileInfo("ELEMANLAR.TXT").Length)
         T = UI.Answer(Sub() Click(UI.Forms.OPT02_GETPUT.Button2), "VELİ", "İZMİR", "5551234568", "31", "1600", "07.11.1986")
         Assert.Equal("2 ADET KAYIT OLDU...", T.Last())
         UI.Run(Sub() UI.Forms.OPT02_GETPUT.Close())

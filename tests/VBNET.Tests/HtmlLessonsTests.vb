@@ -84,7 +84,14 @@ Public Class HtmlLessonsTests
                    Menu(F.RichTextBox3, F.ContextMenuStrip1, "COMBOBOX1_COMBOBOX2_ÇOK_SATIR_GRUPLU")
                    Assert.Contains("var B0 = {" & vbLf & """A"": [""x"",""y""]," & vbLf & """B"": [""z""]" & vbLf & "}", F.RichTextBox4.Text)
                    Assert.Equal(2, F.RichTextBox4.Text.Split({"<select"}, StringSplitOptions.None).Length - 1)
-                   F.Close()
+               End Sub)
+        ' SÜTUN_SİL: an empty (as on Cancel) or non-numeric column number leaves the rows as they are; 1 drops the second.
+        For Each A In {"", "x", "1"}
+            UI.Answer(Sub() Menu(UI.Forms.HTML.RichTextBox3, UI.Forms.HTML.ContextMenuStrip1, "SÜTUN_SİL"), A)
+        Next
+        UI.Run(Sub()
+                   Assert.Equal({"A", "A", "B"}, UI.Forms.HTML.RichTextBox3.Lines)
+                   UI.Forms.HTML.Close()
                End Sub)
     End Sub
 
