@@ -196,7 +196,7 @@ Public Class KODGÖSTER_KOPYALANIR
                 If RTBpos >= 0 Then
                     ' When a line end follows the marker, the green run goes from the marker to
                     ' it; otherwise only the marker is coloured.
-                    RTBpos2 = vRTB.Find(vbCr, RTBpos, vRTB.Text.Length, RichTextBoxFinds.None) - RTBpos
+                    RTBpos2 = vRTB.Text.IndexOf(vbLf, RTBpos) - RTBpos
                     If RTBpos2 > 0 Then
                         vRTB.SelectionStart = RTBpos
                         ' For a marker at 10 and a line end at 25, RTBpos2 is 15 and the run is 16
@@ -223,7 +223,7 @@ Public Class KODGÖSTER_KOPYALANIR
                 If RTBpos = 0 Then Exit Do
             Loop
             ' Quote positions are taken in pairs, so quotes at 5 and 12 colour 8 characters.
-            For tmp2 As Integer = 0 To alIndex.Count - 1 Step 2
+            For tmp2 As Integer = 0 To alIndex.Count - 2 Step 2
                 vRTB.SelectionStart = alIndex(tmp2)
                 vRTB.SelectionLength = alIndex(tmp2 + 1) - alIndex(tmp2) + 1
                 vRTB.SelectionColor = Color.Magenta
