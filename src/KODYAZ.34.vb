@@ -333,11 +333,11 @@ SONRAKİ1:
                 rtbFind = rtb2.Find(KLM01, rtbFind, rtb2.Text.Length, RichTextBoxFinds.None)
                 rtb2.SelectionLength = KLM01.Length
 
-                ' The green runs from the marker to the next vbCr. Math.Min gives 1 for both
-                ' markers. Example: marker at 10 and vbCr at 14 give a length of 5.
+                ' The green runs from the marker to the next vbLf. Math.Min gives 1 for both
+                ' markers. Example: marker at 10 and vbLf at 14 give a length of 5.
                 If rtbFind >= 0 Then
-                    Dim Sonraki = rtb2.Find(vbCr, rtbFind, rtb2.Text.Length, RichTextBoxFinds.None) - rtbFind
-                    ' When no vbCr follows, Find returns -1, Sonraki is negative, and only the
+                    Dim Sonraki = rtb2.Text.IndexOf(vbLf, rtbFind) - rtbFind
+                    ' When no vbLf follows, IndexOf returns -1, Sonraki is negative, and only the
                     ' marker itself turns green.
                     If Sonraki > 0 Then
                         rtb2.SelectionStart = rtbFind
@@ -367,7 +367,7 @@ SONRAKİ1:
 
             ' Quote positions are paired in order, 0 with 1 and 2 with 3. Each pair, both quotes
             ' included, is coloured as one string.
-            For I = 0 To AL04.Count - 1 Step 2
+            For I = 0 To AL04.Count - 2 Step 2
                 rtb2.SelectionStart = AL04(I)
                 rtb2.SelectionLength = AL04(I + 1) - AL04(I) + 1
                 rtb2.SelectionColor = Color.Magenta
