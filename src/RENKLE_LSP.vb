@@ -98,9 +98,9 @@ Public Class RENKLE_LSP
                 index = VEYA_SCH2.Find(OB, index, VEYA_SCH2.Text.Length, RichTextBoxFinds.None)
                 VEYA_SCH2.SelectionLength = OB.Length
                 If index >= 0 Then
-                    ' When no vbCr follows, Find gives -1 and selectEnd is negative, so only the
+                    ' When no vbLf follows, IndexOf gives -1 and selectEnd is negative, so only the
                     ' semicolon is coloured.
-                    selectEnd = VEYA_SCH2.Find(vbCr, index, VEYA_SCH2.Text.Length, RichTextBoxFinds.None) - index
+                    selectEnd = VEYA_SCH2.Text.IndexOf(vbLf, index) - index
                     If selectEnd > 0 Then
                         VEYA_SCH2.SelectionStart = index
                         VEYA_SCH2.SelectionLength = OB.Length + selectEnd
