@@ -953,15 +953,15 @@ Public Class EXCEL_WORD
                     Line1 = rtbClone.Find(G3, Line1, rtbClone.Text.Length, RichTextBoxFinds.None)
                     rtbClone.SelectionLength = G3.Length
                     If Line1 >= 0 Then
-                        ' Distance from the marker to the next vbCr. If no vbCr follows, Line4 is
+                        ' Distance from the marker to the next vbLf. If no vbLf follows, Line4 is
                         ' not positive and only the marker itself, as selected by Find, is
                         ' coloured.
-                        Line4 = rtbClone.Find(vbCr, Line1, rtbClone.Text.Length, RichTextBoxFinds.None) - Line1
+                        Line4 = rtbClone.Text.IndexOf(vbLf, Line1) - Line1
                         If Line4 > 0 Then
                             rtbClone.SelectionStart = Line1
                             ' Math.Min(G3.Length, 1) is 1 for every non-empty marker. The
                             ' selection therefore runs from the marker up to and including the
-                            ' line break. With "REM x" and vbCr 5 characters later, Line4 is 5 and
+                            ' line break. With "REM x" and vbLf 5 characters later, Line4 is 5 and
                             ' the length is 6.
                             rtbClone.SelectionLength = Math.Min(G3.Length, 1) + Line4
                         End If
