@@ -92,7 +92,7 @@ Public Class RENKLE_VB
                     If intResultado >= 0 Then
                         ' This is the distance to the next line break. When none is found the
                         ' value is not positive, and only the marker itself stays selected.
-                        intZoom = RanText1.Find(vbCr, intResultado, RanText1.Text.Length, RichTextBoxFinds.None) - intResultado
+                        intZoom = RanText1.Text.IndexOf(vbLf, intResultado) - intResultado
                         If intZoom > 0 Then
                             RanText1.SelectionStart = intResultado
                             ' The selection runs from the marker through the line break. For
