@@ -351,12 +351,12 @@ Partial Public Class KODLAR
                 a = rtbSearchedMe.Find(ZZZ, a, rtbSearchedMe.Text.Length, RichTextBoxFinds.None)
                 rtbSearchedMe.SelectionLength = ZZZ.Length
                 If a >= 0 Then
-                    ' b is the distance from the marker to the next carriage return. With the
-                    ' marker at 10 and the CR at 25, b is 15.
-                    b = rtbSearchedMe.Find(vbCr, a, rtbSearchedMe.Text.Length, RichTextBoxFinds.None) - a ' üstündeki rem'den sonraki satırı bul alttaki 1 sayısını -1 yap renk hepsine yayılacak. 
+                    ' b is the distance from the marker to the next line feed. With the
+                    ' marker at 10 and the LF at 25, b is 15.
+                    b = rtbSearchedMe.Text.IndexOf(vbLf, a) - a ' üstündeki rem'den sonraki satırı bul alttaki 1 sayısını -1 yap renk hepsine yayılacak. 
                     ' Math.Min(ZZZ.Length, 1) is 1 for every marker in the list, so the selection
-                    ' is b + 1 characters. For b = 15 that is 10 to 25, the CR included.
-                    If b > 0 Then rtbSearchedMe.SelectionStart = a : rtbSearchedMe.SelectionLength = Math.Min(ZZZ.Length, 1) + b 'vbcr'a kadar olanı seç oraya kadar rengi ver
+                    ' is b + 1 characters. For b = 15 that is 10 to 25, the LF included.
+                    If b > 0 Then rtbSearchedMe.SelectionStart = a : rtbSearchedMe.SelectionLength = Math.Min(ZZZ.Length, 1) + b 'vblf'e kadar olanı seç oraya kadar rengi ver
                 End If
                 rtbSearchedMe.SelectionColor = Color.Green
                 a = a + 1
@@ -388,7 +388,7 @@ Partial Public Class KODLAR
             ' Quote positions are taken in pairs in the order found, so each string is assumed to
             ' open and close on consecutive quotes. For quotes at 5 and 12 the selection starts at
             ' 5 with length 8, covering both quotes.
-            For i = 0 To XXX.Count - 1 Step 2
+            For i = 0 To XXX.Count - 2 Step 2
                 rtbSearchedMe.SelectionStart = XXX(i)
                 rtbSearchedMe.SelectionLength = XXX(i + 1) - XXX(i) + 1
                 rtbSearchedMe.SelectionColor = Color.Magenta
@@ -412,7 +412,7 @@ Partial Public Class KODLAR
             ' Triple-quote hits are taken in groups of three, coloured from the first hit to the
             ' first character of the third. Hits at 0, 20 and 40 colour 41 characters, from 0 to
             ' 40.
-            For i = 0 To XXX.Count - 1 Step 3
+            For i = 0 To XXX.Count - 3 Step 3
                 rtbSearchedMe.SelectionStart = XXX(i)
                 rtbSearchedMe.SelectionLength = XXX(i + 2) - XXX(i) + 1
                 rtbSearchedMe.SelectionColor = Color.SaddleBrown
