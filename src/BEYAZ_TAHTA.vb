@@ -103,12 +103,12 @@ Public Class BEYAZ_TAHTA
                 RTB2.SelectionLength = which.Length
                 ' A comment mark at position 0 colours only the mark itself.
                 If index >= 1 Then
-                    ' If no Cr follows, Find gives -1 and left is negative, so only the mark is
+                    ' If no Lf follows, IndexOf gives -1 and left is negative, so only the mark is
                     ' coloured.
-                    left = RTB2.Find(ControlChars.Cr, index, RTB2.Text.Length, RichTextBoxFinds.None) - index
+                    left = RTB2.Text.IndexOf(ControlChars.Lf, index) - index
                     If left > 0 Then
                         RTB2.SelectionStart = index
-                        ' Covers the mark through the Cr: a mark at 10 with Cr at 14 gives 1 + 4 =
+                        ' Covers the mark through the Lf: a mark at 10 with Lf at 14 gives 1 + 4 =
                         ' 5 characters.
                         RTB2.SelectionLength = Math.Min(which.Length, 1) + left
                     End If
