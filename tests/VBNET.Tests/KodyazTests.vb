@@ -445,6 +445,11 @@ Public Class KodyazTests
                    Assert.DoesNotContain("\colortbl", V.RichTextBox1.Rtf)
                    V.RENKLE()
                    Assert.Contains("\colortbl", V.RichTextBox1.Rtf)
+                   ' A comment with an inch mark: green to its line end, the odd quote left in it.
+                   V.RichTextBox1.Text = "Dim D = ""ab"" ' 3"" pipe" & vbLf & "Sub ONE()"
+                   V.RENKLE()
+                   V.RichTextBox1.Select(V.RichTextBox1.Text.IndexOf("pipe"), 4)
+                   Assert.Equal(Color.Green.ToArgb(), V.RichTextBox1.SelectionColor.ToArgb())
                    V.Close()
                End Sub)
     End Sub
