@@ -14,7 +14,7 @@ Partial Public Class VT_OTOMASYON
         ' name, in row order.
         Dim CBX_NOT_TABLES As New ArrayList()
         For Each row As DataGridViewRow In DG1_ALANLAR.Rows
-            If row.IsNewRow OrElse String.IsNullOrWhiteSpace(Convert.ToString(row.Cells(0).Value)) Then Continue For
+            If String.IsNullOrWhiteSpace(Convert.ToString(row.Cells(0).Value)) Then Continue For
             CBX_NOT_TABLES.Add(row.Cells(0).Value)
         Next
         Dim my_MYSQL_BAGLANTI As New MySqlConnection()

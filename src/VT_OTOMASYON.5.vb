@@ -99,7 +99,7 @@ Partial Public Class VT_OTOMASYON
         '**********tablo oluştur
         Dim TB As New ArrayList
         For Each R As DataGridViewRow In DG1_ALANLAR.Rows
-            If R.IsNewRow Then Continue For
+            If String.IsNullOrWhiteSpace(Convert.ToString(R.Cells(0).Value)) Then Continue For
             ' Spaces become underscores and ] is doubled so each grid value fits inside [ ] as a
             ' column name.
             TB.Add(Replace(Replace(R.Cells(0).Value, " ", "_"), "]", "]]"))
@@ -166,7 +166,7 @@ Partial Public Class VT_OTOMASYON
         ' Rows also holds the blank new-row entry while AllowUserToAddRows is True. The text-file
         ' loader turns that off.
         For Each r As DataGridViewRow In DG1_ALANLAR.Rows
-            If r.IsNewRow Then Continue For
+            If String.IsNullOrWhiteSpace(Convert.ToString(r.Cells(0).Value)) Then Continue For
 
             alanlar.Add(r.Cells(0).Value)
         Next
@@ -228,7 +228,7 @@ Partial Public Class VT_OTOMASYON
 
         Dim alanlar As New ArrayList
         For Each r As DataGridViewRow In DG1_ALANLAR.Rows
-            If r.IsNewRow Then Continue For
+            If String.IsNullOrWhiteSpace(Convert.ToString(r.Cells(0).Value)) Then Continue For
 
             alanlar.Add(r.Cells(0).Value)
         Next
