@@ -1,4 +1,0 @@
-Partial Class VT_OTOMASYON
-    Inherits System.Windows.Forms.Form
-
-End Class
