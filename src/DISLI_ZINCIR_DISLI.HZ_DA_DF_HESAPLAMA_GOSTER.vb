@@ -1,7 +1,7 @@
 Partial Public Class DISLI_ZINCIR_DISLI
     Inherits System.Windows.Forms.Form
 
-    ' The calculation below is the form's own code as its listing (DISLI_ZINCIR_DISLI.2.vb) shows it.
+    ' The calculation below is the form's own code as its listing (DISLI_ZINCIR_DISLI.BUTTON1_KODGÖSTER.vb) shows it.
     Public T As Double = 25.4
 
     Function HZ() As Double
