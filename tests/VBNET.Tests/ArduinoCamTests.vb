@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Issue 6: ARDUINO, MILLCAM, TURNCAM, ACAD_SCR, DISLI20, DISLI_ZINCIR_DISLI, opened as the menu opens them.
+' ARDUINO, MILLCAM, TURNCAM, ACAD_SCR, DISLI20, DISLI_ZINCIR_DISLI, opened as the menu opens them.
 Public Class ArduinoCamTests
 
     ''' <summary>Opens form Name from the main menu (select it, Button26) and returns it; call inside UI.Run.</summary>

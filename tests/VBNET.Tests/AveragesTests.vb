@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Issue 10: grade averages, statistics and grids, each job through the form as the menu opens it.
+' Grade averages, statistics and grids, each job through the form as the menu opens it.
 Public Class AveragesTests
 
     ' Opens a form from the main menu (its default instance).

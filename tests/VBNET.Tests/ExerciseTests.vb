@@ -2,7 +2,7 @@ Imports System.IO
 Imports System.Reflection
 Imports System.Threading
 
-' The exercise forms (issue 11): each job run through the form as the main menu opens it.
+' The exercise forms: each job run through the form as the main menu opens it.
 Public Class ExerciseTests
     ''' <summary>Opens the form as the menu does: its class name chosen in ANAMENU, then AÇ.</summary>
     Friend Shared Sub Open(Name As String)

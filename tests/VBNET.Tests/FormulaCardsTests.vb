@@ -1,7 +1,7 @@
 Imports System.IO
 Imports System.Reflection
 
-' Issue 7: formul, fontlar, FONTNO, panda, ALTYAZI, ENGLISH_KART, opened as the menu opens them.
+' formul, fontlar, FONTNO, panda, ALTYAZI, ENGLISH_KART, opened as the menu opens them.
 Public Class FormulaCardsTests
 
     Private Shared Function Open(Name As String) As Form

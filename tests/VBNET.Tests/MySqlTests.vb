@@ -1,7 +1,7 @@
 Imports System.Reflection
 Imports MySql.Data.MySqlClient
 
-' Issue 14: VT_MY_SQL, VT_OTOMASYON and MYSQL against the local MariaDB (the setup makes its users), each job
+' VT_MY_SQL, VT_OTOMASYON and MYSQL against the local MariaDB (the setup makes its users), each job
 ' through the form as the menu opens it.
 Public Class MySqlTests
 

@@ -1,6 +1,6 @@
 Imports System.IO
 
-' The SQL Server forms (issue 9), opened from the menu as a user opens them. Their databases are files in the program
+' The SQL Server forms, opened from the menu as a user opens them. Their databases are files in the program
 ' folder (the working directory); each test starts without them.
 Public Class SqlServerTests
 
