@@ -246,7 +246,7 @@ Namespace Global.System.Data.SqlClient
             S = Regex.Replace(S, "^(\s*DROP\s+INDEX\s+(?:\[[^\]]*\]|[^\s\[]+))\s+ON\s+(?:\[[^\]]*\]|[^\s\[;]+)", "$1", Opts)
             ' SELECT [DISTINCT] TOP n ...: LIMIT n at the end.
             Dim M As Match = Regex.Match(S, "^(\s*SELECT\s+(?:DISTINCT\s+)?)TOP\s*\(?\s*(\d+)\s*\)?\s+", Opts)
-            If M.Success Then S = M.Groups(1).Value & S.Substring(M.Length).TrimEnd(" "c, ";"c, ChrW(13), ChrW(10), ChrW(9)) & " LIMIT " & M.Groups(2).Value
+            If M.Success Then S = M.Groups(1).Value & S.Substring(M.Length).TrimEnd(" "c, ";"c, ControlChars.Cr, ControlChars.Lf, ControlChars.Tab) & " LIMIT " & M.Groups(2).Value
             ' SELECT columns INTO [T] FROM ...: CREATE TABLE [T] AS SELECT columns FROM ...
             M = Regex.Match(S, "^\s*SELECT\s+(?<cols>.*?)\s+INTO\s+(?<t>\[[^\]]*\]|[^\s\[]+)\s+(?=FROM\b)", Opts)
             If M.Success Then S = "CREATE TABLE " & M.Groups("t").Value & " AS SELECT " & M.Groups("cols").Value & " " & S.Substring(M.Length)

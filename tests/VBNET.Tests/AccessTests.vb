@@ -354,8 +354,8 @@ Public Class AccessTests
         UI.Run(Sub() UI.Forms.FATURA_MENU.Close())
         Dim Lines = IO.File.ReadAllLines(TXT).Where(Function(x) x <> "").ToArray()
         Assert.Equal(10, Lines.Length)
-        Assert.Equal(10, Lines(0).Split(ChrW(9)).Length)
-        Assert.Equal("YENİ İSİM", Lines(0).Split(ChrW(9))(1))
+        Assert.Equal(10, Lines(0).Split(vbTab).Length)
+        Assert.Equal("YENİ İSİM", Lines(0).Split(vbTab)(1))
     End Sub
 
     <Fact>

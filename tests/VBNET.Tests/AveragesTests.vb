@@ -490,7 +490,7 @@ Public Class AveragesTests
         Assert.Equal({&HEF, &HBB, &HBF}, Bytes.Take(3).Select(Function(b) CInt(b)))
         Dim Lines = IO.File.ReadAllLines(IO.Path.Combine(D, "NOTLAR.TXT")).Where(Function(l) l.Trim() <> "").ToList()
         Assert.Equal(33, Lines.Count)
-        Assert.All(Lines, Sub(l) Assert.Equal(7, l.Split(ChrW(9)).Length))
+        Assert.All(Lines, Sub(l) Assert.Equal(7, l.Split(vbTab).Length))
         UI.Answer(Sub()
                       CType(F.DataGridView1.DataSource, DataTable).Rows.Clear()
                       F.AÇToolStripMenuItem.PerformClick()

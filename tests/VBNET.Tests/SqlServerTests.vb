@@ -170,7 +170,7 @@ Public Class SqlServerTests
         Assert.Equal({"PERSONEL" & vbCrLf & "  ADLI TABLO EKLENECEKTİR?", "PERSONEL BAŞARI İLE OLUŞTURULDU"}, Texts)
         UI.Run(Sub()
                    ' (unixODBC gives the name EMAİL with a NUL after it: the length of its UTF-8 bytes, in UTF-16.)
-                   Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL"}, UI.Forms.VT_ODBC_SQLSERVER.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name.TrimEnd(ChrW(0))).ToArray())
+                   Assert.Equal({"TC NO", "AD", "SOYAD", "ADRES", "TELEFON", "EMAİL"}, UI.Forms.VT_ODBC_SQLSERVER.DataGridView1.Columns.Cast(Of DataGridViewColumn)().Select(Function(C) C.Name.TrimEnd(vbNullChar)).ToArray())
                    UI.Forms.VT_ODBC_SQLSERVER.Close()
                End Sub)
     End Sub
