@@ -598,7 +598,6 @@ Public Class ExerciseTests
                    F.DataGridView1(2, 0).Value = "6"
                    Click(F.Button4)
                    Click(F.Button5)
-                   Dim Avg = F.TextBox1.Text
                End Sub)
         UI.Answer(Sub() Click(UI.Forms.soru09_ortalama.Button1))
         Assert.Equal(24 * 62, New FileInfo("notlar.txt").Length)

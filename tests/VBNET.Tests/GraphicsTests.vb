@@ -423,7 +423,6 @@ Public Class GraphicsTests
                    F.CheckBox1.Checked = False : F.CheckBox1.Checked = True
                    Assert.True(UI.Forms.SCREEN2.Visible)
                    Assert.Equal("Merhaba", UI.Forms.SCREEN2.RichTextBox1.Text.TrimEnd())
-                   Dim S = F.Size
                    F.Button2.PerformClick()
                    Assert.Equal(New Size(550, 90), F.Size)
                    F.Button2.PerformClick()
