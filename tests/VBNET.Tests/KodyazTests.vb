@@ -460,14 +460,14 @@ Public Class KodyazTests
                    Dim L As VBNET.RENKLE_LSP = Open("RENKLE_LSP")
                    Dim V As VBNET.RENKLE_VB = Open("RENKLE_VB")
                    For Each T In {Tuple.Create(CType(L, Form), L.RichTextBox1, L.ContextMenuStrip1, "(defun c:E1()", 22), Tuple.Create(CType(V, Form), V.RichTextBox1, V.ContextMenuStrip1, "Sub RES", 33)}
-                       Dim Sample As String = T.Item2.Text
-                       Assert.StartsWith(T.Item4, Sample)
-                       Assert.Equal(T.Item5, Sample.TrimEnd(vbLf).Split(vbLf).Length)
+                       Dim Listing As String = T.Item2.Text
+                       Assert.StartsWith(T.Item4, Listing)
+                       Assert.Equal(T.Item5, Listing.TrimEnd(vbLf).Split(vbLf).Length)
                        T.Item2.Text = "X"
                        KodlarTests.Mouse(T.Item2, "OnMouseDown", MouseButtons.Right, 0)
                        T.Item3.Close()
                        T.Item3.Items.Cast(Of ToolStripItem)().First(Function(x) x.Text = "RESET").PerformClick()
-                       Assert.Equal(Sample.TrimEnd(vbLf), T.Item2.Text.TrimEnd(vbLf))
+                       Assert.Equal(Listing.TrimEnd(vbLf), T.Item2.Text.TrimEnd(vbLf))
                        T.Item1.Close()
                    Next
                End Sub)
