@@ -353,10 +353,7 @@ Public Class AveragesTests
                                   Assert.Equal(Enumerable.Repeat("1", 20), F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.Cells(0).Value)))
                               End Sub, "", "20", "1")
         Assert.Equal(3, Texts.Count)
-        Texts = UI.Answer(Sub()
-                              Dim F = UI.Forms.VARYANS
-                              F.Button1.PerformClick()
-                          End Sub, "9", "5")
+        Texts = UI.Answer(Sub() UI.Forms.VARYANS.Button1.PerformClick(), "9", "5")
         Assert.Equal(2, Texts.Count)
         UI.Run(Sub()
                    Dim F = UI.Forms.VARYANS

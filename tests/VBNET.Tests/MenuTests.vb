@@ -1,7 +1,6 @@
 Public Class MenuTests
     <Fact>
     Public Sub Menu_lists_forms_and_opens_the_default_instance_where_a_job_runs()
-        Dim Texts As List(Of String) = Nothing
         UI.Run(Sub()
                    Dim M = UI.Forms.ANAMENU
                    M.Show()
@@ -13,8 +12,7 @@ Public Class MenuTests
                    Assert.True(UI.Forms.DENKLEM2_INPUTBOX.Visible)
                    Assert.Contains(UI.Forms.DENKLEM2_INPUTBOX, Application.OpenForms.Cast(Of Form)())
                End Sub)
-        Texts = UI.Answer(Sub() UI.Forms.DENKLEM2_INPUTBOX.Button1.PerformClick(), "1", "-3", "2")
-        Assert.Equal({"İKİ KÖK VARDIR", "X1=1", "X2=2"}, Texts.Skip(3).ToArray())
+        Assert.Equal({"İKİ KÖK VARDIR", "X1=1", "X2=2"}, UI.Answer(Sub() UI.Forms.DENKLEM2_INPUTBOX.Button1.PerformClick(), "1", "-3", "2").Skip(3).ToArray())
         UI.Run(Sub() UI.Forms.DENKLEM2_INPUTBOX.Close())
     End Sub
 End Class
