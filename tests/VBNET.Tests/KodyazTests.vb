@@ -286,7 +286,6 @@ Public Class KodyazTests
     <Fact>
     Public Sub Lsp_menu_behind_the_key_puts_the_programs_on_the_clipboard()
         Dim F As VBNET.KODYAZ = Nothing
-        Dim Texts As List(Of String) = Nothing
         UI.Run(Sub()
                    F = Open("KODYAZ")
                    For Each K In {Keys.T, Keys.L, Keys.S, Keys.P}
@@ -303,10 +302,10 @@ Public Class KodyazTests
                    Dim Vbciz = Clipboard.GetText()
                    Assert.Equal(F.VB_BL() & F.VB_BL_CIZ(), Vbciz)
                End Sub)
-        Texts = UI.Answer(Sub()
-                              Dim Torna = CType(F.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) TypeOf x Is ToolStripMenuItem AndAlso CType(x, ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem)().Any(Function(y) y.Text = "PL_G91_TORNA")), ToolStripMenuItem)
-                              Torna.DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "PL_G91_TORNA").PerformClick()
-                          End Sub)
+        Dim Texts = UI.Answer(Sub()
+                                  Dim Torna = CType(F.ContextMenuStrip1.Items.Cast(Of ToolStripItem)().First(Function(x) TypeOf x Is ToolStripMenuItem AndAlso CType(x, ToolStripMenuItem).DropDownItems.Cast(Of ToolStripItem)().Any(Function(y) y.Text = "PL_G91_TORNA")), ToolStripMenuItem)
+                                  Torna.DropDownItems.Cast(Of ToolStripItem)().First(Function(x) x.Text = "PL_G91_TORNA").PerformClick()
+                              End Sub)
         Assert.Equal({"PROGRAM HAFIZAYA ALINDI"}, Texts)
         UI.Run(Sub()
                    Dim G91 = Clipboard.GetText()
