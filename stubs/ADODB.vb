@@ -41,7 +41,7 @@ Namespace Global.ADODB
 
         Public ReadOnly Property Name As String
             Get
-                Return Owner.Rows.Columns(Index + 1).ColumnName
+                Return Owner.Data.Columns(Index + 1).ColumnName
             End Get
         End Property
 
@@ -65,13 +65,13 @@ Namespace Global.ADODB
 
         Default Public ReadOnly Property Item(Index As Integer) As Field
             Get
-                If Index < 0 OrElse Index >= Owner.Rows.Columns.Count - 1 Then Throw New IndexOutOfRangeException("Item cannot be found in the collection corresponding to the requested name or ordinal.")
+                If Index < 0 OrElse Index >= Owner.Data.Columns.Count - 1 Then Throw New IndexOutOfRangeException("Item cannot be found in the collection corresponding to the requested name or ordinal.")
                 Return New Field(Owner, Index)
             End Get
         End Property
 
         Public Function GetEnumerator() As IEnumerator Implements IEnumerable.GetEnumerator
-            Return Enumerable.Range(0, Owner.Rows.Columns.Count - 1).Select(Function(i) New Field(Owner, i)).GetEnumerator()
+            Return Enumerable.Range(0, Owner.Data.Columns.Count - 1).Select(Function(i) New Field(Owner, i)).GetEnumerator()
         End Function
     End Class
 
@@ -84,7 +84,7 @@ Namespace Global.ADODB
         Private Position As Integer
         Private Pending As Dictionary(Of Integer, Object)
         Private Adding As Boolean
-        Friend Rows As DataTable
+        Friend Data As DataTable
 
         Public Sub Open(Source As String, ActiveConnection As Connection, CursorType As CursorTypeEnum, LockType As LockTypeEnum)
             Cnn = ActiveConnection
@@ -96,9 +96,9 @@ Namespace Global.ADODB
         Private Sub Requery()
             Dim Sql = "SELECT rowid AS [__rowid__], * FROM [" & Table & "]"
             If FilterText <> "" Then Sql &= " WHERE " & AdoLike(FilterText)
-            Rows = New DataTable
+            Data = New DataTable
             Using C As New SqliteCommand(Sql, Cnn.Sqlite)
-                VBNET.SqliteFile.FillTable(C, Rows)
+                VBNET.SqliteFile.FillTable(C, Data)
             End Using
             Position = 0
             Pending = Nothing
@@ -125,7 +125,7 @@ Namespace Global.ADODB
 
         Public ReadOnly Property EOF As Boolean
             Get
-                Return Not Adding AndAlso Position >= Rows.Rows.Count
+                Return Not Adding AndAlso Position >= Data.Rows.Count
             End Get
         End Property
 
@@ -139,7 +139,7 @@ Namespace Global.ADODB
             If Pending IsNot Nothing AndAlso Pending.ContainsKey(Index) Then Return Pending(Index)
             If Adding Then Return DBNull.Value
             If EOF Then Throw New InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.")
-            Return Rows.Rows(Position)(Index + 1)
+            Return Data.Rows(Position)(Index + 1)
         End Function
 
         Friend Sub SetValue(Index As Integer, Value As Object)
@@ -169,7 +169,7 @@ Namespace Global.ADODB
         ''' <summary>Writes the pending field values: a new row after AddNew, else the current row.</summary>
         Public Sub Update()
             If Pending Is Nothing Then Return
-            Dim Names = Pending.Keys.Select(Function(i) "[" & Rows.Columns(i + 1).ColumnName & "]").ToList()
+            Dim Names = Pending.Keys.Select(Function(i) "[" & Data.Columns(i + 1).ColumnName & "]").ToList()
             Dim Sql As String
             If Adding Then
                 Sql = "INSERT INTO [" & Table & "] (" & String.Join(",", Names) & ") VALUES (" & String.Join(",", Names.Select(Function(x) "?")) & ")"
@@ -180,7 +180,7 @@ Namespace Global.ADODB
                 For Each V In Pending.Values
                     C.Parameters.Add(New SqliteParameter With {.Value = If(V, DBNull.Value)})
                 Next
-                If Not Adding Then C.Parameters.Add(New SqliteParameter With {.Value = Rows.Rows(Position)(0)})
+                If Not Adding Then C.Parameters.Add(New SqliteParameter With {.Value = Data.Rows(Position)(0)})
                 C.ExecuteNonQuery()
             End Using
             Pending = Nothing
@@ -191,13 +191,13 @@ Namespace Global.ADODB
         Public Sub Delete()
             If EOF OrElse Adding Then Throw New InvalidOperationException("Either BOF or EOF is True, or the current record has been deleted.")
             Using C As New SqliteCommand("DELETE FROM [" & Table & "] WHERE rowid=?", Cnn.Sqlite)
-                C.Parameters.Add(New SqliteParameter With {.Value = Rows.Rows(Position)(0)})
+                C.Parameters.Add(New SqliteParameter With {.Value = Data.Rows(Position)(0)})
                 C.ExecuteNonQuery()
             End Using
         End Sub
 
         Public Sub Close()
-            Rows = Nothing
+            Data = Nothing
             Cnn = Nothing
         End Sub
     End Class
