@@ -122,7 +122,7 @@ Public Class GraphicsTests
                                   F.TextBox1.Text = "100" : F.TextBox2.Text = "45"
                                   F.Button1.PerformClick()
                                   Dim SW = Stopwatch.StartNew()
-                                  While SW.ElapsedMilliseconds < 3000 AndAlso Not F.Timer1.Enabled = False
+                                  While SW.ElapsedMilliseconds < 3000 AndAlso F.Timer1.Enabled
                                       Application.DoEvents() : Threading.Thread.Sleep(10)
                                   End While
                                   Application.DoEvents()
