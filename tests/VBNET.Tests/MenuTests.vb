@@ -12,7 +12,8 @@ Public Class MenuTests
                    Assert.True(UI.Forms.DENKLEM2_INPUTBOX.Visible)
                    Assert.Contains(UI.Forms.DENKLEM2_INPUTBOX, Application.OpenForms.Cast(Of Form)())
                End Sub)
-        Assert.Equal({"İKİ KÖK VARDIR", "X1=1", "X2=2"}, UI.Answer(Sub() UI.Forms.DENKLEM2_INPUTBOX.Button1.PerformClick(), "1", "-3", "2").Skip(3).ToArray())
+        Dim Texts = UI.Answer(Sub() UI.Forms.DENKLEM2_INPUTBOX.Button1.PerformClick(), "1", "-3", "2")
+        Assert.Equal({"İKİ KÖK VARDIR", "X1=1", "X2=2"}, Texts.Skip(3).ToArray())
         UI.Run(Sub() UI.Forms.DENKLEM2_INPUTBOX.Close())
     End Sub
 End Class
