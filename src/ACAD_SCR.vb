@@ -58,9 +58,10 @@ Public Class ACAD_SCR
             ' answers. The quotes keep a path with spaces as one answer.
             sb.AppendLine("SDI 1 OPEN " + """" + T + """" + " ZOOM E LWDISPLAY 1")
             ' In the script this reads "" "B". The empty string ends object selection, and B sends
-            ' the dimensions to the back.
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""DIMENSION"")))""""""B"")")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE"")))""""""F"")")
+            ' the dimensions to the back. SSGET returns nil when the drawing has no dimensions (or no
+            ' lines), and the if then skips DRAWORDER, so its answers never run as commands.
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""DIMENSION""))))(COMMAND ""DRAWORDER"" sec """"""B""))")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))(COMMAND ""DRAWORDER"" sec """"""F""))")
             ' Each drawing is saved before the next line opens another one.
             sb.AppendLine("SDI 0 QSAVE")
         Next
@@ -146,8 +147,8 @@ Public Class ACAD_SCR
         Dim sb As New System.Text.StringBuilder
         For Each T As String In toplam
             sb.AppendLine("SDI 1 OPEN " + """" + T + """" + " ZOOM E LWDISPLAY 1")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""DIMENSION"")))""""""B"")")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE"")))""""""F"")")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""DIMENSION""))))(COMMAND ""DRAWORDER"" sec """"""B""))")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))(COMMAND ""DRAWORDER"" sec """"""F""))")
             ' DELAY takes milliseconds, so 1000 waits one second.
             sb.AppendLine("DELAY 1000 " + "SDI 0 QSAVE")
         Next
@@ -187,8 +188,8 @@ Public Class ACAD_SCR
         Dim sb As New System.Text.StringBuilder
         For Each T As String In toplam
             sb.AppendLine("SDI 1 OPEN " + """" + T + """" + " ZOOM E LWDISPLAY 1")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""DIMENSION"")))""""""B"")")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE"")))""""""F"")")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""DIMENSION""))))(COMMAND ""DRAWORDER"" sec """"""B""))")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))(COMMAND ""DRAWORDER"" sec """"""F""))")
             ' In a script every space is an Enter, so the doubled spaces around ALL answer prompts
             ' with their defaults. Changing the spacing shifts the answers that follow.
             sb.AppendLine("WMFOUT " + " ALL " + " SDI 0 QSAVE")
@@ -231,8 +232,8 @@ Public Class ACAD_SCR
 
         For Each T As String In toplam
             sb.AppendLine("SDI 1 OPEN " + """" + T + """" + " ZOOM E LWDISPLAY 1")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""DIMENSION"")))""""""B"")")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE"")))""""""F"")")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""DIMENSION""))))(COMMAND ""DRAWORDER"" sec """"""B""))")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))(COMMAND ""DRAWORDER"" sec """"""F""))")
             ' Same spacing rule as the WMF line: each space answers a prompt.
             sb.AppendLine("PNGOUT " + " ALL " + " SDI 0 QSAVE")
         Next
@@ -767,8 +768,8 @@ Public Class ACAD_SCR
             ' right after opening. The QSAVE at the end of the -PLOT answers is the one that saves
             ' the draw order changes.
             sb.AppendLine("SDI 1 OPEN " + """" + T + """" + " ZOOM E LWDISPLAY 1" + " SDI 0 QSAVE")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""DIMENSION"")))""""""B"")")
-            sb.AppendLine("(COMMAND ""DRAWORDER"" (SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE"")))""""""F"")")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""DIMENSION""))))(COMMAND ""DRAWORDER"" sec """"""B""))")
+            sb.AppendLine("(if (setq sec(SSGET ""x"" (LIST (CONS 0 ""LWPOLYLINE,LINE""))))(COMMAND ""DRAWORDER"" sec """"""F""))")
             ' The plot area is always E (extents) here, and CB3_D_E is read only by YAZDIRMA_TXT.
             ' CB4_E_F supplies the scale answer, either F (fit) or a ratio such as 1:1.
             sb.AppendLine("(COMMAND ""-PLOT"" ""Y"" ""model"" """ + Label2.Text + """ """ + CB1_A4_A3.Text + """ ""M"" """ + CB2_P_L.Text + """ ""N"" ""E"" """ + CB4_E_F.Text + """ ""C"" ""Y"" ""acad.ctb"" ""Y"" ""AS"" ""N"" ""Y"" ""Y"" ""QSAVE"")")

@@ -342,6 +342,28 @@ Public Class ArduinoCamTests
     End Sub
 
     <Fact>
+    Public Sub AcadScr_scripts_run_DRAWORDER_only_when_the_drawing_has_something_to_select()
+        Dim Dir = Act.TempDir()
+        File.WriteAllText(Path.Combine(Dir, "a.DWG"), "")
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN1", Dir)
+        Dim F As ACAD_SCR = Nothing
+        UI.Run(Sub() F = CType(Open("ACAD_SCR"), ACAD_SCR))
+        ' A drawing without dimensions (or lines) gives SSGET nil; DRAWORDER reached then ends at once, and its
+        ' remaining answers ("" and B or F) run as commands: each DRAWORDER must sit under an if on its selection.
+        For Each B In {F.Button1, F.Button3, F.Button4, F.Button5, F.Button6, F.Button16}
+            Dialogs(Sub() B.PerformClick(), "", "")
+            Dim SCR As String = Nothing
+            UI.Run(Sub() SCR = F.SaveFileDialog1.FileName)
+            Dim Draw = File.ReadAllLines(SCR).Where(Function(L) L.ToUpper().Contains("DRAWORDER")).ToList()
+            Assert.Equal(2, Draw.Count)
+            For Each L In Draw
+                Assert.Matches("(?i)^\(if\s*(?:\(setq\s+)?(\w+)\b.*\(command\s+""draworder""\s+\1\b", L)
+            Next
+        Next
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
     Public Sub AcadScr_preset_plot_button_writes_closed_quotes()
         Dim Dir = Act.TempDir()
         File.WriteAllText(Path.Combine(Dir, "a.DWG"), "")
