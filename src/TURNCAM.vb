@@ -130,6 +130,8 @@ Public Class TURNCAM
                     SATIRLAR.Add("GO lR+ " & Math.Round(radius, 2).ToString)
                     SATIRLAR.Add("   X " & Xc)
                     SATIRLAR.Add("   Z " & Yc)
+                    eskiX = Xc
+                    eskiY = Yc
                 End If
                 If ROW.Cells(1).Value = "03" Or ROW.Cells(1).Value = "3" Then
                     Dim Xc As Double = ROW.Cells(3).Value
@@ -138,6 +140,8 @@ Public Class TURNCAM
                     SATIRLAR.Add("GO lR- " & Math.Round(RADC, 2).ToString)
                     SATIRLAR.Add("   X " & Xc)
                     SATIRLAR.Add("   Z " & Yc)
+                    eskiX = Xc
+                    eskiY = Yc
                 End If
             Next
             SATIRLAR.Add("HALT")
@@ -205,6 +209,8 @@ Public Class TURNCAM
                     SATIRLAR.Add("GO lR+ " & Math.Round(radius, 2).ToString)
                     SATIRLAR.Add("   X " & Xc)
                     SATIRLAR.Add("   Z " & Yc)
+                    eskiX = Xc
+                    eskiY = Yc
                 End If
                 If ROW.Cells(1).Value = "03" Or ROW.Cells(1).Value = "3" Then
                     Dim Xc As Double = ROW.Cells(3).Value
@@ -213,6 +219,8 @@ Public Class TURNCAM
                     SATIRLAR.Add("GO lR- " & Math.Round(RADC, 2).ToString)
                     SATIRLAR.Add("   X " & Xc)
                     SATIRLAR.Add("   Z " & Yc)
+                    eskiX = Xc
+                    eskiY = Yc
 
                 End If
             Next

@@ -256,6 +256,37 @@ Public Class ArduinoCamTests
     End Sub
 
     <Fact>
+    Public Sub Turncam_DYN_program_starts_each_arc_at_the_end_of_the_arc_before()
+        Dim DYN = Path.Combine(Act.TempDir(), "P.DYN")
+        Dim F As TURNCAM = Nothing
+        Dim G As String = Nothing
+        UI.Run(Sub()
+                   F = CType(Open("TURNCAM"), TURNCAM)
+                   With F.DataGridView2
+                       .Rows.Clear()
+                       .Rows.Add("", "90", "", "", "", "", "", "", "")
+                       .Rows.Add("", "71", "", "", "", "", "", "", "")
+                       .Rows.Add("", "", "", "22", "2", "2", "", "", "")
+                       .Rows.Add("", "", "03", "", "", "", "", "", "1000")
+                       .Rows.Add("", "01", "", "20", "0", "", "", "60", "")
+                       .Rows.Add("", "02", "", "32", "-8", "", "", "60", "")
+                       .Rows.Add("", "03", "", "44", "-16", "", "", "60", "")
+                       .Rows.Add("", "", "30", "", "", "", "", "", "")
+                   End With
+                   ' Each arc goes 6 out in radius and 8 along Z from where the row before ends: 10 apart.
+                   G = Lines("001 START MM " & F.TB03_BOY.Text, "002 SET UP >dczx", "003 FR X /M= 30", "004 FR Z/M= 30", "005 SPINDLE ON", "006 SPD SP= 1000", "007 TOOL 2",
+                             "008 GO X 20", "009    Z 0", "010 GO lR+ 10", "011    X 32", "012    Z -8", "013 GO lR- 10", "014    X 44", "015    Z -16",
+                             "016 HALT", "017 SKIP TO 007", "018 END NEWPART")
+                   RightClick(F.DataGridView2)
+                   ClickItem(F.ContextMenuStrip1, "COPY_DYN")
+                   Assert.Equal(G, Clipboard.GetText())
+               End Sub)
+        Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "SAVE_DYN"), Act.FileName(DYN))
+        Assert.Equal(G, File.ReadAllText(DYN))
+        UI.Run(Sub() F.Close())
+    End Sub
+
+    <Fact>
     Public Sub Turncam_program_saved_as_PT1_opens_with_every_row()
         Dim Dir = Act.TempDir()
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "DOSYA_TURNCAM", Path.Combine(Dir, "P.PT1"))
