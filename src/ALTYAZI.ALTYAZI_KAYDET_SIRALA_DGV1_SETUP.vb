@@ -48,10 +48,11 @@ Partial Public Class ALTYAZI
         If SaveFileDialog1.ShowDialog() = Windows.Forms.DialogResult.OK Then
             Dim srt As New StringBuilder()
             For r = 0 To DataGridView1.RowCount - 1
-                sn = DataGridView1.Item(0, r).Value
-                dk = DataGridView1.Item(1, r).Value
-                st = DataGridView1.Item(2, r).Value
-                sst = DataGridView1.Item(3, r).Value
+                ' As in the sort above, Val reads an empty cell as 0.
+                sn = Val(DataGridView1.Item(0, r).Value)
+                dk = Val(DataGridView1.Item(1, r).Value)
+                st = Val(DataGridView1.Item(2, r).Value)
+                sst = Val(DataGridView1.Item(3, r).Value)
                 ' The end time is start plus duration in seconds, split back into hours, minutes
                 ' and seconds. For example, 1:59:50 with duration 15 gives 7205 s, which becomes
                 ' 02:00:05.

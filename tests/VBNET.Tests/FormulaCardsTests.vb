@@ -141,6 +141,27 @@ Public Class FormulaCardsTests
         UI.Run(Sub() F.Close())
     End Sub
 
+    ' A cue typed on the first row with its hour and duration left empty is saved with hour 00 and no duration (an empty cell threw).
+    <Fact>
+    Public Sub Subtitles_save_a_cue_whose_hour_and_duration_are_left_empty()
+        Dim Dir = Act.TempDir()
+        Dim F As ALTYAZI = Nothing
+        Try
+            UI.Run(Sub()
+                       F = CType(Open("ALTYAZI"), ALTYAZI)
+                       F.DataGridView1.Item(1, 0).Value = "01"
+                       F.DataGridView1.Item(2, 0).Value = "02"
+                       F.DataGridView1.Item(4, 0).Value = "Merhaba"
+                       F.SaveFileDialog1.InitialDirectory = Dir
+                       ArduinoCamTests.RightClick(F.DataGridView1)
+                   End Sub)
+            ArduinoCamTests.Dialogs(Sub() ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_KAYDET"), "", "")
+            Assert.Equal(String.Join(Environment.NewLine, {"1", "00:01:02,000 --> 00:01:02,000", "Merhaba", "", ""}), File.ReadAllText(Path.Combine(Dir, "ALTYAZI.srt")))
+        Finally
+            UI.Run(Sub() F.Close())
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Subtitles_skip_a_cue_whose_time_line_cannot_be_read()
         Dim Srt = Path.Combine(Act.TempDir(), "BOZUK.srt")
