@@ -6,20 +6,20 @@ Partial Public Class ALTYAZI
 
 #Region "ALTYAZI_AÇ"
     ''' <summary>
-    ''' Asks for an .srt file and fills the grid with one row per cue. The grid is cleared before
-    ''' the dialog opens, so cancelling leaves it empty.
+    ''' Asks for an .srt file and fills the grid with one row per cue. The grid is cleared only
+    ''' once a file is chosen, so cancelling leaves it as it was.
     ''' </summary>
     Private Sub ALTYAZI_AÇ()
 
         ' A failing statement is skipped and the next one runs, so a malformed cue does not stop
         ' the load.
         On Error Resume Next
-        Me.DataGridView1.Rows.Clear()
         Me.OpenFileDialog1.DefaultExt = "srt"
         Me.OpenFileDialog1.Filter = "(*.srt)|*.srt"
         Me.OpenFileDialog1.FileName = "ALTYAZI"
 
         If Me.OpenFileDialog1.ShowDialog <> DialogResult.OK Then Exit Sub
+        Me.DataGridView1.Rows.Clear()
         Dim Altyazi_ArrayList As New ArrayList(System.IO.File.ReadAllLines(Me.OpenFileDialog1.FileName))
         Dim Bas, Son, Bolum As String()
         Dim DoublebaşZaman, DoubleSonZaman, Sure As Integer

@@ -162,6 +162,27 @@ Public Class FormulaCardsTests
         End Try
     End Sub
 
+    ' Cancelling the open dialog keeps the cues already typed (the grid was cleared before the dialog).
+    <Fact>
+    Public Sub Subtitles_open_cancelled_keeps_the_typed_cues()
+        Dim F As ALTYAZI = Nothing
+        Try
+            UI.Run(Sub()
+                       F = CType(Open("ALTYAZI"), ALTYAZI)
+                       F.DataGridView1.Item(1, 0).Value = "01"
+                       F.DataGridView1.Item(4, 0).Value = "Merhaba"
+                       ArduinoCamTests.RightClick(F.DataGridView1)
+                   End Sub)
+            Act.Modal(Sub() ArduinoCamTests.ClickItem(F.ContextMenuStrip1, "ALTYAZI_AÇ"), Sub(D) D.Close())
+            UI.Run(Sub()
+                       Assert.Equal(1, F.DataGridView1.RowCount)
+                       Assert.Equal({"01", "Merhaba"}, {CStr(F.DataGridView1.Item(1, 0).Value), CStr(F.DataGridView1.Item(4, 0).Value)})
+                   End Sub)
+        Finally
+            UI.Run(Sub() F.Close())
+        End Try
+    End Sub
+
     <Fact>
     Public Sub Subtitles_skip_a_cue_whose_time_line_cannot_be_read()
         Dim Srt = Path.Combine(Act.TempDir(), "BOZUK.srt")
