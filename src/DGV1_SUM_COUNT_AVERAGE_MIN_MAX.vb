@@ -44,8 +44,8 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
 
     Private Sub COMBOBOX1_BENZERSİZ_ŞEHİR_ADLARI()
 
-        ' Nothing compares equal to "" here, so this filter drops the new-row placeholder and any
-        ' row with an empty city cell. Each city appears once, in first-seen order.
+        ' Nothing compares equal to "" here, so this filter drops any row with an empty city cell.
+        ' Each city appears once, in first-seen order.
         Dim SİMLER = From R As DataGridViewRow In DataGridView1.Rows
                      Select ŞEHİR = R.Cells(1).Value
                      Where ŞEHİR <> ""
@@ -126,10 +126,9 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
 
         DGV.Width = Me.Width - DGV.Left - 50
         DGV.AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill
-        ' This runs after Form1_Load set False, so True wins and the grid keeps its new-row
-        ' placeholder. The queries drop it by its empty city; the numbering loop below sees it as
-        ' an extra row.
-        DGV.AllowUserToAddRows = True
+        ' As in Form1_Load, the grid has no new-row placeholder, so the numbering loop below sees
+        ' only the records.
+        DGV.AllowUserToAddRows = False
         DGV.Columns(0).Width = 200
         DGV.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
         DGV.Columns(3).DefaultCellStyle.Alignment = DataGridViewContentAlignment.BottomLeft
@@ -137,7 +136,7 @@ Public Class DGV1_SUM_COUNT_AVERAGE_MIN_MAX
         'REM SATIR NUMARALARINI GÜNCELLEME
         DGV.TopLeftHeaderCell.Value = "SIRA"
         DGV.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
-        ' Row numbers are written once. With the placeholder there are 11 rows, numbered 1 to 11.
+        ' Row numbers are written once. The ten rows are numbered 1 to 10.
         ' Rows added, deleted or sorted later keep their old numbers.
         For R = 0 To DGV.Rows.Count - 1
             DGV.Rows(R).HeaderCell.Value = (R + 1).ToString

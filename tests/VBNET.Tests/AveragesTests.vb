@@ -240,6 +240,19 @@ Public Class AveragesTests
                End Sub)
     End Sub
 
+    ' The grid numbers its ten records 1 to 10 and shows no numbered new-row line (True in DGV1_SETUP left one, numbered 11).
+    <Fact>
+    Public Sub SumCountAverageMinMax_DGV_numbers_the_ten_records_only()
+        UI.Run(Sub()
+                   Dim F = CType(Open("DGV1_SUM_COUNT_AVERAGE_MIN_MAX"), DGV1_SUM_COUNT_AVERAGE_MIN_MAX)
+                   Try
+                       Assert.Equal(Enumerable.Range(1, 10).Select(Function(i) CStr(i)), F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(r) CStr(r.HeaderCell.Value)))
+                   Finally
+                       F.Close()
+                   End Try
+               End Sub)
+    End Sub
+
     ' A salary of 0 is counted; a row without age or salary is skipped, for all cities and for one city.
     <Fact>
     Public Sub SumCountAverageMinMax_DT_counts_a_zero_salary_and_skips_a_row_without_numbers()
