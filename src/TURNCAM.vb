@@ -75,9 +75,11 @@ Public Class TURNCAM
 
 
     Public Sub COPY_DYN()
-        Application.CurrentCulture = New CultureInfo("EN-US")
+        ' The table holds point decimals, read and written here in EN-US; the thread's own culture comes back at the end.
+        Dim KULTUR As CultureInfo = CurrentThread.CurrentCulture
+        CurrentThread.CurrentCulture = New CultureInfo("EN-US")
         With DataGridView2
-            If .Rows.Count < 3 Then Exit Sub
+            If .Rows.Count < 3 Then CurrentThread.CurrentCulture = KULTUR : Exit Sub
             Dim SATIRLAR As New ArrayList
             Dim TEXT As New StringBuilder
 
@@ -152,11 +154,14 @@ Public Class TURNCAM
             Next
             Clipboard.SetText(TEXT.ToString)
         End With
+        CurrentThread.CurrentCulture = KULTUR
     End Sub
     Public Sub SAVE_DYN()
-        Application.CurrentCulture = New CultureInfo("EN-US")
+        ' The table holds point decimals, read and written here in EN-US; the thread's own culture comes back at the end.
+        Dim KULTUR As CultureInfo = CurrentThread.CurrentCulture
+        CurrentThread.CurrentCulture = New CultureInfo("EN-US")
         With DataGridView2
-            If .Rows.Count < 3 Then Exit Sub
+            If .Rows.Count < 3 Then CurrentThread.CurrentCulture = KULTUR : Exit Sub
             Dim SATIRLAR As New ArrayList
             Dim TEXT As New StringBuilder
 
@@ -244,6 +249,7 @@ Public Class TURNCAM
             End If
          
         End With
+        CurrentThread.CurrentCulture = KULTUR
     End Sub
 
 

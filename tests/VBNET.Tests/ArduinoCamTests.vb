@@ -287,6 +287,42 @@ Public Class ArduinoCamTests
     End Sub
 
     <Fact>
+    Public Sub Turncam_DYN_program_writes_point_decimals_and_leaves_the_forms_comma_decimals()
+        Dim DYN = Path.Combine(Act.TempDir(), "P.DYN")
+        Dim F As TURNCAM = Nothing
+        Dim Kultur As Globalization.CultureInfo = Nothing
+        ' The table holds point decimals (OPEN_TAB and OPEN_TURNCAM write them so): the arc is 0.3 out, 0.4 along.
+        Dim G = Lines("008 GO X 20", "009    Z 0", "010 GO lR+ 0.5", "011    X 20.6", "012    Z -0.4", "013 HALT")
+        UI.Run(Sub() Kultur = Threading.Thread.CurrentThread.CurrentCulture)
+        Try
+            UI.Run(Sub()
+                       F = CType(Open("TURNCAM"), TURNCAM)
+                       With F.DataGridView2
+                           .Rows.Clear()
+                           .Rows.Add("", "90", "", "", "", "", "", "", "")
+                           .Rows.Add("", "71", "", "", "", "", "", "", "")
+                           .Rows.Add("", "", "", "22", "2", "2", "", "", "")
+                           .Rows.Add("", "01", "", "20", "0", "", "", "60", "")
+                           .Rows.Add("", "02", "", "20.6", "-0.4", "", "", "60", "")
+                       End With
+                       RightClick(F.DataGridView2)
+                       ClickItem(F.ContextMenuStrip1, "COPY_DYN")
+                       Assert.Contains(G, Clipboard.GetText())
+                       ' Afterwards a number typed in any form still reads with the Turkish comma decimal.
+                       Assert.Equal(2.5, CDbl("2,5"))
+                   End Sub)
+            Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "SAVE_DYN"), Act.FileName(DYN))
+            Assert.Contains(G, File.ReadAllText(DYN))
+            UI.Run(Sub() Assert.Equal(2.5, CDbl("2,5")))
+        Finally
+            UI.Run(Sub()
+                       Threading.Thread.CurrentThread.CurrentCulture = Kultur
+                       If F IsNot Nothing Then F.Close()
+                   End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub Turncam_program_saved_as_PT1_opens_with_every_row()
         Dim Dir = Act.TempDir()
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "DOSYA_TURNCAM", Path.Combine(Dir, "P.PT1"))
