@@ -12,9 +12,8 @@ Partial Public Class HTML
         Dim ustbir As New System.Text.StringBuilder
 
         For Each myrow In RichTextBox3.Lines
-            ' Every double quote is doubled before splitting, so a"b comes back as a""b in the
-            ' rebuilt text.
-            Dim uyg As String = Replace(myrow, Chr(34), Chr(34) & Chr(34))
+            ' The row is split as it is: the rebuilt text keeps every double quote unchanged.
+            Dim uyg As String = myrow
             RowArray = New ArrayList
             RowArray.AddRange(Split(uyg, Chr(9)))
             ' Rows with fewer than two fields, including blank lines, are dropped and do not

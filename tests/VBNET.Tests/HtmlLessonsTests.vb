@@ -96,6 +96,24 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
+    Public Sub HTML_column_removal_leaves_the_other_columns_as_typed()
+        ' SÜTUN_SİL removes only the chosen column: a field's double quote stays one quote, run after run.
+        UI.Run(Sub()
+                   Open("HTML")
+                   Dim F = UI.Forms.HTML
+                   F.TabControl1.SelectedTab = F.TabPage3
+                   F.RichTextBox3.Text = "ürün" & vbTab & "kod" & vbTab & "boy" & vbTab & "adet" & vbLf & "Ekran" & vbTab & "E1" & vbTab & "24"" geniş" & vbTab & "3"
+               End Sub)
+        For Each A In {"1", "2"}
+            UI.Answer(Sub() Menu(UI.Forms.HTML.RichTextBox3, UI.Forms.HTML.ContextMenuStrip1, "SÜTUN_SİL"), A)
+        Next
+        UI.Run(Sub()
+                   Assert.Equal({"ürün" & vbTab & "boy", "Ekran" & vbTab & "24"" geniş"}, UI.Forms.HTML.RichTextBox3.Lines)
+                   UI.Forms.HTML.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HTML_output_box_is_coloured_uncoloured_and_copied()
         UI.Run(Sub()
                   Open("HTML")
