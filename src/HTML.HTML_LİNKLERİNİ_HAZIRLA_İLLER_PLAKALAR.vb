@@ -16,11 +16,9 @@ Partial Public Class HTML
             Dim uyg As String = myrow
             RowArray = New ArrayList
             RowArray.AddRange(Split(uyg, Chr(9)))
-            ' Rows with fewer than two fields, including blank lines, are dropped and do not
-            ' reappear in the output.
-            If RowArray.Count >= 2 Then
-                DataArray.Add(RowArray)
-            End If
+            ' Every row is kept, blank lines and rows without a tab included, so the text comes
+            ' back whole apart from the removed column.
+            DataArray.Add(RowArray)
         Next
 
         Dim sutun_no As Integer
@@ -42,7 +40,7 @@ Partial Public Class HTML
 
         For i As Integer = 0 To DataArray.Count - 1
             RowArray = DataArray.Item(i)
-            ' The last row gets no line break, so the text does not end with an empty line.
+            ' The last row gets no line break, so no empty line is added at the end.
             If i <> DataArray.Count - 1 Then
                 ustbir.AppendLine(Join(RowArray.ToArray, Chr(9)))
             Else
@@ -230,8 +228,8 @@ Partial Public Class HTML
         yaz.AppendLine("OSMANİYE" & vbTab & "80")
         yaz.AppendLine("DÜZCE" & vbTab & "81")
         ' This overwrites RichTextBox3. Every row has two fields, so the other routines keep all
-        ' 82 rows, while the empty line after the final line break is dropped by their two-field
-        ' filter.
+        ' 82 rows, while the empty line after the final line break is dropped by the two-field
+        ' filter of the routines that build pages from it (SÜTUN_SİL keeps it).
         Me.RichTextBox3.Text = yaz.ToString
         Clipboard.SetText(yaz.ToString)
     End Sub

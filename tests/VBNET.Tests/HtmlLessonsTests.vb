@@ -109,6 +109,12 @@ Public Class HtmlLessonsTests
         Next
         UI.Run(Sub()
                    Assert.Equal({"ürün" & vbTab & "boy", "Ekran" & vbTab & "24"" geniş"}, UI.Forms.HTML.RichTextBox3.Lines)
+                   ' A heading line without a tab and a blank line stay where they are.
+                   UI.Forms.HTML.RichTextBox3.Text = "SINIF 9-A" & vbLf & vbLf & "Ali" & vbTab & "90" & vbTab & "85" & vbLf & "Ayşe" & vbTab & "75" & vbTab & "60"
+               End Sub)
+        UI.Answer(Sub() Menu(UI.Forms.HTML.RichTextBox3, UI.Forms.HTML.ContextMenuStrip1, "SÜTUN_SİL"), "1")
+        UI.Run(Sub()
+                   Assert.Equal({"SINIF 9-A", "", "Ali" & vbTab & "85", "Ayşe" & vbTab & "60"}, UI.Forms.HTML.RichTextBox3.Lines)
                    UI.Forms.HTML.Close()
                End Sub)
     End Sub
