@@ -30,9 +30,9 @@ Partial Public Class HTML
 
         For i As Integer = 0 To DataArray.Count - 1
             RowArray = DataArray.Item(i)
-            ' Rows too short to have the column are kept unchanged. A negative entry passes this
-            ' test and makes RemoveAt throw.
-            If RowArray.Count > sutun_no Then
+            ' Rows too short to have the column are kept unchanged, and so is every row on a
+            ' negative entry.
+            If RowArray.Count > sutun_no And sutun_no >= 0 Then
                 RowArray.RemoveAt(sutun_no)
             End If
             DataArray.Item(i) = RowArray

@@ -112,7 +112,10 @@ Public Class HtmlLessonsTests
                    ' A heading line without a tab and a blank line stay where they are.
                    UI.Forms.HTML.RichTextBox3.Text = "SINIF 9-A" & vbLf & vbLf & "Ali" & vbTab & "90" & vbTab & "85" & vbLf & "Ayşe" & vbTab & "75" & vbTab & "60"
                End Sub)
-        UI.Answer(Sub() Menu(UI.Forms.HTML.RichTextBox3, UI.Forms.HTML.ContextMenuStrip1, "SÜTUN_SİL"), "1")
+        ' A negative column number names no column: the rows stay as they are.
+        For Each A In {"1", "-1"}
+            UI.Answer(Sub() Menu(UI.Forms.HTML.RichTextBox3, UI.Forms.HTML.ContextMenuStrip1, "SÜTUN_SİL"), A)
+        Next
         UI.Run(Sub()
                    Assert.Equal({"SINIF 9-A", "", "Ali" & vbTab & "85", "Ayşe" & vbTab & "60"}, UI.Forms.HTML.RichTextBox3.Lines)
                    UI.Forms.HTML.Close()
