@@ -297,6 +297,8 @@ Partial Public Class HTML
     End Sub
 
     Sub RTB1_SEÇİLENİ_KOPYALA(RTB As RichTextBox)
+        ' With nothing selected there is nothing to copy, and the clipboard keeps what it holds.
+        If RTB.SelectedText = "" Then Exit Sub
         Clipboard.Clear()
         ' Line feeds are widened to CR LF so that other programs show the line breaks.
         Dim TEMPSTRING As String = Replace(RTB.SelectedText, vbLf, vbCrLf)

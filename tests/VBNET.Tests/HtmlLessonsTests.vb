@@ -150,6 +150,30 @@ Public Class HtmlLessonsTests
     End Sub
 
     <Fact>
+    Public Sub HTML_copying_the_selection_with_nothing_selected_keeps_the_clipboard()
+        ' SEÇİLENİ_KOPYALA with nothing selected fails nothing and leaves the clipboard as it was.
+        UI.Run(Sub()
+                   Open("HTML")
+                   Dim F = UI.Forms.HTML
+                   F.ListBox1.SelectedIndex = 24
+                   F.RichTextBox1.Select(0, 0)
+                   Clipboard.SetText("önceki")
+                   Menu(F.RichTextBox1, F.ContextMenuStrip1, "SEÇİLENİ_KOPYALA")
+                   Assert.Equal("önceki", Clipboard.GetText())
+                   F.TabControl1.SelectedTab = F.TabPage3
+                   F.RichTextBox4.Text = "<p>çıktı</p>" & vbLf & "<b>x</b>"
+                   F.RichTextBox4.Select(0, 0)
+                   Menu(F.RichTextBox4, F.ContextMenuStrip1, "SEÇİLENİ_KOPYALA")
+                   Assert.Equal("önceki", Clipboard.GetText())
+                   ' A selection is copied with CR LF line breaks.
+                   F.RichTextBox4.Select(3, 11)
+                   Menu(F.RichTextBox4, F.ContextMenuStrip1, "SEÇİLENİ_KOPYALA")
+                   Assert.Equal("çıktı</p>" & vbCrLf & "<", Clipboard.GetText())
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub HTML_previews_write_nothing_when_the_save_is_cancelled()
         Dim D = TempDir()
         Dim Cwd = Environment.CurrentDirectory
