@@ -62,7 +62,7 @@ Public Class OPT22_TRIG
     End Sub
 
     '[ÖZELLİKLER]-----------------------------------------------------
-    Function ÇİZİM(ByVal CIZ As Graphics, Optional R1 As Integer = 0, _
+    Function ÇİZİM(ByVal CIZ As Graphics, Optional R1 As Integer = -1, _
              Optional SATIRSAYISI As Integer = 40)
         ' The page number comes from the start row: R1 = -1 gives Ceiling(-0.025) + 1 = 1, R1 = 39
         ' gives 2, R1 = 99 gives 4.
@@ -141,9 +141,9 @@ Public Class OPT22_TRIG
     End Sub
 
     ''' <summary>
-    ''' R1 is the index before the first row drawn; the default 0 starts the preview at row 1.
+    ''' R1 is the index before the first row drawn; the default -1 starts the preview at row 0.
     ''' </summary>
-    Sub ÖNİZLEME(Optional R1 As Integer = 0, Optional SATIRSAYISI As Integer = 40)
+    Sub ÖNİZLEME(Optional R1 As Integer = -1, Optional SATIRSAYISI As Integer = 40)
         ' Load calls this method, so this name replaces the designer's DocumentName before any
         ' print job.
         PrintDocument1.DocumentName = "ÇIKTI ALMA UYGULAMASI"
@@ -211,9 +211,9 @@ Public Class OPT22_TRIG
     Private Sub Button4_Click(sender As Object, e As EventArgs) Handles Button4.Click
         ' Errors are ignored for the rest of the handler, including those raised inside ÖNİZLEME.
         On Error Resume Next
-        Dim R As New Integer
+        Dim R As Integer = -1
         ' Subtracting one makes the selected row the first one drawn. If there is no current row
-        ' the error is skipped and R stays 0.
+        ' the error is skipped and R stays -1, so the preview starts at row 0.
         R = DataGridView1.CurrentRow.Index - 1
         ÖNİZLEME(R, 40)
     End Sub

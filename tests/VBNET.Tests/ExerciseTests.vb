@@ -423,6 +423,42 @@ Public Class ExerciseTests
     End Sub
 
     <Fact>
+    Public Sub OPT22_TRIG_preview_starts_at_the_0_degree_row()
+        ' The page's first table row lies 31-37 mm from the top, the second 37-43 mm; the SİNÜS column 80-110 mm,
+        ' its text right-aligned. Sin 0° is "0", at the column's right end; Sin 1° is "0,017452", reaching its middle.
+        ' The page's background is left transparent: ink is an opaque dark pixel.
+        Dim Middle = Function(Row As Integer) As Boolean
+                         Dim P As Bitmap = UI.Forms.OPT22_TRIG.PictureBox1.Image
+                         Dim Dpi As Single
+                         Using G = Graphics.FromImage(P)
+                             Dpi = G.DpiX
+                         End Using
+                         Dim Px = Function(Mm As Double) CInt(Mm * Dpi / 25.4)
+                         Dim Top = 31 + 6 * Row
+                         For X = Px(85) To Px(100)
+                             For Y = Px(Top + 1) To Px(Top + 5)
+                                 Dim C = P.GetPixel(X, Y)
+                                 If C.A > 128 AndAlso C.GetBrightness() < 0.5 Then Return True
+                             Next
+                         Next
+                         Return False
+                     End Function
+        UI.Run(Sub()
+                   Open("OPT22_TRIG")
+                   Assert.Equal({False, True}, {Middle(0), Middle(1)})
+                   ' ÖN İZLEME starts the page at the current row (100°), and with no current row at 0° as the load does.
+                   Dim G = UI.Forms.OPT22_TRIG.DataGridView1
+                   G.CurrentCell = G(0, 100)
+                   Click(UI.Forms.OPT22_TRIG.Button4)
+                   Assert.Equal({True, True}, {Middle(0), Middle(1)})
+                   G.CurrentCell = Nothing
+                   Click(UI.Forms.OPT22_TRIG.Button4)
+                   Assert.Equal({False, True}, {Middle(0), Middle(1)})
+                   UI.Forms.OPT22_TRIG.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub OPT23_PASCAL_triangle_and_OPT24_BINOM_expansion()
         UI.Run(Sub()
                    Open("OPT23_PASCAL")
