@@ -254,9 +254,10 @@ Public Class soru10_grafik
 
     ''' <summary>
     ''' Copies the graph currently shown. The designer sets no image, so PictureBox1.Image stays
-    ''' Nothing until one of Button1 to Button6 has run.
+    ''' Nothing until one of Button1 to Button6 has run; till then there is nothing to copy.
     ''' </summary>
     Private Sub Button7_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
+        If PictureBox1.Image Is Nothing Then Exit Sub
         Clipboard.SetImage(PictureBox1.Image)
         MsgBox("Grafik hafızaya kopyalandı, Diğer programlara yapıştırılabilir....")
     End Sub

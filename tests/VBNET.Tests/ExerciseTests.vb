@@ -314,6 +314,19 @@ Public Class ExerciseTests
                End Sub)
     End Sub
 
+    <Fact>
+    Public Sub Soru10_copy_before_any_graph_copies_nothing()
+        UI.Run(Sub() Open("soru10_grafik"))
+        Assert.Empty(UI.Answer(Sub() Click(UI.Forms.soru10_grafik.Button7)))
+        UI.Run(Sub()
+                   ' The graphs are still drawn and copied as before.
+                   Click(UI.Forms.soru10_grafik.Button3)
+                   Assert.IsType(Of Bitmap)(UI.Forms.soru10_grafik.PictureBox1.Image)
+               End Sub)
+        Assert.StartsWith("Grafik hafızaya kopyalandı", UI.Answer(Sub() Click(UI.Forms.soru10_grafik.Button7))(0))
+        UI.Run(Sub() UI.Forms.soru10_grafik.Close())
+    End Sub
+
     ' ---- money, dates, tables ----
 
     <Fact>
