@@ -45,6 +45,7 @@ Public Class PNGKIRP
             OpenFileDialog1.FileName = " DIZIN1SEÇİNİZ..."
             OpenFileDialog1.Title = " DIZIN1SEÇİNİZ..."
             If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Me.Show()
                 Exit Sub
             Else
                 DIZIN1 = Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
@@ -148,6 +149,7 @@ Public Class PNGKIRP
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
+        Me.Show()
         ' Opens the output folder once the whole batch is done.
         Shell("EXPLORER " & DIZIN2, AppWinStyle.NormalFocus)
         ' Stores the contents of TextBox1 at this point under the same value name read at the
@@ -221,6 +223,7 @@ Public Class PNGKIRP
             OpenFileDialog1.FileName = " DIZIN1SEÇİNİZ..."
             OpenFileDialog1.Title = " DIZIN1SEÇİNİZ..."
             If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Me.Show()
                 Exit Sub
             Else
                 DIZIN1 = Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
@@ -303,6 +306,7 @@ Public Class PNGKIRP
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
+        Me.Show()
         Shell("EXPLORER " & DIZIN2, AppWinStyle.NormalFocus)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
     End Sub
@@ -327,6 +331,7 @@ Public Class PNGKIRP
             OpenFileDialog1.FileName = " DIZIN1SEÇİNİZ..."
             OpenFileDialog1.Title = " DIZIN1SEÇİNİZ..."
             If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Me.Show()
                 Exit Sub
             Else
                 DIZIN1 = Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
@@ -407,6 +412,7 @@ Public Class PNGKIRP
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
+        Me.Show()
         Shell("EXPLORER " & DIZIN2, AppWinStyle.NormalFocus)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
     End Sub
@@ -432,6 +438,7 @@ Public Class PNGKIRP
             OpenFileDialog1.FileName = " DIZIN1SEÇİNİZ..."
             OpenFileDialog1.Title = " DIZIN1SEÇİNİZ..."
             If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Me.Show()
                 Exit Sub
             Else
                 DIZIN1 = Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
@@ -511,6 +518,7 @@ Public Class PNGKIRP
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
+        Me.Show()
         Shell("EXPLORER " & DIZIN2, AppWinStyle.NormalFocus)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
     End Sub
@@ -535,6 +543,7 @@ Public Class PNGKIRP
             OpenFileDialog1.FileName = " DIZIN1SEÇİNİZ..."
             OpenFileDialog1.Title = " DIZIN1SEÇİNİZ..."
             If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Me.Show()
                 Exit Sub
             Else
                 DIZIN1 = Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
@@ -613,6 +622,7 @@ Public Class PNGKIRP
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
+        Me.Show()
         Shell("EXPLORER " & DIZIN2, AppWinStyle.NormalFocus)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
     End Sub
@@ -637,6 +647,7 @@ Public Class PNGKIRP
             OpenFileDialog1.FileName = " DIZIN1SEÇİNİZ..."
             OpenFileDialog1.Title = " DIZIN1SEÇİNİZ..."
             If OpenFileDialog1.ShowDialog() <> Windows.Forms.DialogResult.OK Then
+                Me.Show()
                 Exit Sub
             Else
                 DIZIN1 = Path.GetDirectoryName(OpenFileDialog1.FileName) & "\"
@@ -715,6 +726,7 @@ Public Class PNGKIRP
             RESIM.Dispose()
         Next
         Me.Cursor = Cursors.Default
+        Me.Show()
         Shell("EXPLORER " & DIZIN2, AppWinStyle.NormalFocus)
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
     End Sub

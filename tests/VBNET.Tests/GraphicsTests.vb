@@ -396,13 +396,31 @@ Public Class GraphicsTests
         ' The folder is chosen by a click on the path box (its dialog starts in the program's folder).
         Act.Modal(Sub() ExerciseTests.Raise(UI.Forms.PNGKIRP.TextBox1, "OnClick", EventArgs.Empty), Act.FileName(Path.Combine(DIR, " DIZIN1SEÇİNİZ...")))
         Assert.Equal(DIR & "\", My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Nothing))
+        ' Each crop button hides the form while it works: the form is back once the batch is done.
         UI.Run(Sub()
-                   UI.Forms.PNGKIRP.Button2.PerformClick()
-                   UI.Forms.PNGKIRP.Close()
+                   Dim F = UI.Forms.PNGKIRP
+                   For Each B In {F.Button2, F.Button1, F.Button3, F.Button4, F.Button5, F.Button6}
+                       B.PerformClick()
+                       Assert.True(F.Visible, B.Text)
+                   Next
+                   F.Close()
                End Sub)
         Using B As New Bitmap(Path.Combine(DIR, "PNG", "A.PNG"))
             Assert.Equal(New Size(81, 36), B.Size)
         End Using
+    End Sub
+
+    <Fact>
+    Public Sub PNGKIRP_comes_back_when_the_folder_dialog_of_a_crop_is_cancelled()
+        Dim NAME = Application.StartupPath & "\"
+        Open("PNGKIRP")
+        ' The saved folder is gone, so each crop button asks for one.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Path.Combine(Path.GetTempPath(), "pngkirp-" & Guid.NewGuid().ToString("N")) & "\")
+        For Each N In {"Button2", "Button1", "Button3", "Button4", "Button5", "Button6"}
+            Act.Modal(Sub() CType(UI.Forms.PNGKIRP.Controls(N), Button).PerformClick(), Sub(D) D.Close())
+            UI.Run(Sub() Assert.True(UI.Forms.PNGKIRP.Visible, N))
+        Next
+        UI.Run(Sub() UI.Forms.PNGKIRP.Close())
     End Sub
 
     ' SCREEN1 ends the program when it closes (End): hide it and its overlays instead.
