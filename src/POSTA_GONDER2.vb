@@ -24,13 +24,13 @@ Public Class POSTA_GONDER2
         ContextMenuStrip1.Font = Me.Font
     End Sub
     ''' <summary>
-    ''' Builds the academic year label "start/end". Months 2 to 8 of year Y give "(Y-1)/Y", and
+    ''' Builds the academic year label "start/end". Months 1 to 8 of year Y give "(Y-1)/Y", and
     ''' months 9 to 12 of year Y give "Y/(Y+1)". Every month is listed, so the empty return is not
     ''' reached.
     ''' </summary>
     Function FN_YIL_ÖĞRETİM()
-        If New ArrayList({2, 3, 4, 5, 6, 7, 8}).Contains(Now.Month) Then Return (Now.Year - 1).ToString & "/" & Now.Year
-        If New ArrayList({9, 10, 11, 12, 1}).Contains(Now.Month) Then Return Now.Year.ToString & "/" & Now.Year + 1
+        If New ArrayList({1, 2, 3, 4, 5, 6, 7, 8}).Contains(Now.Month) Then Return (Now.Year - 1).ToString & "/" & Now.Year
+        If New ArrayList({9, 10, 11, 12}).Contains(Now.Month) Then Return Now.Year.ToString & "/" & Now.Year + 1
         Return ""
     End Function
     ''' <summary>

@@ -236,6 +236,9 @@ Public Class SystemNetTests
         End Try
         Dim Texts = UI.Answer(Sub()
                                   Dim F = UI.Forms.POSTA_GONDER2
+                                  ' The subject starts with the academic year, which begins in September.
+                                  Dim Y = Today.Year - If(Today.Month < 9, 1, 0)
+                                  Assert.StartsWith(Y & "/" & (Y + 1) & " ", F.TB06_txtsubject.Text)
                                   Dim Rows = F.DataGridView1.Rows.Cast(Of DataGridViewRow)().ToDictionary(Function(r) CStr(r.Cells(1).Value), Function(r) CStr(r.Cells(2).Value))
                                   Assert.Equal("hoca1@school.example", Rows("hoca1.pdf"))
                                   Assert.Equal("hoca2@school.example", Rows("hoca2.pdf"))
