@@ -62,7 +62,7 @@ Public Class OPT22_TRIG
     End Sub
 
     '[ÖZELLİKLER]-----------------------------------------------------
-    Function ÇİZİM(ByVal CIZ As Graphics, Optional R1 As Integer = -1, _
+    Function ÇİZİM(ByVal CIZ As Graphics, Optional R1 As Integer = 0, _
              Optional SATIRSAYISI As Integer = 40)
         ' The page number comes from the start row: R1 = -1 gives Ceiling(-0.025) + 1 = 1, R1 = 39
         ' gives 2, R1 = 99 gives 4.
