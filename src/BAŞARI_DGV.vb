@@ -345,21 +345,24 @@ Public Class BAŞARI_DGV
     ''' </summary>
     Sub BAŞARI_NOTU_HESAPLA()
         Dim BAŞARI_NOTU As Double = 0
+        ' An empty cell counts as 0: Nothing (a new row), "" (an empty field read from a file) or
+        ' DBNull (a cleared cell).
+        Dim SAYI As Func(Of Object, Object) = Function(V) If(V & "" = "", 0, V)
         For Each R As DataGridViewRow In DataGridView1.Rows
             ' The total is reset for each row. Without this, every row would also carry the sum of
             ' the rows before it.
             BAŞARI_NOTU = 0
             ' Cell values are Objects, so this multiplication is late-bound. Seeded or loaded text
-            ' such as "40" is converted to a number using the current culture's rules, and text
-            ' that is not a number throws. For the first seeded row this term is 40 × 25 / 100 =
-            ' 10.
-            BAŞARI_NOTU += R.Cells(1).Value * R.Cells(2).Value / 100 'YABANCI DİL YÜZDESİ
+            ' such as "40" is converted to a number using the current culture's rules, and other
+            ' text that is not a number throws. For the first seeded row this term is
+            ' 40 × 25 / 100 = 10.
+            BAŞARI_NOTU += SAYI(R.Cells(1).Value) * SAYI(R.Cells(2).Value) / 100 'YABANCI DİL YÜZDESİ
             ' For the same row this term is 80 × 25 / 100 = 20.
-            BAŞARI_NOTU += R.Cells(3).Value * R.Cells(4).Value / 100 'LİSANS YÜZDESİ
+            BAŞARI_NOTU += SAYI(R.Cells(3).Value) * SAYI(R.Cells(4).Value) / 100 'LİSANS YÜZDESİ
             ' For the same row this term is 75 × 50 / 100 = 37.5, so the score is 10 + 20 + 37.5 =
             ' 67.5. The seeded weights 25 + 25 + 50 add up to 100, which keeps the result on the
             ' same 0–100 scale as the scores. Weights with another sum change that scale.
-            BAŞARI_NOTU += R.Cells(5).Value * R.Cells(6).Value / 100 'ALES YÜZDESİ
+            BAŞARI_NOTU += SAYI(R.Cells(5).Value) * SAYI(R.Cells(6).Value) / 100 'ALES YÜZDESİ
             ' A Double is stored here rather than text. The N3 format of column 7 then shows three
             ' decimals in the culture's style, for example 67.5 becomes 67.500. It also makes the
             ' descending sort below compare numbers.

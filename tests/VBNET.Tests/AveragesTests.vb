@@ -145,6 +145,32 @@ Public Class AveragesTests
                End Sub)
     End Sub
 
+    ' An empty row scores 0, also after a save and reload (its empty fields come back as "") and with a cleared cell (DBNull).
+    <Fact>
+    Public Sub Basari_DGV_empty_row_scores_zero_after_save_and_reload()
+        Dim D = IO.Path.Combine(IO.Path.GetTempPath(), "AveragesTests")
+        IO.Directory.CreateDirectory(D)
+        IO.File.Delete(IO.Path.Combine(D, "DOSYA.TXT"))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\BAŞARI_DGV", "SaveFileDialog1.FileName", IO.Path.Combine(D, "DOSYA.TXT"))
+        UI.Answer(Sub()
+                      Dim F = CType(Open("BAŞARI_DGV"), BAŞARI_DGV)
+                      Try
+                          Dim G = F.DataGridView1
+                          G.CurrentCell = G(0, 0)
+                          ContextMenu(G, "SATIR_ÖNE_EKLE")
+                          F.KAYDETToolStripMenuItem.PerformClick()
+                          F.AÇToolStripMenuItem.PerformClick()
+                          G(1, 1).Value = DBNull.Value
+                          F.Button2.PerformClick()
+                          Assert.Equal({"FATMA GÜNER|85", "AHMET YILDIZ|65,25", "AYŞE GÜNDÜZ|62,5", "VELİ GÜNEY|61,25", "MEHMET KAYA|57,5", "|0"},
+                                       Rows(G).Select(Function(x) x.Split("|"c)(0) & "|" & x.Split("|"c)(7)))
+                      Finally
+                          F.Close()
+                          IO.File.Delete(IO.Path.Combine(D, "DOSYA.TXT"))
+                      End Try
+                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub Basari_DT_row_commands_act_on_the_current_row_of_the_sorted_view()
         UI.Run(Sub()
