@@ -367,15 +367,17 @@ Public Class BAŞARI_DT
     Sub BAŞARI_NOTU_HESAPLA()
         Dim BAŞARI_NOTU As Double = 0
         Dim DT1 As DataTable = DataGridView1.DataSource
+        ' An empty cell counts as 0: DBNull (a new row) or "" (an empty field read from a file).
+        Dim SAYI As Func(Of Object, Object) = Function(V) If(V & "" = "", 0, V)
         For Each R As DataRow In DT1.Rows
             ' The variable is declared outside the loop, so it must be reset for every row.
             ' Without the reset, each row's score would include all rows before it.
             BAŞARI_NOTU = 0
             ' Both operands are String cells. Visual Basic converts them to numbers at run time,
             ' so the multiplication yields a Double.
-            BAŞARI_NOTU += R(1) * R(2) / 100 'YABANCI DİL YÜZDESİ
-            BAŞARI_NOTU += R(3) * R(4) / 100 'LİSANS YÜZDESİ
-            BAŞARI_NOTU += R(5) * R(6) / 100 'ALES YÜZDESİ
+            BAŞARI_NOTU += SAYI(R(1)) * SAYI(R(2)) / 100 'YABANCI DİL YÜZDESİ
+            BAŞARI_NOTU += SAYI(R(3)) * SAYI(R(4)) / 100 'LİSANS YÜZDESİ
+            BAŞARI_NOTU += SAYI(R(5)) * SAYI(R(6)) / 100 'ALES YÜZDESİ
             R(7) = BAŞARI_NOTU
         Next
         ' BAŞARI SIRALAMASI

@@ -195,7 +195,7 @@ Public Class AveragesTests
                End Sub)
     End Sub
 
-    ' A new (empty) row moved up or down swaps with its neighbour (its empty cells made the String swap throw).
+    ' A new (empty) row moved up or down swaps with its neighbour (its empty cells made the String swap throw), and scores 0.
     <Fact>
     Public Sub Basari_DT_new_empty_row_moves_up_and_down()
         UI.Run(Sub()
@@ -211,6 +211,9 @@ Public Class AveragesTests
                        ContextMenu(G, "SATIR_AŞAĞI_TAŞI")
                        Assert.Equal({"MEHMET KAYA", "", "AYŞE GÜNDÜZ", "VELİ GÜNEY"}, Rows(G).Take(4).Select(Function(x) x.Split("|"c)(0)))
                        Assert.Equal("AYŞE GÜNDÜZ|50|25|70|25|65|50|0", Rows(G)(2))
+                       ' The empty row scores 0 (its empty cells made the calculation throw).
+                       F.Button2.PerformClick()
+                       Assert.Equal("|0", Rows(G).Last().Split("|"c)(0) & "|" & Rows(G).Last().Split("|"c)(7))
                    Finally
                        F.Close()
                    End Try
