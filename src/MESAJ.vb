@@ -305,6 +305,7 @@ Public Class MESAJ
         ' Xor with True flips the stored flag: "False" becomes "True" and back.
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "ÜSTTE", ÜSTTE Xor x)
         Dim ÜSTTE1 As Boolean = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "ÜSTTE", "0")
+        Me.TopMost = ÜSTTE1
     End Sub
     Sub ÖLÇÜ()
         Timer1.Enabled = False
@@ -587,8 +588,8 @@ Public Class MESAJ
             Dim iImage As Image = Image.FromFile(OpenFileDialog1.FileName)
             Clipboard.SetDataObject(iImage)
             RichTextBox1.Paste()
-            Timer1.Enabled = True
         End If
+        Timer1.Enabled = True
     End Sub
     Sub RESİM_İLAVE_ET()
         REGISTRY_GETVALUE()
@@ -606,8 +607,8 @@ Public Class MESAJ
             Dim iImage As Image = Image.FromFile(OpenFileDialog1.FileName)
             Clipboard.SetDataObject(iImage)
             RichTextBox1.Paste()
-            Timer1.Enabled = True
         End If
+        Timer1.Enabled = True
     End Sub
     Sub ZOOM_ARTI()
         ' RichTextBox rejects a ZoomFactor outside about 1/64 to 64. On Error Resume Next then

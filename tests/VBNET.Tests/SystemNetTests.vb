@@ -428,6 +428,25 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub MESAJ_leaves_the_top_when_always_on_top_is_turned_off_and_keeps_its_timer_after_a_cancelled_picture()
+        Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", "ÜSTTE", False)
+        Modal(Sub()
+                  Open("MESAJ")
+                  Dim F = UI.Forms.MESAJ
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "HER ZAMAN ÜSTTE (False)")
+                  Assert.True(F.TopMost)
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "HER ZAMAN ÜSTTE (True)")
+                  Assert.False(F.TopMost)
+                  For Each Item In {"RESİM DEĞİŞTİR", "RESİM İLAVE ET"}
+                      Menu(F.RichTextBox1, F.ContextMenuStrip1, Item)
+                      Assert.True(F.Timer1.Enabled, Item)
+                  Next
+                  F.Timer1.Enabled = False
+                  F.Dispose()
+              End Sub, Sub(D) D.Close(), Sub(D) D.Close())
+    End Sub
+
+    <Fact>
     Public Sub WAV_opens_without_the_windows_media_folder_and_lists_the_wav_files_of_a_chosen_one()
         Dim D = TempDir()
         For Each N In {"chimes.wav", "ding.WAV", "note.txt"}
