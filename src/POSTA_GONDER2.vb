@@ -277,8 +277,8 @@ Public Class POSTA_GONDER2
         sb.AppendLine("ALICILAR")
         sb.AppendLine(Join(ALICILAR.ToArray, ", "))
         ' The summary goes to the sender address with the recipient list appended to the body, and
-        ' row 0's file attached.
-        POSTA_GONDER(TB05_mail_From.Text, DataGridView1(0, 0).Value & "\" & DataGridView1(1, 0).Value, sb.ToString)
+        ' row 0's file attached; an empty grid sends it without a file.
+        POSTA_GONDER(TB05_mail_From.Text, If(DataGridView1.Rows.Count > 0, DataGridView1(0, 0).Value & "\" & DataGridView1(1, 0).Value, ""), sb.ToString)
         MsgBox(ListBox1.Items.Count & " adet görev gönderildi...")
     End Sub
     Private Function POSTA_GONDER(ByVal MAILTO As String, ByVal EKDOSYA As String, Optional ALANLAR As String = "") As Boolean

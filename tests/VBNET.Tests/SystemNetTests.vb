@@ -304,9 +304,16 @@ Public Class SystemNetTests
                               F.TabControl1.SelectedTab = F.TabPage2
                               F.Button6.PerformClick()
                               Assert.Equal("HAYIR", F.DataGridView1(3, 0).Value)
-                              F.Close()
                           End Sub)
         Assert.Equal("GÖNDERİMLERE DEVAM EDİLSİN Mİ?", Texts(2))
+        Assert.Equal("0 adet görev gönderildi...", Texts.Last())
+        ' An empty grid: the summary goes out without a file.
+        Texts = UI.Answer(Sub()
+                              Dim F = UI.Forms.POSTA_GONDER2
+                              F.DataGridView1.Rows.Clear()
+                              F.Button6.PerformClick()
+                              F.Close()
+                          End Sub)
         Assert.Equal("0 adet görev gönderildi...", Texts.Last())
     End Sub
 
