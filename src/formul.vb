@@ -135,9 +135,9 @@ Public Class formul
         ComboBox1.Items.Clear()
         ComboBox1.Items.Add("X^2 +Y^2")
         ComboBox1.Items.Add("X_2 +Y_2")
-        ' Setting SelectedIndex raises SelectedIndexChanged, which renders and copies the item
-        ' into RichTextBox2. The Rtf assignment below has to come after it to be the text that
-        ' stays.
+        ' Setting SelectedIndex raises SelectedIndexChanged, which copies the item into
+        ' RichTextBox2 and renders it. The Rtf assignment below has to come after it to be the
+        ' text that stays.
         ComboBox1.SelectedIndex = 0
         ' \fs gives the size in half-points, so fs29 is 14.5 pt. The marker characters carry
         ' different fonts from the rest. FORMUL reads the font per character, and markers are
@@ -151,16 +151,15 @@ Public Class formul
     End Sub
 
     Private Sub ComboBox1_KeyUp(sender As Object, e As KeyEventArgs) Handles ComboBox1.KeyUp
-        ' Rendering happens before the text is copied in, so the image shows the text from before
-        ' this key. The new text is drawn on the next render.
-        PictureBox1.Image = FORMUL(RichTextBox2.Text)
+        ' The text is copied in before rendering, so the image shows the text with this key.
         RichTextBox2.Text = ComboBox1.Text
+        PictureBox1.Image = FORMUL(RichTextBox2.Text)
     End Sub
 
     Private Sub ComboBox1_SelectedIndexChanged(sender As Object, e As EventArgs) Handles ComboBox1.SelectedIndexChanged
-        ' Same order as the KeyUp handler, so the image lags one step behind the combo box.
-        PictureBox1.Image = FORMUL(RichTextBox2.Text)
+        ' Same order as the KeyUp handler, so the image shows the item just picked.
         RichTextBox2.Text = ComboBox1.Text
+        PictureBox1.Image = FORMUL(RichTextBox2.Text)
     End Sub
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
@@ -381,13 +380,13 @@ Public Class formul
         text.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         text.AppendLine("\par")
         text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  ComboBox1_KeyUp(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 KeyEventArgs\cf3 ) \cf1 Handles\cf3  ComboBox1.KeyUp\par")
-        text.AppendLine("  PictureBox1.Image = FORMUL(RichTextBox2.Text)\par")
         text.AppendLine("  RichTextBox2.Text = ComboBox1.Text\par")
+        text.AppendLine("  PictureBox1.Image = FORMUL(RichTextBox2.Text)\par")
         text.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         text.AppendLine("\par")
         text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  ComboBox1_SelectedIndexChanged(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  ComboBox1.SelectedIndexChanged\par")
-        text.AppendLine("  PictureBox1.Image = FORMUL(RichTextBox2.Text)\par")
         text.AppendLine("  RichTextBox2.Text = ComboBox1.Text\par")
+        text.AppendLine("  PictureBox1.Image = FORMUL(RichTextBox2.Text)\par")
         text.AppendLine(" \cf1 End\cf3  \cf1 Sub\cf3\par")
         text.AppendLine("\par")
         text.AppendLine(" \cf1 Private\cf3  \cf1 Sub\cf3  Button1_Click(sender \cf1 As\cf3  \cf1 Object\cf3 , e \cf1 As\cf3  \cf4 EventArgs\cf3 ) \cf1 Handles\cf3  Button1.Click\par")

@@ -44,6 +44,23 @@ Public Class FormulaCardsTests
                End Sub)
     End Sub
 
+    ' The image shows the formula just picked or typed in the combo box, not the one before it.
+    <Fact>
+    Public Sub Formula_draws_the_formula_picked_or_typed_in_the_combo_box()
+        UI.Run(Sub()
+                   Dim F = CType(Open("formul"), formul)
+                   F.ComboBox1.SelectedIndex = 1
+                   Assert.Equal("X_2 +Y_2", F.RichTextBox2.Text)
+                   Assert.True(Ink(CType(F.PictureBox1.Image, Bitmap), 120, 149), "picked: lowered 2")
+                   Assert.False(Ink(CType(F.PictureBox1.Image, Bitmap), 0, 10), "picked: no raised 2")
+                   F.ComboBox1.Text = "X^2"
+                   GetType(Control).GetMethod("OnKeyUp", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(F.ComboBox1, {New KeyEventArgs(Keys.D2)})
+                   Assert.True(Ink(CType(F.PictureBox1.Image, Bitmap), 0, 10), "typed: raised 2")
+                   Assert.False(Ink(CType(F.PictureBox1.Image, Bitmap), 120, 149), "typed: no lowered 2")
+                   F.Close()
+               End Sub)
+    End Sub
+
     <Fact>
     Public Sub Formula_font_button_applies_the_font_of_its_caption()
         UI.Run(Sub()
