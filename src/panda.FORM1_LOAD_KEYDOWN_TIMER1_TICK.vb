@@ -29,7 +29,10 @@ Partial Public Class panda
         For y = -40 To 40 Step 3
             x.Add(y)
         Next
+        ' PANDA2 gives a new bitmap every tick: the frame it replaces is released here.
+        Dim eski As Image = PictureBox1.Image
         PictureBox1.Image = PANDA2(0.9, 0.9, x(ufo))
+        If eski IsNot Nothing Then eski.Dispose()
         ufo = ufo + panda
         ' panda is the step; flipping it at either end makes ufo bounce 1 to 27 and back.
         If x.Count = ufo Then panda = -1

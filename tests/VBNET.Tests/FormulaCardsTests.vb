@@ -116,6 +116,8 @@ Public Class FormulaCardsTests
                        Application.DoEvents()
                    End While
                    Assert.NotSame(First, F.PictureBox1.Image)
+                   ' The frame taken off the screen is released (a disposed image has no size).
+                   Assert.Throws(Of ArgumentException)(Function() First.Width)
                    Dim L = F.Left
                    Press(F, Keys.Right)
                    Assert.Equal(L + 10, F.Left)
