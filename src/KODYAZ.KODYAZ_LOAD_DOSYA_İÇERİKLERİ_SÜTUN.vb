@@ -399,9 +399,8 @@ Partial Public Class KODYAZ
         Dim D2 As New ArrayList
         Dim SB As New Text.StringBuilder
         For Each L In RTB01_KAYNAK.Lines
-            ' Quotes in every cell are doubled before splitting. Columns other than the chosen one
-            ' are written back with those doubled quotes.
-            Dim S = Replace(L, Chr(34), Chr(34) & Chr(34))
+            ' The row is split as it is: columns other than the chosen one keep their quotes.
+            Dim S = L
             D1.Add(New ArrayList(Split(S, vbTab)))
         Next
 
@@ -452,9 +451,8 @@ Partial Public Class KODYAZ
         Dim D2 As New ArrayList
         Dim SB As New Text.StringBuilder
         For Each L In RTB01_KAYNAK.Lines
-            ' As in the quote routine, quotes in every cell are doubled in the text that is
-            ' written back.
-            Dim S = Replace(L, Chr(34), Chr(34) & Chr(34))
+            ' The row is split as it is: the remaining cells keep their quotes unchanged.
+            Dim S = L
             D1.Add(New ArrayList(Split(S, vbTab)))
         Next
         ' Cancelling or typing a non-number ends the routine and leaves the text unchanged.

@@ -208,6 +208,28 @@ Public Class KodyazTests
     End Sub
 
     <Fact>
+    Public Sub Column_commands_leave_the_other_columns_as_typed()
+        Dim F As VBNET.KODYAZ = Nothing
+        UI.Run(Sub()
+                   F = Open("KODYAZ")
+                   F.RTB01_KAYNAK.Text = "ÜRÜN" & vbTab & "BOY" & vbTab & "ADET" & vbLf & "BORU" & vbTab & "3"" GENİŞ" & vbTab & "5"
+               End Sub)
+        ' Quoting column 2, run after run, wraps it once and keeps the inch mark in column 1 one quote.
+        For Each A In {"2", "2"}
+            UI.Answer(Sub() Komut(F, "SÜTUN_TIRNAK_İŞARETİ_İŞLEMİ"), A, "Yes")
+        Next
+        UI.Run(Sub() Assert.Equal({"ÜRÜN" & vbTab & "BOY" & vbTab & """ADET""", "BORU" & vbTab & "3"" GENİŞ" & vbTab & """5"""}, F.RTB01_KAYNAK.Lines))
+        ' Deleting a column keeps the others as typed.
+        For Each A In {"0"}
+            UI.Answer(Sub() Komut(F, "SÜTUN_SİL"), A)
+        Next
+        UI.Run(Sub()
+                   Assert.Equal({"BOY" & vbTab & """ADET""", "3"" GENİŞ" & vbTab & """5"""}, F.RTB01_KAYNAK.Lines)
+                   F.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub Find_replace_replaces_and_cancel_changes_nothing_first_or_later()
         Dim F As VBNET.KODYAZ = Nothing
         UI.Run(Sub()
