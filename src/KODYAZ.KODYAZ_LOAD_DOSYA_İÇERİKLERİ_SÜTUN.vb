@@ -461,8 +461,8 @@ Partial Public Class KODYAZ
         For a11 = 0 To D1.Count - 1
             D2 = D1(a11)
             ' Rows shorter than the chosen column keep all their cells, which shifts columns
-            ' relative to the other rows.
-            If D2.Count > STN Then D2.RemoveAt(STN)
+            ' relative to the other rows. On a negative number every row keeps all its cells.
+            If D2.Count > STN And STN >= 0 Then D2.RemoveAt(STN)
             D1(a11) = D2
         Next
 

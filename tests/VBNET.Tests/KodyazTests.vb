@@ -219,8 +219,8 @@ Public Class KodyazTests
             UI.Answer(Sub() Komut(F, "SÜTUN_TIRNAK_İŞARETİ_İŞLEMİ"), A, "Yes")
         Next
         UI.Run(Sub() Assert.Equal({"ÜRÜN" & vbTab & "BOY" & vbTab & """ADET""", "BORU" & vbTab & "3"" GENİŞ" & vbTab & """5"""}, F.RTB01_KAYNAK.Lines))
-        ' Deleting a column keeps the others as typed.
-        For Each A In {"0"}
+        ' Deleting a column keeps the others as typed; a negative number names no column and leaves the rows.
+        For Each A In {"0", "-1"}
             UI.Answer(Sub() Komut(F, "SÜTUN_SİL"), A)
         Next
         UI.Run(Sub()
