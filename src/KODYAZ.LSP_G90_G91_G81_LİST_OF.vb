@@ -149,8 +149,11 @@ Partial Public Class KODYAZ
         sb.AppendLine("(IF (= SIRA 0)(PROGN")
         sb.AppendLine("(SETQ X2S(RTOS X2 2 2))")
         sb.AppendLine("(SETQ Y2S(RTOS Y2 2 2))")
-        sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""00"" ""\t"" ""\t"" X2S ""\t"" Y2S ""\t"" ""2"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
+        ' The table rows follow the NC lines below: 91, the move (X2S and Y2S equal DX and DY here),
+        ' then the drill cycle.
         sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""91"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
+        sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""00"" ""\t"" ""\t"" X2S ""\t"" Y2S ""\t"" ""-8"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
+        sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""81"" ""\t"" ""\t"" ""\t"" ""\t"" ""-3"" ""\t"" ""\t"" ""\t"" ""60"" ""\t"") F1)")
         sb.AppendLine("(PRINC (STRCAT ""\nG91""))")
         sb.AppendLine("(PRINC (STRCAT ""\nG91"")F2)")
         sb.AppendLine("(PRINC (STRCAT ""\nG00"" "" X"" DX "" Y"" DY "" Z-8""))")

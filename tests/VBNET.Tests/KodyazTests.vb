@@ -341,8 +341,18 @@ Public Class KodyazTests
         UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "LSP_CNC_FREZE_TXT").PerformClick())
         UI.Run(Sub() Assert.Contains("(DEFUN C:NC_G91_TXT()" & Environment.NewLine & "(PRINC ""\nCNC KOMUTLARI"")" & Environment.NewLine & "(PRINC ""\nG91"")", Clipboard.GetText()))
         UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "TKONTUR1_UST_DYN").PerformClick())
+        UI.Run(Sub() Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(Clipboard.GetText(), "GOlR-").Count))
+        ' The incremental drilling table lists the first hole as its NC file does: G91, the move down to Z2, the drill
+        ' cycle.
+        UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "LSP_G91_G81").PerformClick())
         UI.Run(Sub()
-                   Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(Clipboard.GetText(), "GOlR-").Count)
+                   Dim G = Clipboard.GetText().Split({Environment.NewLine}, StringSplitOptions.None)
+                   Dim Ilk = G.SkipWhile(Function(x) x <> "(IF (= SIRA 0)(PROGN").TakeWhile(Function(x) x <> "))").ToArray()
+                   Dim Kod = Function(Son As String, Desen As String) Ilk.Where(Function(x) x.EndsWith(Son)).Select(Function(x) System.Text.RegularExpressions.Regex.Match(x, Desen).Groups(1).Value).ToArray()
+                   Assert.Equal({"91", "00", "81"}, Kod("F2)", """\\nG(\d\d)"))
+                   Assert.Equal({"91", "00", "81"}, Kod("F1)", """(\d\d)"""))
+                   Assert.Contains(""" Z-8""", Ilk.First(Function(x) x.EndsWith("F2)") AndAlso x.Contains("G00")))
+                   Assert.Contains("""-8""", Ilk.First(Function(x) x.EndsWith("F1)") AndAlso x.Contains("""00""")))
                    F.Close()
                End Sub)
     End Sub
