@@ -181,8 +181,8 @@ Partial Public Class KODYAZ
         sb.AppendLine(");REPEAT")
         sb.AppendLine("")
         ' G90 is restored before the final Z10 move so it goes to absolute Z10 rather than 10
-        ' further up, and the table gets a matching 90 row.
-        sb.AppendLine("(PRINC (STRCAT """" ""\t90"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
+        ' further up, and the table gets a matching 90 row on a line of its own.
+        sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t90"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
         sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t00"" ""\t"" ""\t"" ""\t"" ""\t10"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
         sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""\t09"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")
         sb.AppendLine("(PRINC (STRCAT ""\n"" ""\t"" ""\t05"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"" ""\t"") F1)")

@@ -342,8 +342,8 @@ Public Class KodyazTests
         UI.Run(Sub() Assert.Contains("(DEFUN C:NC_G91_TXT()" & Environment.NewLine & "(PRINC ""\nCNC KOMUTLARI"")" & Environment.NewLine & "(PRINC ""\nG91"")", Clipboard.GetText()))
         UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "TKONTUR1_UST_DYN").PerformClick())
         UI.Run(Sub() Assert.Equal(4, System.Text.RegularExpressions.Regex.Matches(Clipboard.GetText(), "GOlR-").Count))
-        ' The incremental drilling table lists the first hole as its NC file does: G91, the move down to Z2, the drill
-        ' cycle.
+        ' The incremental drilling table lists the first hole as its NC file does (G91, the move down to Z2, the drill
+        ' cycle), and each closing row starts a line of its own.
         UI.Answer(Sub() MenuItem(F.ContextMenuStrip1.Items, "LSP_G91_G81").PerformClick())
         UI.Run(Sub()
                    Dim G = Clipboard.GetText().Split({Environment.NewLine}, StringSplitOptions.None)
@@ -353,6 +353,9 @@ Public Class KodyazTests
                    Assert.Equal({"91", "00", "81"}, Kod("F1)", """(\d\d)"""))
                    Assert.Contains(""" Z-8""", Ilk.First(Function(x) x.EndsWith("F2)") AndAlso x.Contains("G00")))
                    Assert.Contains("""-8""", Ilk.First(Function(x) x.EndsWith("F1)") AndAlso x.Contains("""00""")))
+                   Dim Kapanış = G.SkipWhile(Function(x) x <> ");REPEAT").Where(Function(x) x.EndsWith("F1)")).ToArray()
+                   Assert.Equal(5, Kapanış.Length)
+                   Assert.All(Kapanış, Sub(x) Assert.StartsWith("(PRINC (STRCAT ""\n""", x))
                    F.Close()
                End Sub)
     End Sub
