@@ -101,27 +101,28 @@ Public Class SCREEN_SAVE
         ' The folder is created before any capture, so the first Save has a directory to write
         ' into.
         DIZIN_OLUSTUR(TB_KLASÖR.Text)
-        ' The form is TopMost; hiding it keeps it out of the screenshots and out of the way of the
-        ' clicks.
-        Me.Visible = False
         ' The key exists here because REGISTRY_SET has just written it, so this reads back the
         ' step text that was saved a moment ago; "10" is used only if that value name is absent.
         TB05_ADIM.Text = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\VB1\" & Me.Name, "TextBox5.Text", "10")
 
         ' These Integer assignments convert the box text implicitly; empty or non-numeric text
-        ' throws InvalidCastException.
+        ' throws InvalidCastException, before the form is hidden, so it stays on screen.
         Dim X1 As Integer = TB01_X1.Text
         Dim Y1 As Integer = TB02_Y1.Text
         Dim X2 As Integer = TB03_X2.Text
         Dim ADIM As Integer = TB05_ADIM.Text
         Dim Y3 As Integer = TB07_SEÇ.Text
+        If ADIM = 0 Then MsgBox("ADIM 0 OLAMAZ") : Exit Sub
+        ' The form is TopMost; hiding it keeps it out of the screenshots and out of the way of the
+        ' clicks.
+        Me.Visible = False
 
         Dim DOSYA As String
         Dim DOSYANO As Integer = 0
         ' R runs from X1 up to X2 + ADIM inclusive, so the last step can land past X2. With X1 =
-        ' 0, X2 = 1366 and ADIM = 10, R takes 0, 10, ..., 1370: 138 clicks and 138 files. ADIM
-        ' must be nonzero, because a step of zero never moves R and the loop does not end. A
-        ' negative step with X1 below X2 skips the body entirely.
+        ' 0, X2 = 1366 and ADIM = 10, R takes 0, 10, ..., 1370: 138 clicks and 138 files. A step
+        ' of zero would never move R, so it is refused above. A negative step with X1 below X2
+        ' skips the body entirely.
         For R = X1 To X2 + ADIM Step ADIM
             Windows.Forms.Cursor.Position = New Point(R, Y3)
             TB01_X1.Text = X1
@@ -344,13 +345,14 @@ Public Class SCREEN_SAVE
         REGISTRY_SET()
 
         DIZIN_OLUSTUR(TB_KLASÖR.Text)
-        Me.Visible = False
         Dim X1 As Integer = TB01_X1.Text
         Dim Y1 As Integer = TB02_Y1.Text
         Dim X2 As Integer = TB03_X2.Text
         Dim Y2 As Integer = TB04_Y2.Text
         Dim ADIM As Integer = TB05_ADIM.Text
         Dim Y3 As Integer = TB07_SEÇ.Text
+        If ADIM = 0 Then MsgBox("ADIM 0 OLAMAZ") : Exit Sub
+        Me.Visible = False
 
         Dim DOSYA As String
         Dim DOSYANO As Integer = 0

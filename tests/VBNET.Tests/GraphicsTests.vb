@@ -549,6 +549,24 @@ Public Class GraphicsTests
     Public Sub SCREEN_SAVE_captures_the_screen_and_tabulates_the_names()
         Dim DIR = Act.TempDir(), DAY = ""
         Open("SCREEN_SAVE")
+        ' An empty step box stops either KAYDET with its conversion error, a step of 0 with a message: the form stays.
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SCREEN_SAVE
+                   F.TB05_ADIM.Text = ""
+                   For Each B In {F.Button2, F.Button5}
+                       Assert.Throws(Of InvalidCastException)(Sub() B.PerformClick())
+                       Assert.True(F.Visible, B.Text)
+                   Next
+               End Sub)
+        Dim Texts = UI.Answer(Sub()
+                                  Dim F = UI.Forms.SCREEN_SAVE
+                                  F.TB05_ADIM.Text = "0"
+                                  For Each B In {F.Button2, F.Button5}
+                                      B.PerformClick()
+                                      Assert.True(F.Visible, B.Text)
+                                  Next
+                              End Sub)
+        Assert.Equal({"ADIM 0 OLAMAZ", "ADIM 0 OLAMAZ"}, Texts)
         ' KLASÖR SEÇİMİ, then KAYDET (TAM EKRAN) and KAYDET (BÖLGE) with X 0 to 10 in steps of 10: three captures each.
         Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button1.PerformClick(), Listed(Path.Combine(DIR, " DİZİN SEÇİNİZ...")))
         UI.Run(Sub()
