@@ -326,9 +326,11 @@ Public Class TEBRIK
         WshShell.RegWrite("HKCU\SOFTWARE\PDFCreator\Program\" & "AutosaveFilename", "<Title>", "REG_SZ")
     End Sub
 
-    Private Sub TEBRIK_LostFocus(sender As Object, e As EventArgs) Handles Me.LostFocus
-        ' Every time the form loses focus, autosave is switched back off; the print buttons switch
-        ' it on again right before they print.
+    Private Sub TEBRIK_LostFocus(sender As Object, e As EventArgs) Handles Me.LostFocus, Me.Disposed
+        ' The form itself seldom has the focus (its controls do), so autosave is switched back off
+        ' when the form is closed or the program ends (the form is disposed then); the print
+        ' buttons switch it on again right before they print. Not on Deactivate: the Explorer
+        ' window each print opens takes the focus while the job is on its way to the printer.
         REGISTRY_PDF_CREATER_YAZICI_KAPAT()
     End Sub
 

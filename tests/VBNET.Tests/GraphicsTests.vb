@@ -320,10 +320,9 @@ Public Class GraphicsTests
         ' With every row deleted, TÜMÜNÜ YAZDIR reads no row.
         UI.Run(Sub() UI.Forms.TEBRIK.DataGridView1.Rows.Clear())
         Modal(Sub() UI.Forms.TEBRIK.Button2.PerformClick(), "OK")
-        UI.Run(Sub()
-                   GetType(Control).GetMethod("OnLostFocus", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(UI.Forms.TEBRIK, {EventArgs.Empty})
-                   UI.Forms.TEBRIK.Close()
-               End Sub)
+        Assert.Equal("1", My.Computer.Registry.GetValue(KEY, "UseAutosave", Nothing))
+        ' Closing the form switches the autosave off again.
+        UI.Run(Sub() UI.Forms.TEBRIK.Close())
         Assert.Equal("0", My.Computer.Registry.GetValue(KEY, "UseAutosave", Nothing))
     End Sub
 
