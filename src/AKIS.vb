@@ -109,6 +109,7 @@ Public Class AKIS
         CIZ.DrawString("KARAR VERME", New Font("ARIAL", 20), Brushes.Red, 483, 100)
         CIZ.DrawString("KARŞILAŞTIRMA", New Font("ARIAL", 20), Brushes.Red, 483, 67)
         CIZ.DrawLine(New Pen(Color.Black, 3), 407, 12, 471, 75)
+        CIZ.Dispose()
         PictureBox1.Image = RESIM
     End Sub
 
