@@ -52,6 +52,7 @@ Public Class SCREEN_SAVE
 
         g.CopyFromScreen(New Point(0, 0), New Point(0, 0), New Size(BM.Size))
         BM.Save(DOSYA.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
+        g.Dispose() : BM.Dispose()
     End Sub
     Sub SAVE_SCREEN_AREA(DOSYA As String, X1 As Integer, Y1 As Integer, X2 As Integer, Y2 As Integer)
         ' The size is the absolute difference, but the copy starts at (X1, Y1), so X1,Y1 must be
@@ -66,6 +67,7 @@ Public Class SCREEN_SAVE
 
         g.CopyFromScreen(New Point(X1, Y1), New Point(0, 0), New Size(WIDTH1, HEIGHT1))
         BM.Save(DOSYA.Replace("\"c, IO.Path.DirectorySeparatorChar), System.Drawing.Imaging.ImageFormat.Png)
+        g.Dispose() : BM.Dispose()
     End Sub
     ''' <summary>
     ''' The value names do not follow the box names: TextBox1 to TextBox5 hold X1, Y1, X2, Y2 and

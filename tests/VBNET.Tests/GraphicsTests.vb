@@ -566,6 +566,16 @@ Public Class GraphicsTests
                                   Next
                               End Sub)
         Assert.Equal({"ADIM 0 OLAMAZ", "ADIM 0 OLAMAZ"}, Texts)
+        ' A run of 21 full-screen captures (X 0 to 200) keeps no screen-size bitmap per capture in memory.
+        Dim Rss As Func(Of Long) = Function() CLng(File.ReadAllLines("/proc/self/status").First(Function(x) x.StartsWith("VmRSS:")).Split({" "c, vbTab}, StringSplitOptions.RemoveEmptyEntries)(1)) \ 1024
+        UI.Run(Sub()
+                   Dim F = UI.Forms.SCREEN_SAVE
+                   F.TB_KLASÖR.Text = Act.TempDir() & "\"
+                   F.TB03_X2.Text = "190" : F.TB05_ADIM.Text = "10"
+                   Dim MB = Rss()
+                   F.Button2.PerformClick()
+                   Assert.True(Rss() - MB < 100, (Rss() - MB) & " MB more")
+               End Sub)
         ' KLASÖR SEÇİMİ, then KAYDET (TAM EKRAN) and KAYDET (BÖLGE) with X 0 to 10 in steps of 10: three captures each.
         Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button1.PerformClick(), Listed(Path.Combine(DIR, " DİZİN SEÇİNİZ...")))
         UI.Run(Sub()
