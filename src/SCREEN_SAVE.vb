@@ -236,9 +236,9 @@ Public Class SCREEN_SAVE
 
         DataGridView1.Columns.Clear()
         ' One extra column holds the row number in column 0, so three tokens per name give four
-        ' columns. Columns 1 to 3 get fixed headers below, so at least three tokens are needed;
-        ' with no PNG files there is a single column and indexing Columns(1) throws.
-        For C = 1 To SUTUNSAYISI + 1
+        ' columns. Columns 1 to 3 get fixed headers below, so there are at least four columns even
+        ' when the names have fewer tokens or there are no PNG files.
+        For C = 1 To Math.Max(SUTUNSAYISI, 3) + 1
             DataGridView1.Columns.Add(C, C.ToString)
         Next
         DataGridView1.Columns(0).HeaderText = "SIRA"
@@ -268,7 +268,7 @@ Public Class SCREEN_SAVE
         Dim DG1 As DataGridView = DataGridView1
         DG1.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
         DG1.SelectAll()
-        Clipboard.SetDataObject(DG1.GetClipboardContent)
+        Dim D As DataObject = DG1.GetClipboardContent : If D IsNot Nothing Then Clipboard.SetDataObject(D)
         DG1.ClearSelection()
     End Sub
     ''' <summary>
@@ -424,7 +424,7 @@ Public Class SCREEN_SAVE
         Dim DG1 As DataGridView = DataGridView1
         DG1.ClipboardCopyMode = DataGridViewClipboardCopyMode.EnableAlwaysIncludeHeaderText
         DG1.SelectAll()
-        Clipboard.SetDataObject(DG1.GetClipboardContent)
+        Dim D As DataObject = DG1.GetClipboardContent : If D IsNot Nothing Then Clipboard.SetDataObject(D)
         DG1.ClearSelection()
 
     End Sub

@@ -601,6 +601,13 @@ Public Class GraphicsTests
                    Dim G = UI.Forms.SCREEN_SAVE.DataGridView1
                    Assert.Equal(DIR & "\", UI.Forms.SCREEN_SAVE.OpenFileDialog1.InitialDirectory)
                    Assert.Equal({DAY & "|001|", DAY & "|002|", DAY & "|003|"}, G.Rows.Cast(Of DataGridViewRow).Select(Function(r) Cells(G, r.Index).Substring(2)).OrderBy(Function(x) x))
+               End Sub)
+        ' A folder without captures gives an empty table under the headers.
+        Act.Modal(Sub() UI.Forms.SCREEN_SAVE.Button7.PerformClick(), Listed(Path.Combine(Act.TempDir(), "DİZİN SEÇİNİZ...")))
+        UI.Run(Sub()
+                   Dim G = UI.Forms.SCREEN_SAVE.DataGridView1
+                   Assert.Equal(0, G.Rows.Count)
+                   Assert.Equal("SIRA|YILAYGÜN|SAAT:DAKİKA|GÜÇ", String.Join("|", G.Columns.Cast(Of DataGridViewColumn).Select(Function(c) c.HeaderText)))
                    UI.Forms.SCREEN_SAVE.Close()
                End Sub)
     End Sub
