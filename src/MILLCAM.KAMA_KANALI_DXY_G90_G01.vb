@@ -360,8 +360,9 @@ Partial Public Class MILLCAM
         Dim GENİŞLİK As Double = DGVKMDY.Item(1, 5).Value
         Dim YÜKSEKLİK As Double = DGVKMDY.Item(1, 6).Value
         Dim KALINLIK As Double = DGVKMDY.Item(1, 7).Value
-        Dim ADET_SATIR As Double = DGVKMDY.Item(1, 8).Value
-        Dim ADET_SÜTÜN As Double = DGVKMDY.Item(1, 9).Value
+        ' The dialog has eight rows and cuts one slot: one row and one column of slots.
+        Dim ADET_SATIR As Double = 1
+        Dim ADET_SÜTÜN As Double = 1
 
 
     End Sub

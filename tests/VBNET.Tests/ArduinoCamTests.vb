@@ -105,6 +105,8 @@ Public Class ArduinoCamTests
             Dim T = Dialogs(Sub() ClickItem(F.ContextMenuStrip1, "DAİRESEL_KANAL_ÇEMBER_AÇMA"), "KAPAT")
             Assert.Equal(1, T.Count)
         Next
+        ' The slot command reads its values from the eight-row dialog after ENTER.
+        Assert.Single(Dialogs(AddressOf F.KOMUTKMDY_ÇALIŞTIR, "ENTER"))
     End Sub
 
     ''' <summary>Picks Item of Button1's menu; its input dialog gets Values in its value column, from the top, and
