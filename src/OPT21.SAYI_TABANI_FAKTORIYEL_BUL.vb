@@ -139,6 +139,10 @@ Partial Public Class OPT21
         Dim sonuc As Long = 1
         ' Inputs 0 and 1 skip the loop and give 1; 20 is the largest value whose factorial fits in
         ' a Long.
+        If sayi > 20 Then
+            TextBox21.Text = "SAYI EN FAZLA 20 OLABİLİR!"
+            Exit Sub
+        End If
         For i = 2 To sayi
             sonuc *= i
         Next
@@ -156,6 +160,10 @@ Partial Public Class OPT21
     Private Sub Button23_Click(sender As System.Object, e As System.EventArgs) Handles Button23.Click
         If Not IsNumeric(TextBox20.Text) Then Exit Sub
         Dim sayi As Integer = TextBox20.Text
+        If sayi > 20 Then
+            MsgBox("SAYI EN FAZLA 20 OLABİLİR!")
+            Exit Sub
+        End If
         MsgBox(faktoriyel_bul(sayi))
     End Sub
 

@@ -1046,6 +1046,17 @@ Public Class ExerciseTests
                                           UI.Forms.OPT21.TextBox20.Text = "-1"
                                           Click(UI.Forms.OPT21.Button23)
                                       End Sub).ToArray())
+        ' 21! no longer fits in a Long; 20! does.
+        UI.Run(Sub()
+                   UI.Forms.OPT21.TextBox20.Text = "21"
+                   Click(UI.Forms.OPT21.Button22)
+                   Assert.Equal("SAYI EN FAZLA 20 OLABİLİR!", UI.Forms.OPT21.TextBox21.Text)
+               End Sub)
+        Assert.Equal({"SAYI EN FAZLA 20 OLABİLİR!"}, UI.Answer(Sub() Click(UI.Forms.OPT21.Button23)).ToArray())
+        Assert.Equal({"2432902008176640000"}, UI.Answer(Sub()
+                                                           UI.Forms.OPT21.TextBox20.Text = "20"
+                                                           Click(UI.Forms.OPT21.Button23)
+                                                       End Sub).ToArray())
         Dim T = UI.Answer(Sub()
                               UI.Forms.OPT21.TextBox18.Text = "201"
                               Click(UI.Forms.OPT21.Button20)
