@@ -1086,7 +1086,10 @@ Public Class ExerciseTests
                            Click(UI.AllControls(F).OfType(Of Button)().First(Function(b) b.Text.Replace(" ", "").ToUpper().StartsWith("KOD")))
                        End If
                        Dim V = Application.OpenForms.Cast(Of Form)().First(Function(x) x.Name.StartsWith("KOD") AndAlso x.Visible)
-                       Assert.StartsWith("Public Class " & N, UI.AllControls(V).OfType(Of RichTextBox)().First().Text)
+                       Dim Listing = UI.AllControls(V).OfType(Of RichTextBox)().First().Text
+                       Assert.StartsWith("Public Class " & N, Listing)
+                       ' DEGISGEN_TIPI's listing holds its own class only.
+                       If N = "DEGISGEN_TIPI" Then Assert.Equal({"Public Class DEGISGEN_TIPI", "End Class"}, Listing.Split(vbLf).Select(Function(L) L.Trim()).Where(Function(L) L.Contains("Class")))
                        If V Is UI.Forms.KOD_GÖSTER_RTF Then SaveNames(N) = UI.Forms.KOD_GÖSTER_RTF.SaveFileDialog1.FileName
                        V.Close()
                        F.Close()
