@@ -479,8 +479,9 @@ Public Class BAŞARI_DT
         For Each R As String In DOSYA1
             ' Each non-blank line is split at tabs into fields in column order, as
             ' DOSYA_KAYDET_DGV writes them. Blank and whitespace-only lines, including the
-            ' trailing one written on save, are skipped.
-            If Trim(R) <> "" Then Dt1.Rows.Add(Split(R, vbTab))
+            ' trailing one written on save, are skipped. An empty field, written for an empty
+            ' (DBNull) cell, is read back as DBNull, which the Double column also takes.
+            If Trim(R) <> "" Then Dt1.Rows.Add(Split(R, vbTab).Select(Function(V) If(V = "", DBNull.Value, CObj(V))).ToArray)
         Next
         ' Assigning a new DataSource drops the previous table's rows, along with any sort that was
         ' set on its view.

@@ -220,6 +220,35 @@ Public Class AveragesTests
                End Sub)
     End Sub
 
+    ' A file saved with an empty row (its BAŞARI written as an empty field) opens again, and that row scores 0.
+    <Fact>
+    Public Sub Basari_DT_empty_row_saved_and_opened_again()
+        Dim D = IO.Path.Combine(IO.Path.GetTempPath(), "AveragesTests")
+        IO.Directory.CreateDirectory(D)
+        IO.File.Delete(IO.Path.Combine(D, "NOTLAR.TXT"))
+        IO.File.Delete(IO.Path.Combine(D, "DOSYA.TXT"))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VBNET\BAŞARI_DT", "SaveFileDialog1.FileName", IO.Path.Combine(D, "NOTLAR.TXT"))
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\VB1", "DIZIN1", D)
+        UI.Answer(Sub()
+                      Dim F = CType(Open("BAŞARI_DT"), BAŞARI_DT)
+                      Try
+                          Dim G = F.DataGridView1
+                          G.CurrentCell = G(0, 0)
+                          ContextMenu(G, "SATIR_ÖNE_EKLE")
+                          F.KAYDETToolStripMenuItem.PerformClick()
+                          IO.File.Copy(IO.Path.Combine(D, "DOSYA.TXT"), IO.Path.Combine(D, "NOTLAR.TXT"))
+                          F.AÇToolStripMenuItem.PerformClick()
+                          Assert.Equal({"|||||||", "MEHMET KAYA|40|25|80|25|75|50|0"}, Rows(G).Take(2))
+                          F.Button2.PerformClick()
+                          Assert.Equal("|0", Rows(G).Last().Split("|"c)(0) & "|" & Rows(G).Last().Split("|"c)(7))
+                      Finally
+                          F.Close()
+                          IO.File.Delete(IO.Path.Combine(D, "DOSYA.TXT"))
+                          IO.File.Delete(IO.Path.Combine(D, "NOTLAR.TXT"))
+                      End Try
+                  End Sub)
+    End Sub
+
     <Fact>
     Public Sub OgrenciOrtalama_changed_grade_gives_new_points_and_weighted_points()
         UI.Run(Sub()
