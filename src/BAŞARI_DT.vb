@@ -326,8 +326,9 @@ Public Class BAŞARI_DT
     Sub SATIR_ÖNE_EKLE()
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
-        DT1.Rows.InsertAt(R1, DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row))
-        DataGridView1.CurrentCell = DataGridView1(0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0))
+        ' With no row (all deleted) there is no current row, and the new row becomes the first.
+        DT1.Rows.InsertAt(R1, If(DataGridView1.CurrentRow Is Nothing, 0, DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row)))
+        DataGridView1.CurrentCell = DataGridView1(0, If(DataGridView1.CurrentRow Is Nothing, 0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0)))
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -341,10 +342,11 @@ Public Class BAŞARI_DT
         Dim DT1 As DataTable = DataGridView1.DataSource
         Dim R1 As DataRow = DT1.NewRow
         ' The insert position is capped at Rows.Count. InsertAt at that position appends, so on
-        ' the last row the new row goes to the end.
-        DT1.Rows.InsertAt(R1, Math.Min(DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row) + 1, DataGridView1.Rows.Count))
-        DataGridView1.CurrentCell = DataGridView1(0,
-                 Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1))
+        ' the last row the new row goes to the end. With no row there is no current row, and the
+        ' new row becomes the first.
+        DT1.Rows.InsertAt(R1, If(DataGridView1.CurrentRow Is Nothing, 0, Math.Min(DT1.Rows.IndexOf(CType(DataGridView1.CurrentRow.DataBoundItem, DataRowView).Row) + 1, DataGridView1.Rows.Count)))
+        DataGridView1.CurrentCell = DataGridView1(0, If(DataGridView1.CurrentRow Is Nothing, 0,
+                 Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)))
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

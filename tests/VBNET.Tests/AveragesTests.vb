@@ -191,6 +191,13 @@ Public Class AveragesTests
                    G.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "VELİ GÜNEY").Cells(2).Selected = True
                    ContextMenu(G, "SEÇİLİ SATIRLARI SİL")
                    Assert.Equal({"AHMET YILDIZ", "MEHMET KAYA"}, Names())
+                   ' With every row deleted there is no current row; a row is still added above or below.
+                   ContextMenu(G, "TÜM SATIRLARI SİL")
+                   ContextMenu(G, "SATIR_ALTA_EKLE")
+                   ContextMenu(G, "TÜM SATIRLARI SİL")
+                   ContextMenu(G, "SATIR_ÖNE_EKLE")
+                   ContextMenu(G, "SATIR_ALTA_EKLE")
+                   Assert.Equal(2, DT.Rows.Count)
                    F.Close()
                End Sub)
     End Sub
