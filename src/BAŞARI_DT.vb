@@ -195,11 +195,14 @@ Public Class BAŞARI_DT
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
+        ' The two DataRows are taken before the swap: in a sorted view a written value can move a
+        ' row to another grid position, and the rest of the swap must still reach the same rows.
+        Dim RW0 As DataRow = CType(DataGridView1.Rows(R0).DataBoundItem, DataRowView).Row
+        Dim RW1 As DataRow = CType(DataGridView1.Rows(R1).DataBoundItem, DataRowView).Row
         For C = 0 To DataGridView1.Columns.Count - 1
-            ' The grid indexer takes the column first and the row second.
-            TEMP = DataGridView1(C, R0).Value
-            DataGridView1(C, R0).Value = DataGridView1(C, R1).Value
-            DataGridView1(C, R1).Value = TEMP
+            TEMP = RW0(C)
+            RW0(C) = RW1(C)
+            RW1(C) = TEMP
         Next
         ' The current cell follows the moved row to its new position.
         DataGridView1.CurrentCell = DataGridView1(0, R0)
@@ -213,10 +216,12 @@ Public Class BAŞARI_DT
         Dim R0 As Integer = Math.Max(DataGridView1.CurrentRow.Index - 1, 0)
         Dim R1 As Integer = DataGridView1.CurrentRow.Index
         Dim R2 As Integer = Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)
+        Dim RW2 As DataRow = CType(DataGridView1.Rows(R2).DataBoundItem, DataRowView).Row
+        Dim RW1 As DataRow = CType(DataGridView1.Rows(R1).DataBoundItem, DataRowView).Row
         For C = 0 To DataGridView1.Columns.Count - 1
-            TEMP = DataGridView1(C, R2).Value
-            DataGridView1(C, R2).Value = DataGridView1(C, R1).Value
-            DataGridView1(C, R1).Value = TEMP
+            TEMP = RW2(C)
+            RW2(C) = RW1(C)
+            RW1(C) = TEMP
         Next
         DataGridView1.CurrentCell = DataGridView1(0, R2)
     End Sub

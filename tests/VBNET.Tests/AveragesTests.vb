@@ -179,6 +179,14 @@ Public Class AveragesTests
                    Dim DT As DataTable = G.DataSource
                    F.Button2.PerformClick()
                    Assert.Equal({85, 67.5, 65.25, 62.5, 61.25}, Rows(G).Select(Function(x) CDbl(x.Split("|"c)(7))).ToArray())
+                   ' A row moved up or down in the sorted view keeps its own score (the swap wrote scores to the re-sorted rows).
+                   Dim Top2 = {"FATMA GÜNER|90|25|80|25|85|50|85", "MEHMET KAYA|40|25|80|25|75|50|67,5"}
+                   G.CurrentCell = G(0, 1)
+                   ContextMenu(G, "SATIR_YUKARI_TAŞI")
+                   Assert.Equal(Top2, Rows(G).Take(2))
+                   G.CurrentCell = G(0, 0)
+                   ContextMenu(G, "SATIR_AŞAĞI_TAŞI")
+                   Assert.Equal(Top2, Rows(G).Take(2))
                    G.CurrentCell = G(0, 0)
                    ContextMenu(G, "SATIR SİL")
                    Dim Names = Function() DT.Rows.Cast(Of DataRow)().Select(Function(r) CStr(r(0))).OrderBy(Function(x) x).ToArray()
