@@ -308,8 +308,9 @@ Public Class BAŞARI_DGV
     Sub SATIR_ÖNE_EKLE()
         ' Insert(index, count) adds one empty row above the current one. The current row shifts
         ' down by one, so Index - 1 below is the new row, and Max keeps the index at 0 or above.
-        DataGridView1.Rows.Insert(DataGridView1.CurrentRow.Index, 1)
-        DataGridView1.CurrentCell = DataGridView1(0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0))
+        ' With no row (all deleted) there is no current row, and the new row becomes the first.
+        DataGridView1.Rows.Insert(If(DataGridView1.CurrentRow Is Nothing, 0, DataGridView1.CurrentRow.Index), 1)
+        DataGridView1.CurrentCell = DataGridView1(0, If(DataGridView1.CurrentRow Is Nothing, 0, Math.Max(DataGridView1.CurrentRow.Index - 1, 0)))
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
@@ -321,10 +322,11 @@ Public Class BAŞARI_DGV
 
     Sub SATIR_ALTA_EKLE()
         ' Adds one empty row below the current one. The current row keeps its index, so Index + 1
-        ' is the new row, and Min keeps it inside the grid.
-        DataGridView1.Rows.Insert(DataGridView1.CurrentRow.Index + 1, 1)
-        DataGridView1.CurrentCell = DataGridView1(0,
-                 Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1))
+        ' is the new row, and Min keeps it inside the grid. With no row there is no current row,
+        ' and the new row becomes the first.
+        DataGridView1.Rows.Insert(If(DataGridView1.CurrentRow Is Nothing, 0, DataGridView1.CurrentRow.Index + 1), 1)
+        DataGridView1.CurrentCell = DataGridView1(0, If(DataGridView1.CurrentRow Is Nothing, 0,
+                 Math.Min(DataGridView1.CurrentRow.Index + 1, DataGridView1.Rows.Count - 1)))
         'SATIR NUMARALARINI GÜNCELLEME
         DataGridView1.TopLeftHeaderCell.Value = "SIRA"
         DataGridView1.RowHeadersDefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight

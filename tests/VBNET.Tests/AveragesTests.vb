@@ -139,6 +139,13 @@ Public Class AveragesTests
                        ContextMenu(G, "AZALAN SIRALA")
                        Dim V = Rows(G).Select(Function(x) CDbl(x.Split("|"c)(1))).ToList()
                        Assert.Equal(V.OrderByDescending(Function(x) x), V)
+                       ' With every row deleted there is no current row; a row is still added above or below.
+                       ContextMenu(G, "TÜM SATIRLARI SİL")
+                       ContextMenu(G, "SATIR_ALTA_EKLE")
+                       ContextMenu(G, "TÜM SATIRLARI SİL")
+                       ContextMenu(G, "SATIR_ÖNE_EKLE")
+                       ContextMenu(G, "SATIR_ALTA_EKLE")
+                       Assert.Equal(2, G.Rows.Count)
                    Finally
                        F.Close()
                    End Try
