@@ -190,8 +190,9 @@ Partial Public Class MILLCAM
 
             If .CurrentCell Is Nothing Then Exit Sub
             If SECILEN_SATIRLAR Is Nothing Then Exit Sub
-            For Each A As ArrayList In SECILEN_SATIRLAR
-                .Rows.Add(A.ToArray)
+            ' Stored rows are bottom-up, so they are added from the last one, in table order.
+            For I = SECILEN_SATIRLAR.Count - 1 To 0 Step -1
+                .Rows.Add(CType(SECILEN_SATIRLAR(I), ArrayList).ToArray)
             Next
 
         End With

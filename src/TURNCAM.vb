@@ -383,8 +383,8 @@ Public Class TURNCAM
     Public Sub SEÇİLEN_SATIRLARI_EKLE()
         With DataGridView2
             If .CurrentCell Is Nothing Then Exit Sub
-            For Each SAT As ArrayList In SECILEN_SATIRLAR
-                .Rows.Add(SAT.ToArray)
+            For I = SECILEN_SATIRLAR.Count - 1 To 0 Step -1
+                .Rows.Add(CType(SECILEN_SATIRLAR(I), ArrayList).ToArray)
             Next
         End With
     End Sub

@@ -169,6 +169,12 @@ Public Class ArduinoCamTests
                    RightClick(F.DataGridView1)
                    ClickItem(F.ContextMenuStrip1, "COPY_NC")
                    Assert.Equal(G, Clipboard.GetText())
+                   ' Both rows, copied and added at the end, keep their order.
+                   F.DataGridView1.CurrentCell = F.DataGridView1(1, 0)
+                   F.DataGridView1(1, 1).Selected = True
+                   ClickItem(F.ContextMenuStrip1, "SEÇİLEN_SATIRLARI_KOPYALA")
+                   ClickItem(F.ContextMenuStrip1, "SEÇİLEN_SATIRLARI_EKLE")
+                   Assert.Equal({"", "30", "", "30"}, F.DataGridView1.Rows.Cast(Of DataGridViewRow)().Select(Function(R) CStr(R.Cells(2).Value)))
                End Sub)
     End Sub
 
@@ -253,6 +259,12 @@ Public Class ArduinoCamTests
                    RightClick(F.DataGridView2)
                    ClickItem(F.ContextMenuStrip1, "COPY_NC")
                    Assert.Equal(Lines("G90", "G71", "G00 X22 Z2 T1", "M03 S1000", "G01 X20 Z-30 F60", "G25 S500", "M30"), Clipboard.GetText())
+                   ' Two selected rows, copied and added at the end, keep their order.
+                   F.DataGridView2.CurrentCell = F.DataGridView2(1, 4)
+                   F.DataGridView2(1, 5).Selected = True
+                   ClickItem(F.ContextMenuStrip1, "SEÇİLEN_SATIRLARI_KOPYALA")
+                   ClickItem(F.ContextMenuStrip1, "SEÇİLEN_SATIRLARI_EKLE")
+                   Assert.Equal({"01", "25"}, {F.DataGridView2(1, 7).Value, F.DataGridView2(1, 8).Value})
                    F.Close()
                End Sub)
     End Sub
