@@ -275,15 +275,24 @@ Partial Public Class MILLCAM
 
     Public Function MERKEZ_NOKTA_HESAPLA() As ArrayList
 
-        ' InputBox returns text. Cancel or a non-numeric entry fails the conversion to Double with
-        ' an exception.
-        Dim DELME_ÇAPI As Double = InputBox("DELME ÇAPI", "DEĞER GİRİŞİ", 8)
+        ' InputBox returns text. Cancel or a non-numeric entry asks no more and returns no points.
+        Dim GIRIS As String = InputBox("DELME ÇAPI", "DEĞER GİRİŞİ", 8)
+        If Not IsNumeric(GIRIS) Then Return New ArrayList
+        Dim DELME_ÇAPI As Double = GIRIS
 
-        Dim KANAL_ÇAPI As Double = InputBox("YUVARLAK KANAL ÇAPI", "DEĞER GİRİŞİ", 40)
-        Dim X As Double = InputBox("X", "DEĞER GİRİŞİ", 0)
-        Dim Y As Double = InputBox("Y", "DEĞER GİRİŞİ", 0)
+        GIRIS = InputBox("YUVARLAK KANAL ÇAPI", "DEĞER GİRİŞİ", 40)
+        If Not IsNumeric(GIRIS) Then Return New ArrayList
+        Dim KANAL_ÇAPI As Double = GIRIS
+        GIRIS = InputBox("X", "DEĞER GİRİŞİ", 0)
+        If Not IsNumeric(GIRIS) Then Return New ArrayList
+        Dim X As Double = GIRIS
+        GIRIS = InputBox("Y", "DEĞER GİRİŞİ", 0)
+        If Not IsNumeric(GIRIS) Then Return New ArrayList
+        Dim Y As Double = GIRIS
 
-        Dim DERİNLİK As Double = InputBox("DERİNLİK", "DEĞER GİRİŞİ", -4)
+        GIRIS = InputBox("DERİNLİK", "DEĞER GİRİŞİ", -4)
+        If Not IsNumeric(GIRIS) Then Return New ArrayList
+        Dim DERİNLİK As Double = GIRIS
 
 
         ' Same ring radius as (channel − drill) / 2. The defaults 40 and 8 give 16.

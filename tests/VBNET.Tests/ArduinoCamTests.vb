@@ -137,6 +137,12 @@ Public Class ArduinoCamTests
         ' Drill 0 is refused, and KAPAT after an earlier ENTER changes nothing.
         Assert.Equal(0, Cycle(F, "DAİRESEL_KANAL_ÇEMBER_AÇMA", "ENTER", "0", "40"))
         Assert.Equal(0, Cycle(F, "DAİRESEL_KANAL_ÇEMBER_AÇMA", "KAPAT"))
+        ' The centre points asked one by one: 12 holes on the 40 channel; a value left empty asks no more and gives none.
+        Dim P As ArrayList = Nothing
+        Assert.Equal(5, UI.Answer(Sub() P = F.MERKEZ_NOKTA_HESAPLA(), "8", "40", "0", "0", "-4").Count)
+        Assert.Equal(12, P.Count)
+        Assert.Single(UI.Answer(Sub() P = F.MERKEZ_NOKTA_HESAPLA(), ""))
+        Assert.Empty(P)
     End Sub
 
     <Fact>
