@@ -303,6 +303,9 @@ Public Class ArduinoCamTests
                End Sub)
         Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "SAVE_DYN"), Act.FileName(DYN))
         Assert.Equal(G, File.ReadAllText(DYN))
+        ' A table of fewer than the three start rows gives no program and asks for no file.
+        UI.Run(Sub() F.DataGridView2.Rows.Clear())
+        Act.Modal(Sub() Act.Menu(F.DataGridView2, F.ContextMenuStrip1, "SAVE_DYN"))
         UI.Run(Sub() F.Close())
     End Sub
 
