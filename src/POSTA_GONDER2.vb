@@ -434,17 +434,17 @@ Public Class POSTA_GONDER2
         Dim cpb As String
         Dim ayR As String
         cpb = Clipboard.GetText
-        ' The separators are comma, colon, semicolon, hyphen, space, CR and LF. The string is
-        ' walked character by character, so the CrLf pair adds CR and LF singly. Runs of a
-        ' separator are collapsed, and all separators become tabs before splitting.
-        ayR = ",:;- " & ControlChars.Cr & ControlChars.CrLf
+        ' The separators are comma, colon, semicolon, space, CR and LF; a hyphen belongs to the
+        ' address. The string is walked character by character, so the CrLf pair adds CR and LF
+        ' singly. Runs of a separator are collapsed, and all separators become tabs before splitting.
+        ayR = ",:; " & ControlChars.Cr & ControlChars.CrLf
         For Each k In ayR
             For i As Integer = 1 To 5 'birbirine aynı sonuc için
                 cpb = Trim(Replace(cpb, k & k, ControlChars.Tab))
             Next
         Next
 
-        ayR = ",:;- " & ControlChars.Cr & ControlChars.CrLf
+        ayR = ",:; " & ControlChars.Cr & ControlChars.CrLf
         For Each k In ayR
             cpb = Trim(Replace(cpb, k, ControlChars.Tab))
             For i As Integer = 1 To 5 'birbirine aynı sonuc için

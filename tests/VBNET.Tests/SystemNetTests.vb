@@ -279,6 +279,10 @@ Public Class SystemNetTests
                    Dim F = UI.Forms.POSTA_GONDER2
                    Assert.Equal({"ali@school.example"}, Cells(F.DataGridView1, 2))
                    Assert.True(F.Enabled AndAlso UI.Forms.ANAMENU.Enabled)
+                   ' EPOSTA_YAPIŞTIR keeps the hyphens of the pasted addresses.
+                   Clipboard.SetText("ali-veli@school-x.example, ayse@school.example")
+                   Menu(F.DataGridView1, F.ContextMenuStrip1, "EPOSTA_YAPIŞTIR")
+                   Assert.Equal({"ali-veli@school-x.example", "ayse@school.example"}, Cells(F.DataGridView1, 2))
                    F.Close()
                End Sub)
     End Sub
