@@ -58,6 +58,8 @@ Public Class ADDEGISTIR_DIZIN
         X1 = DataGridView1.Item(1, DataGridView1.CurrentRow.Index).Value & "\" & DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value
         X2 = DataGridView1.Item(1, DataGridView1.CurrentRow.Index).Value & "\" & TextBox1.Text
         Rename(X1, X2)
+        ' A failed rename (name taken, empty box) leaves the cell as the disk has it.
+        If Err.Number <> 0 Then Exit Sub
         ' The cell is updated in place, so only this row changes and the rest of the grid keeps
         ' its order.
         DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value = TextBox1.Text
@@ -583,6 +585,7 @@ Public Class ADDEGISTIR_DIZIN
         generator.AppendLine("  X1 = DataGridView1.Item(1, DataGridView1.CurrentRow.Index).Value & \cf4 ""\\""\cf2  & DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value\par")
         generator.AppendLine("  X2 = DataGridView1.Item(1, DataGridView1.CurrentRow.Index).Value & \cf4 ""\\""\cf2  & TextBox1.Text\par")
         generator.AppendLine("  Rename(X1, X2)\par")
+        generator.AppendLine("  \cf1 If\cf2  Err.Number <> 0 \cf1 Then\cf2  \cf1 Exit\cf2  \cf1 Sub\cf2\par")
         generator.AppendLine("  DataGridView1.Item(0, DataGridView1.CurrentRow.Index).Value = TextBox1.Text\par")
         generator.AppendLine(" \cf1 End\cf2  \cf1 Sub\cf2\par")
         generator.AppendLine(" \cf1 Private\cf2  \cf1 Sub\cf2  Button3_Click(\cf1 ByVal\cf2  sender \cf1 As\cf2  System.Object, \cf1 ByVal\cf2  e \cf1 As\cf2  System.EventArgs) \cf1 Handles\cf2  Button3.Click\par")

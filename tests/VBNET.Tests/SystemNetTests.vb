@@ -63,7 +63,17 @@ Public Class SystemNetTests
         Dim Names = Directory.GetFiles(Path.Combine(D, "kitap")).Select(Function(x) Path.GetFileName(x)).ToArray()
         Assert.Equal({"OYKU.doc", "SIIR.txt"}, Names.Select(Function(x) x.Substring(4)).OrderBy(Function(x) x))
         Assert.Equal({"001-", "002-"}, Names.Select(Function(x) x.Substring(0, 4)).OrderBy(Function(x) x))
-        UI.Run(Sub() UI.Forms.ADDEGISTIR_DIZIN.Close())
+        ' DİZİN ADINI DEĞİŞTİR to a taken name or an empty box renames nothing, and the row keeps the name on disk.
+        UI.Run(Sub()
+                   Dim F = UI.Forms.ADDEGISTIR_DIZIN
+                   F.DataGridView1.CurrentCell = F.DataGridView1.Rows.Cast(Of DataGridViewRow)().First(Function(r) CStr(r.Cells(0).Value) = "ağaç-3").Cells(0)
+                   For Each N In {"kitap", ""}
+                       F.TextBox1.Text = N
+                       F.Button2.PerformClick()
+                       Assert.Equal({"ağaç-3", "kitap"}, Cells(F.DataGridView1, 0).OrderBy(Function(x) x))
+                   Next
+                   F.Close()
+               End Sub)
     End Sub
 
     <Fact>
