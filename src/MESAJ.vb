@@ -369,6 +369,7 @@ Public Class MESAJ
         ' window centre.
         I.TranslateTransform(((picture2.Width \ 2) - PİCTURE.Width \ 2), (picture2.Height \ 2) - PİCTURE.Height \ 2)
         I.DrawImage(PİCTURE, 0, 0, PİCTURE.Width, PİCTURE.Height)
+        I.Dispose() : g.Dispose() : PİCTURE.Dispose()
         PIC_ÖLÇÜ.Visible = True
         PIC_ÖLÇÜ.Image = picture2
         PIC_ÖLÇÜ.BringToFront()
@@ -418,6 +419,7 @@ Public Class MESAJ
         Dim I = Graphics.FromImage(picture2)
         I.TranslateTransform(((picture2.Width \ 2) - PİCTURE.Width \ 2), (picture2.Height \ 2) - PİCTURE.Height \ 2)
         I.DrawImage(PİCTURE, 0, 0, PİCTURE.Width, PİCTURE.Height)
+        I.Dispose() : g.Dispose() : PİCTURE.Dispose()
         PIC_ÖLÇÜ.Visible = True
         PIC_ÖLÇÜ.Image = picture2
         PIC_ÖLÇÜ.BringToFront()
@@ -470,6 +472,7 @@ Public Class MESAJ
         Dim I = Graphics.FromImage(picture2)
         I.TranslateTransform(((picture2.Width \ 2) - PİCTURE.Width \ 2), (picture2.Height \ 2) - PİCTURE.Height \ 2)
         I.DrawImage(PİCTURE, 0, 0, PİCTURE.Width, PİCTURE.Height)
+        I.Dispose() : g.Dispose() : PİCTURE.Dispose()
         PIC_ÖLÇÜ.Visible = True
         PIC_ÖLÇÜ.Image = picture2
         PIC_ÖLÇÜ.BringToFront()

@@ -468,6 +468,34 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub MESAJ_measuring_drawings_keep_no_8000_px_bitmap()
+        ' Each drawing: its colour (cancelled), angle, length and text.
+        Dim Typed = Function(T As String) CType(Sub(D As Form)
+                                                    UI.AllControls(D).OfType(Of TextBox)().First().Text = T
+                                                    D.AcceptButton.PerformClick()
+                                                End Sub, Action(Of Form))
+        Dim H As New List(Of Action(Of Form))
+        For I = 1 To 4
+            H.AddRange({Sub(D) D.Close(), Typed("30"), Typed("200"), Typed("VB NET")})
+        Next
+        Dim Rss As Func(Of Long) = Function() CLng(File.ReadAllLines("/proc/self/status").First(Function(x) x.StartsWith("VmRSS:")).Split({" "c, vbTab}, StringSplitOptions.RemoveEmptyEntries)(1)) \ 1024
+        Modal(Sub()
+                  Open("MESAJ")
+                  Dim F = UI.Forms.MESAJ
+                  Dim MB = Rss()
+                  ' ÖLÇÜ, ÖLÇÜ_SOL and a click on its drawing, which draws it again, and ÖLÇÜ_SAG.
+                  F.ÖLÇÜ()
+                  F.ÖLÇÜ_SOL()
+                  GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(F.Controls("CIZIM"), {EventArgs.Empty})
+                  F.ÖLÇÜ_SAG()
+                  Assert.True(Rss() - MB < 200, (Rss() - MB) & " MB more")
+                  Assert.Equal(1, F.Controls.Find("CIZIM", False).Length)
+                  F.Timer1.Enabled = False
+                  F.Dispose()
+              End Sub, H.ToArray())
+    End Sub
+
+    <Fact>
     Public Sub WAV_opens_without_the_windows_media_folder_and_lists_the_wav_files_of_a_chosen_one()
         Dim D = TempDir()
         For Each N In {"chimes.wav", "ding.WAV", "note.txt"}
