@@ -508,8 +508,12 @@ Public Class MESAJ
             REGISTRY_GETVALUE()
             REGISTRY_SETVALUE()
             ' LoadFile with only a path expects RTF and throws ArgumentException for a file that
-            ' is not RTF.
-            RichTextBox1.LoadFile(OpenFileDialog1.FileName)
+            ' is not RTF: such a file, picked through *.*, is loaded as plain text.
+            Try
+                RichTextBox1.LoadFile(OpenFileDialog1.FileName)
+            Catch ex As ArgumentException
+                RichTextBox1.LoadFile(OpenFileDialog1.FileName, RichTextBoxStreamType.PlainText)
+            End Try
         End If
     End Sub
     Sub RTB1_SOLA_YASLA()
@@ -587,10 +591,15 @@ Public Class MESAJ
             RichTextBox1.Clear()
             RichTextBox1.AppendText(Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName) & vbNewLine)
             ' The picture goes in through the clipboard because Paste is how RichTextBox takes an
-            ' image. Whatever the user had on the clipboard is replaced.
-            Dim iImage As Image = Image.FromFile(OpenFileDialog1.FileName)
-            Clipboard.SetDataObject(iImage)
-            RichTextBox1.Paste()
+            ' image. Whatever the user had on the clipboard is replaced. A file that is no picture,
+            ' picked through Tüm dosyalar, makes FromFile throw OutOfMemoryException.
+            Try
+                Dim iImage As Image = Image.FromFile(OpenFileDialog1.FileName)
+                Clipboard.SetDataObject(iImage)
+                RichTextBox1.Paste()
+            Catch ex As OutOfMemoryException
+                MsgBox("RESİM DOSYASI DEĞİL", MsgBoxStyle.Critical, "UYARI")
+            End Try
         End If
         Timer1.Enabled = True
     End Sub
@@ -607,9 +616,13 @@ Public Class MESAJ
             REGISTRY_GETVALUE()
             REGISTRY_SETVALUE()
             RichTextBox1.AppendText(Path.GetFileNameWithoutExtension(OpenFileDialog1.FileName) & vbNewLine)
-            Dim iImage As Image = Image.FromFile(OpenFileDialog1.FileName)
-            Clipboard.SetDataObject(iImage)
-            RichTextBox1.Paste()
+            Try
+                Dim iImage As Image = Image.FromFile(OpenFileDialog1.FileName)
+                Clipboard.SetDataObject(iImage)
+                RichTextBox1.Paste()
+            Catch ex As OutOfMemoryException
+                MsgBox("RESİM DOSYASI DEĞİL", MsgBoxStyle.Critical, "UYARI")
+            End Try
         End If
         Timer1.Enabled = True
     End Sub

@@ -468,6 +468,27 @@ Public Class SystemNetTests
     End Sub
 
     <Fact>
+    Public Sub MESAJ_opens_a_text_file_picked_through_all_files_and_refuses_it_as_a_picture()
+        Dim T = Path.Combine(TempDir(), "NOT.TXT")
+        File.WriteAllText(T, "plain text")
+        Dim Msg As String = Nothing
+        Modal(Sub()
+                  Open("MESAJ")
+                  Dim F = UI.Forms.MESAJ
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "AÇ(RTF)")
+                  Assert.Equal("plain text", F.RichTextBox1.Text.TrimEnd())
+                  Menu(F.RichTextBox1, F.ContextMenuStrip1, "RESİM İLAVE ET")
+                  Assert.True(F.Timer1.Enabled)
+                  F.Timer1.Enabled = False
+                  F.Dispose()
+              End Sub, FileName(T), FileName(T), Sub(D)
+                                                     Msg = UI.Text(D)
+                                                     D.Close()
+                                                 End Sub)
+        Assert.Equal("RESİM DOSYASI DEĞİL", Msg)
+    End Sub
+
+    <Fact>
     Public Sub MESAJ_measuring_drawings_keep_no_8000_px_bitmap()
         ' Each drawing: its colour (cancelled), angle, length and text.
         Dim Typed = Function(T As String) CType(Sub(D As Form)
