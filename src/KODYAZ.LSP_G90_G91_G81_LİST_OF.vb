@@ -346,7 +346,7 @@ Partial Public Class KODYAZ
         sb.AppendLine("Dim ÇİZ As Graphics = Graphics.FromImage(RESİM)")
         sb.AppendLine("")
         ' Translating to the centre makes the rotation turn about the image centre.
-        sb.AppendLine("ÇİZ.TranslateTransform(RESİM.Width \ 2, RESIM1.Height \ 2)")
+        sb.AppendLine("ÇİZ.TranslateTransform(RESİM.Width \ 2, RESİM.Height \ 2)")
         sb.AppendLine("Static AÇI As Integer = 0")
         ' Static keeps the angle between calls. It advances 10 degrees per call and wraps at 360.
         sb.AppendLine("AÇI = (AÇI + 10) Mod 360")

@@ -89,6 +89,9 @@ Public Class KodyazTests
                    Assert.Equal({"Function C1_ADD() As Collection", "C1.ADD (""OCAK"")", "End Function"}, {C1(0), C1(3), C1(16)})
                    Menu(F, F.Button33, "LİST_OF_STRING")
                    Assert.StartsWith("Function L1_Add()As List(Of String)" & Environment.NewLine & "Dim L1 As New List(Of String)" & Environment.NewLine & "L1.Add(""AY ADI"")", Clipboard.GetText())
+                   ' The drawing function centres on its bitmap, not on its own unset return value.
+                   Menu(F, F.Button33, "LİST_OF_POINT_RESİM (X,Y)")
+                   Assert.Contains("ÇİZ.TranslateTransform(RESİM.Width \ 2, RESİM.Height \ 2)", Clipboard.GetText())
                    ' An empty source gives an empty two-dimensional array.
                    F.RTB01_KAYNAK.Text = ""
                    Menu(F, F.Button5, "D1 (""..."",""..."")As String")
