@@ -140,9 +140,10 @@ Partial Public Class KODYAZ
         sb.AppendLine("(SETQ X2 (CADR (ASSOC 10 l1)) )")
         sb.AppendLine("(SETQ Y2 (CADDR(ASSOC 10 l1)) )")
         ' rtos mode 2 with precision 2 gives decimal text with two places, e.g. 14.996 becomes
-        ' "15.00".
-        sb.AppendLine("(SETQ DX(RTOS(- X2 X1)2 2))")
-        sb.AppendLine("(SETQ DY(RTOS(- Y2 Y1)2 2))")
+        ' "15.00". Each move is the difference of the two centres rounded to hundredths, so the
+        ' moves add up to the rounded position of each hole and their rounding does not build up.
+        sb.AppendLine("(SETQ DX(RTOS(- (ATOF(RTOS X2 2 2))(ATOF(RTOS X1 2 2)))2 2))")
+        sb.AppendLine("(SETQ DY(RTOS(- (ATOF(RTOS Y2 2 2))(ATOF(RTOS Y1 2 2)))2 2))")
         sb.AppendLine("")
         ' Only the first circle switches to G91 and drops Z by 8, taking the tool from Z10 to Z2,
         ' the same clearance height the G90 program uses.
@@ -172,8 +173,8 @@ Partial Public Class KODYAZ
         sb.AppendLine("(PRINC (STRCAT ""\nG00"" "" X"" DX "" Y"" DY)F2)")
         sb.AppendLine("(PRINC (STRCAT ""\nG81"" "" Z-3"" "" F60"")F2)")
         sb.AppendLine("))")
-        ' The previous centre is kept as unrounded reals, so each delta is taken from the true
-        ' centres and rounded on its own.
+        ' The previous centre is kept as unrounded reals; the next move rounds it with the new
+        ' centre.
         sb.AppendLine("(SETQ X1 X2)(SETQ Y1 Y2)")
         sb.AppendLine("(SETQ SIRA(+ SIRA 1))")
         sb.AppendLine("));CIRCLE")

@@ -359,6 +359,8 @@ Public Class KodyazTests
                    Dim Kapanış = G.SkipWhile(Function(x) x <> ");REPEAT").Where(Function(x) x.EndsWith("F1)")).ToArray()
                    Assert.Equal(5, Kapanış.Length)
                    Assert.All(Kapanış, Sub(x) Assert.StartsWith("(PRINC (STRCAT ""\n""", x))
+                   ' Each move is taken between rounded centres, so the moves add up to each hole's rounded position.
+                   Assert.Contains("(SETQ DX(RTOS(- (ATOF(RTOS X2 2 2))(ATOF(RTOS X1 2 2)))2 2))", G)
                    F.Close()
                End Sub)
     End Sub
