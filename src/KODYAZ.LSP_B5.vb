@@ -283,8 +283,8 @@ Partial Public Class KODYAZ
         STR1.AppendLine(";;;;N2;;;;;;;;;;;;;;")
         STR1.AppendLine("")
         STR1.AppendLine("(SETQ NN 0)")
-        ' NN counts segments. Only items 1 to 4 are read, so a bulged segment comes out as its
-        ' straight chord.
+        ' NN counts segments. A bulged segment also reads its centre (items 5 and 6) and adds the
+        ' points along its arc before its end point.
         STR1.AppendLine("(FOREACH O N2")
         STR1.AppendLine("(setq o1 o)")
         STR1.AppendLine("(IF (= NN 0)(PROGN")
@@ -295,6 +295,11 @@ Partial Public Class KODYAZ
         STR1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) ""))"" ) )))")
         STR1.AppendLine("")
         STR1.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
+        ' An arc segment (bulge not 0) first adds 15 points along its arc, around the centre in
+        ' items 5 and 6, a sixteenth of its included angle 4 atan(bulge) apart; its end point
+        ' follows, so the arc is drawn as an arc and not as its chord.
+        Dim YAY As String = "(IF (/= (CAR O)0)(PROGN (SETQ YMRK(LIST (NTH 5 O)(NTH 6 O)) YACI(ANGLE YMRK(LIST (NTH 1 O)(NTH 2 O))) YYAR(DISTANCE YMRK(LIST (NTH 1 O)(NTH 2 O))) YSAY 1)(REPEAT 15 (SETQ YNOK(POLAR YMRK(+ YACI(* YSAY(ATAN (CAR O))0.25))YYAR) YSAY(+ YSAY 1))(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS (CAR YNOK) 2 0) "","" (RTOS (- (CADR YNOK)) 2 0) ""))"" ) ))))))"
+        STR1.AppendLine(YAY)
         STR1.AppendLine("(IF T (PROGN")
         STR1.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))(setq y1(* Y1 -1))")
         STR1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) ""))"" ) )))")
@@ -304,12 +309,13 @@ Partial Public Class KODYAZ
         STR1.AppendLine("))")
         STR1.AppendLine("")
         STR1.AppendLine("(IF (> NN 0)(PROGN")
-        ' Both branches add the segment end, so every later segment adds exactly one point.
+        ' Both branches add the segment end, a bulged one after the points along its arc.
         STR1.AppendLine("(IF (= (CAR O)0) (PROGN")
         STR1.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))(setq y1(* Y1 -1))")
         STR1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) ""))"" ) )))")
         STR1.AppendLine("))")
         STR1.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        STR1.AppendLine(YAY)
         STR1.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))(setq y1(* Y1 -1))")
         STR1.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nPOL3.Add(New Point("" (RTOS X1 2 0) "","" (RTOS Y1 2 0) ""))"" ) )))")
         STR1.AppendLine("))")

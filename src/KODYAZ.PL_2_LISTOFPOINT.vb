@@ -283,6 +283,11 @@ Partial Public Class KODYAZ
         TX.AppendLine("")
         TX.AppendLine("")
         TX.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
+        ' An arc segment (bulge not 0) first adds 15 points along its arc, around the centre in
+        ' items 5 and 6, a sixteenth of its included angle 4 atan(bulge) apart; its end point
+        ' follows, so the arc is drawn as an arc and not as its chord.
+        Dim YAY As String = "(IF (/= (CAR O)0)(PROGN (SETQ YMRK(LIST (NTH 5 O)(NTH 6 O)) YACI(ANGLE YMRK(LIST (NTH 1 O)(NTH 2 O))) YYAR(DISTANCE YMRK(LIST (NTH 1 O)(NTH 2 O))) YSAY 1)(REPEAT 15 (SETQ YNOK(POLAR YMRK(+ YACI(* YSAY(ATAN (CAR O))0.25))YYAR) YSAY(+ YSAY 1))(SETQ C1(APPEND C1(LIST (STRCAT ""\nN1.Add(New ArrayList({"" (RTOS (CAR YNOK) 2 4) "","" (RTOS (CADR YNOK) 2 4) ""}))"" ) ))))))"
+        TX.AppendLine(YAY)
         TX.AppendLine("(IF T (PROGN")
         TX.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         TX.AppendLine(";(setq y1(* Y1 -1))")
@@ -292,8 +297,8 @@ Partial Public Class KODYAZ
         TX.AppendLine("")
         TX.AppendLine("))")
         TX.AppendLine("")
-        ' Only the end point of each segment is written, whether or not it has a bulge, so the
-        ' generated code joins vertices with straight lines.
+        ' The end point of each segment is written, after the points along its arc when it has a
+        ' bulge, so the generated code follows the arcs.
         TX.AppendLine("(IF (> NN 0)(PROGN")
         TX.AppendLine("(IF (= (CAR O)0) (PROGN")
         TX.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
@@ -301,6 +306,7 @@ Partial Public Class KODYAZ
         TX.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nN1.Add(New ArrayList({"" (RTOS X1 2 4) "","" (RTOS Y1 2 4) ""}))"" ) )))")
         TX.AppendLine("))")
         TX.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        TX.AppendLine(YAY)
         TX.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         TX.AppendLine(";(setq y1(* Y1 -1))")
         TX.AppendLine("(SETQ C1(APPEND C1(LIST (STRCAT ""\nN1.Add(New ArrayList({"" (RTOS X1 2 4) "","" (RTOS Y1 2 4) ""}))"" ) )))")

@@ -885,6 +885,11 @@ Partial Public Class KODYAZ
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         SB.AppendLine("")
         SB.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
+        ' An arc segment (bulge not 0) first adds 15 points along its arc, around the centre in
+        ' items 5 and 6, a sixteenth of its included angle 4 atan(bulge) apart; its end point
+        ' follows, so the arc is drawn as an arc and not as its chord.
+        Dim YAY As String = "(IF (/= (CAR O)0)(PROGN (SETQ YMRK(LIST (NTH 5 O)(NTH 6 O)) YACI(ANGLE YMRK(LIST (NTH 1 O)(NTH 2 O))) YYAR(DISTANCE YMRK(LIST (NTH 1 O)(NTH 2 O))) YSAY 1)(REPEAT 15 (SETQ YNOK(POLAR YMRK(+ YACI(* YSAY(ATAN (CAR O))0.25))YYAR) YSAY(+ YSAY 1))(CC1(STRCAT ""P1.Add(New Point("" (RTOS (CAR YNOK) 2 2) "","" (RTOS (CADR YNOK) 2 2) ""))"" )))))"
+        SB.AppendLine(YAY)
         SB.AppendLine("(IF (NUMBERP (CAR O)) (PROGN")
         SB.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         SB.AppendLine(";(setq y1(* Y1 -1))")
@@ -894,8 +899,8 @@ Partial Public Class KODYAZ
         SB.AppendLine("")
         SB.AppendLine("))")
         SB.AppendLine("")
-        ' From the second record on, each segment adds only its end point, whatever its bulge. The
-        ' first record adds its start point and its end point.
+        ' From the second record on, each segment adds its end point, after the points along its
+        ' arc when it has a bulge. The first record adds its start point as well.
         SB.AppendLine("(IF (> NN 0)(PROGN")
         SB.AppendLine("(IF (= (CAR O)0) (PROGN")
         SB.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
@@ -903,6 +908,7 @@ Partial Public Class KODYAZ
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         SB.AppendLine("))")
         SB.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        SB.AppendLine(YAY)
         SB.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         SB.AppendLine(";(setq y1(* Y1 -1))")
         SB.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")

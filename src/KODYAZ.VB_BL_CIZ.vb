@@ -868,9 +868,9 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine(";;;;N2;;;;;;;;;;;;;;")
         CMDLST.AppendLine("")
         CMDLST.AppendLine("(SETQ NN 0)")
-        ' The first record starts a new point list with its start point. After that, only segment
-        ' end points (NTH 3 and 4) are added, so each bulged segment shows up as a straight chord
-        ' between its ends.
+        ' The first record starts a new point list with its start point. After that, segment end
+        ' points (NTH 3 and 4) are added, each bulged segment's end after the points along its
+        ' arc.
         CMDLST.AppendLine("(FOREACH O N2")
         CMDLST.AppendLine("(setq o1 o)")
         CMDLST.AppendLine("(IF (= NN 0)(PROGN")
@@ -887,6 +887,11 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         CMDLST.AppendLine("")
         CMDLST.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
+        ' An arc segment (bulge not 0) first adds 15 points along its arc, around the centre in
+        ' items 5 and 6, a sixteenth of its included angle 4 atan(bulge) apart; its end point
+        ' follows, so the arc is drawn as an arc and not as its chord.
+        Dim YAY As String = "(IF (/= (CAR O)0)(PROGN (SETQ YMRK(LIST (NTH 5 O)(NTH 6 O)) YACI(ANGLE YMRK(LIST (NTH 1 O)(NTH 2 O))) YYAR(DISTANCE YMRK(LIST (NTH 1 O)(NTH 2 O))) YSAY 1)(REPEAT 15 (SETQ YNOK(POLAR YMRK(+ YACI(* YSAY(ATAN (CAR O))0.25))YYAR) YSAY(+ YSAY 1))(CC1(STRCAT ""P1.Add(New Point("" (RTOS (CAR YNOK) 2 2) "","" (RTOS (CADR YNOK) 2 2) ""))"" )))))"
+        CMDLST.AppendLine(YAY)
         CMDLST.AppendLine("(IF (NTH 3 O) (PROGN")
         CMDLST.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         CMDLST.AppendLine(";(setq y1(* Y1 -1))")
@@ -903,6 +908,7 @@ Partial Public Class KODYAZ
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         CMDLST.AppendLine("))")
         CMDLST.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        CMDLST.AppendLine(YAY)
         CMDLST.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         CMDLST.AppendLine(";(setq y1(* Y1 -1))")
         CMDLST.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")

@@ -884,6 +884,11 @@ Partial Public Class KODYAZ
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         B.AppendLine("")
         B.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
+        ' An arc segment (bulge not 0) first adds 15 points along its arc, around the centre in
+        ' items 5 and 6, a sixteenth of its included angle 4 atan(bulge) apart; its end point
+        ' follows, so the arc is drawn as an arc and not as its chord.
+        Dim YAY As String = "(IF (/= (CAR O)0)(PROGN (SETQ YMRK(LIST (NTH 5 O)(NTH 6 O)) YACI(ANGLE YMRK(LIST (NTH 1 O)(NTH 2 O))) YYAR(DISTANCE YMRK(LIST (NTH 1 O)(NTH 2 O))) YSAY 1)(REPEAT 15 (SETQ YNOK(POLAR YMRK(+ YACI(* YSAY(ATAN (CAR O))0.25))YYAR) YSAY(+ YSAY 1))(CC1(STRCAT ""P1.Add(New Point("" (RTOS (CAR YNOK) 2 2) "","" (RTOS (CADR YNOK) 2 2) ""))"" )))))"
+        B.AppendLine(YAY)
         B.AppendLine("(IF T (PROGN")
         B.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         B.AppendLine(";(setq y1(* Y1 -1))")
@@ -900,6 +905,7 @@ Partial Public Class KODYAZ
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         B.AppendLine("))")
         B.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        B.AppendLine(YAY)
         B.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         B.AppendLine(";(setq y1(* Y1 -1))")
         B.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")

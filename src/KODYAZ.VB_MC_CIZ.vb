@@ -871,6 +871,11 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         SBM.AppendLine("")
         SBM.AppendLine(";;;;;;;;;CIZGILER;;;;;;")
+        ' An arc segment (bulge not 0) first adds 15 points along its arc, around the centre in
+        ' items 5 and 6, a sixteenth of its included angle 4 atan(bulge) apart; its end point
+        ' follows, so the arc is drawn as an arc and not as its chord.
+        Dim YAY As String = "(IF (/= (CAR O)0)(PROGN (SETQ YMRK(LIST (NTH 5 O)(NTH 6 O)) YACI(ANGLE YMRK(LIST (NTH 1 O)(NTH 2 O))) YYAR(DISTANCE YMRK(LIST (NTH 1 O)(NTH 2 O))) YSAY 1)(REPEAT 15 (SETQ YNOK(POLAR YMRK(+ YACI(* YSAY(ATAN (CAR O))0.25))YYAR) YSAY(+ YSAY 1))(CC1(STRCAT ""P1.Add(New Point("" (RTOS (CAR YNOK) 2 2) "","" (RTOS (CADR YNOK) 2 2) ""))"" )))))"
+        SBM.AppendLine(YAY)
         SBM.AppendLine("(IF T (PROGN")
         SBM.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         SBM.AppendLine(";(setq y1(* Y1 -1))")
@@ -887,6 +892,7 @@ Partial Public Class KODYAZ
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")
         SBM.AppendLine("))")
         SBM.AppendLine("(IF (/= (CAR O)0) (PROGN")
+        SBM.AppendLine(YAY)
         SBM.AppendLine("(SETQ X1(NTH 3 O))(SETQ Y1(NTH 4 O))")
         SBM.AppendLine(";(setq y1(* Y1 -1))")
         SBM.AppendLine("(CC1(STRCAT ""P1.Add(New Point("" (RTOS X1 2 2) "","" (RTOS Y1 2 2) ""))"" ))")

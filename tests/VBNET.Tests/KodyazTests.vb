@@ -361,6 +361,11 @@ Public Class KodyazTests
                    Assert.All(Kapanış, Sub(x) Assert.StartsWith("(PRINC (STRCAT ""\n""", x))
                    ' Each move is taken between rounded centres, so the moves add up to each hole's rounded position.
                    Assert.Contains("(SETQ DX(RTOS(- (ATOF(RTOS X2 2 2))(ATOF(RTOS X1 2 2)))2 2))", G)
+                   ' A polyline's arc segments, first or later, add points around their centre before their end point.
+                   For Each Cizim In {"VB_MC", "DWG2VB", "VB_MC_CIZ", "VB_BL", "VB_BL_CIZ", "PL_2_LISTOFPOINT", "LSP_B5(FUNCTION RESİM)"}
+                       MenuItem(F.ContextMenuStrip1.Items, Cizim).PerformClick()
+                       Assert.Equal(2, System.Text.RegularExpressions.Regex.Matches(Clipboard.GetText(), "\(REPEAT 15 \(SETQ YNOK\(POLAR YMRK").Count)
+                   Next
                    F.Close()
                End Sub)
     End Sub
