@@ -400,11 +400,14 @@ Partial Public Class KODYAZ
         SB.AppendLine(".View = View.Details")
         SB.AppendLine(".FullRowSelect = True")
         ' The generated code reads its headers from A1(0) at run time and skips that row below, so
-        ' the first emitted row must stay the header line.
-        SB.AppendLine("For Each S As String In A1(0)")
-        ' Every column gets a fixed width of 200.
-        SB.AppendLine(".Columns.Add(S, 200)")
-        SB.AppendLine("Next")
+        ' the first emitted row must stay the header line. An empty source box emits no rows, and
+        ' then no header loop either.
+        If A1.Count > 0 Then
+            SB.AppendLine("For Each S As String In A1(0)")
+            ' Every column gets a fixed width of 200.
+            SB.AppendLine(".Columns.Add(S, 200)")
+            SB.AppendLine("Next")
+        End If
         SB.AppendLine("End With")
         SB.AppendLine("")
         SB.AppendLine("For Each o As ArrayList In A1.ToArray")
@@ -432,11 +435,13 @@ Partial Public Class KODYAZ
         SB.AppendLine("With ListView1")
         SB.AppendLine(".View = View.Details")
         SB.AppendLine(".FullRowSelect = True")
-        ' The first tab-separated line supplies the column headers, so the source box needs at
-        ' least one line or A1(0) throws.
-        For Each ST As String In A1(0)
-            SB.AppendLine(".Columns.Add(""" & Replace(ST, """", """""") & """, 200)")
-        Next
+        ' The first tab-separated line supplies the column headers; an empty source box gives
+        ' none.
+        If A1.Count > 0 Then
+            For Each ST As String In A1(0)
+                SB.AppendLine(".Columns.Add(""" & Replace(ST, """", """""") & """, 200)")
+            Next
+        End If
         SB.AppendLine("End With")
         SB.AppendLine("")
         SB.AppendLine("Dim A1 As New ArrayList")
@@ -469,9 +474,11 @@ Partial Public Class KODYAZ
         SB.AppendLine("With ListView1")
         SB.AppendLine(".View = View.Details")
         SB.AppendLine(".FullRowSelect = True")
-        For Each ST As String In A1(0)
-            SB.AppendLine(".Columns.Add(""" & Replace(ST, """", """""") & """, 200)")
-        Next
+        If A1.Count > 0 Then
+            For Each ST As String In A1(0)
+                SB.AppendLine(".Columns.Add(""" & Replace(ST, """", """""") & """, 200)")
+            Next
+        End If
         SB.AppendLine("End With")
         SB.AppendLine("")
         For Each Ax As ArrayList In A1.ToArray

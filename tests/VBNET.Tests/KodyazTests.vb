@@ -165,6 +165,16 @@ Public Class KodyazTests
                    F.RTB01_KAYNAK.Text = "AD" & vbTab & "FORMÜL" & vbTab & "DEĞER" & vbTab & "SONUÇ" & vbLf & "A=2" & vbTab & "B=3" & vbLf & "X=A*B" & vbLf
                    Menu(F, F.Button22, "DT1_YAZILIM_ÜRETME_OTOMASYONU")
                    Assert.Contains("Dtbl.Rows.Add(""X"",""A*B"",A*B,X)", F.RTB02_KOD.Text)
+                   ' The list view loaders: a header with an inch mark stays one literal; an empty box gives a Sub with no columns.
+                   F.RTB01_KAYNAK.Text = "5"" BORU" & vbTab & "ADET"
+                   Menu(F, F.Button10, "LV2_YÜKLE")
+                   Assert.Contains(".Columns.Add(""5"""" BORU"", 200)", F.RTB02_KOD.Text)
+                   F.RTB01_KAYNAK.Text = ""
+                   For Each It In {"LV1_YÜKLE", "LV2_YÜKLE", "LV3_YÜKLE(ARRAY To LISTVIEW"}
+                       Menu(F, F.Button10, It)
+                       Assert.DoesNotContain("Columns.Add", F.RTB02_KOD.Text)
+                       Assert.EndsWith("End Sub", F.RTB02_KOD.Text.TrimEnd())
+                   Next
                    F.Close()
                End Sub)
     End Sub
