@@ -254,6 +254,8 @@ Partial Public Class KODYAZ
     End Sub
 
     Public Sub DT1_YAZILIM_ÜRETME_OTOMASYONU()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
         Dim Row1 As New ArrayList
         Dim Line1 As New ArrayList
         Dim KOD As New StringBuilder
@@ -381,6 +383,8 @@ Partial Public Class KODYAZ
     End Sub
 
     Public Sub DT1_YÜKLE()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
         Dim Row1 As New ArrayList
         Dim KOD1 As New StringBuilder
 

@@ -44,6 +44,8 @@ Partial Public Class KODYAZ
         Clipboard.SetText(Join(SB.ToArray, vbCrLf))
     End Sub
     Private Sub DT1_02()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
         'FORMdaki RTB01_KAYNAK` dan Dt1 olusturur
         Dim SB As New ArrayList
         SB.Add("SUB DataTable_ADD")
@@ -64,8 +66,8 @@ Partial Public Class KODYAZ
         Next
         SB.Add("" & vbCrLf)
         SB.Add("Dim Dt1 As New DataTable")
-        ' Lines(0) must exist and is split raw on tabs. Its cells are not trimmed, unlike the
-        ' data rows.
+        ' Lines(0) exists (an empty box has returned above) and is split raw on tabs. Its cells
+        ' are not trimmed, unlike the data rows.
         SUTUN_SAYISI = Split(RTB01_KAYNAK.Lines(0), vbTab)
         For I = 0 To SUTUN_SAYISI.Length - 1
             SB.Add("Dt1.Columns.Add(""" & Replace(SUTUN_SAYISI(I), """", """""") & """, GetType(String))")

@@ -8,6 +8,8 @@ Partial Public Class KODYAZ
     ''' file, then shows it and copies it to the clipboard.
     ''' </summary>
     Sub DTGV1_DOSYA_AÇ_DOSYA_KAYDET_FARE_SAĞ()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
         REGISTRY_GETVALUE()
 
         ' This must run before the next assignment. The directory comes from the full stored path,
@@ -79,7 +81,7 @@ Partial Public Class KODYAZ
         KAYNAK_KODU.AppendLine("REGISTRY_SETVALUE()")
 
         KAYNAK_KODU.AppendLine("Dim DGV As DataGridView = DataGridView1")
-        ' The pasted text needs at least one line, or indexing Lines(0) throws.
+        ' An empty box has returned above, so Lines(0) exists.
         C1 = New ArrayList(Split(RTB01_KAYNAK.Lines(0), vbTab))
         C2 = New ArrayList
         ' Only the first file line is used. It is read with Encoding.Default, the same encoding
@@ -287,6 +289,8 @@ Partial Public Class KODYAZ
     ''' and reads and writes UTF-8.
     ''' </summary>
     Public Sub DTGV1_DOSYA_AÇ_KAYDET_OpenFileDialog1_SaveFileDialog1()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
         REGISTRY_GETVALUE()
 
         OpenFileDialog1.InitialDirectory = Path.GetDirectoryName(OpenFileDialog1.FileName)
@@ -429,6 +433,8 @@ Partial Public Class KODYAZ
     ''' supplies the column names.
     ''' </summary>
     Public Sub DTGV1_TABLO_LİSTESİ()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
 
         Dim ARRSRC_1 As New ArrayList
         Dim sb As New System.Text.StringBuilder

@@ -252,6 +252,8 @@ Partial Public Class KODYAZ
     ''' and sets CurrentCell to (1, 0), so the source needs at least two columns and one data row.
     ''' </summary>
     Sub DGV_FORM_MENÜ_HAZIRLA()
+        ' An empty source box has no header line to build the table from: nothing is built.
+        If RTB01_KAYNAK.Lines.Length = 0 Then Exit Sub
         Dim COLLISTE As New ArrayList
         For Each L1 As String In RTB01_KAYNAK.Lines
             ' Double quotes are doubled so cell text can sit inside the generated string literals.

@@ -156,6 +156,9 @@ Public Class KodyazTests
                           F.RTB01_KAYNAK.Text = Sample
                           Menu(F, B, It)
                           If F.RTB02_KOD.Text <> "" Then Done.Add(It)
+                          ' An empty source box throws in none of them.
+                          F.RTB01_KAYNAK.Text = ""
+                          Menu(F, B, It)
                       End Sub, Answer, Answer)
             Next
         Next
