@@ -166,9 +166,9 @@ Public Class PNGKIRP
         DIZIN1 = My.Computer.Registry.GetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", DIZIN1)
         If Directory.Exists(DIZIN1) = True Then TextBox1.Text = DIZIN1
         My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", Application.StartupPath & "\", TextBox1.Text)
-        ' With no saved value, the program's own folder is used, with the trailing backslash the
-        ' other code expects.
-        If DIZIN1 = Nothing Then DIZIN1 = Application.StartupPath & "\"
+        ' With no saved value, or a saved folder that is gone, the program's own folder is used,
+        ' with the trailing backslash the other code expects.
+        If Directory.Exists(DIZIN1) = False Then DIZIN1 = Application.StartupPath & "\"
         Call DOSYA_LISTESI(DIZIN1)
         ' Leaves a 50-pixel margin to the form's right edge, and to its bottom edge for the list.
         TextBox1.Width = Me.Width - TextBox1.Left - 50

@@ -412,9 +412,15 @@ Public Class GraphicsTests
     <Fact>
     Public Sub PNGKIRP_comes_back_when_the_folder_dialog_of_a_crop_is_cancelled()
         Dim NAME = Application.StartupPath & "\"
+        Dim GONE = Path.Combine(Path.GetTempPath(), "pngkirp-" & Guid.NewGuid().ToString("N")) & "\"
+        ' A saved folder that is gone: the form opens on the program's folder.
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, GONE)
         Open("PNGKIRP")
-        ' The saved folder is gone, so each crop button asks for one.
-        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, Path.Combine(Path.GetTempPath(), "pngkirp-" & Guid.NewGuid().ToString("N")) & "\")
+        UI.Run(Sub() Assert.Equal(NAME, UI.Forms.PNGKIRP.TextBox1.Text))
+        ' The saved folder is gone, so each crop button asks for one (in a folder without pictures: Mono's dialog, closed
+        ' while it makes their thumbnails, can deadlock).
+        My.Computer.Registry.SetValue("HKEY_CURRENT_USER\SOFTWARE\vbnet", NAME, GONE)
+        UI.Run(Sub() UI.Forms.PNGKIRP.OpenFileDialog1.InitialDirectory = Act.TempDir())
         For Each N In {"Button2", "Button1", "Button3", "Button4", "Button5", "Button6"}
             Act.Modal(Sub() CType(UI.Forms.PNGKIRP.Controls(N), Button).PerformClick(), Sub(D) D.Close())
             UI.Run(Sub() Assert.True(UI.Forms.PNGKIRP.Visible, N))
