@@ -70,10 +70,10 @@ Public Class PNGKIRP
             ' from rescaling a file saved at another resolution.
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
-            ' These have no initializer, so Visual Basic keeps their values from the previous
-            ' file. For an image where a scan finds nothing, the previous file's margin is used,
-            ' or 0 on the first file.
-            Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
+            ' The initializers set them to 0 for each file; without them Visual Basic would keep
+            ' the previous file's values. For an image where a scan finds nothing, that margin
+            ' stays 0, so an all-white image is kept whole.
+            Dim LEFT_X As Integer = 0, RIGHT_X As Integer = 0, TOP_Y As Integer = 0, BOTTOM_Y As Integer = 0
             X = 0
             ' Finds the first column, from the left, with a pixel that is not opaque white.
             ' Color.Name is the hex ARGB for such pixels, so "ffffffff" is opaque white.
@@ -243,7 +243,7 @@ Public Class PNGKIRP
             Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
-            Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
+            Dim LEFT_X As Integer = 0, RIGHT_X As Integer = 0, TOP_Y As Integer = 0, BOTTOM_Y As Integer = 0
             X = 0
             While X < RESIM.Width - 1
                 Y = 1
@@ -349,7 +349,7 @@ Public Class PNGKIRP
             Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
-            Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
+            Dim LEFT_X As Integer = 0, RIGHT_X As Integer = 0, TOP_Y As Integer = 0, BOTTOM_Y As Integer = 0
             X = 0
             While X < RESIM.Width - 1
                 Y = 1
@@ -456,7 +456,7 @@ Public Class PNGKIRP
             Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
-            Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
+            Dim LEFT_X As Integer = 0, RIGHT_X As Integer = 0, TOP_Y As Integer = 0, BOTTOM_Y As Integer = 0
             X = 0
             While X < RESIM.Width - 1
                 Y = 1
@@ -561,7 +561,7 @@ Public Class PNGKIRP
             Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
-            Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
+            Dim LEFT_X As Integer = 0, RIGHT_X As Integer = 0, TOP_Y As Integer = 0, BOTTOM_Y As Integer = 0
             X = 0
             While X < RESIM.Width - 1
                 Y = 1
@@ -665,7 +665,7 @@ Public Class PNGKIRP
             Dim RESIM As Bitmap = Bitmap.FromFile(DOSYAADI.Replace("\"c, IO.Path.DirectorySeparatorChar))
             RESIM.SetResolution(96.0F, 96.0F)
             Dim X, Y As Integer
-            Dim LEFT_X, RIGHT_X, TOP_Y, BOTTOM_Y As Integer
+            Dim LEFT_X As Integer = 0, RIGHT_X As Integer = 0, TOP_Y As Integer = 0, BOTTOM_Y As Integer = 0
             X = 0
             While X < RESIM.Width - 1
                 Y = 1

@@ -382,10 +382,17 @@ Public Class GraphicsTests
         Dim NAME = Application.StartupPath & "\"
         Dim DIR = Path.Combine(Path.GetTempPath(), "pngkirp-" & Guid.NewGuid().ToString("N"))
         Directory.CreateDirectory(DIR)
+        ' The drawing goes to the first name of the folder's listing, and a white picture smaller than its margins to the next.
+        File.WriteAllText(Path.Combine(DIR, "A.PNG"), "") : File.WriteAllText(Path.Combine(DIR, "B.PNG"), "")
+        Dim Names = Directory.GetFiles(DIR, "*.PNG").Select(Function(x) Path.GetFileName(x)).ToArray()
         Using B As New Bitmap(100, 50), G = Graphics.FromImage(B)
             G.Clear(Color.White)
             G.FillRectangle(Brushes.Black, 10, 5, 80, 35)
-            B.Save(Path.Combine(DIR, "A.PNG"), Imaging.ImageFormat.Png)
+            B.Save(Path.Combine(DIR, Names(0)), Imaging.ImageFormat.Png)
+        End Using
+        Using B As New Bitmap(10, 10), G = Graphics.FromImage(B)
+            G.Clear(Color.White)
+            B.Save(Path.Combine(DIR, Names(1)), Imaging.ImageFormat.Png)
         End Using
         Using K = My.Computer.Registry.CurrentUser.CreateSubKey("SOFTWARE\vbnet")
             K.DeleteValue(NAME, False)
@@ -404,8 +411,11 @@ Public Class GraphicsTests
                    Next
                    F.Close()
                End Sub)
-        Using B As New Bitmap(Path.Combine(DIR, "PNG", "A.PNG"))
+        Using B As New Bitmap(Path.Combine(DIR, "PNG", Names(0)))
             Assert.Equal(New Size(81, 36), B.Size)
+        End Using
+        Using B As New Bitmap(Path.Combine(DIR, "PNG", Names(1)))
+            Assert.Equal(New Size(12, 12), B.Size)
         End Using
     End Sub
 
