@@ -58,7 +58,7 @@ Public Class SCREEN_SAVE
         ' The size is the absolute difference, but the copy starts at (X1, Y1), so X1,Y1 must be
         ' the top-left corner of the wanted area. (100, 50) and (400, 250) give a 300 x 200
         ' bitmap. Equal X or equal Y gives a zero width or height, and the Bitmap constructor
-        ' throws ArgumentException.
+        ' throws ArgumentException; Button5 refuses such corners before it hides the form.
         Dim WIDTH1 As Integer = Math.Abs(X1 - X2)
         Dim HEIGHT1 As Integer = Math.Abs(Y1 - Y2)
         Dim BM As New Bitmap(WIDTH1, HEIGHT1)
@@ -354,6 +354,7 @@ Public Class SCREEN_SAVE
         Dim ADIM As Integer = TB05_ADIM.Text
         Dim Y3 As Integer = TB07_SEÇ.Text
         If ADIM = 0 Then MsgBox("ADIM 0 OLAMAZ") : Exit Sub
+        If X1 = X2 Or Y1 = Y2 Then MsgBox("BÖLGE GENİŞLİĞİ VE YÜKSEKLİĞİ 0 OLAMAZ") : Exit Sub
         Me.Visible = False
 
         Dim DOSYA As String

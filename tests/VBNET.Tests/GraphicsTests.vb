@@ -580,8 +580,12 @@ Public Class GraphicsTests
                                       B.PerformClick()
                                       Assert.True(F.Visible, B.Text)
                                   Next
+                                  ' Equal corner X values give KAYDET (BÖLGE) an area of no width: a message, the form stays.
+                                  F.TB05_ADIM.Text = "10" : F.TB03_X2.Text = F.TB01_X1.Text
+                                  F.Button5.PerformClick()
+                                  Assert.True(F.Visible)
                               End Sub)
-        Assert.Equal({"ADIM 0 OLAMAZ", "ADIM 0 OLAMAZ"}, Texts)
+        Assert.Equal({"ADIM 0 OLAMAZ", "ADIM 0 OLAMAZ", "BÖLGE GENİŞLİĞİ VE YÜKSEKLİĞİ 0 OLAMAZ"}, Texts)
         ' A run of 21 full-screen captures (X 0 to 200) keeps no screen-size bitmap per capture in memory.
         Dim Rss As Func(Of Long) = Function() CLng(File.ReadAllLines("/proc/self/status").First(Function(x) x.StartsWith("VmRSS:")).Split({" "c, vbTab}, StringSplitOptions.RemoveEmptyEntries)(1)) \ 1024
         UI.Run(Sub()
